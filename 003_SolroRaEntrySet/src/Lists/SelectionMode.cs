@@ -1,0 +1,15 @@
+namespace SolroRa.EntrySet.Lists 
+{
+    using System.Security;
+
+    /// <summary>
+    /// Single allows one selected item; the two multiple modes allow several.
+    /// </summary>
+    [SecuritySafeCritical()]
+    public enum SelectionMode
+    {
+        Single = 0, 
+        Multiple = 1, 
+        MultipleExtended = 2
+    }
+}

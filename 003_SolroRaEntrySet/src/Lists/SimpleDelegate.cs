@@ -1,0 +1,7 @@
+namespace SolroRa.EntrySet.Lists
+{
+    /// <summary>
+    /// Describes a simple method signature
+    /// </summary>
+    public delegate void SimpleDelegate();
+}

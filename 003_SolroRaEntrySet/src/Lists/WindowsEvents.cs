@@ -1,0 +1,90 @@
+using System;
+using System.Security;
+using System.Windows.Forms;
+
+namespace SolroRa.EntrySet.Lists {
+
+	public delegate void MessageHandler(Message msg);
+
+    [SecuritySafeCritical]
+    public class WindowsEvents
+    {
+        private WindowsEvents()
+        {
+            // The filter watches only the calling thread's message loop, so the first Instance
+            // access should come from the UI thread.
+            Application.AddMessageFilter(new MsgFilter(this));
+            new DeactListener(this);
+        }
+        protected void OnMouseButtonMessage(Message msg)
+        {
+            // The local copy stops an unsubscribe between the check and the call from invoking
+            // null.
+            var handlers = MouseButtonMessage;
+
+            if (handlers != null)
+                handlers(msg);
+        }
+        protected void OnAppDeactivated()
+        {
+            var handlers = AppDeactivated;
+
+            if (handlers != null)
+                handlers(this, EventArgs.Empty);
+        }
+
+        public static WindowsEvents Instance
+        {
+            get { return s_instance ?? (s_instance = new WindowsEvents()); }
+        }
+        public event MessageHandler MouseButtonMessage;
+        public event EventHandler AppDeactivated;
+
+        private static WindowsEvents s_instance;
+
+        private class MsgFilter : IMessageFilter
+        {
+            private readonly WindowsEvents we;
+
+            public MsgFilter(WindowsEvents we)
+            {
+                this.we = we;
+            }
+            public bool PreFilterMessage(ref Message m)
+            {
+                // m.Msg is not a native int -- it is a value that maps to the Win32 type UINT.
+                if (m.Msg == 0x0201 || m.Msg == 0x0204 || m.Msg == 0xa1 || m.Msg == 0xa4)
+                {
+                    we.OnMouseButtonMessage(m);
+                }
+                return false; // Continue routing message.
+            }
+        }
+
+        private class DeactListener : NativeWindow
+        {
+            private readonly WindowsEvents we;
+
+            public DeactListener(WindowsEvents we)
+            {
+                this.we = we;
+                // Without a handle this window gets no messages, so AppDeactivated would never
+                // fire.
+                CreateHandle(new CreateParams());
+            }
+            protected override void WndProc(ref Message m)
+            {
+                if (m.Msg == 0x1c)
+                {
+                    // Only a zero WParam raises AppDeactivated; any other value passes through
+                    // unreported.
+                    if (m.WParam.ToInt32() == 0)
+                    {
+                        we.OnAppDeactivated();
+                    }
+                }
+                base.WndProc(ref m);
+            }
+        }
+    }
+}

@@ -1,0 +1,405 @@
+Imports System.IO
+Imports System.Text
+
+Imports CK = ComponentFactory.Krypton.Toolkit
+
+Imports SolroRa.Controls
+Imports SolroRa.PeekABoo.Data
+Imports SolroRa.PeekABoo.Data.BLL
+Imports SolroRa.PeekABoo.Main.Forms
+Imports SolroRa.PeekABoo.Main.WSCommunity
+
+Namespace Community
+
+   Partial Public Class frmCommunitySelect
+      Inherits CK.KryptonForm
+
+      Private Sub OnConfirmClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+         Dim intItems As Integer
+         If _searchMode = Defaults.CommunitySelection.BOOKMARK Then
+
+            GetSearchBox().Visible = False
+            GetStatusLabel().Text = LocalizedResources.GetText1215()
+            GetStatusLabel().Visible = True
+            GetLoadProgress().Visible = True
+            Me.Cursor = Cursors.WaitCursor
+            ' Owner must be a frmMain. The DirectCast throws for any other owner.
+            DirectCast(Me.Owner, frmMain).OpeningLongForm(Me)
+
+            ' These controls stay disabled while the sync runs on the UI thread, so the selection
+            ' cannot change and the dialog cannot be cancelled midway. They are re-enabled in the
+            ' same order afterwards.
+            GetSelectHeader().Enabled = CK.ButtonEnabled.False
+            GetImportHeader().Enabled = CK.ButtonEnabled.False
+            GetActionHeader().Enabled = CK.ButtonEnabled.False
+            GetExportHeader().Enabled = CK.ButtonEnabled.False
+
+            GetCancelButton().Enabled = False
+            GetRefreshButton().Enabled = False
+            GetClearHeader().Enabled = CK.ButtonEnabled.False
+
+            GetOkButton().Visible = True
+            intItems = SyncCheckedBookmarks2()
+
+            GetSelectHeader().Enabled = CK.ButtonEnabled.True
+            GetImportHeader().Enabled = CK.ButtonEnabled.True
+            GetActionHeader().Enabled = CK.ButtonEnabled.True
+            GetExportHeader().Enabled = CK.ButtonEnabled.True
+
+            GetCancelButton().Enabled = True
+            GetRefreshButton().Enabled = True
+            GetClearHeader().Enabled = CK.ButtonEnabled.True
+
+            GetOkButton().Visible = False
+
+            AddSyncSummary(GetSearchBox().Text, intItems)
+
+            Me.Cursor = Cursors.Default
+            DirectCast(Me.Owner, frmMain).ClosingLongForm()
+            GetStatusLabel().Visible = False
+            GetLoadProgress().Visible = False
+            CK.KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText180(), intItems, Environment.NewLine), _
+               LocalizedResources.GetText1093(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            GoTo Exit_Routine
+
+         ElseIf _searchMode = Defaults.CommunitySelection.GALLERY Then
+
+            Me.Cursor = Cursors.WaitCursor
+            DirectCast(Me.Owner, frmMain).OpeningLongForm(Me)
+
+            intItems = SyncCheckedBookmarks()
+
+            Me.Cursor = Cursors.Default
+            DirectCast(Me.Owner, frmMain).ClosingLongForm()
+
+            If intItems > 0 Then
+               ' Pending window messages are processed after the cursor is restored and before the
+               ' modal box blocks.
+               Application.DoEvents()
+               CK.KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1331(), intItems), LocalizedResources.GetText943(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            GoTo Exit_Routine
+
+         ElseIf _searchMode = Defaults.CommunitySelection.WEBSITE Then
+
+            Me.Cursor = Cursors.WaitCursor
+            DirectCast(Me.Owner, frmMain).OpeningLongForm(Me)
+
+            intItems = SyncLibrarySearchResults()
+
+            Me.Cursor = Cursors.Default
+            DirectCast(Me.Owner, frmMain).ClosingLongForm()
+            If intItems > 0 Then
+               CK.KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1330(), intItems), LocalizedResources.GetText942(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            GoTo Exit_Routine
+         End If
+
+Exit_Routine:
+         ' Every branch ends here, and so does a mode matching none of them, so the dialog always
+         ' closes with OK.
+         Me.DialogResult = DialogResult.OK
+         Me.Close()
+      End Sub
+
+      Private Sub OnGroupButtonClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+         Dim khbs As CK.ButtonSpecHeaderGroup = DirectCast(sender, CK.ButtonSpecHeaderGroup)
+         ' All three view buttons are checked and then only the clicked one is unchecked, so
+         ' exactly one view is marked active.
+         GetImportHeader().Checked = CK.ButtonCheckState.Checked
+         GetSelectHeader().Checked = CK.ButtonCheckState.Checked
+         GetClearHeader().Checked = CK.ButtonCheckState.Checked
+         khbs.Checked = CK.ButtonCheckState.Unchecked
+
+         Select Case khbs.UniqueName
+            Case GetImportHeader().UniqueName
+               LoadFolderTree()
+            Case GetSelectHeader().UniqueName
+               LoadBookmarkTree()
+            Case GetClearHeader().UniqueName
+               LoadWebSiteNodes()
+         End Select
+      End Sub
+
+      Private Sub OnCheckAllNodesClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+         Dim khbs As CK.ButtonSpecHeaderGroup = DirectCast(sender, CK.ButtonSpecHeaderGroup)
+         Dim kvn As SolroRa.EntrySet.Lists.Node
+
+         Select Case khbs.UniqueName
+            Case GetActionHeader().UniqueName
+               ' Only top-level nodes are set here. CountBookmarkNodes then runs on each of them.
+               For Each kvn In GetBookmarkTree().Nodes
+                  kvn.Checked = True
+                  CountBookmarkNodes(kvn)
+               Next
+            Case GetExportHeader().UniqueName
+               For Each kvn In GetBookmarkTree().Nodes
+                  kvn.Checked = False
+                  CountBookmarkNodes(kvn)
+               Next
+         End Select
+      End Sub
+
+      Private Sub AbortSearchOnClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+         ' A search still in progress is aborted when the form closes.
+         If _communityProxy IsNot Nothing Then
+            _communityProxy.Abort()
+         End If
+      End Sub
+
+      Private Sub LoadFormForSearchMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+         Dim strParent As String = String.Empty
+         Dim intItem As Integer
+         Dim strList As String
+         Dim kvn As SolroRa.EntrySet.Lists.Node
+
+         Cursor.Current = Cursors.WaitCursor
+         ' The proxy and its completion handler are set up before any mode loads, so any search
+         ' started later has a handler.
+         _communityProxy = New WSCommunityProxy(_selectedCategory)
+         AddHandler _communityProxy.LibrarySearchCompleted, AddressOf OnLibrarySearchCompleted
+
+         ApplyCommunityImages()
+         Select Case _searchMode
+            Case Defaults.CommunitySelection.BOOKMARK
+               GetDetailPage().Visible = True
+               GetPageNavigator().SelectedPage = GetDetailPage()
+               GetDefaultPage().Visible = False
+               GetGalleryPage().Visible = False
+               GetSearchBox().Visible = True
+               GetStatusLabel().Visible = True
+               Text = LocalizedResources.GetText948()
+               LoadFolderTree()
+               If SelectedList.Count > 0 Then
+                  For Each strList In SelectedList
+                     kvn = GetBookmarkTree().GetNodeByKey(strList)
+                     If kvn IsNot Nothing Then
+                        strParent = kvn.Text
+                        intItem += 1
+                        kvn.Checked = True
+                        kvn.EnsureVisible()
+                        kvn.ExpandAll()
+                        ' intItem is overwritten by each count, so after the loop it and strParent
+                        ' reflect the last preselected key found in the tree.
+                        intItem = CountBookmarkNodes(kvn)
+                     End If
+                  Next
+               End If
+               ' The search box is filled only when at least one preselected key matched a node.
+               If intItem > 0 Then
+                  GetSearchBox().Text = String.Format(ResourceStrings.DecodeString(118736858), strParent, intItem)
+               End If
+
+            Case Defaults.CommunitySelection.GALLERY
+               GetGalleryPage().Visible = True
+               GetPageNavigator().SelectedPage = GetGalleryPage()
+               GetDefaultPage().Visible = False
+               GetDetailPage().Visible = False
+               Text = LocalizedResources.GetText944()
+               GetRefreshButton().Text = LocalizedResources.GetText679()
+               LoadCountryColumns()
+               RefreshCommunityRows()
+
+            Case Defaults.CommunitySelection.WEBSITE
+               GetDefaultPage().Visible = True
+               GetPageNavigator().SelectedPage = GetDefaultPage()
+               GetGalleryPage().Visible = False
+               GetDetailPage().Visible = False
+               GetRefreshButton().Text = LocalizedResources.GetText679()
+               Text = LocalizedResources.GetText947()
+               LoadCountryMenu()
+               UpdateBookmarkCountHeading()
+         End Select
+         DirectCast(Me.Owner, frmMain).ClosingLongForm()
+         Cursor.Current = Cursors.Default
+      End Sub
+
+      Private Sub AddEntryToGrid(ByVal strEntry As String)
+         Dim intTotal As Integer
+         Dim blnExists As Boolean
+         Dim strFilters As String = GetCheckedFilters()
+         Dim dgvr As DataGridViewRow
+
+         For Each dgvr In GetDetailGrid().Rows
+            ' The weights of the existing rows are summed first so the heading can show the total
+            ' whether or not a row is added. For example, rows weighing 10 and 25 plus a new entry
+            ' give 45.
+            intTotal += CInt(dgvr.Cells(GetCommentColumn().Name).Value)
+            ' Duplicates are matched on the raw key text. A duplicate shows a warning, adds
+            ' nothing, and the heading still shows the existing total.
+            If CStr(dgvr.Cells(GetKeyColumn().Name).Value) = strEntry Then
+               blnExists = True
+            End If
+         Next
+
+         If blnExists Then
+            CK.KryptonMessageBox.Show(LocalizedResources.GetText1323(), LocalizedResources.GetText013(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+         Else
+            ' The new row holds the next row number (Rows.Count + 1, so 4 when three rows exist),
+            ' the entry in proper case ("new york" becomes "New York"), the raw entry as key, the
+            ' default weight 10, and the filters in effect now.
+            GetDetailGrid().Rows.Add(New Object() {String.Format(ResourceStrings.DecodeString(118736842), GetDetailGrid().Rows.Count + 1, StrConv(strEntry, VbStrConv.ProperCase)), strEntry, 10, strFilters})
+            intTotal += 10
+         End If
+         GetSecondaryHeader().ValuesSecondary.Heading = String.Format(LocalizedResources.GetText1170(), intTotal)
+      End Sub
+
+      Private Sub RemoveSelectedRows()
+         Dim intTotal As Integer
+         Dim sb As New StringBuilder
+
+         For Each dgvr As DataGridViewRow In GetDetailGrid().Rows
+            ' A row counts as chosen when any of its first three cells is selected, not only when
+            ' the whole row is.
+            If dgvr.Cells(0).Selected OrElse dgvr.Cells(1).Selected OrElse dgvr.Cells(2).Selected Then
+               sb.Append(dgvr.Cells(GetValueColumn().Name).Value.ToString().Trim())
+               sb.AppendLine()
+            End If
+         Next
+
+         If CK.KryptonMessageBox.Show(String.Format(LocalizedResources.GetText059(), Environment.NewLine, sb.ToString), LocalizedResources.GetText858(), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            ' Rows are walked from last to first because RemoveAt shifts every later index down,
+            ' so a forward loop would skip the row after each removal.
+            For intRow As Integer = GetDetailGrid().Rows.Count - 1 To 0 Step -1
+               ' A row is removed only when its formatted first-cell text appears in the
+               ' confirmation list built above. Every other row adds its weight to intTotal, so
+               ' the heading shows the weight that remains.
+               If sb.ToString.IndexOf(String.Format(ResourceStrings.DecodeString(118736891), GetDetailGrid().Rows(intRow).Cells(0).Value, Environment.NewLine)) > -1 Then
+                  ' The key cell must convert with CInt, or this line throws. Each matching
+                  ' bookmark has its saved image page and MHTML file deleted before its row leaves
+                  ' the dataset, so no saved pages are left without a bookmark.
+                  Dim bookmarkRows As Bookmarks.peek_bookmarksRow() = DirectCast(BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118736878), CInt(GetDetailGrid().Rows(intRow).Cells(GetKeyColumn().Name).Value))), Bookmarks.peek_bookmarksRow())
+                  For Each bookmarkRow As Bookmarks.peek_bookmarksRow In bookmarkRows
+                     If File.Exists(bookmarkRow.HTMLImagePage(False)) Then
+                        File.Delete(bookmarkRow.HTMLImagePage(False))
+                     End If
+                     If File.Exists(bookmarkRow.MHTLMFilename(False)) Then
+                        File.Delete(bookmarkRow.MHTLMFilename(False))
+                     End If
+                     BookmarkDB.ds.peek_bookmarks.Removepeek_bookmarksRow(bookmarkRow)
+                  Next
+                  GetDetailGrid().Rows.RemoveAt(intRow)
+               Else
+                  intTotal += CInt(GetDetailGrid().Rows(intRow).Cells(GetCommentColumn().Name).Value)
+               End If
+            Next
+            GetCloseButton().Enabled = False
+         End If
+         GetSecondaryHeader().ValuesSecondary.Heading = String.Format(LocalizedResources.GetText1169(), intTotal)
+      End Sub
+
+      Private Sub StartLibrarySearch(ByVal SearchText As String, ByVal Number As Integer)
+         GetBusyMenuItem().LoadingCircleControl.Active = True
+         GetBusyMenuItem().Visible = True
+         GetRunButton().Enabled = False
+         GetExportSplitButton().Enabled = False
+         GetPrintButton().Enabled = False
+
+         Dim strTimeRange As String = GetCheckedFilters()
+
+         Dim dt As OutlookStyleControls.OutlookGrid = GetResultGrid()
+
+         dt.Rows.Clear()
+         ' The grid may have no columns before the first result arrives, so the header is set only
+         ' when one exists.
+         If dt.Columns.Count <> 0 Then dt.Columns(0).HeaderText = LocalizedResources.GetText1292()
+
+         dt = Nothing
+
+         ' The call returns at once. Results arrive in OnLibrarySearchCompleted, which turns the
+         ' run and export buttons back on.
+         _communityProxy.LibrarySearchAsync(SearchText, strTimeRange, Number)
+      End Sub
+
+      ''' <summary>
+      ''' Returns an empty string when show-all is checked. Otherwise it holds one formatted piece
+      ''' per checked sub-item under each top-level item that has a Tag.
+      ''' </summary>
+      Private Function GetCheckedFilters() As String
+         Dim sb As New StringBuilder
+         Dim mnu, mnuSub As ToolStripMenuItem
+         If GetShowAllMenuItem().Checked Then
+            sb.Append(String.Empty)
+         Else
+            For Each mnu In GetExportSplitButton().DropDownItems
+               If mnu.Tag IsNot Nothing Then
+                  For Each mnuSub In mnu.DropDownItems
+                     If mnuSub.Checked Then
+                        sb.AppendFormat(ResourceStrings.DecodeString(118736646), mnuSub.Text)
+                     End If
+                  Next
+               End If
+            Next
+         End If
+         Return sb.ToString
+      End Function
+
+      Private Sub OnLibrarySearchCompleted(ByVal sender As Object, ByVal e As LibrarySearchCompletedEventArgs)
+
+         ' A null result skips the grid, but the buttons below are still re-enabled so the user
+         ' can search again.
+         If e.Result IsNot Nothing Then
+            Dim gv As OutlookStyleControls.OutlookGrid = GetResultGrid()
+            gv.BindData(e.Result, ResourceStrings.DecodeString(118736650))
+            DirectCast(gv, DataGridView).AllowUserToResizeColumns = True
+            ' When binding yields no columns, three empty placeholder columns are added so the
+            ' column setup below can index 0 to 2. Print stays off because there is nothing to
+            ' add.
+            If gv.Columns.Count = 0 Then
+               gv.Columns.Add(ResourceStrings.DecodeString(118736673), String.Empty)
+               gv.Columns.Add(ResourceStrings.DecodeString(118736733), String.Empty)
+               gv.Columns.Add(ResourceStrings.DecodeString(118736713), String.Empty)
+               GetPrintButton().Enabled = False
+            Else
+               GetPrintButton().Enabled = True
+            End If
+            ' This assumes the result holds at least one table and reports that table's row count
+            ' in the header.
+            gv.Columns(0).HeaderText = String.Format(LocalizedResources.GetText1294(), Environment.NewLine, e.Result.Tables(0).Rows.Count)
+            gv.Columns(0).Width = 140
+            gv.Columns(0).Frozen = True
+            gv.Columns(0).DefaultCellStyle.BackColor = Color.LightYellow
+            gv.Columns(1).HeaderText = String.Format(LocalizedResources.GetText1293(), Environment.NewLine)
+            gv.Columns(1).Width = 70
+            gv.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            gv.Columns(2).HeaderText = LocalizedResources.GetText233()
+            gv.Columns(2).Width = 400
+            gv.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+
+            gv = Nothing
+
+         End If
+
+         GetRunButton().Enabled = True
+         GetExportSplitButton().Enabled = True
+         GetBusyMenuItem().LoadingCircleControl.Active = False
+         GetBusyMenuItem().Visible = False
+
+      End Sub
+
+      Private Sub OnToolbarItemClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+         Dim tsb As ToolStripButton = DirectCast(sender, ToolStripButton)
+
+         Select Case tsb.Name
+            Case GetRunButton().Name
+               StartLibrarySearch(GetSearchListBox().Text, 100)
+            Case GetPrintButton().Name
+               ' The print button adds the trimmed search text to the selection grid.
+               AddEntryToGrid(GetSearchListBox().Text.Trim)
+            Case GetCloseButton().Name
+               RemoveSelectedRows()
+         End Select
+      End Sub
+
+      Private Sub OnEnterKeyPressed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+         Dim key As System.Windows.Forms.Keys = e.KeyCode
+         If key = Keys.Enter Then
+            ' Marking the key handled keeps Enter from being processed further once the search
+            ' starts.
+            e.Handled = True
+            StartLibrarySearch(GetSearchListBox().Text, 100)
+         End If
+      End Sub
+
+   End Class
+End Namespace

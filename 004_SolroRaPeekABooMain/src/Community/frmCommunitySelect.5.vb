@@ -1,0 +1,287 @@
+#Region " Namespaces "
+
+Imports System.Windows.Forms
+Imports System.Drawing
+Imports SolroRa.EntrySet
+Imports SolroRa.EntrySet.Lists
+Imports SolroRa.PeekABoo.Data
+Imports SolroRa.PeekABoo.Data.Bookmarks
+Imports PeekResources = SolroRa.PeekABoo.Main.My.Resources.Resources
+
+#End Region
+
+Namespace Community
+#Region " ** frmCommunitySelect ** "
+Partial Public Class frmCommunitySelect
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+#Region " Variables "
+
+#End Region
+#Region " Methods "
+
+    ''' <summary>
+    ''' The node's state styling is chosen by the first matching branch, in this order: dead page or
+    ''' missing URL, login needed, soft error, updated, normal.
+    ''' </summary>
+    Private Function BuildBookmarkNode(ByRef reader As peek_bookmarksRow, ByRef node As Node) As Node
+      Dim frmMain As Main.Forms.frmMain
+      'use any node that might already exist
+      Dim n As Node = If(node Is Nothing, New Node(reader.bookmark_name), node)
+
+      ' Each call creates its own NodeStyle, so colour and font changes affect only this node.
+      Dim ns As New NodeStyle()
+      frmMain = AppServices.GetInstance().GetMainForm()
+
+      ns.CheckBoxStyle = Me.GetDetailsTree().Style.NodeStyle.CheckBoxStyle
+
+      With n
+        .Tag = reader.Key
+        .NodeStyle = ns
+        .NodeStyleSource = NodeStyleSource.FromNode
+
+        If reader.page_is_dead OrElse reader.url Is Nothing Then
+                    .NodeStyle.ForeColor = frmMain.ErrorColor
+                    .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Strikeout)
+                    .Image = PeekResources.Favorite_BrokenLink_16
+                    .Flag = New NodeFlag(frmMain.ErrorColor, NodeFlagStyle.Text)
+          .FlagVisible = True
+        ElseIf reader.page_req_security Then
+                    .NodeStyle.ForeColor = frmMain.ThemeBackColor
+                    .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Italic)
+                    .Image = PeekResources.Favorite_Password_Needed_16
+                    .Flag = New NodeFlag(frmMain.ThemeBackColor, NodeFlagStyle.Diamond)
+          .FlagVisible = True
+        ElseIf reader.page_soft_error Then
+                    .NodeStyle.ForeColor = frmMain.CriticalColor
+                    .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Italic)
+                    .Image = PeekResources.Favorite_SoftError_16
+                    .Flag = New NodeFlag(frmMain.CriticalColor, NodeFlagStyle.Square)
+          .FlagVisible = True
+        ElseIf reader.is_updated Then
+                    .NodeStyle.ForeColor = frmMain.HighlightColor2
+                    .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Bold)
+                    .Flag = New NodeFlag(frmMain.HighlightColor2, NodeFlagStyle.Arrow)
+          .FlagVisible = True
+        Else
+                    .NodeStyle.ForeColor = frmMain.TextColor
+                    .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Regular)
+          .FlagVisible = False
+        End If
+
+        ' Bookmark types 0, 1, 2 and 7 replace any state image set above with a browser icon.
+        ' Other types keep the state image, or no image when the state is normal or updated.
+        If reader.Isweb_site_iconNull = True OrElse reader.web_site_icon.Length = 0 Then
+          Select Case reader.bookmark_type
+            Case 0
+              .Image = PeekResources.App_Page_IE_16
+            Case 1
+              .Image = PeekResources.App_Page_Firefox_16
+            Case 2
+              .Image = PeekResources.App_Page_Chrome_16
+            Case 7
+              .Image = PeekResources.App_Page_IE_16
+            Case Else
+              Exit Select
+          End Select
+        Else
+          ' Icons are cached by URL in the shared list, so the first icon stored for a URL is
+          ' reused for every bookmark with that URL.
+          If Me.GetIconList().Images.ContainsKey(reader.url) = False Then
+            Me.GetIconList().Images.Add(reader.url, reader.WebSiteIcon)
+          End If
+          .ImageIndex = Me.GetIconList().Images.IndexOfKey(reader.url)
+        End If
+
+        .Text = reader.bookmark_name
+      End With
+
+      Return n
+    End Function
+
+    Private Sub InsertNodeSortedByName(ByRef nodes As NodeCollection, ByRef node As Node, ByVal nodeKey As String)
+      Dim index As Integer = 0
+      Dim found As Boolean = False
+
+      For Each nd As Node In nodes
+        ' Only nodes tagged "B~" are compared, but every node advances the index. The new node
+        ' goes before the first such node whose text sorts after it, ignoring case. If there is
+        ' none, it is appended.
+        If MessageBoxHelper.ToSafeString(nd.Tag).StartsWith("B~") = True AndAlso String.Compare(nd.Text, node.FormattedText, True) > 0 Then
+          found = True
+          Exit For
+        End If
+
+        index += 1
+      Next
+
+      If found = True Then
+        nodes.Insert(index, node)
+      Else
+        nodes.Add(node)
+      End If
+
+      ' The key is lowercased only after the node has been inserted.
+      node.Key = nodeKey.ToLower()
+    End Sub
+
+    Private Sub InsertNodeSortedByFolder(ByVal nodes As NodeCollection, ByVal node As Node, ByVal nodeKey As String)
+      Dim index As Integer = 0
+      Dim found As Boolean = False
+
+      For Each nd As Node In nodes
+        If MessageBoxHelper.ToSafeString(nd.Tag).StartsWith("F~") = True Then
+          Dim nodeText As String
+          ' A folder is compared by its text before ".peek", so "Work.peek" sorts as "Work". This
+          ' applies only when ".peek" does not start the text.
+          Dim p As Integer = nd.Text.IndexOf(".peek")
+
+          If p > 0 Then
+            nodeText = nd.Text.Substring(0, p)
+          Else
+            nodeText = nd.Text
+          End If
+
+          If String.Compare(nodeText, node.FormattedText, True) > 0 Then
+            found = True
+            Exit For
+          End If
+        ElseIf nodeKey.StartsWith("F~") = True Then
+          found = True
+          Exit For
+        End If
+
+        index += 1
+      Next
+
+      If found = True Then
+        nodes.Insert(index, node)
+      Else
+        nodes.Add(node)
+      End If
+
+      node.Key = nodeKey.ToLower()
+    End Sub
+
+    Private Sub ApplyCommunityImages()
+      Me.GetResultGrid().StateNormal.Background.Image = PeekResources.Community_Library_128F
+
+      Me.GetPrimaryHeader().ValuesPrimary.Image = PeekResources.Community_Library_24
+      Me.GetSecondaryHeader().ValuesPrimary.Image = PeekResources.App_Community_Intreset_24
+      Me.GetFilterHeader().ValuesPrimary.Image = PeekResources.App_Community_Up_24
+      Me.GetInfoHeader().ValuesPrimary.Image = PeekResources.Community_TopSites_24
+
+      Me.GetPrintButton().Image = PeekResources.Web_Back_16
+
+      Me.GetResultGrid().CollapseIcon = PeekResources.plus
+      Me.GetResultGrid().ExpandIcon = PeekResources.minus
+    End Sub
+
+    Private Sub SyncSubMenuChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+      For Each item As ToolStripMenuItem In Me.GetExportSplitButton().DropDownItems
+        If item.DropDownItems.Count > 0 Then
+          For Each subitem As ToolStripMenuItem In item.DropDownItems
+            subitem.Checked = Me.GetShowAllMenuItem().Checked
+          Next
+        End If
+      Next
+    End Sub
+
+    Private Sub OnGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+      ' Header clicks report row -1 and do not enable the button.
+      If e.RowIndex >= 0 Then
+        Me.GetCloseButton().Enabled = True
+      End If
+    End Sub
+
+    Private Sub OnGridScroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+      If e.ScrollOrientation = ScrollOrientation.HorizontalScroll Then
+        Me.GetResultGrid().Invalidate()
+      End If
+    End Sub
+
+    Private Sub SuppressEnterKey(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+      ' Chr(13) is Enter, and marking it handled stops further default processing of the key.
+      If e.KeyChar = Chr(13) Then
+        e.Handled = True
+      End If
+    End Sub
+
+    Private Sub OnGridDataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+
+    End Sub
+
+    Private Sub OnRowsAddedDefaults(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs)
+      ' The defaults go into the row before the added one, which is the row just committed above
+      ' the new-row line. Row 0 never gets them.
+      If e.RowIndex > 0 Then
+        Dim row As DataGridViewRow = Me.GetTopSitesGrid().Rows(e.RowIndex - 1)
+
+        ' Select is always forced to True, while the other cells are filled only when empty.
+        row.Cells(Me.GetSelectColumn().Name).Value = True
+
+        If row.Cells(Me.GetGroupColumn().Name).Value Is Nothing Then
+          ' The default group is the first column of the combo's first item.
+          row.Cells(Me.GetGroupColumn().Name).Value = Me.GetGroupColumn().Items(0)(0)
+        End If
+
+        If row.Cells(Me.GetStateColumn().Name).Value Is Nothing Then
+          row.Cells(Me.GetStateColumn().Name).Value = -1
+        End If
+
+        If row.Cells(Me.GetTypeColumn().Name).Value Is Nothing Then
+          row.Cells(Me.GetTypeColumn().Name).Value = ResourceStrings.DecodeString(118735016)
+        End If
+
+        row = Nothing
+      End If
+    End Sub
+
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+#End Region
+
+#Region " ** UpdateNodeCheckedState() ** "
+
+    Private Sub UpdateNodeCheckedState(ByVal node As Node)
+      CountBookmarkNodes(node)
+    End Sub
+
+    Private Function CountBookmarkNodes(ByVal node As Node) As Integer
+      Dim cnt As Integer = 0
+
+      ' Every descendant takes the parent's checked state, because each child is updated before it
+      ' is recursed into. The count covers "B~" nodes at every depth.
+      For Each nd As Node In node.Nodes
+        nd.Checked = node.Checked
+
+        ' This reads Tag directly, so every descendant needs a non-null Tag.
+        If nd.Tag.ToString().StartsWith("B~") = True Then
+          cnt += 1
+        End If
+
+        If nd.Nodes.Count > 0 Then
+          cnt += CountBookmarkNodes(nd)
+        End If
+      Next
+
+      Return cnt
+    End Function
+
+#End Region
+
+#Region " Properties "
+
+    Public Property SelectedList() As List(Of String)
+      Get
+        Return _selectedLinks
+      End Get
+      Set(ByVal value As List(Of String))
+        _selectedLinks = value
+      End Set
+    End Property
+
+#End Region
+  End Class
+#End Region
+End Namespace

@@ -1,0 +1,298 @@
+Imports System.IO
+
+Imports SolroRa
+Imports SolroRa.ControlsV.VDialog
+Imports SolroRa.ControlsV.VEnum
+Imports SolroRa.EntrySet.ESCore
+Imports SolroRa.PeekABoo.Common
+Imports SolroRa.PeekABoo.Data
+Imports SolroRa.PeekABoo.Resources
+Imports SolroRa.PeekABoo.Main.Forms
+
+Namespace Dialogs
+Partial Public Class frmOptions
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents SearchHistoryLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+
+    ''' <summary>
+    ''' Raised only after SaveOptions, by the Apply and OK handlers. Cancel never raises it.
+    ''' </summary>
+    Friend Event SettingsChanged As ControlEventHandler
+
+    Private WithEvents SettingsStore As FolderCopier
+
+    Private Sub OnBrowseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim dlgBrowse As System.Windows.Forms.FolderBrowserDialog = FolderBrowserDialog1
+
+        ' The browser is preselected only with a folder that exists. Otherwise it keeps its own
+        ' starting path.
+        If (TextBox40.Text.Length > 0) Then
+            If System.IO.Directory.Exists(TextBox40.Text) Then
+                dlgBrowse.SelectedPath = Me.TextBox40.Text
+            End If
+        End If
+
+        If (dlgBrowse.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
+            TextBox40.Text = dlgBrowse.SelectedPath
+
+            Dim checkPath As String = String.Format(ResourceStrings.DecodeString(118730594), TextBox40.Text, Now.ToShortTimeString, Now.ToShortDateString)
+            ' Button42 is enabled only when the expected file exists for the chosen folder.
+            Button42.Enabled = System.IO.File.Exists(checkPath)
+        End If
+
+        dlgBrowse = Nothing
+
+    End Sub
+
+    Private Sub OnViewFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim checkPath As String = String.Format(ResourceStrings.DecodeString(118729908), TextBox40.Text)
+
+        If System.IO.File.Exists(checkPath) Then
+            Dim fileInfo As System.IO.FileInfo = New System.IO.FileInfo(checkPath)
+            ' The user confirms the restore after seeing the file's last write date and time.
+            If VDialog.Show(String.Format(LocalizedResources.GetText061(), Environment.NewLine, fileInfo.LastWriteTime.ToShortDateString, fileInfo.LastWriteTime.ToShortTimeString), LocalizedResources.GetText878(), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                ' The dialog must be owned by a frmMain. Any other owner throws on the cast, and
+                ' no owner fails on the call below.
+                Dim mainform As frmMain = DirectCast(Me.Owner, frmMain)
+
+                ' The form stays disabled while the restore runs, so nothing here can be changed
+                ' during it.
+                Me.Enabled = False
+
+                mainform.FileRestoreDatabase(checkPath, PortSelectionPanel.PortSelection.NoThreads)
+                Me.Enabled = True
+            End If
+        Else
+            VDialog.Show(LocalizedResources.GetText1021(), LocalizedResources.GetText878(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+
+    End Sub
+
+    Private Sub OnConfigureScheduleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim dlgeditSchedule As New frmSetSchedule
+
+        ' The editor always receives an item; a new, empty one is made if none is set yet.
+        If (_backupSchedule Is Nothing) Then
+            _backupSchedule = New ScheduleItem()
+        End If
+
+        dlgeditSchedule.SetScheduleItem = _backupSchedule
+        ' Button3 is hidden and PerformLoad is called only for the backup schedule; the update
+        ' schedule editor is shown as is.
+        dlgeditSchedule.Button3.Visible = False
+        dlgeditSchedule.PerformLoad(False)
+
+        If (dlgeditSchedule.ShowDialog = Windows.Forms.DialogResult.OK) Then
+            _backupSchedule = dlgeditSchedule.GetScheduleItem
+
+            ' An OK result with no item falls back to the saved Backup_Schedule, and both the text
+            ' box and the label are rebuilt from it.
+            If dlgeditSchedule.GetScheduleItem Is Nothing Then
+                TextBox38.Text = My.Settings.Backup_Schedule
+                _backupSchedule = New ScheduleItem
+                _backupSchedule.SetData(My.Settings.Backup_Schedule)
+                Label37.Text = _backupSchedule.DisplayText
+
+            Else
+
+                ' TextBox38 holds the GetData string, and the label shows the readable form.
+                TextBox38.Text = _backupSchedule.GetData
+
+                Label37.Text = _backupSchedule.DisplayText
+            End If
+
+        End If
+    End Sub
+
+    Private Sub OnUpdateScheduleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim dlgeditSchedule As New frmSetSchedule
+
+        If (_defaultSchedule Is Nothing) Then
+            _defaultSchedule = New ScheduleItem
+        End If
+
+        dlgeditSchedule.SetScheduleItem = _defaultSchedule
+
+        If (dlgeditSchedule.ShowDialog = Windows.Forms.DialogResult.OK) Then
+            _defaultSchedule = dlgeditSchedule.GetScheduleItem
+
+            ' As with the backup schedule, a missing item falls back to the saved
+            ' Update_Default_Schedule_Check value.
+            If _defaultSchedule Is Nothing Then
+                TextBox7.Text = My.Settings.Update_Default_Schedule_Check
+
+                _defaultSchedule = New ScheduleItem
+                _defaultSchedule.SetData(My.Settings.Update_Default_Schedule_Check)
+
+                Label14.Text = _defaultSchedule.DisplayText
+
+            Else
+                TextBox7.Text = _defaultSchedule.GetData
+
+                Label14.Text = _defaultSchedule.DisplayText
+
+            End If
+
+        End If
+        ' With PendingChange set, the form is moved off-screen and ended through btnCancel once
+        ' the schedule editor closes.
+        If PendingChange Then
+            Me.Left = -10000
+            Me.btnCancel.PerformClick()
+        End If
+
+    End Sub
+
+    Private Sub OnOptionStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' These fields are usable only while chkSplitBackups is checked.
+        CheckBox48.Enabled = chkSplitBackups.Checked
+        CheckBox47.Enabled = chkSplitBackups.Checked
+        TextBox40.Enabled = chkSplitBackups.Checked
+        Button36.Enabled = chkSplitBackups.Checked
+        numKilobytes.Enabled = chkSplitBackups.Checked
+
+    End Sub
+
+    ''' <summary>
+    ''' This saves and notifies like OK, but leaves the dialog open.
+    ''' </summary>
+    Private Sub OnSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.SaveOptions()
+
+        RaiseEvent SettingsChanged(Me, New EventArgs())
+
+    End Sub
+
+    ''' <summary>
+    ''' Neither OK nor Cancel closes the form here. The result is stored in _dialogResult, and the
+    ''' fade timer is restarted with _fadingIn cleared.
+    ''' </summary>
+    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' HERE user clicks cancel
+        _dialogResult = Windows.Forms.DialogResult.Cancel
+        _fadingIn = False
+        _fadeTimer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Options are saved before SettingsChanged is raised, so listeners see the new values.
+    ''' </summary>
+    Private Sub OnOkClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.SaveOptions()
+        RaiseEvent SettingsChanged(Me, New EventArgs())
+        _dialogResult = Windows.Forms.DialogResult.OK
+        _fadingIn = False
+        _fadeTimer.Start()
+    End Sub
+
+    Private Sub OnFormShown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim bEnabled As Boolean = True
+
+        Me.ApplyTextAndImages()
+        ' The form loads fully transparent, and the fade timer started below runs with _fadingIn
+        ' set.
+        Me.Opacity = 0.0F
+
+        ' Clearing the button's DialogResult stops a click on it from closing the modal form by
+        ' itself.
+        Me.Button2.DialogResult = System.Windows.Forms.DialogResult.None
+
+        ' bEnabled stays True unless restricted, and it drives the enabled state of the backup
+        ' controls after PopulateOptions.
+        If (RunState = Defaults.CommunitySelectMode.Restricted) Then
+            For Each c As Control In Me.Page4.Controls
+                c.Enabled = False
+            Next
+            bEnabled = False
+        End If
+
+        If PendingChange Then
+            Me.OptionsNavigator.SelectedPage = Page2
+        Else
+            Me.OptionsNavigator.SelectedPage = Page1
+        End If
+
+        ' PopulateOptions runs before the enable flags below, so those assignments override any
+        ' enabled state it leaves.
+        PopulateOptions()
+
+        Me.Button36.Enabled = bEnabled
+        Me.numKilobytes.Enabled = bEnabled
+        Me.Button42.Enabled = bEnabled
+        Me.CheckBox48.Enabled = bEnabled
+        Me.CheckBox47.Enabled = bEnabled
+        Me.chkSplitBackups.Enabled = bEnabled
+        Me.TextBox40.Enabled = bEnabled
+
+        Me.Label34.Enabled = Not bEnabled
+        Me.Label34.Visible = Not bEnabled
+
+        Me._fadingIn = True
+
+        Me._fadeTimer = New Timer
+
+        _fadeTimer.Interval = 10
+
+        AddHandler _fadeTimer.Tick, New EventHandler(AddressOf OnFadeTimerTick)
+        _fadeTimer.Start()
+
+        ' This click runs last, after the options are filled in and the fade has started.
+        If PendingChange Then
+            Me.Button5.PerformClick()
+        End If
+
+    End Sub
+
+    Private Sub OnPathChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim checkPath As String = String.Format(ResourceStrings.DecodeString(118729908), TextBox40.Text)
+        Button42.Enabled = System.IO.File.Exists(checkPath)
+    End Sub
+
+    ''' <summary>
+    ''' Set before the form loads. Restricted disables every control on Page4 and shows Label34
+    ''' instead.
+    ''' </summary>
+    Friend Property RunState() As Defaults.CommunitySelectMode
+        Get
+            Return _handler
+        End Get
+        Set(ByVal value As Defaults.CommunitySelectMode)
+            _handler = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The busy state is undone before the message box, so the form is usable again. Since the box
+    ''' is modal, the buttons are re-enabled only after the user dismisses it.
+    ''' </summary>
+    Private Sub ShowErrorMessage(ByVal value As String)
+        _waitForm.CloseWait()
+        Cursor = Cursors.Default
+        Me.Enabled = True
+        ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1281(), Environment.NewLine, value), LocalizedResources.GetText355(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Button2.Enabled = True
+        Button4.Enabled = True
+        btnCancel.Enabled = True
+        Button3.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' This mirrors ShowErrorMessage, with a success text and an information icon.
+    ''' </summary>
+    Private Sub ShowSuccessMessage()
+
+        _waitForm.CloseWait()
+        Cursor = Cursors.Default
+        Me.Enabled = True
+        ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(Me, LocalizedResources.GetText1073(), LocalizedResources.GetText610(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Button2.Enabled = True
+        Button4.Enabled = True
+        btnCancel.Enabled = True
+        Button3.Enabled = True
+    End Sub
+
+End Class
+End Namespace

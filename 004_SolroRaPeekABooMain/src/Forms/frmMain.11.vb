@@ -1,0 +1,732 @@
+Imports System.IO
+Imports System.Runtime.InteropServices
+Imports System.Windows.Threading
+Imports ComponentFactory.Krypton.Navigator
+Imports ComponentFactory.Krypton.Toolkit
+Imports ComponentFactory.Krypton.Ribbon
+Imports ComponentFactory.Krypton.Docking
+Imports System.Collections.ObjectModel
+Imports System.Text.Encoding
+Imports System.Net.Sockets
+Imports System.Security.Cryptography
+Imports System.Data
+Imports SolroRa.WebBrowser
+Imports System.Management
+Imports System.Drawing.Imaging
+Imports System.Web.UI
+Imports SolroRa.Controls.ThumbnailViewer
+Imports PeekABoo.Common
+Imports SolroRa.EntrySet
+Imports SolroRa.PeekABoo.Data.BLL
+Imports SolroRa.PeekABoo.Main.Dialogs
+Imports SolroRa.PeekABoo.Data
+Imports SolroRa.PeekABoo.Data.Bookmarks
+
+Namespace Forms
+    Partial Public Class frmMain
+        Inherits KryptonForm
+
+#Region "PInvoke"
+
+#Region "Signatures imported from user32.DLL"
+
+        Friend Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
+        Friend Declare Function SetFocus Lib "user32" Alias "SetFocus" (ByVal hwnd As IntPtr) As IntPtr
+
+        Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr,
+            ByVal x As Integer,
+            ByVal y As Integer,
+            ByVal cx As Integer,
+            ByVal cy As Integer,
+            ByVal wFlags As Integer) As Boolean
+
+#End Region
+
+#Region "Signatures imported from winspool.drv (Print Spooler API)"
+
+        Private Declare Auto Function DocumentProperties Lib "winspool.drv" (
+                                                       ByVal hwnd As IntPtr,
+                                                       ByVal hPrinter As IntPtr,
+                                                       ByRef pDeviceName As String,
+                                                       ByVal pDevModeOutput As IntPtr,
+                                                       ByVal pDevModeInput As IntPtr,
+                                                       ByVal fMode As Int32) As Int32
+
+#End Region
+
+#Region "Kernel32.DLL"
+        Private Declare Auto Function GlobalFree Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
+        Private Declare Auto Function GlobalUnlock Lib "kernel32.dll" (ByVal hMem As IntPtr) As Int32
+
+#End Region
+
+#End Region
+
+#Region "Private Variables"
+
+#End Region
+
+#Region "Private Methods"
+        ''' <summary>
+        ''' Sizes the preview picture to the selected zoom button.
+        ''' </summary>
+        ''' <param name="sender">The text of the selected zoom button.</param>
+        Private Sub SetImageZoom(ByVal sender As String)
+
+            Dim pnl = GetPanelOne
+            Dim image_height, image_width As Integer
+            Dim p As New Point(0, 0)
+
+            pnl.AutoScrollPosition = p
+            GetPanelOne.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
+
+            With PreviewPictureBox
+                .SizeMode = PictureBoxSizeMode.AutoSize
+                .Location = New Point(0, 0)
+                image_width = .Width
+                image_height = .Height
+            End With
+
+            Select Case sender
+
+                Case btnScaleToFit_Height.Text
+
+                    With PreviewPictureBox
+                        .Width = GetPanelOne.Height
+                        .Height = GetPanelOne.Height
+
+                    End With
+
+                Case ClearButtonGroup.Text
+
+                    With PreviewPictureBox
+                        .SizeMode = PictureBoxSizeMode.StretchImage
+
+                        If (image_height > 0) AndAlso (image_width > 0) Then
+                            .Width = CInt((GetPanelOne.Height / image_height) * image_width)
+                        End If
+                        .Height = GetPanelOne.Height
+
+                    End With
+
+                Case btbScaleToFit.Text
+
+                    With PreviewPictureBox
+                        .SizeMode = PictureBoxSizeMode.StretchImage
+
+                        .Width = GetPanelOne.Width - 20
+
+                        If image_width > 0 Then
+                            .Height = CInt((GetPanelOne.Width / image_width) * image_height)
+                        End If
+
+
+                    End With
+
+            End Select
+
+        End Sub
+
+        ''' <summary>
+        ''' Shows the properties.
+        ''' </summary>
+        ''' <param name="key">The key.</param>
+        ''' <param name="selectDetails">if set to <c>true</c> [select details].</param>
+        Private Sub ShowProperties(ByRef key As String, ByVal selectDetails As Boolean)
+
+            ' The key prefix picks the bookmark or the folder dialog; other keys show nothing.
+            If key.StartsWith(ResourceStrings.DecodeString(118743483)) Then
+                Dim frmproperties = New frmProperties(key)
+
+                With frmproperties
+                    ' While the main form is hidden, the dialog becomes top-level and centres on
+                    ' the screen instead of on this form.
+                    If Me.Visible = True Then
+                        .StartPosition = FormStartPosition.CenterParent
+                    Else
+                        thrSplashScreen.Start()
+                        .TopLevel = True
+                        .StartPosition = FormStartPosition.CenterScreen
+                    End If
+
+                    ' Each dialog instance gets its own handler, so schedule changes made in it
+                    ' update this form.
+                    AddHandler .ScheduleUpdated, AddressOf SetPropertyEnabled
+
+                    ' Only the bookmark dialog can open on the details tab.
+                    If selectDetails = True Then .tabProperties.SelectedPage = (.tabDetails)
+                    .ShowDialog(Me)
+                End With
+
+            ElseIf key.StartsWith(ResourceStrings.DecodeString(118735197)) Then
+
+                Dim frmproperties = New frmFolderProperties(key)
+
+                With frmproperties
+                    If Me.Visible = True Then
+                        .StartPosition = FormStartPosition.CenterParent
+                    Else
+                        thrSplashScreen.Start()
+                        .TopLevel = True
+                        .StartPosition = FormStartPosition.CenterScreen
+                    End If
+
+                    AddHandler .ScheduleUpdated, AddressOf SetPropertyEnabled
+
+                    .ShowDialog(Me)
+                End With
+
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' Renames the bookmarks and folders for the given keys
+        ''' </summary>
+        ''' <param name="key">The search keys of the bookmarks and folders</param>
+        Private Sub RenameBookmarks(ByVal key As List(Of String))
+
+            'load the bookmark information
+            Dim frmRenameDialog As frmBookmarkRename = Nothing
+            Dim bookmark As peek_bookmarksRow = Nothing
+            Dim folder As peek_foldersRow = Nothing
+            Dim strnewname As String
+
+            ' With more than one item, the user confirms once up front; No renames nothing.
+            If key.Count > 1 Then
+                Dim response = KryptonMessageBox.Show(Me, LocalizedResources.GetText060(), LocalizedResources.GetText864(), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+
+                If response = Windows.Forms.DialogResult.No Then
+                    Exit Sub
+                End If
+            End If
+
+            'Cycle for each bookmark or folder selected to be renamed
+            For Each eachKey In key
+                ' Reset on every pass so a row from the previous key is never renamed by mistake.
+                Dim IsParentFolder As Boolean = False
+                bookmark = Nothing
+                folder = Nothing
+
+                If eachKey.StartsWith(ResourceStrings.DecodeString(118743483)) Then
+                    bookmark = BookmarkDB.GetBookmarkByKey(eachKey)
+                    If bookmark IsNot Nothing Then
+                        'Instantiate the rename dialog
+                        frmRenameDialog = New frmBookmarkRename(bookmark)
+                    Else
+                        ' A key whose bookmark no longer exists ends the whole loop, not just this
+                        ' item.
+                        Exit Sub
+                    End If
+                ElseIf eachKey.StartsWith(ResourceStrings.DecodeString(118735197)) Then
+                    'Ok get the folder obj
+                    folder = BookmarkDB.GetFolderByKey(eachKey)
+                    If folder IsNot Nothing Then
+                        'Instantiate the rename dialog
+                        frmRenameDialog = New frmBookmarkRename(folder)
+                    Else
+                        Exit Sub
+                    End If
+                Else
+                    ' Keys with neither prefix are never renamed.
+                    IsParentFolder = True
+                End If
+
+                Dim tvnode = GetEntryTree.GetNodeByKey(eachKey)
+
+                ' Top-level tree nodes count as parent folders and are skipped even with a valid
+                ' key.
+                If tvnode IsNot Nothing AndAlso tvnode.IndentLevel = 0 Then IsParentFolder = True
+
+                If IsParentFolder = False Then
+                    'The menu item that shows this bookmark or folder
+                    Dim menu = _bookmarkMenu.Items.Find(eachKey, True)
+
+                    'Open the rename dialog
+                    If frmRenameDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit For
+
+                    strnewname = frmRenameDialog.NewNameBox.Text
+
+                    If bookmark IsNot Nothing Then
+                        ' The compare ignores case, so a change of case alone does not rename the
+                        ' row. The tree, grid and menu below still show the new text.
+                        If strnewname.ToLower <> bookmark.bookmark_name.ToLower Then
+
+                            Dim result = bookmark.RenameCheck(frmRenameDialog.NewNameBox.Text)
+
+                            ' RenameCheck returning True means the name is refused. For a bookmark
+                            ' this ends all remaining renames.
+                            If result = True Then
+
+                                KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1127(), Environment.NewLine), LocalizedResources.GetText364(),
+                                                MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                                Exit Sub
+
+                            End If
+
+                            ' The preview and the matching thumbnail drop their images before
+                            ' Rename; the thumbnail is loaded again further down.
+                            _isClosing = True
+
+                            If PreviewPictureBox.Image IsNot Nothing Then
+                                PreviewPictureBox.Image.Dispose()
+                                PreviewPictureBox.Image = Nothing
+                            End If
+
+                            'Dispose of the image.
+                            For Each vImage As ImageViewer In GetThumbnailPanel.Controls
+                                ' Only the first thumbnail whose Tag matches the key is released.
+                                If MessageBoxHelper.ToSafeString(vImage.Tag) = eachKey Then
+                                    vImage.Image.Dispose()
+                                    vImage.Image = Nothing
+                                    Exit For
+                                End If
+                            Next
+
+
+                            bookmark.Rename(strnewname)
+
+                            ' The tooltip is rebuilt from the row after Rename so it shows the new
+                            ' name.
+                            If tvnode IsNot Nothing Then tvnode.Tooltip = MenuToolTip(bookmark)
+
+                            ' Run after the images are disposed.
+                            TrimWorkingSet()
+
+                        End If
+
+
+                    ElseIf folder IsNot Nothing Then
+
+                        'Check if folder name for rename already exists
+                        If strnewname.ToLower <> folder.folder_name.ToLower Then
+
+                            Dim result = folder.RenameCheck(strnewname)
+
+                            ' Unlike bookmarks, a refused folder name only shows a message and the
+                            ' loop goes on.
+                            If result = True Then
+
+                                KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1128(), Environment.NewLine), LocalizedResources.GetText365(),
+                                                MessageBoxButtons.OK, MessageBoxIcon.Stop)
+
+                            Else
+                                folder.Rename(strnewname, True)
+
+                                If tvnode IsNot Nothing Then tvnode.Tooltip = MenuToolTip(folder)
+                            End If
+
+                        End If
+                    End If
+
+                    If tvnode IsNot Nothing Then
+                        tvnode.Text = strnewname
+                        tvnode.Key = eachKey
+
+                    End If
+
+                    ' Walks every grid row, not only the selected ones, and stops at the first one
+                    ' tagged with this key.
+                    Dim selectedRows = From r As DataGridViewRow In GetDataGridView2.Rows Select r
+
+                    For Each SelRow In selectedRows
+                        If SelRow.Tag IsNot Nothing AndAlso MessageBoxHelper.ToSafeString(SelRow.Tag) = eachKey Then
+                            SelRow.Cells(FirstTextColumn.Name).Value = strnewname
+                            Exit For
+                        End If
+                    Next
+
+                    'Give the matching thumbnail the new name
+                    For Each TVMainthumbnail As ImageViewer In GetThumbnailPanel.Controls
+                        If MessageBoxHelper.ToSafeString(TVMainthumbnail.Tag) = eachKey Then
+
+                            TVMainthumbnail.TitleName = strnewname
+                            ' Check if html thumbnail exists to get image from there.
+                            If File.Exists(bookmark.HTMLImagePage(False)) Then
+                                TVMainthumbnail.TitleName = bookmark.MenuName(0)
+                                ' Thumbnails are loaded at 512 by 512.
+                                TVMainthumbnail.LoadImage(bookmark.HTMLImagePage(False), 512, 512)
+                            Else
+                                TVMainthumbnail.lblName.Text = bookmark.MenuName(0)
+                                TVMainthumbnail.Image = bookmark.GetHTMLImage(512, 512, Nothing, True)
+                            End If
+
+                            Exit For
+                        End If
+                    Next
+
+                    ' The data set is saved once per renamed item.
+                    BookmarkDB.UpdateDS(True)
+
+
+                    ' The menu item was found before the dialog opened; Find may return an empty
+                    ' array.
+                    If menu.Length > 0 Then
+                        menu(0).Text = strnewname
+                    End If
+
+                    ' Runs after the data set is saved.
+                    Rename(eachKey)
+                End If
+            Next
+
+        End Sub
+
+        ''' <summary>
+        ''' Lets the user set the schedule of each selected bookmark.
+        ''' </summary>
+        ''' <param name="key">The keys of the bookmarks.</param>
+        Private Sub EditSchedules(ByRef key As List(Of String))
+
+            Dim eachKey As String
+            Dim bookmark As peek_bookmarksRow
+            Dim frmSchedule As frmSetSchedule
+            Dim schedule As ScheduleItem
+
+            ' Only Registered and Premium modes may edit schedules. Other modes are offered a web
+            ' page instead.
+            If GetCommunitySelectMode() = Defaults.CommunitySelectMode.Registered OrElse GetCommunitySelectMode() = Defaults.CommunitySelectMode.Premium Then
+
+                For Each eachKey In key
+                    If Not String.IsNullOrEmpty(eachKey) Then
+                        frmSchedule = New frmSetSchedule()
+                        bookmark = BookmarkDB.GetBookmarkByKey(eachKey)
+                        frmSchedule.TopMost = True
+
+                        ' An existing schedule is loaded into a new ScheduleItem, so the dialog
+                        ' edits a copy, not the stored text.
+                        If bookmark.schedule Is Nothing Then
+                            frmSchedule.Schedule = New ScheduleItem()
+                        Else
+                            schedule = New ScheduleItem()
+                            schedule.SetData(bookmark.schedule)
+                            frmSchedule.Schedule = schedule
+                        End If
+
+                        ' Cancel stops here and leaves the rest of the bookmarks unchanged.
+                        If frmSchedule.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit For
+
+                        schedule = frmSchedule.Schedule
+
+                        ' A Nothing schedule from the dialog clears the stored one to an empty
+                        ' string.
+                        If schedule Is Nothing Then
+                            SupportLink.Text = LocalizedResources.GetText974()
+                            bookmark.schedule = String.Empty
+                        Else
+                            SupportLink.Text = LocalizedResources.GetText062()
+
+                            ' MinValue means processing never started, so the start is stamped as
+                            ' now.
+                            If schedule.StartedProcessingDate = Date.MinValue Then
+                                schedule.StartedProcessingDate = Now
+                            End If
+
+                            bookmark.schedule = schedule.GetData()
+                        End If
+
+                        ' Saved after each bookmark, so earlier edits are kept if a later dialog
+                        ' is cancelled.
+                        BookmarkDB.UpdateDS(False)
+                    End If
+                Next
+
+            ElseIf KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText502(), Environment.NewLine), LocalizedResources.GetText1212(), MessageBoxButtons.YesNo, MessageBoxIcon.Information) =
+                Windows.Forms.DialogResult.Yes Then
+
+                OpenWebPage(ResourceStrings.DecodeString(118714566), False)
+            End If
+
+        End Sub
+
+        ''' <summary>
+        ''' This function is used when we want to export a bookmark
+        ''' or a folder of bookmarks to a file that the user chooses.
+        ''' </summary>
+        ''' <param name="key">The key.</param>
+        Private Sub ExportBookmark(ByVal key As String)
+
+            Dim webPageText As String
+            Dim itemsExported As New Collection 'This collection will hold the items being exported
+
+            Dim exportbookmark As peek_bookmarksRow = Nothing
+            Dim folderObj As peek_foldersRow = Nothing
+            Dim lName As String
+
+            Dim vDialog = New Microsoft.Win32.SaveFileDialog
+
+            ' The key is lower-cased before the folder prefix test. Any other key is looked up as
+            ' a bookmark.
+            If key.ToLower.StartsWith(ResourceStrings.DecodeString(118735197)) Then
+                'Ok get the folder obj
+                folderObj = BookmarkDB.GetFolderByKey(key)
+                If folderObj IsNot Nothing Then
+                    lName = folderObj.folder_name
+                Else
+                    ' A missing folder still gets a file name: a text followed by today's long
+                    ' date.
+                    lName = LocalizedResources.GetText089() & Now.ToLongDateString
+                End If
+
+            Else
+                exportbookmark = BookmarkDB.GetBookmarkByKey(key)
+                lName = exportbookmark.bookmark_name
+
+            End If
+
+            ' Export happens only when radio button 3 is checked; otherwise the method does
+            ' nothing.
+            Select Case True
+                Case GetContextMenuRadioButton3.Checked
+
+                    With vDialog
+                        .Title = LocalizedResources.GetText405()
+                        .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+                        .Filter = LocalizedResources.GetText484()
+                        .FileName = lName
+
+                        ' This dialog returns a nullable Boolean; Cancel gives False and nothing
+                        ' is written.
+                        If .ShowDialog Then
+
+                            Try
+
+                                ' Extra files from the snapshot go into the folder of the chosen
+                                ' file.
+                                Dim vPath As String = New System.IO.FileInfo(.FileName).DirectoryName
+
+
+                                'Populate the items to be exported
+                                webPageText = CreateSnapshotOfFolder(key, itemsExported, True, vPath)
+
+                                'Use the save file dialogue as the export file path
+                                My.Computer.FileSystem.WriteAllText(vDialog.FileName, webPageText, False)
+
+                                ' The count comes from the items CreateSnapshotOfFolder added to
+                                ' itemsExported.
+                                KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1304(), itemsExported.Count), LocalizedResources.GetText401(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+                            Catch ex As Exception
+                                ' Any failure while building or writing is only reported; the file
+                                ' may be partly written.
+                                KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1041(), Environment.NewLine, ex.Message), LocalizedResources.GetText368(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            End Try
+
+                        End If
+                    End With
+
+            End Select
+
+        End Sub
+
+
+        ''' <summary>
+        ''' Reloads the bookmark collection after the user confirms it.
+        ''' </summary>
+        Private Sub ReloadBookmarks()
+
+            If KryptonMessageBox.Show(Me, LocalizedResources.GetText058(), LocalizedResources.GetText849(), MessageBoxButtons.YesNo, MessageBoxIcon.Question) =
+                Windows.Forms.DialogResult.Yes Then
+
+                ' These four controls stay disabled until the load, refresh and sync below have
+                ' run.
+                GetRibbonGroupButton42.Enabled = False
+                GetRibbonGroupButton13.Enabled = False
+                GetRibbonButton21.Enabled = False
+                ListMenuItem.Enabled = False
+                ' The child form and list are cleared before the collection is reloaded.
+                ShowChildForm(Nothing)
+                delList()
+
+                BookmarkDB.LoadBookmarks(True)
+                ' The folder view is rebuilt with the grouping saved in settings.
+                RefreshFolderView(CType(My.Settings.Option_Folder_View, Defaults.FolderGrouping), True)
+                Sync_Favs_Offline()
+                GetRibbonGroupButton42.Enabled = True
+                GetRibbonGroupButton13.Enabled = True
+                GetRibbonButton21.Enabled = True
+                ListMenuItem.Enabled = True
+            End If
+
+        End Sub
+
+        ''' <summary>
+        ''' Checks the free disk space and starts the background scan of the
+        ''' given bookmarks, or of the bookmarks of the selected browsers.
+        ''' </summary>
+        Private Sub LoadThumbnails(ByVal useParam As Boolean, ByVal k As List(Of peek_bookmarksRow))
+
+            Dim DriveSpace As Integer
+            Dim TotalFileSize As Long
+
+            Try
+
+                Dim ProgramDir As New DirectoryInfo(String.Format(ResourceStrings.DecodeString(118726336), My.Settings.Option_Base_File_Location, My.Application.Info.ProductName))
+                Dim PeekABooFiles() As FileInfo = ProgramDir.GetFiles(ResourceStrings.DecodeString(118717800), SearchOption.AllDirectories)
+
+                ' Files with the skipped extension are left out of the size already on disk.
+                For Each file1 As FileInfo In PeekABooFiles
+                    Select Case file1.Extension
+                        Case ResourceStrings.DecodeString(118717074)
+                            Continue For
+                    End Select
+                    TotalFileSize += file1.Length
+                Next
+
+                ' Takes the first two characters of the base location as the drive, such as "C:".
+                ' A shorter setting throws, and the Catch below swallows it.
+                Dim BaseDrive As New DriveInfo(My.Settings.Option_Base_File_Location.Substring(0, 2))
+
+                ' Holds a count of bookmarks, not bytes: every bookmark row when k is Nothing,
+                ' otherwise only the given ones.
+                DriveSpace = If(k Is Nothing, BookmarkDB.ds.peek_bookmarks.Rows.Count, k.Count)
+
+                ' Warns when free space is below 200,000 bytes per bookmark minus what the
+                ' program's files already take. For example, 100 bookmarks need 20,000,000 bytes;
+                ' with 5,000,000 bytes already on disk, less than 15,000,000 free raises the
+                ' warning. Cancel stops here, before any button is disabled.
+                If BaseDrive.AvailableFreeSpace < ((DriveSpace * 200000) - TotalFileSize) Then
+                    If KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1334(), Environment.NewLine), LocalizedResources.GetText1279(),
+                                       MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Cancel Then
+                        Exit Sub
+                    End If
+
+                End If
+            Catch ex As Exception
+            End Try
+
+
+            GetRibbonButton21.Enabled = False
+            GetRibbonGroupButton13.Enabled = False
+            GetRibbonGroupButton42.Enabled = False
+
+            UpdateProgressBar.Value = 0
+
+            UpdateProgressBar.Visible = True
+
+            ' The scan runs with _isShuttingDown set to the caller's flag.
+            _isShuttingDown = useParam
+
+            'Load only specific bookmarks.
+            If k IsNot Nothing Then
+                SetProgressBarValue()
+                ScanWorker.RunWorkerAsync(k)
+            Else
+                ' Each checked browser puts its number (0, 1, 2) into the filter and each
+                ' unchecked one puts -1, so only rows of checked browsers are scanned.
+                Dim bkmrksParentFolder = CType(BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118718313),
+                        If(GetViewIeMenuItem.Checked, 0, -1),
+                        If(GetViewFirefoxMenuItem.Checked, 1, -1),
+                        If(GetViewChromeMenuItem.Checked, 2, -1))), peek_bookmarksRow())
+
+                Dim SortedList As List(Of peek_bookmarksRow) = bkmrksParentFolder.ToList()
+                ScanWorker.RunWorkerAsync(SortedList)
+            End If
+
+
+            ' Button 13 was disabled above, so the popup gets update disabled. Button 14 is read
+            ' before it is enabled below.
+            With _menuPopup.MenuControl
+                .SetPreviewUpdateEnabled(GetRibbonGroupButton13.Enabled)
+                .SetPreviewStopEnabled(GetRibbonGroupButton14.Enabled)
+            End With
+
+            GetRibbonGroupButton14.Enabled = True
+            GetRibbonButton22.Enabled = True
+
+        End Sub
+
+        ''' <summary>
+        ''' Collects the bookmarks for the given keys and starts browsing them in the background.
+        ''' </summary>
+        ''' <param name="k">The keys of the bookmarks and folders.</param>
+        Private Sub QueueBookmarkLoad(ByVal k As List(Of String))
+
+            Dim _folder As peek_foldersRow = Nothing
+            Dim _bookmark As peek_bookmarksRow = Nothing
+            Dim _bookmarks() As peek_bookmarksRow = Nothing
+
+            'Load all the bookmarks based on the key
+            'value passed to this function
+            Dim b As New List(Of peek_bookmarksRow)
+
+            ' While a browse is running, the new request is dropped, not queued.
+            If thrBrowseBookmarks.IsBusy = True Then Exit Sub
+            ListMenuItem.Enabled = False
+            GetRibbonButtonFour.Enabled = False
+            btnLoginOnline.Enabled = False
+            GetRibbonGroupButton42.Enabled = False
+
+            SetProgressBarValue()
+
+            With LoadingMenuItem
+                .Visible = True
+                .LoadingCircleControl.Active = True
+            End With
+
+            For Each eachKey In k
+                _folder = Nothing
+                _bookmark = Nothing
+
+                If eachKey.StartsWith(ResourceStrings.DecodeString(118743483)) Then
+
+                    _bookmark = BookmarkDB.GetBookmarkByKey(eachKey)
+                    ' The label shows each bookmark in turn, so it ends on the last one.
+                    Me.GetLabelTwo.Values.Text = String.Format(LocalizedResources.GetText1207(), _bookmark.bookmark_name)
+
+                    GetLabelTwo.Invalidate()
+
+                    ' The status line is only written while no scan is running.
+                    If ScanWorker.IsBusy = False Then
+                        StatusMessageLabel.Text = String.Format(LocalizedResources.GetText1207(), _bookmark.bookmark_name)
+                    End If
+
+                ElseIf eachKey.StartsWith(ResourceStrings.DecodeString(118735197)) Then
+
+                    _folder = BookmarkDB.GetFolderByKey(eachKey)
+
+                End If
+
+                'Evaluate if we need to return one bookmark
+                'or evaluate the entire folder
+                If _folder IsNot Nothing Then
+                    'This is a folder of bookmarks.
+                    Select Case _folder.folder_type
+                        ' Folder types 5 and 6 use their own child rows; every other type goes
+                        ' through GetFolderBookmarks.
+                        Case 5, 6
+
+                            _bookmarks = _folder.Getpeek_bookmarksRows()
+
+                        Case Else
+
+                            _bookmarks = GetFolderBookmarks(eachKey)
+
+                    End Select
+
+                    ' Nothing removes duplicates, so a bookmark selected along with its folder is
+                    ' browsed twice.
+                    b.AddRange(_bookmarks)
+
+                ElseIf _bookmark IsNot Nothing Then
+                    'We are only evaluating a single bookmark
+                    b.Add(_bookmark)
+                    ' Set for every single bookmark key, even though _currentViewer does not
+                    ' change here.
+                    _previousViewer = _currentViewer
+
+                End If
+
+            Next
+
+            TrayIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Update_Refresh
+
+            'Start the browsing of bookmarks
+            thrBrowseBookmarks.RunWorkerAsync(b)
+
+        End Sub
+
+#End Region
+
+    End Class
+
+End Namespace

@@ -1,0 +1,510 @@
+Imports System.IO
+Imports System.IO.IsolatedStorage
+Imports System.Security.Permissions
+Imports Microsoft.Win32
+Imports ComponentFactory.Krypton.Toolkit
+Imports ComponentFactory.Krypton.Ribbon
+Imports SolroRa.PeekABoo.Common
+Imports SolroRa.PeekABoo.Data.BLL
+
+Namespace Forms
+Partial Public Class frmMain
+    Inherits KryptonForm
+
+#Region " Enable/Disable Support"
+
+    ''' <summary>
+    ''' Prompts user for registration code if needed and sets enabled state of various controls
+    ''' </summary>
+    ''' <param name="strCode">Typically the reg key entered by the user at install time</param>
+    ''' <param name="strName">Typically the owner listed in the reg key entered by the user at install time</param>
+    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+    Private Function ValidateLicense(ByVal strCode As String, ByVal strName As String) As Defaults.CommunitySelectMode
+        Dim dtFirst As Date
+        Dim dtLast As Date
+
+        Dim info As Encryption.Symmetric = New Encryption.Symmetric(Encryption.Symmetric.Provider.Rijndael, True)
+        Dim dIV As Encryption.Data
+        Dim dText As Encryption.Data
+        Dim dEncrypted As Encryption.Data
+        Dim eDate As Encryption.Data
+
+        dIV = New Encryption.Data(AutoKey())
+
+        If _isRegisteredBuild Then Return Defaults.CommunitySelectMode.Registered
+
+
+        ' Trial License processing starts here
+        If String.IsNullOrEmpty(strCode) OrElse _isEvaluationForced Then
+            Dim bFoundRegValue As Boolean = True
+            Dim bFoundIsoValue As Boolean = True
+
+            Dim rp As RegistryPermission
+
+            rp = New RegistryPermission(RegistryPermissionAccess.AllAccess, ResourceStrings.DecodeString(118715002))
+            rp.Assert()
+
+            Dim strEnc As String
+            Dim rkeyReg As RegistryKey
+
+            Try
+                rkeyReg = My.Computer.Registry.CurrentUser.OpenSubKey(ResourceStrings.DecodeString(118715002))
+                If rkeyReg IsNot Nothing Then
+                    ' check for date stored in Registry (encrypted)
+
+                    strEnc = CStr(rkeyReg.GetValue(ResourceStrings.DecodeString(118706946)))
+                    If strEnc IsNot Nothing Then
+                        eDate = New Encryption.Data(strEnc)
+
+                        dEncrypted = info.Decrypt(eDate, dIV)
+
+                        If dEncrypted IsNot Nothing Then
+                            Date.TryParse(dEncrypted.Text, dtFirst)
+                            bFoundRegValue = False
+                        End If
+                    End If
+                Else
+                    rkeyReg = My.Computer.Registry.CurrentUser.CreateSubKey(ResourceStrings.DecodeString(118715002), RegistryKeyPermissionCheck.ReadWriteSubTree)
+                End If
+            Catch ex As Exception
+                KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1302(), Environment.NewLine, ex.Message), LocalizedResources.GetText728())
+            End Try
+
+            ' Next we need to check the Isolated Storage folder - the file *may* have been deleted but we don't want that to
+            ' fool us because otherwise a user could delete the file and restart with a trial copy each time
+
+            eDate = New Encryption.Data()
+            Dim store As IsolatedStorageFile = IsolatedStorageFile.GetStore(IsolatedStorageScope.Domain Or IsolatedStorageScope.Assembly Or IsolatedStorageScope.Machine, Nothing, Nothing)
+            Dim names As String() = store.GetFileNames(ResourceStrings.DecodeString(118706995))
+            If names.Length = 1 Then
+                Dim writeStream As IsolatedStorageFileStream = New IsolatedStorageFileStream(ResourceStrings.DecodeString(118706995), FileMode.Open, store)
+                Dim sw As StreamReader = New StreamReader(writeStream)
+                strEnc = sw.ReadToEnd()
+                sw.Close()
+                writeStream.Close()
+                eDate = New Encryption.Data(strEnc)
+                dEncrypted = info.Decrypt(eDate, dIV)
+                If dEncrypted IsNot Nothing Then
+                    Date.TryParse(dEncrypted.Text, dtLast)
+                    bFoundIsoValue = False
+                End If
+            End If
+
+            If bFoundIsoValue OrElse bFoundRegValue Then
+                dtLast = Date.Today
+                dtFirst = Date.Today
+                dText = New Encryption.Data(Date.Today.ToString())
+                eDate = info.Encrypt(dText, dIV)
+                Dim fs As IsolatedStorageFileStream = New IsolatedStorageFileStream(ResourceStrings.DecodeString(118706995), FileMode.Create, store)
+                Dim sw As StreamWriter = New StreamWriter(fs)
+                sw.Write(eDate.Text)
+                sw.Close()
+                fs.Close()
+
+                Try
+                    rkeyReg = My.Computer.Registry.CurrentUser.OpenSubKey(ResourceStrings.DecodeString(118715002), True)
+                    rkeyReg.SetValue(ResourceStrings.DecodeString(118706946), eDate.Text)
+                Catch ex As Exception
+                    KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1302(), Environment.NewLine, ex.Message), LocalizedResources.GetText728())
+                    Return Defaults.CommunitySelectMode.Unknown
+                End Try
+            End If
+
+            If dtLast <= Now AndAlso dtFirst <= Now Then
+                If Now.Subtract(dtLast).Days <= 30 Then
+                    If Now.Subtract(dtFirst).Days <= 30 Then
+                        Me.Text = String.Format(ResourceStrings.DecodeString(118706990), My.Application.Info.Title, 30 - Now.Subtract(dtLast).Days)
+                        Return Defaults.CommunitySelectMode.TrialLicense
+                    End If
+                End If
+            End If
+        End If
+
+        ' End of Trial License processing
+
+
+        If String.IsNullOrEmpty(strCode) OrElse _isEvaluationForced Then
+            Me.Text = My.Application.Info.Title + ResourceStrings.DecodeString(118707040)
+            _isDialogOpen = True
+
+            Dim dlg As New ControlsV.VDialog.VDialog
+            With dlg
+                .Buttons = {New ControlsV.VDialogButton(ControlsV.VDialog.VDialogResult.Cancel, LocalizedResources.GetText822()), _
+                            New ControlsV.VDialogButton(ControlsV.VDialog.VDialogResult.Yes, LocalizedResources.GetText329()), _
+                            New ControlsV.VDialogButton(ControlsV.VDialog.VDialogResult.Retry, LocalizedResources.GetText837()), _
+                            New ControlsV.VDialogButton(ControlsV.VDialog.VDialogResult.OK, ResourceStrings.DecodeString(118706309))}
+
+                .WindowTitle = LocalizedResources.GetText1311()
+                .MainInstruction = String.Format(LocalizedResources.GetText1341(), Environment.NewLine)
+                .MainIcon = ControlsV.VDialog.VDialogIcon.Error
+
+                .Content = String.Format(ResourceStrings.DecodeString(118706318), Environment.NewLine)
+                .FooterIcon = ControlsV.VDialog.VDialogIcon.Information
+                .FooterText = LocalizedResources.GetText1316()
+                .ExpandedControlText = LocalizedResources.GetText472()
+                .CollapsedControlText = LocalizedResources.GetText458()
+                .ExpandedInformation = String.Format(ResourceStrings.DecodeString(118706570), Environment.NewLine)
+                .ExpandFooterArea = False
+                .ExpandedByDefault = True
+                .TopMost = True
+
+                Select Case .Show()
+                    Case ControlsV.VDialog.VDialogResult.Cancel
+                        RunCommand(ResourceStrings.DecodeString(118714566), False)
+                        Return Defaults.CommunitySelectMode.TrialExpired
+
+                    Case ControlsV.VDialog.VDialogResult.Retry
+                        _isDialogOpen = False
+                        If RetryRegistration() Then
+                            Return Defaults.CommunitySelectMode.Unknown
+                        Else
+                            Return Defaults.CommunitySelectMode.TrialExpired
+                        End If
+
+                    Case ControlsV.VDialog.VDialogResult.Yes
+                        ShowRegistrationDialog()
+                        Return GetLicenseState()
+
+                    Case ControlsV.VDialog.VDialogResult.OK
+                        _isDialogOpen = False
+                        Return Defaults.CommunitySelectMode.Purchased
+                End Select
+            End With
+            Return Defaults.CommunitySelectMode.TrialExpired
+        End If
+
+        Try
+
+            dEncrypted = New Encryption.Data()
+            dEncrypted.Base64 = strCode.Trim()
+
+            If String.IsNullOrEmpty(strCode) OrElse String.IsNullOrEmpty(strName) Then
+                KryptonMessageBox.Show(Me, LocalizedResources.GetText1131(), LocalizedResources.GetText362(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return Defaults.CommunitySelectMode.TrialExpired
+            End If
+            Try
+
+                dText = info.Decrypt(dEncrypted, dIV)
+
+                If Not _isRegisteredBuild AndAlso Not dText Is Nothing AndAlso dText.Text.StartsWith(strName.ToLower(), StringComparison.OrdinalIgnoreCase) Then
+                    Me.Text = My.Application.Info.Title + ResourceStrings.DecodeString(118707040)
+                    GetRibbonGroupButton11().Enabled = False
+                    Return Defaults.CommunitySelectMode.Unknown
+                End If
+            Catch ex As Exception
+                KryptonMessageBox.Show(Me, LocalizedResources.GetText1131(), LocalizedResources.GetText362(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return Defaults.CommunitySelectMode.TrialExpired
+            End Try
+
+            Try
+
+                dIV = New Encryption.Data(AutoKey() & ResourceStrings.DecodeString(118709785))
+                dEncrypted = New Encryption.Data()
+                dEncrypted.Base64 = strCode
+                dText = info.Decrypt(dEncrypted, dIV)
+
+                If _isRegisteredBuild OrElse (Not dText Is Nothing AndAlso dText.Text.StartsWith(strName.Trim().ToLower(), StringComparison.OrdinalIgnoreCase)) Then
+                    Me.Text = My.Application.Info.Title + LocalizedResources.GetText818()
+                    GetRibbonGroupButton11().Enabled = False
+                    GetRibbonGroupButton12().Enabled = True
+                    GetRibbonGroupButton07().Enabled = False
+                    GetRibbonGroupButton62().Enabled = False
+                    Return Defaults.CommunitySelectMode.Registered
+                End If
+
+                If Not dText Is Nothing AndAlso dText.Text.StartsWith(My.Application.Info.CompanyName, StringComparison.OrdinalIgnoreCase) Then
+                    Me.Text = My.Application.Info.Title + LocalizedResources.GetText818()
+                    GetRibbonGroupButton11().Enabled = False
+                    GetRibbonGroupButton12().Enabled = True
+                    GetRibbonGroupButton07().Enabled = False
+                    GetRibbonGroupButton62().Enabled = False
+                    Return Defaults.CommunitySelectMode.Registered
+                End If
+
+            Catch ex As Exception
+                ' ignore
+            End Try
+
+            KryptonMessageBox.Show(LocalizedResources.GetText1131(), LocalizedResources.GetText362(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+
+            'clear existing reg to avoid endless loop
+            Dim rkeyApp As RegistryKey
+            rkeyApp = My.Computer.Registry.CurrentUser.OpenSubKey(ResourceStrings.DecodeString(118715002), True)
+            rkeyApp.DeleteValue(ResourceStrings.DecodeString(118715278))
+            _accountFilter = String.Empty
+            Return Defaults.CommunitySelectMode.TrialExpired
+        Catch ex As Exception
+            KryptonMessageBox.Show(Me, LocalizedResources.GetText1131(), LocalizedResources.GetText362(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _accountFilter = String.Empty
+            Return Defaults.CommunitySelectMode.TrialExpired
+        End Try
+
+    End Function
+
+#End Region
+
+    Private Sub InvokeBookmarkUpdate(ByVal e As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow)
+        If GetDataGridView2().Handle <> IntPtr.Zero Then
+            GetDataGridView2().BeginInvoke(New BookmarkRowAction(AddressOf UpdateBookmarkEntry), New Object() {e})
+        End If
+    End Sub
+
+#Region "Windows Interop"
+
+    Friend Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
+
+    Friend Declare Function SetFocus Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
+
+    Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As System.IntPtr, ByVal hWndInsertAfter As System.IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Boolean
+
+    Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Int32) As Int32
+
+    Private Declare Auto Function GlobalFree Lib "kernel32.dll" (ByVal hMem As System.IntPtr) As System.IntPtr
+    Private Declare Auto Function GlobalLock Lib "kernel32.dll" (ByVal hMem As System.IntPtr) As System.IntPtr
+
+#End Region
+
+    Private Sub UpdateBookmarkEntry(ByVal e As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow)
+
+        Dim _strClickURL As String = AddBookmarkTooltip(e)
+        Dim kni As EntrySet.Lists.Node
+        Dim kroe As KryptonRibbonRecentDoc
+
+        kni = GetEntryTree().GetNodeByKey(e.Key)
+        If kni IsNot Nothing Then
+            kni.Tooltip = _strClickURL
+        End If
+
+        Dim goir As ControlsV.ToolStripMenuItemEx = GetToolStripItems(_bookmarkMenu.Items, e.Key)
+        If goir IsNot Nothing Then
+            goir.Text = e.bookmark_name
+            If Not e.WebSiteIcon Is Nothing Then
+                goir.Image = e.WebSiteIcon
+            End If
+        End If
+
+        ' Objects in panels..
+        For Each c As Control In GetPanelFour().Controls(0).Controls
+            Dim iv As SolroRa.Controls.ThumbnailViewer.ImageViewer
+            iv = TryCast(c, SolroRa.Controls.ThumbnailViewer.ImageViewer)
+            If Not iv Is Nothing Then
+                If MessageBoxHelper.GetTag(iv.Tag) = e.Key Then
+                    GetSuperToolTip().SetSuperToolTipText(iv, _strClickURL)
+                End If
+            End If
+        Next
+
+        UpdateThumbViewer(e.Key)
+
+        BookmarkDB.UpdateDS(False)
+
+        kroe = New KryptonRibbonRecentDoc
+        With kroe
+            .Text = e.MenuName(0)
+            .ExtraText = String.Format(ResourceStrings.DecodeString(118709847), Now())
+            .Tag = e.Key
+        End With
+        AddHandler kroe.Click, AddressOf kroe_Click
+        GetRibbon().RibbonAppButton.AppButtonRecentDocs.Insert(0, kroe)
+    End Sub
+
+    Private Sub ShowRegistrationDialog()
+        Dim dlgReg As New SolroRa.PeekABoo.Main.Dialogs.frmRegisterCode
+        Dim regKey As RegistryKey
+        Dim strCode As String = String.Empty
+        regKey = Nothing
+
+        Dim rp As New RegistryPermission(RegistryPermissionAccess.AllAccess, ResourceStrings.DecodeString(118715002))
+        rp.Assert()
+        Try
+
+            regKey = My.Computer.Registry.CurrentUser.OpenSubKey(ResourceStrings.DecodeString(118715002))
+
+            With dlgReg
+                If Not regKey Is Nothing Then
+                    .SetRegCode(CStr(regKey.GetValue(ResourceStrings.DecodeString(118715278))))
+                    .SetEmail(CStr(regKey.GetValue(ResourceStrings.DecodeString(118715346))))
+                End If
+                If .ShowDialog(Me) = DialogResult.OK Then
+                    _accountFilter = .GetRegCode()
+                    strCode = .GetEmail()
+                Else
+                    Return
+                End If
+            End With
+        Catch ex As Exception
+            KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1302(), Environment.NewLine, ex.Message), LocalizedResources.GetText728())
+        End Try
+
+        Try
+
+            If Not String.IsNullOrEmpty(_accountFilter) Then
+                ApplyLicenseState(ValidateLicense(_accountFilter, strCode))
+
+                ' next we should persist the info
+                Try
+                    regKey = My.Computer.Registry.CurrentUser.OpenSubKey(ResourceStrings.DecodeString(118715002), True)
+                    If regKey Is Nothing Then regKey = My.Computer.Registry.CurrentUser.CreateSubKey(ResourceStrings.DecodeString(118715002), RegistryKeyPermissionCheck.ReadWriteSubTree)
+                Catch ex As Exception
+                    KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1302(), Environment.NewLine, ex.Message), LocalizedResources.GetText728())
+                End Try
+
+                If Not regKey Is Nothing Then
+                    regKey.SetValue(ResourceStrings.DecodeString(118715278), _accountFilter)
+                    regKey.SetValue(ResourceStrings.DecodeString(118715346), strCode)
+                    System.Security.CodeAccessPermission.RevertAssert()
+                    Select Case GetLicenseState()
+
+                        Case Defaults.CommunitySelectMode.Registered
+                            KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1115(), Environment.NewLine), LocalizedResources.GetText1074(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+                            RefreshFolderView(CType(My.Settings.Option_Folder_View, Defaults.FolderGrouping), False)
+
+                        Case Defaults.CommunitySelectMode.Unknown
+                            KryptonMessageBox.Show(Me, String.Format(ResourceStrings.DecodeString(118709829), Environment.NewLine), LocalizedResources.GetText1074(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+                    End Select
+                    UpdateMenuState()
+                Else
+                    KryptonMessageBox.Show(Me, ResourceStrings.DecodeString(118710203), LocalizedResources.GetText1186(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End If
+        Catch ex As Exception
+            KryptonMessageBox.Show(Me, ResourceStrings.DecodeString(118710053), LocalizedResources.GetText1186(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Function AdjustTooltipText(ByVal strText As String) As String
+        If GetLicenseState() = Defaults.CommunitySelectMode.Unknown Then
+            If Not strText.EndsWith(LocalizedResources.GetText640()) Then
+                strText = strText & Environment.NewLine & Environment.NewLine & LocalizedResources.GetText640()
+            End If
+        ElseIf strText.EndsWith(LocalizedResources.GetText640()) AndAlso strText.Length > 31 Then
+            Return strText.Substring(0, strText.Length - 31)
+        End If
+        Return strText
+    End Function
+
+    Private Sub UpdateMenuState()
+        Dim bEnable As Boolean = Not (GetLicenseState() = Defaults.CommunitySelectMode.Unknown)
+        Dim bLicensed As Boolean
+        Dim bHasUser As Boolean = My.Settings.Community_UserName.Length > 0
+        bLicensed = GetLicenseState() = Defaults.CommunitySelectMode.Registered Or GetLicenseState() = Defaults.CommunitySelectMode.TrialLicense
+
+        With _menuPopup
+            If bEnable Then
+                .MenuControl().Height = 210
+            Else
+                .MenuControl().Height = 162
+            End If
+            .MenuControl().GetCommunityPanel().Visible = bEnable
+            .Height = _menuPopup.MenuControl().Height
+        End With
+
+        GetRibbonGroupButton04().Enabled = bEnable
+        QuaternaryPage().Enabled = bEnable
+        GetRibbonGroupButton04().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton04().ToolTipBody)
+        QuaternaryPage().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton04().ToolTipBody)
+        GetRibbonGroupButton03().Enabled = bEnable
+        TertiaryPage().Enabled = bEnable
+        GetRibbonGroupButton03().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton03().ToolTipBody)
+        TertiaryPage().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton03().ToolTipBody)
+        GetRibbonGroupButton02().Enabled = bEnable
+        SecondaryPage().Enabled = bEnable
+        GetRibbonGroupButton02().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton02().ToolTipBody)
+        SecondaryPage().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton02().ToolTipBody)
+        GetToolStripMenuItem().Enabled = bEnable
+        GetRibbonGroupButton().Enabled = bEnable
+        GetRibbonQATButton2().Enabled = bEnable
+        HelpLink().Enabled = bEnable
+        _mainPanel2.BtnViewChanges().Enabled = bEnable
+        GetRibbonGroupButton().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton().ToolTipBody)
+        GetRibbonQATButton2().ToolTipBody = AdjustTooltipText(GetRibbonQATButton2().ToolTipBody)
+        SecondaryRibbonGroupButton().Enabled = True
+        GetRibbonSecondAction().Enabled = True
+        PrimaryRibbonGroupButton().Enabled = Not bHasUser
+        GetRibbonFirstAction().Enabled = Not bHasUser
+        GetRibbonButton51().Enabled = Not bHasUser
+        GetRibbonSixthAction().Enabled = (BookmarkDB.ChromeInstalled Or BookmarkDB.FirefoxInstalled) And bLicensed
+        GetMenuItemPrimary().Enabled = GetRibbonSixthAction().Enabled
+        If GetRibbonSixthAction().Enabled Then
+            GetRibbonSixthAction().Tag = ResourceStrings.DecodeString(118704207)
+        End If
+        GetRibbonSixthAction().ToolTipBody = AdjustTooltipText(GetRibbonSixthAction().ToolTipBody)
+        GetRibbonButtonFive().Enabled = bLicensed
+        GetMenuItemSecondary().Enabled = bLicensed
+        If GetRibbonButtonFive().Enabled Then
+            GetRibbonButtonFive().Tag = ResourceStrings.DecodeString(118704207)
+        End If
+        GetRibbonButtonFive().ToolTipBody = AdjustTooltipText(GetRibbonButtonFive().ToolTipBody)
+        GetRibbonGroupButton62().Enabled = Not (GetLicenseState() = Defaults.CommunitySelectMode.Registered)
+        GetRibbonGroupButton07().Enabled = Not (GetLicenseState() = Defaults.CommunitySelectMode.Registered)
+        SetSearchEnabled(bLicensed)
+        GetRibbonGroupLabelOne().Enabled = GetRibbonGroupButtonThree().Enabled
+        GetRibbonGroupLabelTwo().Enabled = GetRibbonGroupButtonThree().Enabled
+        _menuPopup.MenuControl().GetAccountButton().Enabled = bHasUser And bEnable
+        _menuPopup.MenuControl().GetShareButton().Enabled = bHasUser And bEnable And bLicensed
+        _menuPopup.MenuControl().GetSyncButton().Enabled = bHasUser And bEnable And bLicensed
+        _communityProxy2 = New WSCommunityProxy(_accountFilter)
+        GetRibbonGroupButton08().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton08().ToolTipBody)
+        GetRibbonGroupButton09().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton09().ToolTipBody)
+        GetRibbonGroupButtonThree().ToolTipBody = AdjustTooltipText(GetRibbonGroupButtonThree().ToolTipBody)
+        GetMenuItemQuaternary().Visible = BookmarkDB.ChromeInstalled
+        GetMenuItemTertiary().Visible = BookmarkDB.FirefoxInstalled
+        Try
+            AddHandler _communityProxy2.CommunityStatisticsCompleted, AddressOf OnCommunityStatisticsCompleted
+            If Not _isLocked Then
+                _communityProxy2.CommunityStatisticsAsync(0, 0, 0, 0)
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+#Region " Online Related "
+
+    Friend Sub SaveCommunityUser(ByVal strUserName As String, ByVal strUserID As String, ByVal strEmail As String, ByVal strPassword As String)
+        Dim dText, dIV, dEncrypted As Encryption.Data
+        Dim info As Encryption.Symmetric = New Encryption.Symmetric(Encryption.Symmetric.Provider.Rijndael, True)
+        dIV = New Encryption.Data(AutoKey())
+        dText = New Encryption.Data()
+        My.Settings.Community_UserEmail = strEmail
+        My.Settings.Community_UserName = strUserName
+        dText.Text = strUserID
+        dEncrypted = info.Encrypt(dText, dIV)
+        My.Settings.Community_UserID = dEncrypted.Text
+        dText = New Encryption.Data()
+        dText.Text = strPassword
+        dEncrypted = info.Encrypt(dText, dIV)
+        My.Settings.Community_UserPassword = dEncrypted.Text
+        Try
+            My.Settings.Save()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub OnCommunityStatisticsCompleted(ByVal sender As Object, ByVal e As SolroRa.PeekABoo.Main.WSCommunity.CommunityStatisticsCompletedEventArgs)
+
+        Try
+        If e.Error Is Nothing Then
+            GetRibbonGroupLabel22().TextLine1 = String.Format(LocalizedResources.GetText1173() & ResourceStrings.DecodeString(118714669), e.TotalMembers)
+            GetRibbonGroupLabel3().TextLine1 = String.Format(LocalizedResources.GetText1174() & ResourceStrings.DecodeString(118714669), e.TotalSites)
+            GetRibbonGroupLabel2().TextLine1 = String.Format(LocalizedResources.GetText1166() & ResourceStrings.DecodeString(118714669), e.TotalFavorites)
+
+        End If
+
+        Catch ex As Exception
+            If ex.InnerException IsNot Nothing AndAlso ex.InnerException.Message.StartsWith(ResourceStrings.DecodeString(118709763)) Then
+                SetOnlineState(False)
+            End If
+
+            MessageBoxHelper.Alert(String.Format(ResourceStrings.DecodeString(118714736), ex.ToString()), LocalizedResources.GetText356(), True)
+
+        End Try
+
+    End Sub
+
+
+#End Region
+
+End Class ' end of Form
+End Namespace

@@ -1,0 +1,579 @@
+#Region "Imports"
+
+Imports System.Collections.Specialized
+Imports System.Runtime.CompilerServices
+Imports System.Runtime.InteropServices
+Imports System.Security.Permissions
+Imports Microsoft.Win32
+Imports ComponentFactory.Krypton.Toolkit
+
+#End Region ' Imports
+
+Namespace Forms
+
+Partial Public Class frmMain
+    Inherits KryptonForm
+
+#Region "Members"
+
+    Private _lastSearchText As String
+
+#End Region ' Members
+
+#Region "Dll Imports"
+
+    ''' <summary>Finds a top level window by class and window name</summary>
+    <DllImport("user32.dll", CharSet:=CharSet.Auto, SetLastError:=True)>
+    Friend Shared Function FindWindow(ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
+    End Function
+    ''' <summary>Sets the keyboard focus to a window</summary>
+    Friend Declare Function SetFocus Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
+    ''' <summary>Changes position of a window</summary>
+    Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal Width As Integer, ByVal Height As Integer, ByVal wFlags As Integer) As Boolean
+    ''' <summary>Retrieves or modifies printer initialization information</summary>
+    Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, ByVal pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
+
+#End Region ' Dll Imports
+
+#Region " Options Update Display to user "
+
+    ''' <summary>
+    ''' Applies the saved options to the form.
+    ''' </summary>
+    ''' <param name="sender">Sender of Call</param>
+    ''' <param name="e">EventArgs</param>
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Private Sub OptionsUpdate(ByVal sender As Object, ByVal e As EventArgs)
+        ' UpdateFolderViewDisplay reloads the settings from the store first, so unsaved in-memory
+        ' changes are lost before the theme and the rest are read.
+        UpdateFolderViewDisplay(CType(My.Settings.Option_Folder_View, Defaults.FolderGrouping))
+        ' Theme numbers 0 to 10 must stay in the same order as the ribbon gallery, because
+        ' Option_Closing saves the gallery's SelectedIndex as Option_Theme.
+        Select Case My.Settings.Option_Theme
+            Case 0
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Blue
+            Case 1
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Silver
+            Case 2
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Black
+            Case 3
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Blue
+            Case 4
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Silver
+            Case 5
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Black
+            Case 6
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.SparkleBlue
+            Case 7
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.SparkleOrange
+            Case 8
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.SparklePurple
+            Case 9
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.ProfessionalOffice2003
+            Case 10
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.ProfessionalSystem
+
+            Case Else
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Blue
+        End Select
+
+        ApplyTheme()
+
+        ' The folder view is rebuilt only when the setting changed since it was last applied.
+        ' _lastFolderView starts at 0, so a first call with view 0 does not rebuild.
+        If _lastFolderView <> My.Settings.Option_Folder_View Then
+            _lastFolderView = My.Settings.Option_Folder_View
+            RefreshFolderView(CType(My.Settings.Option_Folder_View, Defaults.FolderGrouping), False)
+        End If
+
+        Dim rkSubKey As RegistryKey
+
+        ' Demand runs before the Try, so a denied registry permission leaves this method with an
+        ' exception instead of being swallowed below.
+        Dim rgProgE As New RegistryPermission(RegistryPermissionAccess.AllAccess, STARTUP_SUBKEY)
+        rgProgE.Demand()
+
+        Try
+            rkSubKey = My.Computer.Registry.CurrentUser.OpenSubKey(STARTUP_SUBKEY, True)
+            If My.Settings.Option_Start_On_Windows_Startup Then
+                ' The value is named after the assembly, and DeleteValue uses the same name, so
+                ' turning the option off removes exactly this entry.
+                rkSubKey.SetValue(My.Application.Info.AssemblyName, String.Format(StartUpParameters, Application.ExecutablePath.ToString))
+            Else
+                ' False means a missing value raises no error.
+                rkSubKey.DeleteValue(My.Application.Info.AssemblyName, False)
+            End If
+            rkSubKey = Nothing
+        Catch ex As Exception
+
+            ' Any permission problems are a user issue and shouldn't cause Peek-A-Boo to error
+        End Try
+
+        ' When the saved list is Nothing, the combo box keeps its current items.
+        If Not My.Settings.Search_String_List Is Nothing Then
+            ComboBox.Items.Clear()
+            Dim FileItem As String
+            For Each FileItem In My.Settings.Search_String_List
+                ComboBox.Items.Add(FileItem)
+            Next
+        End If
+    End Sub
+
+    Private Sub UpdateFolderViewDisplay(ByVal e As Defaults.FolderGrouping)
+        My.Settings.Reload()
+
+        ' Everything is cleared and then one item is checked, so exactly one thumbnail size shows.
+        ' Values other than 0 and 1 select the third button, which Option_Closing saves as 2.
+        MMenu_View_Thumbnail_Small_Size.Checked = False
+        GetRibbonButton42.Checked = False
+        GetRibbonButton43.Checked = False
+        Select Case My.Settings.Option_Thumbnail_View
+            Case 0
+                MMenu_View_Thumbnail_Small_Size.Checked = True
+            Case 1
+                GetRibbonButton42.Checked = True
+            Case Else
+                GetRibbonButton43.Checked = True
+        End Select
+
+        MMenu_View_List_Records.Checked = False
+        GetToolStripButtonSecondary.Checked = False
+        GetToolStripButtonTertiary.Checked = False
+        GetToolStripButtonFourth.Checked = False
+        GetRibbonButton15.Checked = False
+        GetRibbonButton17.Checked = False
+        MMenu_View_Small_Icon.Checked = False
+        GetRibbonFourthAction.Checked = False
+
+        ' Browser filter
+        If My.Settings.Option_Browser_Filter = 0 Then
+            My.Settings.Option_Browser_Filter = 7
+        End If
+
+        GetIeOptionsButton.Checked = (My.Settings.Option_Browser_Filter And 1) <> 0
+        GetViewIeMenuItem.Checked = (My.Settings.Option_Browser_Filter And 1) <> 0
+
+        GetFirefoxOptionsButton.Checked = (My.Settings.Option_Browser_Filter And 2) <> 0
+        GetViewFirefoxMenuItem.Checked = (My.Settings.Option_Browser_Filter And 2) <> 0
+
+        GetChromeOptionsButton.Checked = (My.Settings.Option_Browser_Filter And 4) <> 0
+        GetViewChromeMenuItem.Checked = (My.Settings.Option_Browser_Filter And 4) <> 0
+
+        ' Folder Viewby
+        Select Case e
+            ' Option_Closing saves these views as 0 to 3 (button 15, button 17, Small Icon,
+            ' Fourth), and the cast must map those numbers back to these cases.
+            Case Defaults.FolderGrouping.List
+                MMenu_View_List_Records.Checked = True
+                GetRibbonButton15.Checked = True
+                CType(Context_List_View_List, ToolStripMenuItem).Checked = True
+            Case Defaults.FolderGrouping.Thumbnail
+                GetToolStripButtonTertiary.Checked = True
+                GetRibbonButton17.Checked = True
+                CType(DetailsMenuItem, ToolStripMenuItem).Checked = True
+            Case Defaults.FolderGrouping.Icon
+                GetToolStripButtonSecondary.Checked = True
+                MMenu_View_Small_Icon.Checked = True
+                CType(Context_List_View_Thumbnail, ToolStripMenuItem).Checked = True
+            Case Defaults.FolderGrouping.Detail
+                GetToolStripButtonFourth.Checked = True
+                GetRibbonFourthAction.Checked = True
+                CType(GetRadioMenuItem, ToolStripMenuItem).Checked = True
+        End Select
+
+        Select Case My.Settings.Option_Theme
+            Case 0
+                GetRibbonGroupGallery.SelectedIndex = 0
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Blue
+            Case 1
+                GetRibbonGroupGallery.SelectedIndex = 1
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Silver
+            Case 2
+                GetRibbonGroupGallery.SelectedIndex = 2
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Black
+            Case 3
+                GetRibbonGroupGallery.SelectedIndex = 3
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Blue
+            Case 4
+                GetRibbonGroupGallery.SelectedIndex = 4
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Silver
+            Case 5
+                GetRibbonGroupGallery.SelectedIndex = 5
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Black
+            Case 6
+                GetRibbonGroupGallery.SelectedIndex = 6
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.SparkleBlue
+            Case 7
+                GetRibbonGroupGallery.SelectedIndex = 7
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.SparkleOrange
+            Case 8
+                GetRibbonGroupGallery.SelectedIndex = 8
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.SparklePurple
+            Case 9
+                GetRibbonGroupGallery.SelectedIndex = 9
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.ProfessionalOffice2003
+            Case 10
+                GetRibbonGroupGallery.SelectedIndex = 10
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.ProfessionalSystem
+                ' Only the system theme also sets a custom palette.
+                ThemeManager.GlobalPalette = GetPalette
+            Case Else
+                GetRibbonGroupGallery.SelectedIndex = 0
+                ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Blue
+        End Select
+        ApplyTheme()
+
+        ' Type 0 leaves both of these unchecked.
+        GetRibbonRadioButton39.Checked = My.Settings.Option_View_By_Type = 1
+        MMenu_View_Directory.Checked = My.Settings.Option_View_By_Type = 2
+
+        ' Widths are saved with a trailing comma, for example "20,20,180,120,". The empty last
+        ' item, non-numeric items and zeros fail the checks below and leave the default width.
+        Dim ListColumn() As String = My.Settings.Option_Column_List_Widths.Split(CChar(","))
+        For Count As Integer = 1 To CType(GetDataGridView2.ColumnCount - 2, Integer)
+            ' Bit Count of Option_Column_List_Display shows column Count. For example, 6 (2+4)
+            ' shows columns 1 and 2. Columns 0 and the last one are never toggled here.
+            GetDataGridView2.Columns(Count).Visible = (My.Settings.Option_Column_List_Display And Math.Pow(2, Count)) <> 0
+            ' Context menu item Count must match grid column Count.
+            CType(GetContextMenuStrip2.Items(Count), ToolStripMenuItem).Checked = (My.Settings.Option_Column_List_Display And Math.Pow(2, Count)) <> 0
+            If ListColumn.Length > Count AndAlso IsNumeric(ListColumn(Count)) AndAlso Integer.Parse(ListColumn(Count)) <> 0 Then
+                GetDataGridView2.Columns(Count).Width = Integer.Parse(ListColumn(Count))
+            End If
+            If Not GetDataGridView2.Columns(1).Width = 20 Then
+                GetDataGridView2.Columns(0).Width = 20
+                GetDataGridView2.Columns(1).Width = 20
+                GetDataGridView2.Columns(2).Width = 180
+                GetDataGridView2.Columns(3).Width = 120
+            End If
+        Next Count
+
+        ' The six search defaults are bits 1, 2, 4, 8, 16 and 32. For example, 9 checks Septenary
+        ' and Secondary.
+        SeptenaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 1)
+        SenaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 2)
+        TertiaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 4)
+        SecondaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 8)
+        kMMenu_Options_Default_Search_Directory.Checked = CBool(My.Settings.Option_Default_Search_Settings And 16)
+        QuinaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 32)
+
+        ' Preview Default Layout
+        Select Case My.Settings.Option_Preview_View
+            ' The saved number picks which button is Unchecked. Option_Closing reads back the
+            ' first Unchecked button in the order Image, Multimedia, Clear.
+            Case 1
+                CType(pageView_Image, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
+            Case 2
+                CType(pageView_Multimedia, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
+            Case Else
+                CType(ClearButtonGroup, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
+        End Select
+
+        'Set the Preview View
+        GetPanelTwo.Visible = False
+        GetPanelFour.Visible = False
+        GetPanelThree.Visible = False
+        GetPanelOne.Visible = False
+        With Option_Preview_Menu_KryptonTracker.Tracker
+            .Range = 7
+            .Steps = 1
+            ' Only values from -3 to 3 are kept, and anything else becomes 0. For example, 5 shows
+            ' as 0.
+            .Value = CInt(IIf((My.Settings.Option_Display_Size > -4 AndAlso My.Settings.Option_Display_Size < 4), My.Settings.Option_Display_Size, 0))
+            .Margin = New Padding(0)
+        End With
+
+        With GetSlider
+            .Range = 7
+            .Steps = 1
+            .Value = CInt(IIf((My.Settings.Option_Display_Size > -4 AndAlso My.Settings.Option_Display_Size < 4), My.Settings.Option_Display_Size, 0))
+            .Margin = New Padding(0)
+        End With
+
+        ' Values other than 1, 2 and 3 leave all four panels hidden. Case 3 relies on that
+        ' button's click handler.
+        Select Case My.Settings.Option_Display_ViewBy
+            Case 1
+                GetPanelFour.Visible = True
+                GetRibbonGroupButton52.Checked = True
+                GetRibbonGroupButtonOne.Checked = True
+                GetRibbonGroupButton6.Checked = False
+                GetRibbonGroupButtonTwo.Checked = False
+                Option_Preview_View_Large.Enabled = False
+                Option_Preview_Menu_KryptonTracker.Tracker.Visible = True
+                GetSlider.Enabled = True
+
+                ' The footer takes whatever width is left. For example, 1000 - (300 + 400) = 300.
+                GetFooterLayoutPanel.Width = GetFlowPanel.Width - (GetMainLayoutPanel.Width + GetDetailLayoutPanel.Width)
+                GetPreviewPage.Visible = False
+
+            Case 2
+                GetPanelTwo.Visible = True
+                GetRibbonGroupButton52.Checked = False
+                GetRibbonGroupButtonOne.Checked = False
+                GetRibbonGroupButton6.Checked = True
+                GetRibbonGroupButtonTwo.Checked = True
+                Option_Preview_View_Large.Enabled = True
+                UpdateSliderLayout()
+
+                GetFooterLayoutPanel.Width = 0
+                GetFooterLayoutPanel.Width = GetFlowPanel.Width - (GetMainLayoutPanel.Width + GetDetailLayoutPanel.Width)
+                GetPreviewPage.Visible = True
+
+            Case 3
+                GetRibbonGroupButton72.PerformClick()
+        End Select
+
+        Select Case My.Settings.Option_RecentList_Display
+            Case 1
+                GetContextMenuItem1.Checked = True
+                RebuildRecentByUpdated(False)
+            Case 2
+                GetContextMenuItem4.Checked = True
+                RebuildRecentDocuments(False)
+            Case 3
+                GetContextMenuItem5.Checked = True
+                RebuildRecentByVisits(False)
+            Case 4
+                GetContextMenuItem6.Checked = True
+                RebuildRecentByDayOfWeek(False)
+            ' Unknown values fall back to sorting by visits, the same as 3.
+            Case Else
+                GetContextMenuItem5.Checked = True
+                RebuildRecentByVisits(False)
+        End Select
+
+        ' The menu is clicked only when the saved value is True, so its handler does the
+        ' switching.
+        If My.Settings.Option_FullScreen Then OptionsMenu_FullScreen.PerformClick()
+
+        _currentPageIndex = My.Settings.Option_NotifyWindow_SliderValue
+
+        Select Case My.Settings.Option_Print_View
+            Case 0
+                GetContextMenuRadioButton2.Checked = True
+            Case Else
+                GetContextMenuRadioButton1.Checked = True
+        End Select
+
+        ' Values other than 0 and 1 leave both items as they are.
+        Select Case My.Settings.Option_Update_Notification
+            Case 0
+                Option_Update_None.Checked = True
+            Case 1
+                GetContextMenuRadioButtonTwo.Checked = True
+        End Select
+
+        If Not My.Settings.Search_String_List Is Nothing Then
+            ComboBox.Items.Clear()
+            Dim k As String
+            For Each k In My.Settings.Search_String_List
+                ComboBox.Items.Add(k)
+            Next
+        Else
+            ' This leaves a non-null list, so later code can add to it directly.
+            My.Settings.Search_String_List = New StringCollection
+        End If
+    End Sub
+
+#End Region ' Options
+
+    ' Saves the current options when closing
+    Private Sub Option_Closing()
+        My.Settings.Option_WindowState = CInt(Me.WindowState)
+        My.Settings.Option_Window_Location = Me.Location
+        My.Settings.Option_Window_Size = Me.Size
+
+        My.Settings.Option_First_Run = False
+
+        ' Each Select Case True stores the first checked item. If none is checked, the setting
+        ' keeps its earlier value.
+        Select Case True
+            Case MMenu_View_Thumbnail_Small_Size.Checked
+                My.Settings.Option_Thumbnail_View = 0
+            Case GetRibbonButton42.Checked
+                My.Settings.Option_Thumbnail_View = 1
+            Case GetRibbonButton43.Checked
+                My.Settings.Option_Thumbnail_View = 2
+        End Select
+
+        Select Case True
+            Case GetRibbonButton15.Checked
+                My.Settings.Option_Folder_View = 0
+            Case GetRibbonButton17.Checked
+                My.Settings.Option_Folder_View = 1
+            Case MMenu_View_Small_Icon.Checked
+                My.Settings.Option_Folder_View = 2
+            Case GetRibbonFourthAction.Checked
+                My.Settings.Option_Folder_View = 3
+        End Select
+
+        ' OptionsUpdate reads this index through its theme case list.
+        My.Settings.Option_Theme = GetRibbonGroupGallery.SelectedIndex
+
+        Dim ColumnWidths As New System.Text.StringBuilder
+        ' This writes columns 0 to ColumnCount-2, each followed by a comma, in the index order the
+        ' loader reads.
+        For count As Integer = 0 To CType(GetDataGridView2.ColumnCount - 2, Integer)
+            ColumnWidths.Append(GetDataGridView2.Columns(count).Width)
+            ColumnWidths.Append(",")
+        Next count
+        My.Settings.Option_Column_List_Widths = ColumnWidths.ToString
+
+        ' The first button whose state equals Unchecked wins.
+        Select Case ButtonCheckState.Unchecked
+            Case CType(pageView_Image, ButtonSpecAny).Checked
+                My.Settings.Option_Preview_View = 1
+            Case CType(pageView_Multimedia, ButtonSpecAny).Checked
+                My.Settings.Option_Preview_View = 2
+            Case CType(ClearButtonGroup, ButtonSpecAny).Checked
+                My.Settings.Option_Preview_View = 3
+        End Select
+
+        Select Case True
+            Case GetRibbonGroupButton52.Checked
+                My.Settings.Option_Display_ViewBy = 1
+            Case GetRibbonGroupButton6.Checked
+                My.Settings.Option_Display_ViewBy = 2
+            Case GetRibbonGroupButton72.Checked
+                My.Settings.Option_Display_ViewBy = 3
+        End Select
+        ' On load, anything outside -3 to 3 is reset to 0.
+        My.Settings.Option_Display_Size = Option_Preview_Menu_KryptonTracker.Value
+
+        Select Case True
+            Case GetContextMenuItem1.Checked
+                My.Settings.Option_RecentList_Display = 1
+            Case GetContextMenuItem4.Checked
+                My.Settings.Option_RecentList_Display = 2
+            Case GetContextMenuItem5.Checked
+                My.Settings.Option_RecentList_Display = 3
+            Case GetContextMenuItem6.Checked
+                My.Settings.Option_RecentList_Display = 4
+        End Select
+
+        Select Case True
+            Case GetRibbonRadioButton38.Checked
+                My.Settings.Option_View_By_Type = 0
+            Case GetRibbonRadioButton39.Checked
+                My.Settings.Option_View_By_Type = 1
+            Case RadioButtonGroup.Checked
+                My.Settings.Option_View_By_Type = 2
+        End Select
+        My.Settings.Option_FullScreen = OptionsMenu_FullScreen.Checked
+
+        ' NotifyWindow
+        My.Settings.Option_NotifyWindow_Size = _activePopup.Size
+        My.Settings.Option_NotifyWindow_SliderValue = _currentPageIndex
+        My.Settings.Option_NotifyWindow_Location = _anchorPoint
+
+        ' Print View
+        My.Settings.Option_Print_View = If(GetContextMenuRadioButton2.Checked, 0, 1)
+
+        ' Update Notification
+        Select Case True
+            Case Option_Update_None.Checked
+                My.Settings.Option_Update_Notification = 0
+            Case GetContextMenuRadioButtonTwo.Checked
+                My.Settings.Option_Update_Notification = 1
+        End Select
+
+        ' Copies the search combo box entries
+        If My.Settings.Search_String_List Is Nothing Then
+            My.Settings.Search_String_List = New StringCollection
+        Else
+            ' Clearing keeps the same collection and refills it in the combo box order.
+            My.Settings.Search_String_List.Clear()
+        End If
+        Dim k As String
+        For Each k In ComboBox.Items
+            My.Settings.Search_String_List.Add(k)
+        Next
+
+        ' The bitmask is rebuilt from the three buttons. All unchecked saves 0, which the next
+        ' load turns into 7.
+        My.Settings.Option_Browser_Filter = 0
+        If GetIeOptionsButton.Checked Then
+            My.Settings.Option_Browser_Filter = 1
+        End If
+        If GetFirefoxOptionsButton.Checked Then
+            My.Settings.Option_Browser_Filter += 2
+        End If
+        If GetChromeOptionsButton.Checked Then
+            My.Settings.Option_Browser_Filter += 4
+        End If
+
+        ' A failed Save is ignored, and LoadOrSaveConfig still runs.
+        Try
+            My.Settings.Save()
+        Catch ex As Exception
+        End Try
+        LoadOrSaveConfig(False)
+    End Sub
+
+
+    Private Function ListPageFind(ByVal Text As String, ByVal Down As Boolean, ByVal MatchCase As Boolean, ByVal WholeWord As Boolean) As Boolean
+        Dim Found As Boolean = False
+        Try
+            If GetWebBrowser2.Document IsNot Nothing Then
+                Dim Body As mshtml.IHTMLBodyElement
+                ' If the document is not an IHTMLDocument2, reading body throws and the outer
+                ' Catch returns False.
+                Dim HtmlDocument As mshtml.IHTMLDocument2 = TryCast(GetWebBrowser2.Document.DomDocument, mshtml.IHTMLDocument2)
+                Body = TryCast(HtmlDocument.body, mshtml.IHTMLBodyElement)
+                If Body IsNot Nothing Then
+                    ' A failure here is swallowed and Found is returned as it stands, so it can be
+                    ' True if select or scrollIntoView fails after a match.
+                    Try
+                        Dim Flags As Integer
+                        Dim TextRange As mshtml.IHTMLTxtRange
+                        If HtmlDocument.selection IsNot Nothing Then
+                            TextRange = TryCast(HtmlDocument.selection.createRange(), mshtml.IHTMLTxtRange)
+                            ' When the search text changes, the range moves to point 0,0 so a new
+                            ' term starts from the top instead of from the last match.
+                            If _lastSearchText <> Text Then
+                                TextRange.moveToPoint(0, 0)
+                            End If
+                            ' This moves the start forward one unit (down) or the end back one
+                            ' unit (up), past the current match, so findText does not find the
+                            ' same match again.
+                            If Down Then
+                                TextRange.moveStart(ResourceStrings.DecodeString(118694037), 1)
+                            Else
+                                TextRange.moveEnd(ResourceStrings.DecodeString(118694037), -1)
+                            End If
+                        Else
+                            ' With no selection object, the search covers the whole body.
+                            TextRange = Body.createTextRange()
+                        End If
+                        ' Remembering the text lets the next call with the same text carry on from
+                        ' the current selection.
+                        _lastSearchText = Text
+                        Flags = 0
+                        If MatchCase Then
+                            Flags += 2
+                        End If
+                        If WholeWord Then
+                            Flags += 4
+                        End If
+                        ' The count is a signed character limit: a positive value searches forward
+                        ' and a negative one backward from the range. Flags adds 2 for MatchCase
+                        ' and 4 for WholeWord, so both give 6 and neither gives 0.
+                        Found = TextRange.findText(Text, If(Down, 999999, -999999), Flags)
+                        If Found Then
+                            TextRange.select()
+                            ' Passing Not Down lines the match up with the top of the view when
+                            ' searching up and with the bottom when searching down.
+                            TextRange.scrollIntoView(Not Down)
+                        End If
+                    Catch ex As Exception
+                    End Try
+                End If
+            End If
+        Catch ex As Exception
+            Return False
+        End Try
+        Return Found
+    End Function
+
+End Class
+End Namespace

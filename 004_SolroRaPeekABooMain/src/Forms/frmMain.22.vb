@@ -1,0 +1,439 @@
+Imports System.ComponentModel
+Imports ComponentFactory.Krypton.Toolkit
+Imports SolroRa.WebBrowserEx.Controls
+Imports SolroRa.PeekABoo.Data.BLL
+Imports mshtml
+
+Namespace Forms
+Partial Public Class frmMain
+    Inherits KryptonForm
+
+#Region "WINAPI Declarations "
+
+    ''' <summary>
+    ''' Auto picks the Unicode or ANSI entry point that fits the platform for the string arguments.
+    ''' </summary>
+    Friend Declare Auto Function FindWindow Lib "user32.dll" ( _
+    ByVal lpClassName As String, _
+    ByVal lpWindowName As String) As IntPtr
+
+    Friend Declare Function SetFocus Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
+
+    Private Declare Auto Function SetWindowPos Lib "user32.dll" ( _
+    ByVal hWnd As IntPtr, _
+    ByVal hWndInsertAfter As IntPtr, _
+    ByVal X As Int32, _
+    ByVal Y As Int32, _
+    ByVal cx As Int32, _
+    ByVal cy As Int32, _
+    ByVal flags As Int32) _
+    As Boolean
+
+
+    Private Declare Auto Function DocumentProperties Lib "winspool.drv" ( _
+    ByVal hwnd As IntPtr, _
+    ByVal hPrinter As IntPtr, _
+    ByVal pDeviceName As String, _
+    ByVal pDevModeOutput As IntPtr, _
+    ByVal pDevModeInput As IntPtr, _
+    ByVal fMode As Int32) _
+    As Int32
+
+    Private Declare Auto Function GlobalFree Lib "kernel32.dll" ( _
+    ByVal hMem As IntPtr) As IntPtr
+
+    Private Declare Auto Function GlobalLock Lib "kernel32.dll" ( _
+    ByVal hMem As IntPtr) As IntPtr
+
+#End Region
+
+#Region "Local Variables "
+
+    'current search string
+    Private _commandLineArgs() As String
+
+#End Region
+
+#Region "Search Sutff"
+
+    ''' <summary>
+    ''' Highlights every term in the space-separated text in browser m and records what is needed to
+    ''' undo it. Returns the number of matches handled.
+    ''' </summary>
+    Private Function HighlightTerms(ByVal text As String, ByVal m As ExtendedWebBrowser) As Integer
+        Dim counter As Integer
+        Dim docText As IHTMLTxtRange
+        Dim cntDummy As Integer
+        Dim searchString() As String = Nothing
+
+        Dim options() As String = {ResourceStrings.DecodeString(118694021), ResourceStrings.DecodeString(118694024), ResourceStrings.DecodeString(118694072), ResourceStrings.DecodeString(118694059)}
+        Dim countOption As Integer = 0
+        Try
+            searchString = text.Trim.Split(" "c)
+            ' The previous terms are cleared before they are replaced, because ClearHighlights
+            ' needs the old term list to rebuild the same keys.
+            If _commandLineArgs IsNot Nothing Then
+                ClearHighlights(_commandLineArgs, m)
+            End If
+
+            _commandLineArgs = searchString
+
+            If SeptenaryCheckBox.Checked Then countOption += 4
+            If SenaryCheckBox.Checked Then countOption += 2
+
+            _pendingItems.Clear()
+            cntDummy = 0
+            If (text.Length > 0) _
+                        AndAlso (m.Document IsNot Nothing) _
+                        AndAlso (m.Document.DomDocument IsNot Nothing) _
+                        AndAlso (CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
+                docText = CType(CallByName(CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
+                For Each str As String In searchString
+                    ' Flag 4 asks findText to match case and flag 2 to match whole words, so the
+                    ' two check boxes add up to 0, 2, 4 or 6. A positive count of 500 searches
+                    ' forward from the current range.
+                    While docText.findText(str, 500, countOption)
+                        If (docText.text = ResourceStrings.DecodeString(118694014)) Then Exit While
+                        With _pendingItems
+                            ' Collection.Add throws on a duplicate key, so each key is checked
+                            ' first. The two values saved here are read before execCommand changes
+                            ' them, so ClearHighlights can put them back for the same browser,
+                            ' match index and term.
+                            If Not .Contains(String.Format(ResourceStrings.DecodeString(118694119), m.Name(), cntDummy, str)) Then
+                                .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693915)), _
+                                        String.Format(ResourceStrings.DecodeString(118694119), m.Name(), cntDummy, str), Nothing, Nothing)
+                            End If
+                            If Not .Contains(String.Format(ResourceStrings.DecodeString(118693899), m.Name(), cntDummy, str)) Then
+                                .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693935)), _
+                                        String.Format(ResourceStrings.DecodeString(118693899), m.Name(), cntDummy, str), Nothing, Nothing)
+                            End If
+                            If Not .Contains(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), cntDummy)) Then
+                                .Add(docText.getBookmark, String.Format(ResourceStrings.DecodeString(118693983), m.Name(), cntDummy), Nothing, Nothing)
+                            End If
+                        End With
+                        With docText
+                            .execCommand(ResourceStrings.DecodeString(118693915), False, options(counter))
+                            .execCommand(ResourceStrings.DecodeString(118693935), False, ResourceStrings.DecodeString(118694004))
+                            ' Collapsing to the end makes the next findText start after this
+                            ' match, so the same text is not found again and the loop moves on.
+                            .collapse(False)  '  False collapses the text insertion point at the end of the text range
+                            .moveToBookmark(docText.getBookmark)
+                            .scrollIntoView(True) '  Set to True to scroll the start or anchor of the element or text range into view
+                            .select()
+                        End With
+                        cntDummy += 1
+                        ' DoEvents keeps the window responsive during long searches. It also lets
+                        ' other events run in the middle of the loop.
+                        System.Windows.Forms.Application.DoEvents()
+                        ' cntDummy counts across all terms, so once it passes 500 every later term
+                        ' gets at most one more match before this exit.
+                        If cntDummy > 500 Then Exit While
+                    End While
+                    ' Each term takes the next of the four options and wraps around. With five
+                    ' terms the options used are 0, 1, 2, 3, 0.
+                    If counter = options.Length - 1 Then
+                        counter = 0
+                    Else : counter += 1
+                    End If
+                Next
+            End If
+
+        Catch ex As Exception
+
+        End Try
+
+        ' Any exception is swallowed. The count returned is the number of matches handled before
+        ' the failure.
+        Return cntDummy
+    End Function
+
+    Private Sub ScrollToMatch(ByVal nBookMark As Integer, ByVal m As ExtendedWebBrowser)
+        Dim docText As IHTMLTxtRange
+        Try
+            If (m.Document IsNot Nothing) _
+            AndAlso (m.Document.DomDocument IsNot Nothing) _
+            AndAlso (CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
+                ' A match index with no saved bookmark does nothing, so out-of-range navigation
+                ' fails silently.
+                If _pendingItems.Contains(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), nBookMark)) Then
+                    docText = CType(CallByName(CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
+                    With docText
+                        .moveToBookmark(CStr(_pendingItems(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), nBookMark))))
+                        .scrollIntoView(True)
+                        .select()
+                    End With
+                End If
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Restores the formatting saved by HighlightTerms or ApplySearchTerm for each term, then drops
+    ''' the saved keys. Empty terms are skipped.
+    ''' </summary>
+    Private Sub ClearHighlights(ByVal searchString() As String, ByVal m As ExtendedWebBrowser)
+        Dim docText As IHTMLTxtRange
+        Dim dummyCounter As Integer
+
+        Try
+            If (searchString.Length > 0) _
+                        AndAlso (m.Document IsNot Nothing) _
+                        AndAlso (m.Document.DomDocument IsNot Nothing) _
+                        AndAlso (CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
+                docText = CType(CallByName(CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
+                For Each str As String In searchString
+                    If str.Length > 0 Then
+
+                        ' Restoring depends on this walk finding matches in the same order that
+                        ' HighlightTerms stored them, because dummyCounter must equal the saved
+                        ' match index for the keys to match. A match with no saved keys is only
+                        ' skipped.
+                        While docText.findText(str, 1073741823, 0)
+
+                            If _pendingItems.Contains(String.Format(ResourceStrings.DecodeString(118694119), m.Name(), dummyCounter, str)) Then
+                                docText.execCommand(ResourceStrings.DecodeString(118693915), False, _
+                                                         _pendingItems(String.Format(ResourceStrings.DecodeString(118694119), _
+                                                                             m.Name(), dummyCounter, str)))
+                                docText.execCommand(ResourceStrings.DecodeString(118693935), False, _
+                                                         _pendingItems(String.Format(ResourceStrings.DecodeString(118693899), _
+                                                                             m.Name, dummyCounter, str)))
+                                ' Removing the keys stops a match from being restored twice and
+                                ' lets a later highlight add the same keys again without Add
+                                ' throwing.
+                                With _pendingItems
+                                    .Remove(String.Format(ResourceStrings.DecodeString(118694119), m.Name, dummyCounter, str))
+                                    .Remove(String.Format(ResourceStrings.DecodeString(118693899), m.Name, dummyCounter, str))
+                                    .Remove(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), dummyCounter))
+                                End With
+                            End If
+
+                            docText.collapse(False)
+                            dummyCounter += 1
+
+                        End While
+                    End If
+                Next
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    '''<summary>
+    '''  ZOOM OF THE DOC
+    '''</summary>
+    Private Sub OnToolbarClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim zoomCValue As Integer
+        If (CType(GetWebBrowser2(), WebBrowser).Document IsNot Nothing) _
+            AndAlso (CType(GetWebBrowser2(), WebBrowser).Document.Body IsNot Nothing) Then
+            Select Case True
+                Case sender Is GetToolStripButtonEight() : CType(GetWebBrowser2(), WebBrowser).GoBack()
+                Case sender Is GetToolStripButtonNine() : CType(GetWebBrowser2(), WebBrowser).GoForward()
+                ' The page is reset to 100 first so the measured size is the natural one. The
+                ' fitted zoom is ceil(viewer height / measured size * 100); for example 600 / 1200
+                ' gives 50.
+                Case sender Is GetToolStripButtonTwo() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                    zoomCValue = CInt(Math.Ceiling(CType(GetWebBrowser2(), WebBrowser).Height / (CDbl(CType(GetWebBrowser2(), WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694287))) / 1) * 100))
+                    CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
+                Case sender Is GetToolStripButtonThree() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                    ' The same fit is done on width. A viewer 800 wide showing content 1000 wide
+                    ' gives ceil(80), which is 80.
+                    zoomCValue = CInt(Math.Ceiling(CType(GetWebBrowser2(), WebBrowser).Width / CDbl(CType(GetWebBrowser2(), WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694328))) * 100))
+                    CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
+                Case sender Is GetToolStripButtonOne() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                Case sender Is GetToolStripButtonSix() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Print()
+                Case sender Is GetToolStripButtonSeven() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).ShowPrintPreviewDialog()
+
+                Case sender Is GetToolStripButtonFour()
+                    ' Steps are 5 percent. Zooming in stops once the value reaches 500, and
+                    ' zooming out stops once it reaches 10.
+                    If (_primaryZoomPercent < 500) Then
+                        _primaryZoomPercent += 5
+                        TryCast(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _primaryZoomPercent)
+                    End If
+                Case sender Is GetToolStripButtonFive()
+                    If (_primaryZoomPercent > 10) Then
+                        _primaryZoomPercent -= 5
+                        TryCast(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _primaryZoomPercent)
+                    End If
+                Case sender Is GetToolStripButtonTen()
+                    ' Moving back happens only while the index is above 1 and not past the count.
+                    ' The button is disabled once the index reaches 1.
+                    If _currentMatchCount >= _currentMatchIndex AndAlso _currentMatchIndex > 1 Then
+                        _currentMatchIndex -= 1
+                        ScrollToMatch(_currentMatchIndex, GetWebBrowser2())
+                    End If
+                    GetToolStripButtonTen().Enabled = _currentMatchIndex <> 1
+                    GetToolStripButtonEleven().Enabled = True
+
+                Case sender Is GetToolStripButtonEleven()
+                    ' Moving forward stops at the count, and the button is disabled once the last
+                    ' match is reached.
+                    If _currentMatchCount > _currentMatchIndex Then
+                        _currentMatchIndex += 1
+                        ScrollToMatch(_currentMatchIndex, GetWebBrowser2())
+                    End If
+
+                    GetToolStripButtonEleven().Enabled = _currentMatchIndex <> _currentMatchCount
+                    GetToolStripButtonTen().Enabled = _currentMatchIndex > 0
+
+                Case sender Is GetToolStripButton1()
+                    ' The text is added to the drop-down history before its length is checked.
+                    If GetToolStripComboBox().Items.Contains(GetToolStripComboBox().Text) = False Then
+                        GetToolStripComboBox().Items.Add(GetToolStripComboBox().Text)
+                    End If
+                    If GetToolStripComboBox().Text.Length > 0 Then
+                        If SearchDocuments(GetToolStripComboBox().Text, True, True, False) = False Then
+                            KryptonMessageBox.Show(Me, ResourceStrings.DecodeString(118694314), ResourceStrings.DecodeString(118694385), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        End If
+                    Else
+                        KryptonMessageBox.Show(Me, ResourceStrings.DecodeString(118694380), ResourceStrings.DecodeString(118694192), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    End If
+            End Select
+        End If
+
+        '-----------------------------------------------------------------------
+        If (CType(GetWebBrowser(), ExtendedWebBrowser).Document IsNot Nothing) _
+            AndAlso (CType(GetWebBrowser(), ExtendedWebBrowser).Document.Body IsNot Nothing) Then
+            Select Case True
+                Case sender Is GetToolStripButton3()
+                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                    zoomCValue = CInt(Math.Ceiling(CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Height / (CDbl(CType(GetWebBrowser(), WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694287))) / 1) * 100))
+                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
+                Case sender Is GetToolStripButton4()
+                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                    zoomCValue = CInt(Math.Ceiling(CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Width / CDbl(CType(GetWebBrowser(), WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694328))) * 100))
+                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
+                Case sender Is GetToolStripButton22()
+                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                Case sender Is GetToolStripButton7()
+                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Print()
+                Case sender Is GetToolStripButton8()
+                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).ShowPrintPreviewDialog()
+
+                Case sender Is GetToolStripButton5()
+                    If (_secondaryZoomPercent < 500) Then
+                        _secondaryZoomPercent += 5
+                        TryCast(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _secondaryZoomPercent)
+                    End If
+                Case sender Is GetToolStripButton6()
+                    If (_secondaryZoomPercent > 10) Then
+                        _secondaryZoomPercent -= 5
+                        TryCast(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _secondaryZoomPercent)
+                    End If
+            End Select
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Highlights the first match of each term separated by "|" in strSearch, after undoing this
+    ''' browser's previous terms.
+    ''' </summary>
+    Private Sub ApplySearchTerm(ByVal strSearch As String, ByVal m As ExtendedWebBrowser)
+        Dim countOption As Integer = 0
+        Dim searchString() As String
+        Dim counter As Integer
+        Dim docText As IHTMLTxtRange
+
+        ' This browser's previous term list is cleared and its key removed before the new list is
+        ' stored under the same key, because Add would throw on the existing key.
+        If _pendingItems.Contains(String.Format(ResourceStrings.DecodeString(118694186), m.Name)) Then
+            searchString = CType(CallByName(CallByName(_pendingItems(String.Format(ResourceStrings.DecodeString(118694186), m.Name)), _
+                                    ResourceStrings.DecodeString(118694209), CallType.Get, ResourceStrings.DecodeString(118717699), ResourceStrings.DecodeString(118739889)), _
+                                ResourceStrings.DecodeString(118694263), CallType.Get, ResourceStrings.DecodeString(118739889)), String())
+            ClearHighlights(searchString, m)
+            _pendingItems.Remove(String.Format(ResourceStrings.DecodeString(118694186), m.Name))
+        End If
+
+        _pendingItems.Add(strSearch, String.Format(ResourceStrings.DecodeString(118694186), m.Name), Nothing, Nothing)
+        searchString = strSearch.Replace(ResourceStrings.DecodeString(118717699), ResourceStrings.DecodeString(118739889)).Split(CChar("|"))
+
+        ' This always uses case matching plus whole words (4 + 2 = 6), whatever the check boxes
+        ' say.
+        countOption += 4
+        countOption += 2
+
+        If (m.Document IsNot Nothing) _
+                                AndAlso (m.Document.DomDocument IsNot Nothing) _
+                                AndAlso (CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
+            docText = CType(CallByName(CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
+            For Each str As String In searchString
+                If str.Length > 0 Then
+                    ' Only the first forward match of each term is highlighted here. counter
+                    ' advances only for terms that are found.
+                    If (docText.findText(str, 1, countOption)) Then
+                        Try
+                            With _pendingItems
+                                ' These two adds are not checked first. A duplicate key throws,
+                                ' the Catch skips this match's highlight, and counter still
+                                ' advances.
+                                .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693915)), String.Format(ResourceStrings.DecodeString(118694119), m.Name(), counter, str), Nothing, Nothing)
+                                .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693935)), String.Format(ResourceStrings.DecodeString(118693899), m.Name(), counter, str), Nothing, Nothing)
+                                If .Contains(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), counter)) = False Then
+                                    .Add(docText.getBookmark, String.Format(ResourceStrings.DecodeString(118693983), m.Name(), counter), Nothing, Nothing)
+                                End If
+
+                            End With
+                            With docText
+                                .execCommand(ResourceStrings.DecodeString(118693915), False, ResourceStrings.DecodeString(118694021))
+                                .execCommand(ResourceStrings.DecodeString(118693935), False, ResourceStrings.DecodeString(118694004))
+                                .collapse(False)  '  False collapses the text insertion point at the end of the text range
+                                .moveToBookmark(docText.getBookmark)
+                                .scrollIntoView(True) '  Set to True to scroll the start or anchor of the element or text range into view
+                                .select()
+                            End With
+                        Catch
+                        End Try
+                        counter += 1
+                    End If
+                End If
+            Next
+        End If
+    End Sub
+
+#End Region
+
+    Private Sub OnBackEnabledUpdate(ByVal sender As Object, ByVal e As System.EventArgs)
+        GetToolStripButtonEight().Enabled = CType(GetWebBrowser2(), WebBrowser).CanGoBack
+    End Sub
+
+    Private Sub OnForwardEnabledUpdate(ByVal sender As Object, ByVal e As System.EventArgs)
+        GetToolStripButtonNine().Enabled = CType(GetWebBrowser2(), WebBrowser).CanGoForward
+
+    End Sub
+
+    Private Sub OnPageDocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
+        ' Runs before the page check below, so it fires on every completed load.
+        HighlightSearchResults(True, True)
+        Dim sKey As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow
+        sKey = BookmarkDB.GetBookmarkByKey(MessageBoxHelper.ToInteger(GetWebBrowser2().Tag))
+        ' Terms are highlighted only when that page is selected and the loaded address equals the
+        ' stored bookmark's url.
+        If (Me.PageNavigator.SelectedPage Is Me.QuaternaryPage) AndAlso (CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Url.AbsoluteUri = sKey.url) Then
+            _currentMatchCount = HighlightTerms(Me.ComboBox.Text, GetWebBrowser2())
+            ' After a new highlight, back starts disabled and next is enabled only if something
+            ' matched.
+            GetToolStripButtonTen().Enabled = False
+            GetToolStripButtonEleven().Enabled = _currentMatchCount > 0
+        End If
+
+    End Sub
+
+    Private Sub OnFirstCancelClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        ' Closing is always cancelled, so the sender of this event can never close through it.
+        e.Cancel = True
+    End Sub
+
+    Private Sub OnRefreshDocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
+        HighlightSearchResults(True, False)
+    End Sub
+
+    Private Sub OnSecondCancelClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        e.Cancel = True
+    End Sub
+
+End Class
+End Namespace

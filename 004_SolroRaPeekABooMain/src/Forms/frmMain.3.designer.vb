@@ -1,0 +1,61 @@
+Namespace Forms
+Partial Class frmMain
+  Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+  Friend WithEvents _showManageButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _showDuplicatesButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _showDeadButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _showSearchButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _helpRibbonTab As ComponentFactory.Krypton.Ribbon.KryptonRibbonTab
+  Friend WithEvents _helpFeedbackRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+  Friend WithEvents _feedbackEmailRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+  Friend WithEvents _helpSendFeedbackButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _helpReportBugButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _helpHelpRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+  Friend WithEvents _helpHelpRibbonGroupTriple1 As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+  Friend WithEvents _helpPurchaseButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _helpHelpRibbonGroupTriple2 As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+  Friend WithEvents _helpCheckUpdatesButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _helpVisitWebSiteButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _helpHelpRibbonGroupLines As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLines
+  Friend WithEvents _helpAboutButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _saveToContextMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+  Friend WithEvents _printToContextMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+  Friend WithEvents _appMenuOptionsButton As ComponentFactory.Krypton.Ribbon.ButtonSpecAppMenu
+  Friend WithEvents _appMenuExitButton As ComponentFactory.Krypton.Ribbon.ButtonSpecAppMenu
+  Friend WithEvents _feedbackRegisterRibbonGroupLines As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLines
+  Friend WithEvents _helpRegisterButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _helpRegistrationCodeButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _helpRegisterRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+  Friend WithEvents _quickAccessFavoriteOpenButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonQATButton
+  Friend WithEvents _quickAccessFavoriteDeleteButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonQATButton
+  Friend WithEvents _quickAccessFavoriteRenameButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonQATButton
+  Friend WithEvents _optionsUpdateRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+  Friend WithEvents _optionsUpdateRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+  Friend WithEvents _optionsStartButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _optionsStopButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _optionsLogRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+  Friend WithEvents _optionsViewLogButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _optionsSyncRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+  Friend WithEvents _optionsSyncRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+  Friend WithEvents _optionsSyncUsbButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _viewThumbnailSizeRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+  Friend WithEvents _pasteContextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+  Friend WithEvents _testRibbonTab As ComponentFactory.Krypton.Ribbon.KryptonRibbonTab
+  Friend WithEvents _testRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+  Friend WithEvents _testRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+  Friend WithEvents _testSyncDriveButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _testShowNotifyButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _testWebServiceRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+  Friend WithEvents _webServiceRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+  Friend WithEvents _testWebServiceDevButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _testWebServiceProdButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+  Friend WithEvents _saveToContextMenuItems As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+  Friend WithEvents _saveToImageContextMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+  Friend WithEvents _saveToMhtmlContextMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+  Friend WithEvents _saveToTextContextMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+  Friend WithEvents _pasteMenuBookmarksRadioButton As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+  Friend WithEvents _pasteMenuUrlRadioButton As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+  Friend WithEvents _pasteMenuImageRadioButton As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+End Class
+End Namespace

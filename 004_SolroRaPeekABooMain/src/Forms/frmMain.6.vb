@@ -1,0 +1,259 @@
+Imports System.Runtime.InteropServices
+Imports Solrora.SHDocVw
+Imports SolroRa.EntrySet
+Imports ComponentFactory.Krypton.Docking
+Imports ComponentFactory.Krypton.Workspace
+Imports SolroRa.PeekABoo.Common
+Imports SolroRa.PeekABoo.Common.Web
+Imports SolroRa.PeekABoo.Common.Forms
+Imports SolroRa.PeekABoo.Common.Controls
+Imports SolroRa.PeekABoo.Common.Notification
+Imports SolroRa.PeekABoo.Common.Features
+Imports ComponentFactory.Krypton.Toolkit
+Imports ComponentFactory.Krypton.Navigator
+Imports System.Management
+Imports System.Net
+Imports System.IO
+Imports SolroRa.PeekABoo.Common.Utils
+Imports SolroRa.PeekABoo.Data.AppData
+Imports ComponentFactory.Krypton.Navigator.Menu
+Imports System.Runtime.CompilerServices
+Imports SolroRa.PeekABoo.Main.WSCommunity
+
+Namespace Forms
+ Partial Public Class frmMain
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+
+#Region "  Workspace plumbing APIs "
+
+    <DllImport("user32.dll", CharSet:=CharSet.Auto, SetLastError:=True)> _
+    Friend Shared Function FindWindow(ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
+    End Function
+
+    <DllImport("user32", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> _
+    Friend Shared Function SetFocus(ByVal hWnd As IntPtr) As IntPtr
+    End Function
+
+    Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
+
+    Private Declare Auto Function DocumentProperties Lib "winspool.Drv" ( _
+     ByVal hWnd As IntPtr, ByVal hPrinter As IntPtr, _
+     ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, _
+     ByVal pDevModeInput As IntPtr, _
+     ByVal fMode As Integer) _
+     As Integer
+#End Region
+
+    Private Sub LoadOrSaveConfig(ByVal load As Boolean)
+        Dim configFile As String
+        Dim AppDataFolder As String = _
+            String.Format("{0}{1}", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), AppServices.GetApplication().Info.ProductName)
+        configFile = String.Format("{0}" & gWorkspaceConfigFilename, AppDataFolder)
+
+        ' Any failure while loading or saving is swallowed, so a bad or locked file leaves the
+        ' layout as it is.
+        Try
+            If load Then
+                ' On first run there is no file yet, so the layout built in code is kept.
+                If File.Exists(configFile) Then
+                    GetDockingManager().LoadConfigFromFile(configFile)
+                End If
+            Else
+                ' write the cells to the configuration file.
+                GetDockingManager().SaveConfigToFile(configFile)
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+
+    Private Sub BuildDockingLayout()
+        GetAdsenseHeaderGroup().Dock = DockStyle.Right
+
+        GetDockableWorkspace().Dock = DockStyle.Fill
+        Dim dwMain As KryptonDockingWorkspace = GetDockingManager().ManageWorkspace(GetDockableWorkspace())
+
+        ' Add the content panel so it can be either docked or floated
+        GetDockingManager().ManageControl(GetContentPanel(), dwMain)
+        GetDockingManager().ManageFloating(Me)
+
+        ' Create a page that contains the main grid
+        _deferredPage1 = New KryptonPage("frmMain_pageList_Name")
+
+        With _deferredPage1
+            .Controls.Add(GetMainGrid())
+            .Name = "pageList"
+            ' The docking manager matches pages by UniqueName, including when it loads a saved
+            ' layout, so these names must stay stable.
+            .UniqueName = _deferredPage1.Name
+        End With
+        GetMainGrid().Dock = DockStyle.Fill
+
+        GetDockingManager().AddToWorkspace("Workspace", New KryptonPage() {_deferredPage1})
+
+        ' Cells(0) is the workspace cell just created for the list page; hiding its close button
+        ' keeps the main list from being closed.
+        With GetDockingManager().Cells(0)
+            .Button.CloseButtonDisplay = ButtonDisplay.Hide
+            .Button.ContextButtonAction = ContextButtonAction.None
+            .NavigatorMode = NavigatorMode.Panel
+        End With
+
+        ' Create a page that shows the current server session(s)
+        _deferredPage2 = New KryptonPage(LocalizedResources.GetText088())
+
+        With _deferredPage2
+            .Name = "pageServer"
+            .TextTitle = LocalizedResources.GetText088()
+            .UniqueName = .Name
+
+            ' Remove Features from the page flags so default context is not presented
+            .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.AllowConfigSave Or KryptonPageFlags.DockingAllowWorkspace)
+            .Controls.Add(GetStatusPanel())
+        End With
+        GetStatusPanel().Dock = DockStyle.Fill
+        GetDockingManager().AddDockspace("Control", DockingEdge.Right, New KryptonPage() {_deferredPage2})
+
+        ' Create a page that shows the tips
+        _deferredPage3 = New KryptonPage("frmMain_pageTips_Name")
+
+        With _deferredPage3
+            .Name = "pageTips"
+            .TextTitle = "frmMain_pageTips_Name"
+            .UniqueName = .Name
+
+            ' Remove Features from the page flags so default context is not presented
+            .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.AllowConfigSave Or KryptonPageFlags.DockingAllowWorkspace)
+            .Controls.Add(GetTipsBrowser())
+        End With
+        GetTipsBrowser().Dock = DockStyle.Fill
+        GetDockingManager().AddDockspace("Control", DockingEdge.Top, New KryptonPage() {_deferredPage3})
+
+        ' Cells(2) is the tips cell only because it is the third cell created, after the workspace
+        ' and the right dockspace; reordering those calls changes the index.
+        GetDockingManager().Cells(2).StarSize = "60"
+
+        ' Only the docked cells get header groups; the workspace cell stays in Panel mode.
+        For Each cell As KryptonWorkspaceCell In GetDockingManager().CellsDocked
+            cell.NavigatorMode = NavigatorMode.HeaderGroup
+        Next
+
+        ' The saved layout is applied after every page exists, so it can place pages by their
+        ' UniqueName.
+        LoadOrSaveConfig(True)
+
+        ' Enabled again after loading, whatever state the saved layout left the cells in.
+        GetDockingManager().Cells(0).Enabled = True
+        GetDockingManager().Cells(1).Enabled = True
+        GetDockingManager().Cells(2).Enabled = True
+    End Sub
+
+    ' Restore our cells to our default docking positions
+    Private Sub ResetDockingLayout()
+        ' Remove all content from across the whole workspace
+        GetDockingManager().RemovePages(New KryptonPage() {_deferredPage1, _deferredPage2, _deferredPage3}, False)
+
+        ' Add the main page back into the workspace
+        GetDockingManager().AddToWorkspace("Workspace", New KryptonPage() {_deferredPage1})
+
+        ' Set correct properties for the workspace cells
+        With GetDockingManager().Cells(0).Button
+            .CloseButtonDisplay = ButtonDisplay.Hide
+            .ContextButtonAction = ContextButtonAction.None
+        End With
+
+        GetDockingManager().Cells(0).NavigatorMode = NavigatorMode.Panel
+        GetDockingManager().Cells(0).Enabled = True
+
+        ' Add server session and tips back into spaces
+        GetDockingManager().AddDockspace("Control", DockingEdge.Right, New KryptonPage() {_deferredPage2})
+        GetDockingManager().AddDockspace("Control", DockingEdge.Top, New KryptonPage() {_deferredPage3})
+
+        ' The reset uses 75 where the first build uses 60.
+        GetDockingManager().Cells(2).StarSize = "75"
+
+        GetDockingManager().Cells(1).Enabled = True
+        GetDockingManager().Cells(2).Enabled = True
+
+        For Each cell As KryptonWorkspaceCell In GetDockingManager().CellsDocked
+            cell.NavigatorMode = NavigatorMode.HeaderGroup
+        Next
+    End Sub
+
+
+#Region "License Related Code"
+
+    Private Sub OnAccountSummaryListCompleted(ByVal sender As Object, ByVal e As AccountSummaryListCompletedEventArgs)
+        ' Stays at Date.MinValue, year 1, when there are no rows or the call failed; the check
+        ' below relies on that.
+        Dim LastRenewal As Date
+
+        Dim smallFont As New System.Drawing.Font(SystemFonts.MenuFont, FontStyle.Regular)
+        ' Two points below the menu font, for example 9 pt becomes 7 pt.
+        Dim smallerFont As New System.Drawing.Font(SystemFonts.MenuFont.FontFamily.Name, smallFont.Size - 2, FontStyle.Regular)
+
+        ' Cleared first so a repeated completion does not add the same products twice.
+        GetContextMenuItemsFive().Items.Clear()
+
+        ' Sum over all rows, for example rows of 3 and 2 users give 5.
+        Dim userCount As Integer
+
+        Try
+            If (e.Error Is Nothing) Then
+                For Each dr As System.Data.DataRow In e.Result.Tables("AccountSummaryList").Rows
+                    userCount += CType(dr("UserCount"), Integer)
+                    ' Keeps the latest renewal date across all rows.
+                    If LastRenewal < CType(dr("RenewDate"), Date) Then LastRenewal = CType(dr("RenewDate"), Date)
+
+                    'Create checkboxes for License dropdown
+                    Dim kb As New KryptonContextMenuItem(CType(dr("ProductName"), String))
+
+                    With kb
+                        .StateNormal.ItemTextAlternate.LongText.Font = smallerFont
+                        .ExtraText = String.Format(LocalizedResources.GetText234(), dr("Name"), Environment.NewLine, dr("UserCount"), dr("RenewDate"))
+                        .Tag = dr("ProductName")
+                        ' The entry matching this computer's name is shown unchecked and cannot be
+                        ' toggled.
+                        If CType(dr("ProductName"), String) = AppServices.GetComputer().Name Then
+                            .Checked = False
+                            .Enabled = False
+                        Else
+                            .Checked = True
+                        End If
+                        .CheckOnClick = True
+                    End With
+
+                    GetContextMenuItemsFive().Items.Add(kb)
+                Next
+            End If
+
+            ' This also runs when e.Error is set, so the labels then show 0 users and the first
+            ' payment text.
+            GetRibbonGroupLabelOne().TextLine1 = String.Format(LocalizedResources.GetText745() & ": {0}", userCount)
+
+            If LastRenewal.Year = 1 Then
+                GetRibbonGroupLabelTwo().TextLine1 = "(First Payment Outstanding)"
+            Else
+                GetRibbonGroupLabelTwo().TextLine1 = String.Format(LocalizedResources.GetText1079() & ": {0} {1}", LastRenewal.ToShortDateString, LastRenewal.ToShortTimeString)
+            End If
+        Catch cex As WebException
+            ' A WebException ends the handler with no message, and the labels keep their previous
+            ' text.
+            Exit Sub
+        Catch ex As Exception
+            ' Only an inner message starting with this text switches the form offline; the error
+            ' is still shown either way.
+            If (ex.InnerException IsNot Nothing AndAlso ex.InnerException.Message.StartsWith(LocalizedResources.GetText1135())) Then
+                SetOnlineState(False)
+            End If
+            MessageBoxHelper.ShowMessage(String.Format("Error loading license information: {0}", ex.ToString()), LocalizedResources.GetText356(), True)
+        End Try
+    End Sub
+
+#End Region
+
+
+End Class
+End Namespace

@@ -1,0 +1,671 @@
+#Region " Imports "
+
+Imports ComponentFactory.Krypton.Docking
+Imports ComponentFactory.Krypton.Navigator
+Imports ComponentFactory.Krypton.Ribbon
+Imports ComponentFactory.Krypton.Toolkit
+Imports Solrora.SHDocVw
+Imports SolroRa.Controls
+Imports SolroRa.Controls.DataViewColumns
+Imports SolroRa.Controls.ThumbnailViewer
+Imports SolroRa.EntrySet.Lists
+Imports SolroRa.WebBrowserEx.Controls
+Imports Microsoft.Win32
+Imports System.Runtime.InteropServices
+
+#End Region
+
+Namespace Forms
+
+	<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+	Partial Public Class frmMain
+		Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+#Region " Designer Generate Codes "
+
+		''' <summary>
+		''' Components added to this container are disposed together with it.
+		''' </summary>
+		Private _components As System.ComponentModel.IContainer
+		''' <summary>
+		''' A visible NotifyIcon stays in the notification area after the process exits unless
+		''' Visible is set to False or the icon is disposed first. Otherwise it only vanishes when
+		''' the pointer passes over it.
+		''' </summary>
+		Friend WithEvents _notifyIcon As System.Windows.Forms.NotifyIcon
+		Friend WithEvents _starRatingLabel As KryptonLabel
+		Friend WithEvents _favoriteRenameMenuItem As ToolStripMenuItem
+		Friend WithEvents _starPictureBox3 As PictureBox
+		Friend WithEvents _starPictureBox4 As PictureBox
+		Friend WithEvents _starPictureBox5 As PictureBox
+		Friend WithEvents _thumbPreviewPictureBox As PictureBox
+		Friend WithEvents _previewPanel As KryptonPanel
+		Friend WithEvents _gridListPanel As KryptonPanel
+		Friend WithEvents _browserPanel As KryptonPanel
+		Friend WithEvents _thumbnailViewerPanel As KryptonPanel
+		Friend WithEvents _mainRightPanel As KryptonPanel
+		Friend WithEvents _statusStrip As StatusStrip
+		Friend WithEvents _superToolTip As SolroRa.ControlsV.SuperToolTip
+		Friend WithEvents _deadLinksStatusLabel As ToolStripStatusLabel
+		Friend WithEvents _duplicatesStatusLabel As ToolStripStatusLabel
+		Friend WithEvents _bookmarksStatusLabel As ToolStripStatusLabel
+		Friend WithEvents _syncBookmarksStatusLabel As ToolStripStatusLabel
+		Friend WithEvents _currentWebBrowser As ExtendedWebBrowser
+		Friend WithEvents _linksDataGridView As KryptonDataGridView
+		Friend WithEvents _helpProvider As System.Windows.Forms.HelpProvider
+		Friend WithEvents _columnsContextMenu As System.Windows.Forms.ContextMenuStrip
+		Friend WithEvents _columnsNameMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsIconMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsWebSiteNameMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsUrlMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsVisitedCountMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsLastVisitedMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsLastUpdatedMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsCreatedOnMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsDirectoryMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsStarRatingMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsUpdatedMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsSiteLocationMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsPageIsDeadMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _folderHeaderLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+		Friend WithEvents _noImageLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+		Friend WithEvents _thumbnailFlowPanel As SolroRa.Controls.ThumbnailViewer.ThumbnailFlowLayoutPanel
+		Friend WithEvents _networkStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+		Friend WithEvents _columnsSecurityRequiredMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _columnsSoftErrorMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _mainRibbon As ComponentFactory.Krypton.Ribbon.KryptonRibbon
+		Friend WithEvents _bookmarksRibbonTab As ComponentFactory.Krypton.Ribbon.KryptonRibbonTab
+		Friend WithEvents _commandsRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _commandsRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _favoriteOpenButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _favoriteDeleteButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _favoriteRenameButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _actionsRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _actionsRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _favoriteUpdatePageButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _optionsRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _optionsRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _favoriteScheduleButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _favoriteAddNotesButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _favoriteStopButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _viewDisplayViewRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _viewViewThumbnailButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _viewViewDetailsButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _updateOptionsContextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+		Friend WithEvents _updateOptionsHeading As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+		Friend WithEvents _updateNotifyRadioButton As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+		Friend WithEvents _updateSilentRadioButton As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+		Friend WithEvents _syncAllContextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+		Friend WithEvents _syncSocialBookmarksHeading As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+		Friend WithEvents _syncSocialItems As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+		Friend WithEvents _syncUsbDrivesHeading As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+		Friend WithEvents _syncUsbItems As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+		Friend WithEvents _syncConfigureHeading As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+		Friend WithEvents _syncConfigureItems As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+		Friend WithEvents _syncEditSocialItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _notesPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
+		Friend WithEvents _notesHeader As ComponentFactory.Krypton.Toolkit.KryptonHeader
+		Friend WithEvents _notesSaveButton As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+		Friend WithEvents _notesUndoButton As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+		Friend WithEvents _utilitiesContextMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _utilityItems As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+		Friend WithEvents _utilityBackupItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _utilityRestoreItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _utilitySeparator1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator
+		Friend WithEvents _utilitySyncUsbItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _thumbnailZoomSliderBar As SolroRa.ControlsV.KryptonSliderBar
+		Friend WithEvents _remoteBookmarksRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _communityUserRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _communityStatsRibbonGroupLines As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLines
+		Friend WithEvents _favoriteTotalLabel As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLabel
+		Friend WithEvents _favoriteDateLabel As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLabel
+		Friend WithEvents _communitySyncRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _remoteSyncAccountButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _remoteAccountSelectButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _quickAccessFavoriteHideButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonQATButton
+		Friend WithEvents _webBrowserSplitContainer As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+		Friend WithEvents _previousWebBrowser As ExtendedWebBrowser
+		Friend WithEvents _currentWebBrowserToolStrip As ToolStrip
+		Friend WithEvents _currentWebHeadingLabel As System.Windows.Forms.ToolStripLabel
+		Friend WithEvents _currentWebNormalButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _currentWebFitHeightButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _webSeparator1 As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _currentWebFitWidthButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _currentWebZoomInButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _webSeparator2 As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _currentWebZoomOutButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _currentWebPrintButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _currentWebPrintPreviewButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _textLineColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+		Friend WithEvents _textColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+		Friend WithEvents _textPreviousColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+		Friend WithEvents _webSeparator6 As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _currentWebBackButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _currentWebForwardButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _webSeparator5 As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _currentWebBookmarkPreviousButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _currentWebBookmarkNextButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _syncRemoteContextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+		Friend WithEvents _syncBookmarksHeading As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+		Friend WithEvents _syncBookmarksItems As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+		Friend WithEvents _communityAddButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _favoriteNewFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _favoriteNewBookmarkMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _bookmarksRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _favoriteNewBookmarkButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _favoriteNewFolderButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _quickAccessFavoriteNewBookmarkButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonQATButton
+		Friend WithEvents _quickAccessFavoriteNewFolderButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonQATButton
+		Friend WithEvents _optionsToolsRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _optionsToolsRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _optionsToolsReindexButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		''' <summary>
+		''' The same FileSystemWatcher rules apply here: pool-thread events unless marshalled,
+		''' duplicate events for one change, and lost events on buffer overflow.
+		''' </summary>
+		Friend WithEvents _imageFilesWatcher As System.IO.FileSystemWatcher
+		Friend WithEvents _optionsMhtMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _recentListUpdatedContextMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _utilityReIndexItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _contextSeparator2 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator
+		Friend WithEvents _communityTopWebSitesRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _topWebSitesRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _communityTopWebSitesButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _helpPurchaseRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _helpUpgradeButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _communityLearnMoreButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _notesGetButton As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+		Friend WithEvents _webSeparator7 As ToolStripSeparator
+		Friend WithEvents _currentWebSearchLabel As System.Windows.Forms.ToolStripLabel
+		Friend WithEvents _currentWebSearchComboBox As System.Windows.Forms.ToolStripComboBox
+		Friend WithEvents _currentWebFindButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _favoritePrintOptionsButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _favoriteExportButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _printOptionsContextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+		Friend WithEvents _printOptionsHeading As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+		Friend WithEvents _printOptionStandardRadioButton As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+		Friend WithEvents _printOptionDetailRadioButton As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+		Friend WithEvents _starRatingColumn As RatingColumn
+		Friend WithEvents _exportOptionsContextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+		Friend WithEvents _exportOptionsHeading As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+		Friend WithEvents _exportOptionHtmlRadioButton As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+		Friend WithEvents _favoriteEditContextMenu As ContextMenuStrip
+		Friend WithEvents _editPasteMenuItem As ToolStripMenuItem
+		Friend WithEvents _syncServicesWorker As System.ComponentModel.BackgroundWorker
+		Friend WithEvents _viewThumbnailZoomRibbonGroupLines As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLines
+		Friend WithEvents _zoomLevelRibbonGroupCustomControl As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupCustomControl
+		Friend WithEvents _thumbnailZoomBSlider As SolroRa.ControlsV.KryptonSlider
+		Friend WithEvents _zoomLabel As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLabel
+		Friend WithEvents _viewThumbnailRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _previousWebBrowserToolStrip As ToolStrip
+		Friend WithEvents _previousWebHeadingLabel As System.Windows.Forms.ToolStripLabel
+		Friend WithEvents _previousWebNormalButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _previousWebFitHeightButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _previousWebFitWidthButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _webSeparator3 As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _previousWebZoomInButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _previousWebZoomOutButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _webSeparator4 As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _previousWebPrintButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _previousWebPrintPreviewButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _dockingManager As ComponentFactory.Krypton.Docking.KryptonDockingManager
+		Friend WithEvents _dockableWorkspace As ComponentFactory.Krypton.Docking.KryptonDockableWorkspace
+		Friend WithEvents _mainPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
+		Friend WithEvents _bookmarksTreeToolStrip As ToolStrip
+		Friend WithEvents _viewByFolderButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _viewByAtoZButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _viewByWebSiteButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _bookmarkTreePanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
+		Friend WithEvents _sortByLabel As System.Windows.Forms.ToolStripLabel
+		Friend WithEvents _bookmarkDetailsPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
+		Friend WithEvents _nameHeaderLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+		Friend WithEvents _searchComboButton As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+		Friend WithEvents _searchAdvancedButton As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+		Friend WithEvents _ribbonSeparator1 As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupSeparator
+		Friend WithEvents _layoutRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _viewResetLayoutButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _flowPanel As System.Windows.Forms.FlowLayoutPanel
+		Friend WithEvents _nameTableLayoutPanel As System.Windows.Forms.TableLayoutPanel
+		Friend WithEvents _starRatingPanel As System.Windows.Forms.Panel
+		Friend WithEvents _detailsTableLayoutPanel As System.Windows.Forms.TableLayoutPanel
+		Friend WithEvents _notesTableLayoutPanel As System.Windows.Forms.TableLayoutPanel
+		Friend WithEvents _bookmarksTreeView As SolroRa.EntrySet.Lists.TreeView
+		Friend WithEvents _remoteRibbonTab As ComponentFactory.Krypton.Ribbon.KryptonRibbonTab
+		Friend WithEvents _remoteUserRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _remoteRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _remoteUserCreateButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _remoteUserLoginButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _remoteDeleteButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _viewByTagsButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _viewByMultiSelectButton As System.Windows.Forms.ToolStripButton
+		Friend WithEvents _sortByTagsRadioButton As SolroRa.ControlsV.ToolStripRadioButtonMenuItem
+		Friend WithEvents _sortByRibbonGroupTriple2 As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _favoriteSortByTagsButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _tagsPage As ComponentFactory.Krypton.Navigator.KryptonPage
+		Friend WithEvents _tagsTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+		Friend WithEvents _tagsHeader As ComponentFactory.Krypton.Toolkit.KryptonHeader
+		Friend WithEvents _tagsSaveButton As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+		Friend WithEvents _tagsUndoButton As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+		Friend WithEvents _cloudTags As PageListControl
+		Friend WithEvents _carouselPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
+		Friend WithEvents _carouselElementHost As System.Windows.Forms.Integration.ElementHost
+		''' <summary>
+		''' This field is not WithEvents, so it cannot be named in a Handles clause. Its events need
+		''' AddHandler and a matching RemoveHandler, or the handlers keep the carousel and this form
+		''' linked.
+		''' </summary>
+		Friend CarouselView As Carousel
+		Friend WithEvents _viewViewCarouselButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _syncWithMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _syncWithIeMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _syncWithFirefoxMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _syncWithChromeMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _separator9 As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _favoriteSyncWithButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _separator12 As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _syncWithAccountItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _utilityMenuItems As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+		Friend WithEvents _previewPage As ComponentFactory.Krypton.Navigator.KryptonPage
+		Friend WithEvents _importMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _exportMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _menuSeparator18 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator
+		Friend WithEvents _firstToolSeparator As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _browserFilterButton As System.Windows.Forms.ToolStripSplitButton
+		Friend WithEvents _viewIeMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _entryNode As SolroRa.EntrySet.Lists.Node
+		Friend WithEvents _viewFirefoxMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _viewChromeMenuItem As System.Windows.Forms.ToolStripMenuItem
+		Friend WithEvents _browserOptionsGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
+		Friend WithEvents _browserOptionsTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
+		Friend WithEvents _ieOptionsButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _firefoxOptionsButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _chromeOptionsButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		Friend WithEvents _secondToolSeparator As System.Windows.Forms.ToolStripSeparator
+		Friend WithEvents _adsenseHeaderGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+		Friend WithEvents _removeAdSponsorsButton As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+		Friend WithEvents _mainWebBrowser As SolroRa.WebBrowserEx.Controls.ExtendedWebBrowser
+		Friend WithEvents _socialBookmarkingHeading As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
+		Friend WithEvents _socialMenuItems As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+		Friend WithEvents _addRemoveSocialItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+		Friend WithEvents _contextSeparator3 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator
+		Friend WithEvents _socialContextSeparator As ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator
+
+#End Region
+
+#Region " Declares "
+
+#Region " WebService Proxies "
+
+		Private _updaterProxy As WSUpdaterProxy
+		Private _communityProxy As WSCommunityProxy
+
+#End Region
+
+#Region " Tab Pages "
+
+		Private _deferredPage1 As ComponentFactory.Krypton.Navigator.KryptonPage
+		Private _deferredPage2 As ComponentFactory.Krypton.Navigator.KryptonPage
+		Private _deferredPage3 As ComponentFactory.Krypton.Navigator.KryptonPage
+
+#End Region
+
+		Private _dialogMode As DialogMode
+
+#Region " Colours "
+
+		''' <summary>
+		''' These colours are Color.Empty until assigned. Empty has zero alpha, so painting with it
+		''' draws nothing visible. Friend lets other types in the assembly read them.
+		''' </summary>
+		Friend HighlightColor As System.Drawing.Color
+		Friend SecondaryBackColor As System.Drawing.Color
+		Private _borderColor As System.Drawing.Color
+		''' <summary>
+		''' This field is not WithEvents either, so menu events on it need AddHandler rather than
+		''' Handles.
+		''' </summary>
+		Private _bookmarkMenu As System.Windows.Forms.ContextMenuStrip
+		Private _colorScheme As SolroRa.ControlsV.SuperToolTip.ColorSchemes
+
+#End Region
+
+#Region " Variables "
+
+		''' <summary>
+		''' This Shared field is common to every frmMain instance and keeps its value after the form
+		''' closes. It stays Nothing until it is first assigned.
+		''' </summary>
+		Private Shared _appDataFolder As String
+
+		Private _addedCount As Integer
+		Private _firefoxCount As Integer
+		Private _chromeCount As Integer
+		Private _deadCount As Integer
+		Private _errorCount As Integer
+		Private _errorCount2 As Integer
+		Private _columnWidth As Integer
+		Private _columnHeight As Integer
+		Private _dragOffset As Integer
+
+		Private _currentViewer As SolroRa.Controls.ThumbnailViewer.ImageViewer
+		Private _previousViewer As SolroRa.Controls.ThumbnailViewer.ImageViewer
+
+		Private _bookmarkView As BookmarkRowHandler
+		Private _searchView As FolderRowHandler
+		Private _updateView As TextHandler
+
+		Private _isUpdating As Boolean
+		Private _isSearching As Boolean
+		Private _isDialogOpen As Boolean
+		Private _ignoreEvents As Boolean
+		Private _isClosing As Boolean
+		Private _isLocked As Boolean
+
+		Private _communityProxy2 As WSCommunityProxy
+		Private _searchModel As BookmarkLoader
+		Private _mainPanel2 As BookmarkPopup
+		Private _bookmarkTooltip As SolroRa.ControlsV.TooltipPopup
+		Private _pendingItems As Collection
+
+		Friend WithEvents _driveDetector As SolroRa.Controls.DriveDetection.DriveDetector
+		Private _isDriveScanning As Boolean
+		Private _isShuttingDown As Boolean
+
+		Private _menuPopup As frmMenuPopup
+
+#End Region
+
+#Region " Hooks - Keyboard & Mouse "
+
+		Friend WithEvents _keyboardHook As SolroRa.ControlsV.Hook.LLKeyboardHook
+		Friend WithEvents _mouseHook As SolroRa.ControlsV.LLMouseHook
+
+#End Region
+
+#Region " HDocSW "
+
+		Private _internetExplorer As Solrora.SHDocVw.InternetExplorer
+
+#End Region
+
+#Region " Search "
+
+		Private _currentMatchCount As Integer
+		Private _currentMatchIndex As Integer
+		Private _lastFilterText As String
+
+#End Region
+
+#Region " Mouse "
+
+		Private _isMouseDown As Boolean
+		Private _isPreviewVisible As Boolean
+		Private _hoverAnchor As Point
+		''' <summary>
+		''' This is MouseButtons.None until a press is recorded.
+		''' </summary>
+		Private _pressedButton As System.Windows.Forms.MouseButtons
+		Private _isDragActive As Boolean
+		''' <summary>
+		''' Point.Empty, which is (0, 0), is a valid screen location. Whether a drag has started has
+		''' to come from _isMouseDown and _isDragActive, not from this point.
+		''' </summary>
+		Private _dragStartLocation As Point
+		Private _hoverColor As System.Drawing.Color
+
+#End Region
+
+#Region " Node Types "
+
+		Private _selectedBookmarkNode As Node
+		Private _previousBookmarkNode As Node
+
+#End Region
+
+		Private _isEvaluationForced As Boolean
+		Private _isRegisteredBuild As Boolean
+		Private _isFiltering As Boolean
+
+		Private _anchorPoint As Point
+		Private _previewSize As Size
+		Private _currentPageIndex As Integer
+		Private _lastFolderView As Integer
+		Private _viewSettings As Defaults.CommunitySelectMode
+		Private _isCarouselRunning As Boolean
+		Private _isFormLoaded As Boolean
+
+#Region " PopupControls "
+
+		Private _popupLocation As Point
+		Private _activePopup As SolroRa.Controls.PopupControl.Popup
+		Private _tooltipLocation As Point
+		Private _tooltipSize As Size
+
+#End Region
+
+		''' <summary>
+		''' This is FormWindowState.Normal, the enum's zero value, until it is first stored.
+		''' </summary>
+		Private _savedWindowState As System.Windows.Forms.FormWindowState
+		Private _restoreIndex As Integer
+
+#Region " DataGridPrinter "
+
+		Private _gridPrinter As DataGridViewPrinter
+
+#End Region
+
+		''' <summary>
+		''' This is Date.MinValue until first assigned, so an elapsed-time check against Now is very
+		''' large on first use rather than zero.
+		''' </summary>
+		Private _lastEventTime As Date
+		Private _accountFilter As String
+		''' <summary>
+		''' This is Nothing until it is created. List(Of T) does not support concurrent writers, and
+		''' watcher or worker callbacks run off the UI thread unless they are marshalled.
+		''' </summary>
+		Private _pendingPaths As List(Of String)
+		Private _currentRow As DataGridViewRow
+		Private _noImageViewer As SolroRa.Controls.ThumbnailViewer.ImageViewer
+		Private _filterState As WmiEventWatcher
+		Private _filterStateBackup As WmiEventWatcher
+
+		''' <summary>
+		''' SystemEvents raises static events. A subscription holds this form reachable for the life
+		''' of the process until it is removed, so the form has to detach before it is disposed.
+		''' </summary>
+		Friend WithEvents _systemEvents As Microsoft.Win32.SystemEvents
+
+#Region " Preload "
+
+		''' <summary>
+		''' This Shared flag starts False once per process and is not reset when a new frmMain is
+		''' created.
+		''' </summary>
+		Private Shared _isStartupComplete As Boolean
+
+#End Region
+
+#Region " Constants "
+
+		''' <summary>
+		''' Each value equals its identifier. The string is what gets matched at run time, so the
+		''' identifier can be renamed but the value must stay. Const values are copied into callers
+		''' at compile time, and Protected exposes them to derived forms.
+		''' </summary>
+		Protected Const WebSite_description As String = "WebSite_description"
+		Protected Const WebSite_count As String = "WebSite_count"
+		Protected Const WebSite As String = "WebSite"
+		Protected Const WebSite_Ranking As String = "WebSite_Ranking"
+		Protected Const WebSite_name As String = "WebSite_name"
+		Protected Const WebSite_URL As String = "WebSite_URL"
+
+#End Region ' Constants
+
+#Region " Timers "
+
+		''' <summary>
+		''' Fade timing depends on the UI message queue, so actual intervals are at least Interval
+		''' and often longer. For example, 20 steps at 10 ms take at least 200 ms, and more while
+		''' the UI is busy.
+		''' </summary>
+		Friend WithEvents _notifyFadeInTimer As System.Windows.Forms.Timer
+
+		Friend WithEvents _notifyFadeOutTimer As System.Windows.Forms.Timer
+
+		Friend WithEvents _popupMenuFadeInTimer As System.Windows.Forms.Timer
+
+		Friend WithEvents _popupMenuFadeOutTimer As System.Windows.Forms.Timer
+
+		Friend WithEvents _scheduleUpdateTimer As System.Windows.Forms.Timer
+
+		Friend WithEvents _toolTipTimer As System.Windows.Forms.Timer
+
+		Friend WithEvents _toolTipFadeInTimer As System.Windows.Forms.Timer
+
+		Friend WithEvents _toolTipFadeOutTimer As System.Windows.Forms.Timer
+
+		Friend WithEvents _toolTipNotifyTimer As System.Windows.Forms.Timer
+
+#End Region
+
+		Private _contextPopup As SolroRa.Controls.PopupControl.Popup
+
+#Region " Controls "
+
+		Private _focusedControl As Control
+
+#End Region
+
+#Region " Strings "
+
+		Private _activeBookmarkUrl As String
+
+#End Region
+
+#Region " Forms "
+
+		Private _waitDialog As SolroRa.PeekABoo.Main.Dialogs.frmWait
+
+#End Region
+
+#Region " Integers "
+
+		Private _primaryZoomPercent As Integer
+		Private _secondaryZoomPercent As Integer
+		Private _menuNameWidth As Integer
+
+#End Region
+
+#Region " Booleans "
+
+		Private _isWaitVisible As Boolean
+
+#End Region
+
+		Private _importedCount As Integer
+
+#Region " Enumerations "
+
+		Private _bookmarkType As SolroRa.PeekABoo.Data.BLL.TypeOfBookmark
+
+#End Region
+
+#Region " Colours "
+
+		Friend TextColor As System.Drawing.Color
+		Friend ErrorColor As System.Drawing.Color
+		Friend HighlightColor2 As System.Drawing.Color
+		Friend ThemeHighlightColor As System.Drawing.Color
+		Friend ThemeBackColor As System.Drawing.Color
+		Friend CriticalColor As System.Drawing.Color
+
+#End Region
+
+#Region " Browser "
+
+#End Region
+
+#Region " Point "
+
+		Private _clickPoint As Point
+
+#End Region
+
+#End Region
+
+#Region " Windows APIs "
+
+		''' <summary>
+		''' FindWindow searches top-level windows only, never child windows. A Nothing argument
+		''' matches any class or any title, and the title comparison is a whole-string,
+		''' case-insensitive match. It returns IntPtr.Zero when nothing matches. SetLastError is
+		''' True, so Marshal.GetLastWin32Error can then tell "not found" from a failed call.
+		''' </summary>
+		<DllImport("user32.dll", CharSet:=CharSet.Auto, SetLastError:=True)>
+		Friend Shared Function FindWindow(ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
+		End Function
+
+		''' <summary>
+		''' SetFocus only affects windows attached to the calling thread's message queue, so it has
+		''' to run on the UI thread. It returns the previously focused handle, or IntPtr.Zero when
+		''' there was none or the call failed. Without Auto, Declare binds the Ansi form, which
+		''' makes no difference here because no string is passed.
+		''' </summary>
+		Friend Declare Function SetFocus Lib "user32" (ByVal hWnd As IntPtr) As IntPtr
+
+		''' <summary>
+		''' Windows refuses this call unless the calling process meets the foreground-lock rules. It
+		''' then returns False and usually flashes the taskbar button instead. This DllImport leaves
+		''' SetLastError at False, so Marshal.GetLastWin32Error after the call does not describe it.
+		''' </summary>
+		<DllImport("user32.dll")>
+		Friend Shared Function SetForegroundWindow(ByVal hWnd As IntPtr) As Boolean
+		End Function
+
+		''' <summary>
+		''' The special hWndInsertAfter values are HWND_TOP 0, HWND_BOTTOM 1, HWND_TOPMOST -1 and
+		''' HWND_NOTOPMOST -2, passed as IntPtr, for example New IntPtr(-1). uFlags combines SWP_
+		''' bits. SWP_NOSIZE (1) makes Windows ignore cx and cy, and SWP_NOMOVE (2) makes it ignore
+		''' x and y, so 3 changes only the z-order. The call returns False on failure. Declare turns
+		''' SetLastError on, so Marshal.GetLastWin32Error gives the cause.
+		''' </summary>
+		Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Int32, ByVal y As Int32, ByVal cx As Int32, ByVal cy As Int32, ByVal uFlags As Int32) As Boolean
+
+		''' <summary>
+		''' The returned DEVMODE size can exceed the public DEVMODE structure because the printer
+		''' driver appends private data, so size the output buffer from the call, never from
+		''' Marshal.SizeOf. Called with fMode 0, it returns the DEVMODE size in bytes that the
+		''' driver needs for the named printer. A second call with DM_IN_BUFFER (8) plus
+		''' DM_OUT_BUFFER (2), fMode 10, merges pDevModeInput and writes the result into
+		''' pDevModeOutput. That call returns IDOK (1) on success and a negative value on failure.
+		''' Auto binds the Unicode entry point, so pDeviceName goes out as a wide string.
+		''' </summary>
+		Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, ByVal pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Int32) As Int32
+
+		''' <summary>
+		''' GlobalFree returns IntPtr.Zero on success and returns the same handle on failure, which
+		''' is the reverse of a plain success flag. Pass it the HGLOBAL itself, not the pointer that
+		''' GlobalLock returned. A DEVMODE handle such as the one PrinterSettings.GetHdevmode
+		''' returns belongs to the caller and leaks unless it is freed here exactly once.
+		''' </summary>
+		Private Declare Auto Function GlobalFree Lib "kernel32.dll" (ByVal pDevMode As IntPtr) As IntPtr
+		''' <summary>
+		''' GlobalLock returns a pointer into the movable block, or IntPtr.Zero on failure. Each
+		''' successful lock needs one matching GlobalUnlock before GlobalFree. The pointer must not
+		''' be used after that unlock, because the block may move.
+		''' </summary>
+		Private Declare Auto Function GlobalLock Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
+		''' <summary>
+		''' A zero result means either that the lock count has reached zero or that the call failed.
+		''' Declare turns SetLastError on, so Marshal.GetLastWin32Error returning 0 (NO_ERROR) is
+		''' what separates "fully unlocked" from a failure.
+		''' </summary>
+		Private Declare Auto Function GlobalUnlock Lib "kernel32.dll" (ByVal hMem As IntPtr) As Int32
+
+#End Region
+
+	End Class
+
+End Namespace

@@ -1,0 +1,8 @@
+Option Explicit On 
+
+Namespace historyTableAdapters
+    
+    Partial Class urlsTableAdapter
+    End Class
+    
+End Namespace
