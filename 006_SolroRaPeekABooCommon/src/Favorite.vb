@@ -471,11 +471,11 @@ Private Sub GetSiteFavoriteName()
         Dim startSite As Integer
         Dim endSite As Integer
 
-        startSite = Me.URL.IndexOf("//") + 3
+        startSite = Me.URL.IndexOf("//") + 2
         endSite = Me.URL.IndexOf("/", startSite + 2)
         If startSite > -1 Then
             If Me.URL.ToLower.StartsWith("ftp://") Then
-                m_WebSite = Me.URL.Replace("ftp://", String.Empty).Substring(0, endSite)
+                m_WebSite = Me.URL.Replace("ftp://", String.Empty).Substring(0, endSite - startSite)
             ElseIf endSite > -1 Then
                 m_WebSite = Me.URL.Substring(startSite, endSite - startSite).Replace("www.", String.Empty)
             Else
