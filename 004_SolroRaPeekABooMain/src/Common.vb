@@ -30,6 +30,36 @@ Public NotInheritable Class InternetOptionsHelper
     ''' m_Text, m_Title and m_Indeterminate fields.
     ''' </summary>
     Public Delegate Sub SettingChangedHandler(ByVal text As String, ByVal title As String, ByVal indeterminate As Boolean)
+
+    ''' <summary>
+    ''' Suggested notes for a page: its meta description, else its title, else the name given. The
+    ''' page is read within the web-site time-out; a relative address throws to the caller.
+    ''' </summary>
+    Friend Function GetDescription(ByVal url As String, ByVal name As String) As String
+        Dim page As String = String.Empty
+        Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(New Uri(url))
+        request.Timeout = SettingsAccessor.GetSettings().Option_Web_Site_TimeOut * 1000
+        Try
+            Using response As System.Net.WebResponse = request.GetResponse(), reader As New System.IO.StreamReader(response.GetResponseStream())
+                page = reader.ReadToEnd()
+            End Using
+        Catch ex As System.Net.WebException
+        End Try
+        Dim m As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(page, "<meta\s+name\s*=\s*[""']description[""']\s+content\s*=\s*[""']([^""']*)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+        If Not m.Success Then m = System.Text.RegularExpressions.Regex.Match(page, "<title[^>]*>([^<]*)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+        Return If(m.Success, System.Net.WebUtility.HtmlDecode(m.Groups(1).Value).Trim(), name)
+    End Function
+
+    ''' <summary>
+    ''' The bookmark's suggested notes; with fetch False, the notes it already has.
+    ''' </summary>
+    Friend Function GetNotes(ByVal bookmark As peek_bookmarksRow, Optional ByVal fetch As Boolean = True) As String
+        Return If(fetch, GetDescription(bookmark.url, bookmark.bookmark_name), bookmark.notes)
+    End Function
+
+    Friend Function ea(ByVal bookmark As peek_bookmarksRow) As String
+        Return GetNotes(bookmark)
+    End Function
 End Class
 
 Public NotInheritable Class NamedValue
@@ -56,6 +86,14 @@ Public NotInheritable Class NamedValue
     End Sub
     Private _Title As String
     Dim _Message As Object
+
+    Friend Function GetName() As String
+        Return _Title
+    End Function
+
+    Friend Function GetValue() As Object
+        Return _Message
+    End Function
 End Class
 
 Partial Public NotInheritable Class SingleBookmarkPrinter
@@ -77,6 +115,10 @@ Partial Public NotInheritable Class SingleBookmarkPrinter
     Private PenRect As Pen
     Private m_PrintHeader As Boolean
     Private m_rowPrinter As Defaults.CommunitySelectMode
+
+    Public Sub SetMargins(ByVal margins As System.Drawing.Printing.Margins)
+        DefaultPageSettings.Margins = margins
+    End Sub
 End Class
 
 Public NotInheritable Class BookmarkListPrinter
