@@ -19,7 +19,7 @@ Partial Public Class Bookmarks
                 ' Paths over 240 characters switch to the short-name form, leaving room under the
                 ' 260-character Windows limit for file names inside. Both branches collapse
                 ' doubled backslashes.
-                If m_folderApplicationPath.Length > 240 Then Return Core.Utilities.GetShortName(m_folderApplicationPath).Replace("\\", "\")
+                If m_folderApplicationPath.Length > 240 Then Return Utilities.GetShortName(m_folderApplicationPath).Replace("\\", "\")
                 Return m_folderApplicationPath.Replace("\\", "\")
             End Get
         End Property
@@ -116,7 +116,7 @@ Partial Public Class Bookmarks
                 ' example, "B\C" becomes "<Favorites>\B\C". Other types return the bare relative
                 ' path.
                 If Me.folder_type = 0 Then
-                    Return String.Format("{0}\{1}", Environment.GetFolderPath(Environment.SpecialFolder.Favorites), CurrentPath).Replace("\\", "\")
+                    Return String.Format("{0}\{1}", BookmarkDB.FavoritesFolder, CurrentPath).Replace("\\", "\")
                 Else
                     Return CurrentPath.Replace("\\", "\")
                 End If
@@ -221,7 +221,7 @@ Partial Public Class Bookmarks
                         Try
                             ' The Favorites root itself is never deleted. PathFull gives Favorites
                             ' plus a trailing backslash when the resolved path is empty.
-                            If Directory.Exists(Me.PathFull) AndAlso Not Me.PathFull.ToLower = Environment.GetFolderPath(Environment.SpecialFolder.Favorites).ToLower & "\" Then
+                            If Directory.Exists(Me.PathFull) AndAlso Not Me.PathFull.ToLower = BookmarkDB.FavoritesFolder.ToLower & "\" Then
                                 Directory.Delete(Me.PathFull, True)
                             End If
                         Catch ex As Exception

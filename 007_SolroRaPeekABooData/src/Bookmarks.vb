@@ -370,10 +370,10 @@ Partial Public Class Bookmarks
                     ' extension. Rename sets file_name to "<name>.url".
                     If (Me.file_name Is Nothing) Then
                         m_bookmarkIEPath =
-                            String.Format("{0}{1}\{2}", System.Environment.GetFolderPath(Environment.SpecialFolder.Favorites), myBookmarkFolder, Me.bookmark_name)
+                            String.Format("{0}{1}\{2}", BookmarkDB.FavoritesFolder, myBookmarkFolder, Me.bookmark_name)
                     Else
                         m_bookmarkIEPath =
-                            String.Format("{0}{1}\{2}", System.Environment.GetFolderPath(Environment.SpecialFolder.Favorites), myBookmarkFolder, Me.file_name)
+                            String.Format("{0}{1}\{2}", BookmarkDB.FavoritesFolder, myBookmarkFolder, Me.file_name)
                     End If
                     m_bookmarkIEPath = m_bookmarkIEPath.Replace("\\", "\")
 
@@ -724,7 +724,7 @@ Partial Public Class Bookmarks
                     ' Bookmarks" is written beneath "\other". Any UrlFileName passed in is
                     ' replaced here, and it is not used for the other types.
                     UrlFileName =
-                        String.Format("{0}{1}\{2}.url", System.Environment.GetFolderPath(Environment.SpecialFolder.Favorites), Me.PathShort, System.Text.RegularExpressions.Regex.Replace(Me.bookmark_name, "(;|\$|:|\?|\\|\/)", "_"))
+                        String.Format("{0}{1}\{2}.url", BookmarkDB.FavoritesFolder, Me.PathShort, System.Text.RegularExpressions.Regex.Replace(Me.bookmark_name, "(;|\$|:|\?|\\|\/)", "_"))
                     If UrlFileName.Length > 0 Then
                         Me.UrlWriteFile(UrlFileName)
                     End If

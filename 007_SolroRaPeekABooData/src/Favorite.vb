@@ -55,7 +55,7 @@ Partial Friend Class Favorite
         ' Keeps a lowercased path relative to the Favorites folder. With Favorites "C:\Fav",
         ' "C:\Fav\News\Site.url" becomes "news\site.url". A file outside Favorites keeps its full
         ' lowercased path.
-        m_FileName = URLFileName.ToLower.Replace(Environment.GetFolderPath(Environment.SpecialFolder.Favorites).ToLower + "\", "")
+        m_FileName = URLFileName.ToLower.Replace(BLL.BookmarkDB.FavoritesFolder.ToLower + "\", "")
         ' Passes the file name without its extension. For "Site.url", Remove(8 - 4, 4) leaves
         ' "Site".
         URLReadFile(URLFileName, fiBookmarkFileInfo.Name.Remove(fiBookmarkFileInfo.Name.Length - fiBookmarkFileInfo.Extension.Length, fiBookmarkFileInfo.Extension.Length), fiBookmarkFileInfo.DirectoryName)
@@ -283,7 +283,7 @@ Partial Friend Class Favorite
             ' getter returns this full path, but the setter takes only the part below the root.
             If String.IsNullOrEmpty(m_bookmarkPathCached) Then
                 ' NOTE: cache by lower case path to avoid comparison errors later
-                m_bookmarkPathCached = String.Format("{0}{1}", Environment.GetFolderPath(Environment.SpecialFolder.Favorites), m_BookmarkPath).ToLower()
+                m_bookmarkPathCached = String.Format("{0}{1}", BLL.BookmarkDB.FavoritesFolder, m_BookmarkPath).ToLower()
             End If
             Return m_bookmarkPathCached
         End Get
@@ -458,7 +458,7 @@ Partial Friend Class Favorite
         Get
             ' Returns the full lowercased path, but KeyParentFolder uses the raw relative
             ' m_ParentPath.
-            Return String.Format("{0}{1}", Environment.GetFolderPath(Environment.SpecialFolder.Favorites), m_ParentPath).ToLower()
+            Return String.Format("{0}{1}", BLL.BookmarkDB.FavoritesFolder, m_ParentPath).ToLower()
         End Get
         Set(ByVal Value As String)
             m_ParentPath = Value

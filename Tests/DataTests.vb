@@ -1,0 +1,105 @@
+Imports System.IO
+Imports Devart.Data.SQLite
+Imports SolroRa.PeekABoo.Data
+Imports Xunit
+
+' The data layer and other tests set the user folders through environment variables, which the whole
+' process shares: tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Each test gets its own database file and home (Favorites) folder. The configuration and data
+''' folders (where Firefox's and Chrome's files are looked for) stay the same for the run, since the
+''' data layer reads them once; a test's browser files there are removed after it.
+''' </summary>
+Public MustInherit Class DataTestBase
+    Implements IDisposable
+    Private Shared ReadOnly Root As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Protected Shared ReadOnly ConfigHome As String = Path.Combine(Root, "config")
+    Protected Shared ReadOnly DataHome As String = Path.Combine(Root, "data")
+    Protected ReadOnly Home As String = Path.Combine(Root, Path.GetRandomFileName())
+    Private ReadOnly saved As New Dictionary(Of String, String)
+
+    Protected Sub New()
+        For Each pair In New Dictionary(Of String, String) From {{"XDG_CONFIG_HOME", ConfigHome}, {"XDG_DATA_HOME", DataHome}, {"HOME", Home}}
+            saved(pair.Key) = Environment.GetEnvironmentVariable(pair.Key)
+            Environment.SetEnvironmentVariable(pair.Key, pair.Value)
+        Next
+        Directory.CreateDirectory(Path.Combine(Home, "Favorites"))
+        BLL.BookmarkDB.PeekABooDBClose()
+        DAL.BookMarkDB.DBFileName = Path.Combine(Home, "Peek-A-Boo.Data")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        BLL.BookmarkDB.PeekABooDBClose()
+        For Each folder In {ConfigHome, DataHome}
+            If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Next
+        For Each pair In saved
+            Environment.SetEnvironmentVariable(pair.Key, pair.Value)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Gives every column a plain value (empty text, zero, False, now) so the row can be written.
+    ''' </summary>
+    Protected Shared Function Filled(Of T As DataRow)(ByVal row As T) As T
+        For Each col As DataColumn In row.Table.Columns
+            If col.AutoIncrement Then Continue For
+            row(col) = If(col.DataType Is GetType(String), "", If(col.DataType Is GetType(Date), CObj(Now), If(col.DataType Is GetType(Byte()), New Byte() {}, Activator.CreateInstance(col.DataType))))
+        Next
+        Return row
+    End Function
+
+    Protected Shared Function Sql(ByVal file As String, ByVal text As String) As Object
+        Using conn As New SQLiteConnection("Data Source=" & file)
+            conn.Open()
+            Return New SQLiteCommand(text, conn).ExecuteScalar
+        End Using
+    End Function
+End Class
+
+Public Class DataTests
+    Inherits DataTestBase
+
+    <Fact>
+    Public Sub NewDatabaseKeepsFolderAndBookmarkWrittenThroughAdapters()
+        DAL.BookMarkDB.DatabaseVerify()
+        Dim data As New Bookmarks
+        Dim folder = Filled(data.peek_folders.Newpeek_foldersRow)
+        folder.folder_name = "News"
+        folder.computer_name = "pc1"
+        data.peek_folders.Addpeek_foldersRow(folder)
+        Dim folderId = DAL.BookMarkDB.UpdateFolder(folder, DataRowState.Added)
+        Dim bookmark = Filled(data.peek_bookmarks.Newpeek_bookmarksRow)
+        bookmark.bookmark_name = "Example"
+        bookmark.url = "http://example.com/"
+        bookmark.folder_id = folderId
+        bookmark.date_last_visited = New Date(2020, 5, 6, 7, 8, 9)
+        data.peek_bookmarks.Addpeek_bookmarksRow(bookmark)
+        Dim bookmarkId = DAL.BookMarkDB.UpdateBookmark(bookmark)
+        ' A changed row goes through the adapter's Update, whose icon and location come in its own order.
+        bookmark.AcceptChanges()
+        bookmark.web_site_location = "Reading"
+        bookmark.web_site_icon = New Byte() {1, 2, 3}
+        DAL.BookMarkDB.UpdateBookmark(bookmark)
+
+        BLL.BookmarkDB.LoadBookmarks(False)
+        Dim back = BLL.BookmarkDB.ds.peek_bookmarks.FindBybookmark_id(bookmarkId)
+        Assert.Equal("News", back.peek_foldersRow.folder_name)
+        Assert.Equal("pc1", back.peek_foldersRow.computer_name)
+        Assert.Equal("http://example.com/", back.url)
+        Assert.Equal(New Date(2020, 5, 6, 7, 8, 9), back.date_last_visited)
+        Assert.Equal("Reading", back.web_site_location)
+        Assert.Equal(New Byte() {1, 2, 3}, back.web_site_icon)
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseVerifyAddsMissingColumnAndTables()
+        Sql(DAL.BookMarkDB.DBFileName, "CREATE TABLE peek_tags (tags_id integer PRIMARY KEY AUTOINCREMENT NOT NULL, bookmark_id integer)")
+        DAL.BookMarkDB.DatabaseVerify()
+        BLL.BookmarkDB.PeekABooDBClose()
+        Assert.Equal(0L, Sql(DAL.BookMarkDB.DBFileName, "SELECT COUNT(tag) FROM peek_tags"))
+        Assert.Equal(0L, Sql(DAL.BookMarkDB.DBFileName, "SELECT COUNT(*) FROM peek_bookmarks"))
+    End Sub
+End Class
