@@ -119,6 +119,41 @@ Partial Public NotInheritable Class SingleBookmarkPrinter
     Public Sub SetMargins(ByVal margins As System.Drawing.Printing.Margins)
         DefaultPageSettings.Margins = margins
     End Sub
+
+    Private Sub SingleBookmarkPrinter_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeginPrint
+        m_FontHeader = New Font(ResourceStrings.DecodeString(118743077), 12.0F, FontStyle.Bold, GraphicsUnit.Point)
+        m_FontBody = New Font(ResourceStrings.DecodeString(118743077), 9.0F, FontStyle.Regular, GraphicsUnit.Point)
+        PenHeader2 = New Pen(Color.FromArgb(255, 170, 212, 255), 18.0F)
+        PenHeader = New Pen(Color.FromArgb(255, 255, 255, 212), 18.0F)
+        PenRect = New Pen(Color.FromArgb(255, 51, 153, 255), 2.0F)
+    End Sub
+
+    ''' <summary>
+    ''' One page: the name, the page picture, then address, dates and notes beside their labels,
+    ''' with the same labels and formats as the list's detailed rows. PrintHeader frames it.
+    ''' </summary>
+    Private Sub SingleBookmarkPrinter_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles MyBase.PrintPage
+        Dim iLeft As Integer = 50, iTop As Integer = 50, iWidth As Integer = e.PageBounds.Width - 100
+        Dim never As String = LocalizedResources.GetText1184()
+        Dim fields As String(,) = {{LocalizedResources.GetText1216(), m_Bookmark.url},
+            {LocalizedResources.GetText538(), If(m_Bookmark.date_last_updated.Equals(Date.MinValue), never, m_Bookmark.date_last_updated.ToString(ResourceStrings.DecodeString(118743162)))},
+            {LocalizedResources.GetText539(), If(m_Bookmark.date_last_visited.Equals(Date.MinValue), never, m_Bookmark.date_last_visited.ToString(ResourceStrings.DecodeString(118743162)))},
+            {LocalizedResources.GetText641(), m_Bookmark.notes}}
+        With e.Graphics
+            If m_PrintHeader Then .DrawRectangle(PenHeader2, iLeft, iTop, iWidth, 18)
+            .DrawString(m_Bookmark.MenuName(70), m_FontHeader, Brushes.DimGray, iLeft, iTop)
+            iTop += 40
+            .DrawImage(New Bitmap(m_Bookmark.GetHTMLImage(512, 384, Nothing, True)), iLeft, iTop, 512, 384)
+            iTop += 400
+            For i As Integer = 0 To fields.GetUpperBound(0)
+                If m_PrintHeader Then .DrawRectangle(PenHeader, iLeft + 120, iTop + 1, iWidth - 120, 10)
+                .DrawString(fields(i, 0), m_FontBody, Brushes.DimGray, iLeft, iTop)
+                .DrawString(fields(i, 1), m_FontBody, Brushes.DimGray, New RectangleF(iLeft + 120, iTop, iWidth - 120, 60))
+                iTop += If(i = fields.GetUpperBound(0), 60, 20)
+            Next
+            If m_PrintHeader Then .DrawRectangle(PenRect, iLeft - 12, 38, iWidth + 24, iTop - 26)
+        End With
+    End Sub
 End Class
 
 Public NotInheritable Class BookmarkListPrinter

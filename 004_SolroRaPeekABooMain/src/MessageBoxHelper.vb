@@ -67,6 +67,10 @@ Friend NotInheritable Class MessageBoxHelper
         Return ToSafeString(value)
     End Function
 
+    Friend Shared Function ObjectToString(ByVal lastRun As Date, ByVal prefix As String, ByVal never As String, ByVal format As String) As String
+        Return FormatBookmarkLastCheckedTooltip(lastRun, prefix, never, format)
+    End Function
+
     Friend Shared Function Describe(ByVal value As Object) As String
         Return ToSafeString(value)
     End Function
@@ -80,7 +84,7 @@ Friend NotInheritable Class MessageBoxHelper
     End Function
 
     Friend Shared Function IsValidEmail(ByVal address As String) As Boolean
-        Return address IsNot Nothing AndAlso Regex.IsMatch(address, "^[^@\s]+@[^@\s]+\.[^@\s]+$")
+        Return address IsNot Nothing AndAlso Regex.IsMatch(address, SolroRa.PeekABoo.Resources.Resources.EmailAddressRegEx)
     End Function
 
     ''' <summary>
