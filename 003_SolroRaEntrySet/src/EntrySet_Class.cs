@@ -29,7 +29,11 @@ namespace SolroRa.EntrySet
 		DiagonalForward,
 		VistaFading,
 		VerticalFading2,
-		VerticalFading3
+		VerticalFading3,
+		Solid,
+		Simple,
+		Office,
+		Gradient
 	}
 
 	[Flags]

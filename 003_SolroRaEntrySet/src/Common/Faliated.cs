@@ -372,10 +372,18 @@ namespace SolroRa.EntrySet.Common
 	class RoundRectFill : FillModifier
 	{
 		private readonly int m_radius;
+		private readonly Frame m_frame;
 		public RoundRectFill(int radius, object fill)
 			: base(fill)
 		{
 			m_radius = radius;
+		}
+
+		/// <summary>The rounded fill with a frame drawn over it.</summary>
+		public RoundRectFill(int radius, object fill, Frame frame)
+			: this(radius, fill)
+		{
+			m_frame = frame;
 		}
 
 		public override void Draw(Graphics gr, Rectangle rect)
@@ -389,11 +397,13 @@ namespace SolroRa.EntrySet.Common
 			// The caller's clip is restored so later drawing is not confined to the rounded shape.
 			gr.Clip = saved;
 			r.Dispose();
+			if (m_frame != null)
+				m_frame.Draw(gr, rect);
 		}
 
 		public override FillModifier CloneWithAnotherFill(object newFill)
 		{
-			return new RoundRectFill(m_radius, newFill);
+			return new RoundRectFill(m_radius, newFill, m_frame);
 		}
 	}
 	#endregion

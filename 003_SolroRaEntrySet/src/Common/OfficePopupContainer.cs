@@ -7,6 +7,7 @@ using System.Security;
 using System.Security.Permissions;
 
 using SolroRa.EntrySet.Common.Win32Api;
+using SolroRa.EntrySet.Lists;
 
 namespace SolroRa.EntrySet.Common
 {

@@ -5,7 +5,7 @@ using System.Security.Permissions;
 namespace SolroRa.EntrySet.Common
 {
   [System.Security.SecuritySafeCritical]
-  internal class TimingDataCollection : CollectionBase
+  public class TimingDataCollection : CollectionBase
   {
     new public TimingData this[int i]
     {

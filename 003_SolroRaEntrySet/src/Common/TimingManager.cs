@@ -3,6 +3,7 @@ using System.Threading;
 using System.Reflection;
 using System.Diagnostics;
 using System.Windows.Forms;
+using SolroRa.EntrySet.Lists;
 
 namespace SolroRa.EntrySet.Common
 {

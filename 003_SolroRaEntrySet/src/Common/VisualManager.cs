@@ -4,6 +4,7 @@ using System.Collections.Generic;
 using System.Drawing;
 using System.Drawing.Imaging;
 using System.Security;
+using SolroRa.EntrySet.Lists;
 
 namespace SolroRa.EntrySet.Common
 {

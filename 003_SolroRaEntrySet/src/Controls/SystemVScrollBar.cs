@@ -3,7 +3,6 @@ using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
 
-using SolroRa.EntrySet.WinAPI;
 using SolroRa.EntrySet.Common;
 
 namespace SolroRa.EntrySet.Controls

@@ -1,5 +1,7 @@
 using System.Drawing;
 using System.Security;
+using System.Windows.Forms;
+using SolroRa.EntrySet.Common;
 using SolroRa.EntrySet.Design;
 
 namespace SolroRa.EntrySet.Lists
@@ -8,11 +10,23 @@ namespace SolroRa.EntrySet.Lists
 	internal class LineFrame : Frame
 	{
 		private readonly Color m_color;
+		private readonly RectangleParts m_parts;
 
 
-		public LineFrame(Color c)
+		public LineFrame(Color c) : this(c, RectangleParts.All)
+		{
+		}
+
+		/// <summary>A frame drawn only on the given sides.</summary>
+		public LineFrame(Color c, RectangleParts parts)
 		{
 			m_color = c;
+			m_parts = parts;
+		}
+
+		public RectangleParts Parts
+		{
+			get { return m_parts; }
 		}
 
 
@@ -33,7 +47,12 @@ namespace SolroRa.EntrySet.Lists
 			{
 				// DrawRectangle covers Right and Bottom inclusively. Shrinking by 1 keeps the line
 				// inside rect, matching the 1-pixel Border.
-				gr.DrawRectangle(pen, new Rectangle(rect.Location, rect.Size - new Size(1, 1)));
+				Rectangle r = new Rectangle(rect.Location, rect.Size - new Size(1, 1));
+				if (m_parts == RectangleParts.All) { gr.DrawRectangle(pen, r); return; }
+				if ((m_parts & RectangleParts.Left) != 0) gr.DrawLine(pen, r.Left, r.Top, r.Left, r.Bottom);
+				if ((m_parts & RectangleParts.Right) != 0) gr.DrawLine(pen, r.Right, r.Top, r.Right, r.Bottom);
+				if ((m_parts & RectangleParts.Top) != 0) gr.DrawLine(pen, r.Left, r.Top, r.Right, r.Top);
+				if ((m_parts & RectangleParts.Bottom) != 0) gr.DrawLine(pen, r.Left, r.Bottom, r.Right, r.Bottom);
 			}
 		}
 	}

@@ -46,6 +46,31 @@ namespace SolroRa.EntrySet.Lists
         /// <summary>
         /// Use custom (external) flag
         /// </summary>
-        Custom = 7
+        Custom = 7,
+
+        /// <summary>
+        /// Use a padlock
+        /// </summary>
+        Lock = 8,
+
+        /// <summary>
+        /// Use an information sign
+        /// </summary>
+        Info = 9,
+
+        /// <summary>
+        /// Use a warning triangle
+        /// </summary>
+        Warning = 10,
+
+        /// <summary>
+        /// Use a text mark
+        /// </summary>
+        Text = 11,
+
+        /// <summary>
+        /// Use a square
+        /// </summary>
+        Square = 12
     }
 }

@@ -21,6 +21,16 @@ namespace SolroRa.EntrySet.Lists
         /// <summary>
         /// Style is user-assigned, i.e. local node style is used whether it is visible or not
         /// </summary>
-        Local = 2
+        Local = 2,
+
+        /// <summary>
+        /// Style set on the node overrides the tree's node style; what it leaves unset comes from the tree
+        /// </summary>
+        NodeOverridesStyle = 3,
+
+        /// <summary>
+        /// Style is taken from the node, like NodeOverridesStyle
+        /// </summary>
+        FromNode = 4
     }
 }

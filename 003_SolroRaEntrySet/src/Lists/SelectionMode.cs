@@ -10,6 +10,7 @@ namespace SolroRa.EntrySet.Lists
     {
         Single = 0, 
         Multiple = 1, 
-        MultipleExtended = 2
+        MultipleExtended = 2,
+        MultiFormSelect = 3
     }
 }

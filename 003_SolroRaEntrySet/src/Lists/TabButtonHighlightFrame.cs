@@ -1,6 +1,7 @@
 using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.Security;
+using System.Windows.Forms;
 using SolroRa.EntrySet.Design;
 
 namespace SolroRa.EntrySet.Lists

@@ -1,5 +1,6 @@
 using System.Drawing;
 using System.Security.Permissions;
+using System.Windows.Forms;
 
 namespace SolroRa.EntrySet.Lists
 {
@@ -11,11 +12,18 @@ namespace SolroRa.EntrySet.Lists
   {
     public Image Image;
     public TilingStyle TilingStyle;
+    /// <summary>Space kept free around the image inside the filled rectangle.</summary>
+    public Padding Padding;
 
     public TiledImage (Image image, TilingStyle tilingStyle)
     {
       Image = image;
       TilingStyle = tilingStyle;
+    }
+
+    public TiledImage (Image image, TilingStyle tilingStyle, Padding padding) : this (image, tilingStyle)
+    {
+      Padding = padding;
     }
   }
 }

@@ -2,6 +2,7 @@ using System;
 using System.Diagnostics;
 using System.Reflection;
 using System.Threading;
+using SolroRa.EntrySet.Common;
 
 namespace SolroRa.EntrySet.Lists
 {

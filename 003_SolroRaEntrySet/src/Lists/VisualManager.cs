@@ -3,6 +3,7 @@ using System.Collections;
 using System.ComponentModel;
 using System.Drawing;
 using System.Drawing.Imaging;
+using SolroRa.EntrySet.Common;
 
 namespace SolroRa.EntrySet.Lists
 {

@@ -4,8 +4,6 @@ using System.Windows.Forms;
 
 namespace SolroRa.EntrySet.Lists {
 
-	public delegate void MessageHandler(Message msg);
-
     [SecuritySafeCritical]
     public class WindowsEvents
     {

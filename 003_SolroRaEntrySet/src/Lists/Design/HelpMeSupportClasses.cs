@@ -8,6 +8,7 @@ using System.Security;
 using System.Windows.Forms;
 using SolroRa.EntrySet.Design;
 using SolroRa.EntrySet.Lists.Common;
+using Cursors = System.Windows.Forms.Cursors;
 
 namespace SolroRa.EntrySet.Lists.Design
 {
