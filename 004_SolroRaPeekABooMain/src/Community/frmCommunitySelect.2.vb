@@ -14,14 +14,14 @@ Namespace Community
    Partial Public Class frmCommunitySelect
       Inherits CK.KryptonForm
 
-      Private Sub OnConfirmClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+      Private Sub OnConfirmClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
          Dim intItems As Integer
-         If _searchMode = Defaults.CommunitySelection.BOOKMARK Then
+         If _searchMode = Defaults.CommunitySelection.Members_for_Selected_Groups Then
 
-            GetSearchBox().Visible = False
-            GetStatusLabel().Text = LocalizedResources.GetText1215()
-            GetStatusLabel().Visible = True
-            GetLoadProgress().Visible = True
+            SearchBox.Visible = False
+            StatusLabel.Text = LocalizedResources.GetText1215()
+            StatusLabel.Visible = True
+            LoadProgress.Visible = True
             Me.Cursor = Cursors.WaitCursor
             ' Owner must be a frmMain. The DirectCast throws for any other owner.
             DirectCast(Me.Owner, frmMain).OpeningLongForm(Me)
@@ -29,40 +29,40 @@ Namespace Community
             ' These controls stay disabled while the sync runs on the UI thread, so the selection
             ' cannot change and the dialog cannot be cancelled midway. They are re-enabled in the
             ' same order afterwards.
-            GetSelectHeader().Enabled = CK.ButtonEnabled.False
-            GetImportHeader().Enabled = CK.ButtonEnabled.False
-            GetActionHeader().Enabled = CK.ButtonEnabled.False
-            GetExportHeader().Enabled = CK.ButtonEnabled.False
+            SelectHeader.Enabled = CK.ButtonEnabled.False
+            ImportHeader.Enabled = CK.ButtonEnabled.False
+            ActionHeader.Enabled = CK.ButtonEnabled.False
+            ExportHeader.Enabled = CK.ButtonEnabled.False
 
-            GetCancelButton().Enabled = False
-            GetRefreshButton().Enabled = False
-            GetClearHeader().Enabled = CK.ButtonEnabled.False
+            CancelButton.Enabled = False
+            RefreshButton.Enabled = False
+            ClearHeader.Enabled = CK.ButtonEnabled.False
 
-            GetOkButton().Visible = True
+            OkButton.Visible = True
             intItems = SyncCheckedBookmarks2()
 
-            GetSelectHeader().Enabled = CK.ButtonEnabled.True
-            GetImportHeader().Enabled = CK.ButtonEnabled.True
-            GetActionHeader().Enabled = CK.ButtonEnabled.True
-            GetExportHeader().Enabled = CK.ButtonEnabled.True
+            SelectHeader.Enabled = CK.ButtonEnabled.True
+            ImportHeader.Enabled = CK.ButtonEnabled.True
+            ActionHeader.Enabled = CK.ButtonEnabled.True
+            ExportHeader.Enabled = CK.ButtonEnabled.True
 
-            GetCancelButton().Enabled = True
-            GetRefreshButton().Enabled = True
-            GetClearHeader().Enabled = CK.ButtonEnabled.True
+            CancelButton.Enabled = True
+            RefreshButton.Enabled = True
+            ClearHeader.Enabled = CK.ButtonEnabled.True
 
-            GetOkButton().Visible = False
+            OkButton.Visible = False
 
-            AddSyncSummary(GetSearchBox().Text, intItems)
+            AddSyncSummary(SearchBox.Text, intItems)
 
             Me.Cursor = Cursors.Default
             DirectCast(Me.Owner, frmMain).ClosingLongForm()
-            GetStatusLabel().Visible = False
-            GetLoadProgress().Visible = False
+            StatusLabel.Visible = False
+            LoadProgress.Visible = False
             CK.KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText180(), intItems, Environment.NewLine), _
                LocalizedResources.GetText1093(), MessageBoxButtons.OK, MessageBoxIcon.Information)
             GoTo Exit_Routine
 
-         ElseIf _searchMode = Defaults.CommunitySelection.GALLERY Then
+         ElseIf _searchMode = Defaults.CommunitySelection.Users_for_Public_Studies Then
 
             Me.Cursor = Cursors.WaitCursor
             DirectCast(Me.Owner, frmMain).OpeningLongForm(Me)
@@ -80,7 +80,7 @@ Namespace Community
             End If
             GoTo Exit_Routine
 
-         ElseIf _searchMode = Defaults.CommunitySelection.WEBSITE Then
+         ElseIf _searchMode = Defaults.CommunitySelection.Groups_for_My_Users Then
 
             Me.Cursor = Cursors.WaitCursor
             DirectCast(Me.Owner, frmMain).OpeningLongForm(Me)
@@ -102,38 +102,38 @@ Exit_Routine:
          Me.Close()
       End Sub
 
-      Private Sub OnGroupButtonClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+      Private Sub OnGroupButtonClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportHeader.Click, SelectHeader.Click, ClearHeader.Click
          Dim khbs As CK.ButtonSpecHeaderGroup = DirectCast(sender, CK.ButtonSpecHeaderGroup)
          ' All three view buttons are checked and then only the clicked one is unchecked, so
          ' exactly one view is marked active.
-         GetImportHeader().Checked = CK.ButtonCheckState.Checked
-         GetSelectHeader().Checked = CK.ButtonCheckState.Checked
-         GetClearHeader().Checked = CK.ButtonCheckState.Checked
+         ImportHeader.Checked = CK.ButtonCheckState.Checked
+         SelectHeader.Checked = CK.ButtonCheckState.Checked
+         ClearHeader.Checked = CK.ButtonCheckState.Checked
          khbs.Checked = CK.ButtonCheckState.Unchecked
 
          Select Case khbs.UniqueName
-            Case GetImportHeader().UniqueName
+            Case ImportHeader.UniqueName
                LoadFolderTree()
-            Case GetSelectHeader().UniqueName
+            Case SelectHeader.UniqueName
                LoadBookmarkTree()
-            Case GetClearHeader().UniqueName
+            Case ClearHeader.UniqueName
                LoadWebSiteNodes()
          End Select
       End Sub
 
-      Private Sub OnCheckAllNodesClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+      Private Sub OnCheckAllNodesClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionHeader.Click, ExportHeader.Click
          Dim khbs As CK.ButtonSpecHeaderGroup = DirectCast(sender, CK.ButtonSpecHeaderGroup)
          Dim kvn As SolroRa.EntrySet.Lists.Node
 
          Select Case khbs.UniqueName
-            Case GetActionHeader().UniqueName
+            Case ActionHeader.UniqueName
                ' Only top-level nodes are set here. CountBookmarkNodes then runs on each of them.
-               For Each kvn In GetBookmarkTree().Nodes
+               For Each kvn In CategoryTree.Nodes
                   kvn.Checked = True
                   CountBookmarkNodes(kvn)
                Next
-            Case GetExportHeader().UniqueName
-               For Each kvn In GetBookmarkTree().Nodes
+            Case ExportHeader.UniqueName
+               For Each kvn In CategoryTree.Nodes
                   kvn.Checked = False
                   CountBookmarkNodes(kvn)
                Next
@@ -161,18 +161,18 @@ Exit_Routine:
 
          ApplyCommunityImages()
          Select Case _searchMode
-            Case Defaults.CommunitySelection.BOOKMARK
-               GetDetailPage().Visible = True
-               GetPageNavigator().SelectedPage = GetDetailPage()
-               GetDefaultPage().Visible = False
-               GetGalleryPage().Visible = False
-               GetSearchBox().Visible = True
-               GetStatusLabel().Visible = True
+            Case Defaults.CommunitySelection.Members_for_Selected_Groups
+               DetailPage.Visible = True
+               PageNavigator.SelectedPage = DetailPage
+               DefaultPage.Visible = False
+               ListPage.Visible = False
+               SearchBox.Visible = True
+               StatusLabel.Visible = True
                Text = LocalizedResources.GetText948()
                LoadFolderTree()
                If SelectedList.Count > 0 Then
                   For Each strList In SelectedList
-                     kvn = GetBookmarkTree().GetNodeByKey(strList)
+                     kvn = CategoryTree.GetNodeByKey(strList)
                      If kvn IsNot Nothing Then
                         strParent = kvn.Text
                         intItem += 1
@@ -187,25 +187,25 @@ Exit_Routine:
                End If
                ' The search box is filled only when at least one preselected key matched a node.
                If intItem > 0 Then
-                  GetSearchBox().Text = String.Format(ResourceStrings.DecodeString(118736858), strParent, intItem)
+                  SearchBox.Text = String.Format(ResourceStrings.DecodeString(118736858), strParent, intItem)
                End If
 
-            Case Defaults.CommunitySelection.GALLERY
-               GetGalleryPage().Visible = True
-               GetPageNavigator().SelectedPage = GetGalleryPage()
-               GetDefaultPage().Visible = False
-               GetDetailPage().Visible = False
+            Case Defaults.CommunitySelection.Users_for_Public_Studies
+               ListPage.Visible = True
+               PageNavigator.SelectedPage = ListPage
+               DefaultPage.Visible = False
+               DetailPage.Visible = False
                Text = LocalizedResources.GetText944()
-               GetRefreshButton().Text = LocalizedResources.GetText679()
+               RefreshButton.Text = LocalizedResources.GetText679()
                LoadCountryColumns()
                RefreshCommunityRows()
 
-            Case Defaults.CommunitySelection.WEBSITE
-               GetDefaultPage().Visible = True
-               GetPageNavigator().SelectedPage = GetDefaultPage()
-               GetGalleryPage().Visible = False
-               GetDetailPage().Visible = False
-               GetRefreshButton().Text = LocalizedResources.GetText679()
+            Case Defaults.CommunitySelection.Groups_for_My_Users
+               DefaultPage.Visible = True
+               PageNavigator.SelectedPage = DefaultPage
+               ListPage.Visible = False
+               DetailPage.Visible = False
+               RefreshButton.Text = LocalizedResources.GetText679()
                Text = LocalizedResources.GetText947()
                LoadCountryMenu()
                UpdateBookmarkCountHeading()
@@ -220,14 +220,14 @@ Exit_Routine:
          Dim strFilters As String = GetCheckedFilters()
          Dim dgvr As DataGridViewRow
 
-         For Each dgvr In GetDetailGrid().Rows
+         For Each dgvr In DetailGrid.Rows
             ' The weights of the existing rows are summed first so the heading can show the total
             ' whether or not a row is added. For example, rows weighing 10 and 25 plus a new entry
             ' give 45.
-            intTotal += CInt(dgvr.Cells(GetCommentColumn().Name).Value)
+            intTotal += CInt(dgvr.Cells(CommentColumn.Name).Value)
             ' Duplicates are matched on the raw key text. A duplicate shows a warning, adds
             ' nothing, and the heading still shows the existing total.
-            If CStr(dgvr.Cells(GetKeyColumn().Name).Value) = strEntry Then
+            If CStr(dgvr.Cells(KeyColumn.Name).Value) = strEntry Then
                blnExists = True
             End If
          Next
@@ -238,21 +238,21 @@ Exit_Routine:
             ' The new row holds the next row number (Rows.Count + 1, so 4 when three rows exist),
             ' the entry in proper case ("new york" becomes "New York"), the raw entry as key, the
             ' default weight 10, and the filters in effect now.
-            GetDetailGrid().Rows.Add(New Object() {String.Format(ResourceStrings.DecodeString(118736842), GetDetailGrid().Rows.Count + 1, StrConv(strEntry, VbStrConv.ProperCase)), strEntry, 10, strFilters})
+            DetailGrid.Rows.Add(New Object() {String.Format(ResourceStrings.DecodeString(118736842), DetailGrid.Rows.Count + 1, StrConv(strEntry, VbStrConv.ProperCase)), strEntry, 10, strFilters})
             intTotal += 10
          End If
-         GetSecondaryHeader().ValuesSecondary.Heading = String.Format(LocalizedResources.GetText1170(), intTotal)
+         SecondaryHeader.ValuesSecondary.Heading = String.Format(LocalizedResources.GetText1170(), intTotal)
       End Sub
 
       Private Sub RemoveSelectedRows()
          Dim intTotal As Integer
          Dim sb As New StringBuilder
 
-         For Each dgvr As DataGridViewRow In GetDetailGrid().Rows
+         For Each dgvr As DataGridViewRow In DetailGrid.Rows
             ' A row counts as chosen when any of its first three cells is selected, not only when
             ' the whole row is.
             If dgvr.Cells(0).Selected OrElse dgvr.Cells(1).Selected OrElse dgvr.Cells(2).Selected Then
-               sb.Append(dgvr.Cells(GetValueColumn().Name).Value.ToString().Trim())
+               sb.Append(dgvr.Cells(ValueColumn.Name).Value.ToString().Trim())
                sb.AppendLine()
             End If
          Next
@@ -260,15 +260,15 @@ Exit_Routine:
          If CK.KryptonMessageBox.Show(String.Format(LocalizedResources.GetText059(), Environment.NewLine, sb.ToString), LocalizedResources.GetText858(), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             ' Rows are walked from last to first because RemoveAt shifts every later index down,
             ' so a forward loop would skip the row after each removal.
-            For intRow As Integer = GetDetailGrid().Rows.Count - 1 To 0 Step -1
+            For intRow As Integer = DetailGrid.Rows.Count - 1 To 0 Step -1
                ' A row is removed only when its formatted first-cell text appears in the
                ' confirmation list built above. Every other row adds its weight to intTotal, so
                ' the heading shows the weight that remains.
-               If sb.ToString.IndexOf(String.Format(ResourceStrings.DecodeString(118736891), GetDetailGrid().Rows(intRow).Cells(0).Value, Environment.NewLine)) > -1 Then
+               If sb.ToString.IndexOf(String.Format(ResourceStrings.DecodeString(118736891), DetailGrid.Rows(intRow).Cells(0).Value, Environment.NewLine)) > -1 Then
                   ' The key cell must convert with CInt, or this line throws. Each matching
                   ' bookmark has its saved image page and MHTML file deleted before its row leaves
                   ' the dataset, so no saved pages are left without a bookmark.
-                  Dim bookmarkRows As Bookmarks.peek_bookmarksRow() = DirectCast(BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118736878), CInt(GetDetailGrid().Rows(intRow).Cells(GetKeyColumn().Name).Value))), Bookmarks.peek_bookmarksRow())
+                  Dim bookmarkRows As Bookmarks.peek_bookmarksRow() = DirectCast(BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118736878), CInt(DetailGrid.Rows(intRow).Cells(KeyColumn.Name).Value))), Bookmarks.peek_bookmarksRow())
                   For Each bookmarkRow As Bookmarks.peek_bookmarksRow In bookmarkRows
                      If File.Exists(bookmarkRow.HTMLImagePage(False)) Then
                         File.Delete(bookmarkRow.HTMLImagePage(False))
@@ -278,26 +278,26 @@ Exit_Routine:
                      End If
                      BookmarkDB.ds.peek_bookmarks.Removepeek_bookmarksRow(bookmarkRow)
                   Next
-                  GetDetailGrid().Rows.RemoveAt(intRow)
+                  DetailGrid.Rows.RemoveAt(intRow)
                Else
-                  intTotal += CInt(GetDetailGrid().Rows(intRow).Cells(GetCommentColumn().Name).Value)
+                  intTotal += CInt(DetailGrid.Rows(intRow).Cells(CommentColumn.Name).Value)
                End If
             Next
-            GetCloseButton().Enabled = False
+            CloseButton.Enabled = False
          End If
-         GetSecondaryHeader().ValuesSecondary.Heading = String.Format(LocalizedResources.GetText1169(), intTotal)
+         SecondaryHeader.ValuesSecondary.Heading = String.Format(LocalizedResources.GetText1169(), intTotal)
       End Sub
 
       Private Sub StartLibrarySearch(ByVal SearchText As String, ByVal Number As Integer)
-         GetBusyMenuItem().LoadingCircleControl.Active = True
-         GetBusyMenuItem().Visible = True
-         GetRunButton().Enabled = False
-         GetExportSplitButton().Enabled = False
-         GetPrintButton().Enabled = False
+         BusyMenuItem.LoadingCircleControl.Active = True
+         BusyMenuItem.Visible = True
+         RunButton.Enabled = False
+         ExportSplitButton.Enabled = False
+         PrintButton.Enabled = False
 
          Dim strTimeRange As String = GetCheckedFilters()
 
-         Dim dt As OutlookStyleControls.OutlookGrid = GetResultGrid()
+         Dim dt As OutlookStyleControls.OutlookGrid = ResultGrid
 
          dt.Rows.Clear()
          ' The grid may have no columns before the first result arrives, so the header is set only
@@ -318,10 +318,10 @@ Exit_Routine:
       Private Function GetCheckedFilters() As String
          Dim sb As New StringBuilder
          Dim mnu, mnuSub As ToolStripMenuItem
-         If GetShowAllMenuItem().Checked Then
+         If ExportMenuItem.Checked Then
             sb.Append(String.Empty)
          Else
-            For Each mnu In GetExportSplitButton().DropDownItems
+            For Each mnu In ExportSplitButton.DropDownItems
                If mnu.Tag IsNot Nothing Then
                   For Each mnuSub In mnu.DropDownItems
                      If mnuSub.Checked Then
@@ -339,7 +339,7 @@ Exit_Routine:
          ' A null result skips the grid, but the buttons below are still re-enabled so the user
          ' can search again.
          If e.Result IsNot Nothing Then
-            Dim gv As OutlookStyleControls.OutlookGrid = GetResultGrid()
+            Dim gv As OutlookStyleControls.OutlookGrid = ResultGrid
             gv.BindData(e.Result, ResourceStrings.DecodeString(118736650))
             DirectCast(gv, DataGridView).AllowUserToResizeColumns = True
             ' When binding yields no columns, three empty placeholder columns are added so the
@@ -349,9 +349,9 @@ Exit_Routine:
                gv.Columns.Add(ResourceStrings.DecodeString(118736673), String.Empty)
                gv.Columns.Add(ResourceStrings.DecodeString(118736733), String.Empty)
                gv.Columns.Add(ResourceStrings.DecodeString(118736713), String.Empty)
-               GetPrintButton().Enabled = False
+               PrintButton.Enabled = False
             Else
-               GetPrintButton().Enabled = True
+               PrintButton.Enabled = True
             End If
             ' This assumes the result holds at least one table and reports that table's row count
             ' in the header.
@@ -370,34 +370,34 @@ Exit_Routine:
 
          End If
 
-         GetRunButton().Enabled = True
-         GetExportSplitButton().Enabled = True
-         GetBusyMenuItem().LoadingCircleControl.Active = False
-         GetBusyMenuItem().Visible = False
+         RunButton.Enabled = True
+         ExportSplitButton.Enabled = True
+         BusyMenuItem.LoadingCircleControl.Active = False
+         BusyMenuItem.Visible = False
 
       End Sub
 
-      Private Sub OnToolbarItemClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+      Private Sub OnToolbarItemClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunButton.Click, PrintButton.Click, CloseButton.Click
          Dim tsb As ToolStripButton = DirectCast(sender, ToolStripButton)
 
          Select Case tsb.Name
-            Case GetRunButton().Name
-               StartLibrarySearch(GetSearchListBox().Text, 100)
-            Case GetPrintButton().Name
+            Case RunButton.Name
+               StartLibrarySearch(FilterTextBox.Text, 100)
+            Case PrintButton.Name
                ' The print button adds the trimmed search text to the selection grid.
-               AddEntryToGrid(GetSearchListBox().Text.Trim)
-            Case GetCloseButton().Name
+               AddEntryToGrid(FilterTextBox.Text.Trim)
+            Case CloseButton.Name
                RemoveSelectedRows()
          End Select
       End Sub
 
-      Private Sub OnEnterKeyPressed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+      Private Sub OnEnterKeyPressed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FilterTextBox.KeyDown
          Dim key As System.Windows.Forms.Keys = e.KeyCode
          If key = Keys.Enter Then
             ' Marking the key handled keeps Enter from being processed further once the search
             ' starts.
             e.Handled = True
-            StartLibrarySearch(GetSearchListBox().Text, 100)
+            StartLibrarySearch(FilterTextBox.Text, 100)
          End If
       End Sub
 

@@ -35,13 +35,13 @@ Namespace Community
                 DataRow.type_rank = -1
             Next
 
-            For Each row In GetBookmarksGrid().Rows
-                If CBool(row.Cells(GetSelectColumn().Name).Value) Then
-                    groupText = row.Cells(GetGroupColumn().Name).FormattedValue.ToString
-                    Dim groupId As Integer = CInt(row.Cells(GetGroupColumn().Name).Value)
-                    Dim countryId As Integer = CInt(row.Cells(GetStateColumn().Name).Value)
-                    Dim countryText As String = row.Cells(GetStateColumn().Name).FormattedValue.ToString
-                    Dim topCount As Integer = CInt(row.Cells(GetTypeColumn().Name).Value)
+            For Each row In SummaryGrid.Rows
+                If CBool(row.Cells(SelectColumn.Name).Value) Then
+                    groupText = row.Cells(GroupColumn.Name).FormattedValue.ToString
+                    Dim groupId As Integer = CInt(row.Cells(GroupColumn.Name).Value)
+                    Dim countryId As Integer = CInt(row.Cells(StateColumn.Name).Value)
+                    Dim countryText As String = row.Cells(StateColumn.Name).FormattedValue.ToString
+                    Dim topCount As Integer = CInt(row.Cells(TypeColumn.Name).Value)
 
                     bookmarks = CType(BLL.BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118736031), groupId)), SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow())
                     ' A country value of -1 comes from the placeholder row that LoadCountryColumns
@@ -214,11 +214,11 @@ Namespace Community
                 bookmarksRow.type_filter = String.Empty
             Next
 
-            For Each row As DataGridViewRow In GetDetailGrid().Rows
-                Dim typeName As String = CStr(row.Cells(GetValueColumn().Name).Value)
-                Dim searchKey As String = CStr(row.Cells(GetKeyColumn().Name).Value)
-                Dim searchName As String = CStr(row.Cells(GetNameColumn().Name).Value)
-                Dim searchComment As Integer = CInt(row.Cells(GetCommentColumn().Name).Value)
+            For Each row As DataGridViewRow In DetailGrid.Rows
+                Dim typeName As String = CStr(row.Cells(ValueColumn.Name).Value)
+                Dim searchKey As String = CStr(row.Cells(KeyColumn.Name).Value)
+                Dim searchName As String = CStr(row.Cells(NameColumn.Name).Value)
+                Dim searchComment As Integer = CInt(row.Cells(CommentColumn.Name).Value)
                 Dim countryId As Integer
 
                 ' countryId stays 0 unless the name is empty, and new bookmarks store whichever of
@@ -363,20 +363,20 @@ Namespace Community
                     newRow(ResourceStrings.DecodeString(118735642)) = -1
                     _countries.Tables(ResourceStrings.DecodeString(118735863)).Rows.InsertAt(newRow, 0)
 
-                    With GetStateColumn()
+                    With StateColumn
                         .DataSource = _countries.Tables(ResourceStrings.DecodeString(118735863))
                         .DisplayMember = ResourceStrings.DecodeString(118735841)
                         .ValueMember = ResourceStrings.DecodeString(118735642)
                         .ValueType = GetType(String)
                     End With
 
-                    With GetGroupColumn()
+                    With GroupColumn
                         .DataSource = _countries.Tables(ResourceStrings.DecodeString(118735626))
                         .DisplayMember = ResourceStrings.DecodeString(118735652)
                         .ValueMember = ResourceStrings.DecodeString(118735711)
                     End With
 
-                    With GetTypeColumn()
+                    With TypeColumn
                         .Items.Clear()
                         ' SyncCheckedBookmarks reads this column with CInt, so each item must
                         ' convert to an integer.
@@ -403,20 +403,20 @@ Namespace Community
             For Each DataRow As Data.Bookmarks.peek_bookmarksRow In bookmarks
                 typeMatches = False
                 countryMatches = False
-                For Each red As DataGridViewRow In GetBookmarksGrid().Rows
-                    typeMatches = DataRow.type_id = CInt(red.Cells(GetGroupColumn().Name).Value)
-                    countryMatches = DataRow.country_id = CInt(red.Cells(GetStateColumn().Name).Value)
+                For Each red As DataGridViewRow In SummaryGrid.Rows
+                    typeMatches = DataRow.type_id = CInt(red.Cells(GroupColumn.Name).Value)
+                    countryMatches = DataRow.country_id = CInt(red.Cells(StateColumn.Name).Value)
                     If typeMatches AndAlso countryMatches Then
                         found = True
                         ' The type cell holds strings, so the incremented count is written back as
                         ' text to match the combo items.
-                        red.Cells(GetTypeColumn().Name).Value = (CInt(red.Cells(GetTypeColumn().Name).Value) + 1).ToString
+                        red.Cells(TypeColumn.Name).Value = (CInt(red.Cells(TypeColumn.Name).Value) + 1).ToString
                         Exit For
                     End If
                 Next
                 If typeMatches = False Then
                     ' The values are given in column order: selected, group, country, type.
-                    GetBookmarksGrid().Rows.Add(True, CInt(DataRow.type_id), CInt(DataRow.country_id), ResourceStrings.DecodeString(118735734))
+                    SummaryGrid.Rows.Add(True, CInt(DataRow.type_id), CInt(DataRow.country_id), ResourceStrings.DecodeString(118735734))
                 End If
             Next
             ' Default rows with every country are seeded only in TopSearch mode and only when no
@@ -424,7 +424,7 @@ Namespace Community
             ' enough to suppress this.
             If _countries Is Nothing = False AndAlso (SelectionMode = Defaults.CommunitySelectMode.TopSearch And found = False) Then
                 For Each groupRow In _countries.Tables(ResourceStrings.DecodeString(118735626)).Rows
-                    GetBookmarksGrid().Rows.Add(True, groupRow(ResourceStrings.DecodeString(118735711)), -1, ResourceStrings.DecodeString(118735016))
+                    SummaryGrid.Rows.Add(True, groupRow(ResourceStrings.DecodeString(118735711)), -1, ResourceStrings.DecodeString(118735016))
                 Next
             End If
         End Sub

@@ -31,12 +31,12 @@ Partial Public Class frmCommunitySelect
 		For Each bookmark In BookmarkDB.ds.peek_bookmarks
 			found = False
 			If Not String.IsNullOrEmpty(bookmark.type_filter) Then
-				For Each row In GetDetailGrid().Rows
+				For Each row In DetailGrid.Rows
 					' Each matching row gets its count raised by one, and every match adds one to
 					' the heading total.
-					If bookmark.type_filter = String.Format(ResourceStrings.DecodeString(118735786), row.Cells(GetKeyColumn().Name).Value, row.Cells(GetNameColumn().Name).Value) Then
+					If bookmark.type_filter = String.Format(ResourceStrings.DecodeString(118735786), row.Cells(KeyColumn.Name).Value, row.Cells(NameColumn.Name).Value) Then
 						found = True
-						row.Cells(GetCommentColumn().Name).Value = CInt(row.Cells(GetCommentColumn().Name).Value) + 1
+						row.Cells(CommentColumn.Name).Value = CInt(row.Cells(CommentColumn.Name).Value) + 1
 						count += 1
 					End If
 				Next
@@ -47,29 +47,29 @@ Partial Public Class frmCommunitySelect
 					' comment.
 					address = bookmark.type_filter.Split("|"c)(0)
 					comment = bookmark.type_filter.Split("|"c)(1)
-					GetDetailGrid().Rows.Add(bookmark.type_name, address, 1, comment)
+					DetailGrid.Rows.Add(bookmark.type_name, address, 1, comment)
 					count += 1
 				End If
 			End If
 		Next
-		GetSecondaryHeader().ValuesSecondary.Heading = String.Format(LocalizedResources.GetText1170(), count)
+		SecondaryHeader.ValuesSecondary.Heading = String.Format(LocalizedResources.GetText1170(), count)
 	End Sub
 
 #End Region
 
 #Region " Event Handlers "
 
-	Private Sub OnSelectedPageChanged(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub OnSelectedPageChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PageNavigator.SelectedPageChanged
 		Dim tabName As String
 
-		tabName = DirectCast(GetPageNavigator().SelectedPage, System.Windows.Forms.Control).Name
+		tabName = DirectCast(PageNavigator.SelectedPage, System.Windows.Forms.Control).Name
 		' Pages other than these three leave _searchMode unchanged.
-		If tabName = GetDefaultPage().Name Then
-			_searchMode = Defaults.CommunitySelection.FavoritesWeb
-		ElseIf tabName = GetMappedPage().Name Then
-			_searchMode = Defaults.CommunitySelection.FavoritesMapped
-		ElseIf tabName = GetDetailPage().Name Then
-			_searchMode = Defaults.CommunitySelection.FavoritesGroup
+		If tabName = DefaultPage.Name Then
+			_searchMode = Defaults.CommunitySelection.Groups_for_My_Users
+		ElseIf tabName = ListPage.Name Then
+			_searchMode = Defaults.CommunitySelection.Users_for_Public_Studies
+		ElseIf tabName = DetailPage.Name Then
+			_searchMode = Defaults.CommunitySelection.Members_for_Selected_Groups
 		End If
 	End Sub
 
@@ -86,8 +86,8 @@ Partial Public Class frmCommunitySelect
 
 		' Both tool strips are shown even when CountryList returns Nothing, which leaves the menu
 		' empty.
-		GetMainToolStrip().Visible = True
-		GetSecondaryToolStrip().Visible = True
+		MainToolStrip.Visible = True
+		SecondaryToolStrip.Visible = True
 
 		Dim strLastCountry As String = String.Empty
 
@@ -99,7 +99,7 @@ Partial Public Class frmCommunitySelect
 					strLastCountry = countryRow(ResourceStrings.DecodeString(118735059)).ToString()
 					objLastMenu = New ToolStripMenuItem(strLastCountry)
 					objLastMenu.Tag = ResourceStrings.DecodeString(118735841)
-					GetExportSplitButton().DropDownItems.Add(objLastMenu)
+					ExportSplitButton.DropDownItems.Add(objLastMenu)
 				End If
 				objMenu = New ToolStripMenuItem(countryRow(ResourceStrings.DecodeString(118735841)).ToString())
 				objMenu.CheckOnClick = True
@@ -158,7 +158,7 @@ Partial Public Class frmCommunitySelect
 
 		Try
 			Cursor.Current = Cursors.WaitCursor
-			With GetBookmarkTree()
+			With CategoryTree
 				.Nodes.Clear()
 				.SuspendLayout()
 			End With
@@ -170,7 +170,7 @@ Partial Public Class frmCommunitySelect
 				nodeKey = String.Format(ResourceStrings.DecodeString(118734851), AppServices.GetComputer().Name, Chr(charCode).ToString()).ToLower()
 				node = New Node(CStr(Chr(charCode)), nodeKey)
 				node.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_16
-				GetBookmarkTree().Nodes.Add(node)
+				CategoryTree.Nodes.Add(node)
 				node.Key = nodeKey
 			Next
 
@@ -185,7 +185,7 @@ Partial Public Class frmCommunitySelect
 					charIndex += 1
 				Loop
 				nodeKey = String.Format(ResourceStrings.DecodeString(118734886), bookmark.computer_name, letter).ToLower()
-				parentNode = GetBookmarkTree().GetNodeByKey(nodeKey)
+				parentNode = CategoryTree.GetNodeByKey(nodeKey)
 				node = BuildBookmarkNode(bookmark, Nothing)
 				If parentNode IsNot Nothing Then
 					InsertNodeSortedByName(parentNode.Nodes, node, bookmark.Key)
@@ -195,8 +195,8 @@ Partial Public Class frmCommunitySelect
 				End If
 			Next
 
-			GetBookmarkTree().SelectedNode = GetBookmarkTree().GetNodeByKey(String.Format(ResourceStrings.DecodeString(118734960), AppServices.GetComputer().Name).ToLower())
-			GetBookmarkTree().ResumeLayout()
+			CategoryTree.SelectedNode = CategoryTree.GetNodeByKey(String.Format(ResourceStrings.DecodeString(118734960), AppServices.GetComputer().Name).ToLower())
+			CategoryTree.ResumeLayout()
 		Catch ex As Exception
 			' The exception is rethrown unchanged, and Finally still restores the cursor.
 			Throw
@@ -216,8 +216,8 @@ Partial Public Class frmCommunitySelect
 
 		Try
 			Cursor.Current = Cursors.WaitCursor
-			GetBookmarkTree().Nodes.Clear()
-			GetBookmarkTree().SuspendLayout()
+			CategoryTree.Nodes.Clear()
+			CategoryTree.SuspendLayout()
 			bookmarks = DirectCast(BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118735092), AppServices.GetComputer().Name.ToLower(), 2), ResourceStrings.DecodeString(118735253)), peek_bookmarksRow())
 
 			For Each bookmark In bookmarks
@@ -230,14 +230,14 @@ Partial Public Class frmCommunitySelect
 				End If
 				' Site nodes are reused by key, so every bookmark from the same site goes under
 				' one node.
-				existingNode = GetBookmarkTree().GetNodeByKey(siteKey)
+				existingNode = CategoryTree.GetNodeByKey(siteKey)
 				If existingNode Is Nothing Then
 					siteNode = New Node(bookmark.web_site)
 					With siteNode
 						.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_16
 						.Tag = siteKey
 					End With
-					InsertNodeSortedByFolder(GetBookmarkTree().Nodes, siteNode, siteKey)
+					InsertNodeSortedByFolder(CategoryTree.Nodes, siteNode, siteKey)
 				Else
 					siteNode = existingNode
 				End If
@@ -246,13 +246,13 @@ Partial Public Class frmCommunitySelect
 				siteNode.Text = String.Format(ResourceStrings.DecodeString(118734917), lastSite, siteNode.Nodes.Count)
 			Next
 
-			For Each node In GetBookmarkTree().Nodes
+			For Each node In CategoryTree.Nodes
 				If node.Text.IndexOf(ResourceStrings.DecodeString(118746031)) > 0 Then
-					GetBookmarkTree().SelectedNode = node
+					CategoryTree.SelectedNode = node
 					Exit For
 				End If
 			Next
-			GetBookmarkTree().ResumeLayout()
+			CategoryTree.ResumeLayout()
 		Catch ex As Exception
 			Throw
 		Finally
@@ -274,8 +274,8 @@ Partial Public Class frmCommunitySelect
 
 		Try
 			Cursor.Current = Cursors.WaitCursor
-			GetBookmarkTree().SuspendLayout()
-			GetBookmarkTree().Nodes.Clear()
+			CategoryTree.SuspendLayout()
+			CategoryTree.Nodes.Clear()
 
 			' The Internet Explorer root is always added. The Firefox and Chrome roots are added
 			' only when that browser is installed.
@@ -283,7 +283,7 @@ Partial Public Class frmCommunitySelect
 			ieNode.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_IE_16
 			recordId = SolroRa.PeekABoo.Data.DAL.BookMarkDB.GetRecordId(ResourceStrings.DecodeString(118736346), New String() {ResourceStrings.DecodeString(118735292), ResourceStrings.DecodeString(118735369)}, New String() {AppServices.GetComputer().Name.ToLower(), CStr(0)}, String.Empty)
 			ieNode.Tag = String.Format(ResourceStrings.DecodeString(118734851), AppServices.GetComputer().Name, recordId)
-			GetBookmarkTree().Nodes.Add(ieNode)
+			CategoryTree.Nodes.Add(ieNode)
 			ieNode.Key = CStr(ieNode.Tag)
 
 			If BookmarkDB.FirefoxInstalled Then
@@ -291,7 +291,7 @@ Partial Public Class frmCommunitySelect
 				firefoxNode.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Firefox_16
 				recordId = SolroRa.PeekABoo.Data.DAL.BookMarkDB.GetRecordId(ResourceStrings.DecodeString(118736346), New String() {ResourceStrings.DecodeString(118735292), ResourceStrings.DecodeString(118735369)}, New String() {AppServices.GetComputer().Name.ToLower(), CStr(1)}, String.Empty)
 				firefoxNode.Tag = String.Format(ResourceStrings.DecodeString(118734851), AppServices.GetComputer().Name, recordId)
-				GetBookmarkTree().Nodes.Add(firefoxNode)
+				CategoryTree.Nodes.Add(firefoxNode)
 				firefoxNode.Key = CStr(firefoxNode.Tag)
 			End If
 
@@ -300,14 +300,14 @@ Partial Public Class frmCommunitySelect
 				chromeNode.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Chrome_16
 				recordId = SolroRa.PeekABoo.Data.DAL.BookMarkDB.GetRecordId(ResourceStrings.DecodeString(118736346), New String() {ResourceStrings.DecodeString(118735292), ResourceStrings.DecodeString(118735369)}, New String() {AppServices.GetComputer().Name.ToLower(), CStr(2)}, String.Empty)
 				chromeNode.Tag = String.Format(ResourceStrings.DecodeString(118734851), AppServices.GetComputer().Name, recordId)
-				GetBookmarkTree().Nodes.Add(chromeNode)
+				CategoryTree.Nodes.Add(chromeNode)
 				chromeNode.Key = CStr(chromeNode.Tag)
 			End If
 
 			bookmarks = DirectCast(BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118735359), 2)), peek_bookmarksRow())
 			folders = DirectCast(BookmarkDB.ds.peek_folders.Select(String.Format(ResourceStrings.DecodeString(118735120), AppServices.GetComputer().Name.ToLower(), 2)), peek_foldersRow())
 
-			With GetBookmarkTree()
+			With CategoryTree
 				For Each folder In folders
 					If folder.folder_name.Length = 0 Then
 						folderName = ResourceStrings.DecodeString(118735149)
@@ -327,9 +327,9 @@ Partial Public Class frmCommunitySelect
 							' substitute name instead of a blank.
 							.Text = folderName
 							.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_16
-							.NodeStyle = GetBookmarkTree().Style.NodeStyle
+							.NodeStyle = CategoryTree.Style.NodeStyle
 						End With
-						parentNode = GetBookmarkTree().GetNodeByKey(folder.KeyParent)
+						parentNode = CategoryTree.GetNodeByKey(folder.KeyParent)
 						If parentNode Is Nothing Then
 							Select Case folder.folder_type
 								Case 1
@@ -348,7 +348,7 @@ Partial Public Class frmCommunitySelect
 
 			If bookmarks IsNot Nothing Then
 				For Each bookmark In bookmarks
-					parentNode = GetBookmarkTree().GetNodeByKey(bookmark.KeyFolder)
+					parentNode = CategoryTree.GetNodeByKey(bookmark.KeyFolder)
 					folderNode = BuildBookmarkNode(bookmark, Nothing)
 					If parentNode Is Nothing Then
 						Select Case bookmark.bookmark_type
@@ -367,7 +367,7 @@ Partial Public Class frmCommunitySelect
 				Next
 			End If
 
-			GetBookmarkTree().ResumeLayout()
+			CategoryTree.ResumeLayout()
 		Catch ex As Exception
 			Throw
 		Finally
@@ -395,10 +395,10 @@ Partial Public Class frmCommunitySelect
 		_lastUpdate = Now
 
 		Dim key As String
-		Dim checkedNodes As List(Of Node) = GetCheckedNodes(GetBookmarkTree().Nodes)
+		Dim checkedNodes As List(Of Node) = GetCheckedNodes(CategoryTree.Nodes)
 		' This total must count exactly the nodes GetCheckedNodes returns, or the progress bar
 		' will not reach 100.
-		Dim total As Integer = CountCheckedNodes(GetBookmarkTree().Nodes)
+		Dim total As Integer = CountCheckedNodes(CategoryTree.Nodes)
 
 		For Each node As Node In checkedNodes
 			key = node.Key
@@ -433,8 +433,8 @@ Partial Public Class frmCommunitySelect
 					_communityProxy.AccountAddFavortie(computerName, bookmark.UrlPathFileName, encoded, Integer.Parse(_accountId), _lastUpdate)
 					synced += 1
 					' CInt rounds half to even. For example, 3 of 8 gives 37.5, which shows as 38.
-					GetLoadProgress().Value = CInt(synced / total * 100)
-					GetLoadProgress().Refresh()
+					LoadProgress.Value = CInt(synced / total * 100)
+					LoadProgress.Refresh()
 					Application.DoEvents()
 					' In Limited mode the loop stops after the 250th upload. AccountRemoveOldAsync
 					' below still runs.

@@ -32,7 +32,7 @@ Partial Public Class frmCommunitySelect
       Dim ns As New NodeStyle()
       frmMain = AppServices.GetInstance().GetMainForm()
 
-      ns.CheckBoxStyle = Me.GetDetailsTree().Style.NodeStyle.CheckBoxStyle
+      ns.CheckBoxStyle = Me.CategoryTree.Style.NodeStyle.CheckBoxStyle
 
       With n
         .Tag = reader.Key
@@ -86,10 +86,10 @@ Partial Public Class frmCommunitySelect
         Else
           ' Icons are cached by URL in the shared list, so the first icon stored for a URL is
           ' reused for every bookmark with that URL.
-          If Me.GetIconList().Images.ContainsKey(reader.url) = False Then
-            Me.GetIconList().Images.Add(reader.url, reader.WebSiteIcon)
+          If Me.IconList.Images.ContainsKey(reader.url) = False Then
+            Me.IconList.Images.Add(reader.url, reader.WebSiteIcon)
           End If
-          .ImageIndex = Me.GetIconList().Images.IndexOfKey(reader.url)
+          .ImageIndex = Me.IconList.Images.IndexOfKey(reader.url)
         End If
 
         .Text = reader.bookmark_name
@@ -163,80 +163,80 @@ Partial Public Class frmCommunitySelect
     End Sub
 
     Private Sub ApplyCommunityImages()
-      Me.GetResultGrid().StateNormal.Background.Image = PeekResources.Community_Library_128F
+      Me.ResultGrid.StateNormal.Background.Image = PeekResources.Community_Library_128F
 
-      Me.GetPrimaryHeader().ValuesPrimary.Image = PeekResources.Community_Library_24
-      Me.GetSecondaryHeader().ValuesPrimary.Image = PeekResources.App_Community_Intreset_24
-      Me.GetFilterHeader().ValuesPrimary.Image = PeekResources.App_Community_Up_24
-      Me.GetInfoHeader().ValuesPrimary.Image = PeekResources.Community_TopSites_24
+      Me.PrimaryHeader.ValuesPrimary.Image = PeekResources.Community_Library_24
+      Me.SecondaryHeader.ValuesPrimary.Image = PeekResources.App_Community_Intreset_24
+      Me.FilterHeader.ValuesPrimary.Image = PeekResources.App_Community_Up_24
+      Me.InfoHeader.ValuesPrimary.Image = PeekResources.Community_TopSites_24
 
-      Me.GetPrintButton().Image = PeekResources.Web_Back_16
+      Me.PrintButton.Image = PeekResources.Web_Back_16
 
-      Me.GetResultGrid().CollapseIcon = PeekResources.plus
-      Me.GetResultGrid().ExpandIcon = PeekResources.minus
+      Me.ResultGrid.CollapseIcon = PeekResources.plus
+      Me.ResultGrid.ExpandIcon = PeekResources.minus
     End Sub
 
-    Private Sub SyncSubMenuChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
-      For Each item As ToolStripMenuItem In Me.GetExportSplitButton().DropDownItems
+    Private Sub SyncSubMenuChecked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportMenuItem.CheckedChanged
+      For Each item As ToolStripMenuItem In Me.ExportSplitButton.DropDownItems
         If item.DropDownItems.Count > 0 Then
           For Each subitem As ToolStripMenuItem In item.DropDownItems
-            subitem.Checked = Me.GetShowAllMenuItem().Checked
+            subitem.Checked = Me.ExportMenuItem.Checked
           Next
         End If
       Next
     End Sub
 
-    Private Sub OnGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub OnGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DetailGrid.CellClick
       ' Header clicks report row -1 and do not enable the button.
       If e.RowIndex >= 0 Then
-        Me.GetCloseButton().Enabled = True
+        Me.CloseButton.Enabled = True
       End If
     End Sub
 
-    Private Sub OnGridScroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub OnGridScroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles ResultGrid.Scroll
       If e.ScrollOrientation = ScrollOrientation.HorizontalScroll Then
-        Me.GetResultGrid().Invalidate()
+        Me.ResultGrid.Invalidate()
       End If
     End Sub
 
-    Private Sub SuppressEnterKey(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+    Private Sub SuppressEnterKey(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles FilterTextBox.KeyPress
       ' Chr(13) is Enter, and marking it handled stops further default processing of the key.
       If e.KeyChar = Chr(13) Then
         e.Handled = True
       End If
     End Sub
 
-    Private Sub OnGridDataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub OnGridDataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles SummaryGrid.DataError
 
     End Sub
 
-    Private Sub OnRowsAddedDefaults(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs)
+    Private Sub OnRowsAddedDefaults(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles SummaryGrid.RowsAdded
       ' The defaults go into the row before the added one, which is the row just committed above
       ' the new-row line. Row 0 never gets them.
       If e.RowIndex > 0 Then
-        Dim row As DataGridViewRow = Me.GetTopSitesGrid().Rows(e.RowIndex - 1)
+        Dim row As DataGridViewRow = Me.SummaryGrid.Rows(e.RowIndex - 1)
 
         ' Select is always forced to True, while the other cells are filled only when empty.
-        row.Cells(Me.GetSelectColumn().Name).Value = True
+        row.Cells(Me.SelectColumn.Name).Value = True
 
-        If row.Cells(Me.GetGroupColumn().Name).Value Is Nothing Then
+        If row.Cells(Me.GroupColumn.Name).Value Is Nothing Then
           ' The default group is the first column of the combo's first item.
-          row.Cells(Me.GetGroupColumn().Name).Value = Me.GetGroupColumn().Items(0)(0)
+          row.Cells(Me.GroupColumn.Name).Value = Me.GroupColumn.Items(0)(0)
         End If
 
-        If row.Cells(Me.GetStateColumn().Name).Value Is Nothing Then
-          row.Cells(Me.GetStateColumn().Name).Value = -1
+        If row.Cells(Me.StateColumn.Name).Value Is Nothing Then
+          row.Cells(Me.StateColumn.Name).Value = -1
         End If
 
-        If row.Cells(Me.GetTypeColumn().Name).Value Is Nothing Then
-          row.Cells(Me.GetTypeColumn().Name).Value = ResourceStrings.DecodeString(118735016)
+        If row.Cells(Me.TypeColumn.Name).Value Is Nothing Then
+          row.Cells(Me.TypeColumn.Name).Value = ResourceStrings.DecodeString(118735016)
         End If
 
         row = Nothing
       End If
     End Sub
 
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 #End Region
@@ -271,6 +271,14 @@ Partial Public Class frmCommunitySelect
 #End Region
 
 #Region " Properties "
+
+    ''' <summary>
+    ''' The tree draws its site icons from this list, and BuildBookmarkNode adds new ones to it.
+    ''' </summary>
+    Friend Sub SetIconList(ByVal value As ImageList)
+      IconList = value
+      CategoryTree.ImageList = value
+    End Sub
 
     Public Property SelectedList() As List(Of String)
       Get

@@ -24,7 +24,7 @@ Public Class frmBookmarkDelete
 		' Add any initialization after the InitializeComponent() call.
 
 		If Key IsNot Nothing Then
-			If Key.StartsWith(Application.Bookmark_Folder_Key) Then
+			If Key.StartsWith(ResourceStrings.DecodeString(118735197)) Then
 				MessageLabel.Text = LocalizedResources.GetText057()
 
 				VisitCountLabel.Visible = False

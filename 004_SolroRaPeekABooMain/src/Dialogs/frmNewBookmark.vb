@@ -59,6 +59,10 @@ Public Class frmNewBookmark
 
     Friend Event EvtSetSchedule As BookmarkChosenHandler
 
+    Friend Sub AddChosenHandler(ByVal handler As BookmarkChosenHandler)
+        AddHandler EvtSetSchedule, handler
+    End Sub
+
 #End Region
 #Region "Private Methods"
     Private Sub frmNewBookmark_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -112,7 +116,7 @@ Public Class frmNewBookmark
         NotesTextBox.Text = optionsHelper.ea(CurrentBookmark)
     End Sub
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
-        FadeResult = DialogResult.Yes
+        FadeResult = DialogResult.OK
         ReadMode = False
         FadeTimer.Start()
     End Sub

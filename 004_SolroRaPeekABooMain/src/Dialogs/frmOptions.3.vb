@@ -13,8 +13,6 @@ Namespace Dialogs
 Partial Public Class frmOptions
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Friend WithEvents SearchHistoryLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-
     ''' <summary>
     ''' Raised only after SaveOptions, by the Apply and OK handlers. Cancel never raises it.
     ''' </summary>
@@ -22,7 +20,7 @@ Partial Public Class frmOptions
 
     Private WithEvents SettingsStore As FolderCopier
 
-    Private Sub OnBrowseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnBrowseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button36.Click
 
         Dim dlgBrowse As System.Windows.Forms.FolderBrowserDialog = FolderBrowserDialog1
 
@@ -46,7 +44,7 @@ Partial Public Class frmOptions
 
     End Sub
 
-    Private Sub OnViewFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnViewFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button42.Click
 
         Dim checkPath As String = String.Format(ResourceStrings.DecodeString(118729908), TextBox40.Text)
 
@@ -71,7 +69,7 @@ Partial Public Class frmOptions
 
     End Sub
 
-    Private Sub OnConfigureScheduleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnConfigureScheduleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button35.Click
         Dim dlgeditSchedule As New frmSetSchedule
 
         ' The editor always receives an item; a new, empty one is made if none is set yet.
@@ -79,18 +77,18 @@ Partial Public Class frmOptions
             _backupSchedule = New ScheduleItem()
         End If
 
-        dlgeditSchedule.SetScheduleItem = _backupSchedule
-        ' Button3 is hidden and PerformLoad is called only for the backup schedule; the update
+        dlgeditSchedule.Schedule = _backupSchedule
+        ' btnAdd is hidden and PerformLoad is called only for the backup schedule; the update
         ' schedule editor is shown as is.
-        dlgeditSchedule.Button3.Visible = False
+        dlgeditSchedule.btnAdd.Visible = False
         dlgeditSchedule.PerformLoad(False)
 
         If (dlgeditSchedule.ShowDialog = Windows.Forms.DialogResult.OK) Then
-            _backupSchedule = dlgeditSchedule.GetScheduleItem
+            _backupSchedule = dlgeditSchedule.Schedule
 
             ' An OK result with no item falls back to the saved Backup_Schedule, and both the text
             ' box and the label are rebuilt from it.
-            If dlgeditSchedule.GetScheduleItem Is Nothing Then
+            If dlgeditSchedule.Schedule Is Nothing Then
                 TextBox38.Text = My.Settings.Backup_Schedule
                 _backupSchedule = New ScheduleItem
                 _backupSchedule.SetData(My.Settings.Backup_Schedule)
@@ -107,17 +105,17 @@ Partial Public Class frmOptions
         End If
     End Sub
 
-    Private Sub OnUpdateScheduleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnUpdateScheduleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim dlgeditSchedule As New frmSetSchedule
 
         If (_defaultSchedule Is Nothing) Then
             _defaultSchedule = New ScheduleItem
         End If
 
-        dlgeditSchedule.SetScheduleItem = _defaultSchedule
+        dlgeditSchedule.Schedule = _defaultSchedule
 
         If (dlgeditSchedule.ShowDialog = Windows.Forms.DialogResult.OK) Then
-            _defaultSchedule = dlgeditSchedule.GetScheduleItem
+            _defaultSchedule = dlgeditSchedule.Schedule
 
             ' As with the backup schedule, a missing item falls back to the saved
             ' Update_Default_Schedule_Check value.
@@ -137,29 +135,29 @@ Partial Public Class frmOptions
             End If
 
         End If
-        ' With PendingChange set, the form is moved off-screen and ended through btnCancel once
+        ' With a pending change, the form is moved off-screen and ended through Button2 once
         ' the schedule editor closes.
-        If PendingChange Then
+        If GetPendingChange() Then
             Me.Left = -10000
-            Me.btnCancel.PerformClick()
+            Me.Button2.PerformClick()
         End If
 
     End Sub
 
-    Private Sub OnOptionStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' These fields are usable only while chkSplitBackups is checked.
-        CheckBox48.Enabled = chkSplitBackups.Checked
-        CheckBox47.Enabled = chkSplitBackups.Checked
-        TextBox40.Enabled = chkSplitBackups.Checked
-        Button36.Enabled = chkSplitBackups.Checked
-        numKilobytes.Enabled = chkSplitBackups.Checked
+    Private Sub OnOptionStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox50.CheckedChanged
+        ' These fields are usable only while CheckBox50 is checked.
+        CheckBox48.Enabled = CheckBox50.Checked
+        CheckBox47.Enabled = CheckBox50.Checked
+        TextBox40.Enabled = CheckBox50.Checked
+        Button36.Enabled = CheckBox50.Checked
+        Button35.Enabled = CheckBox50.Checked
 
     End Sub
 
     ''' <summary>
     ''' This saves and notifies like OK, but leaves the dialog open.
     ''' </summary>
-    Private Sub OnSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Me.SaveOptions()
 
         RaiseEvent SettingsChanged(Me, New EventArgs())
@@ -170,7 +168,7 @@ Partial Public Class frmOptions
     ''' Neither OK nor Cancel closes the form here. The result is stored in _dialogResult, and the
     ''' fade timer is restarted with _fadingIn cleared.
     ''' </summary>
-    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' HERE user clicks cancel
         _dialogResult = Windows.Forms.DialogResult.Cancel
         _fadingIn = False
@@ -180,7 +178,7 @@ Partial Public Class frmOptions
     ''' <summary>
     ''' Options are saved before SettingsChanged is raised, so listeners see the new values.
     ''' </summary>
-    Private Sub OnOkClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnOkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.SaveOptions()
         RaiseEvent SettingsChanged(Me, New EventArgs())
         _dialogResult = Windows.Forms.DialogResult.OK
@@ -209,7 +207,7 @@ Partial Public Class frmOptions
             bEnabled = False
         End If
 
-        If PendingChange Then
+        If GetPendingChange() Then
             Me.OptionsNavigator.SelectedPage = Page2
         Else
             Me.OptionsNavigator.SelectedPage = Page1
@@ -220,11 +218,11 @@ Partial Public Class frmOptions
         PopulateOptions()
 
         Me.Button36.Enabled = bEnabled
-        Me.numKilobytes.Enabled = bEnabled
+        Me.Button35.Enabled = bEnabled
         Me.Button42.Enabled = bEnabled
         Me.CheckBox48.Enabled = bEnabled
         Me.CheckBox47.Enabled = bEnabled
-        Me.chkSplitBackups.Enabled = bEnabled
+        Me.CheckBox50.Enabled = bEnabled
         Me.TextBox40.Enabled = bEnabled
 
         Me.Label34.Enabled = Not bEnabled
@@ -240,15 +238,23 @@ Partial Public Class frmOptions
         _fadeTimer.Start()
 
         ' This click runs last, after the options are filled in and the fade has started.
-        If PendingChange Then
+        If GetPendingChange() Then
             Me.Button5.PerformClick()
         End If
 
     End Sub
 
-    Private Sub OnPathChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPathChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox40.TextChanged
         Dim checkPath As String = String.Format(ResourceStrings.DecodeString(118729908), TextBox40.Text)
         Button42.Enabled = System.IO.File.Exists(checkPath)
+    End Sub
+
+    Friend Sub SetRunState(ByVal value As Defaults.CommunitySelectMode)
+        RunState = value
+    End Sub
+
+    Friend Sub AddSettingsChangedHandler(ByVal handler As ControlEventHandler)
+        AddHandler SettingsChanged, handler
     End Sub
 
     ''' <summary>
@@ -269,13 +275,13 @@ Partial Public Class frmOptions
     ''' is modal, the buttons are re-enabled only after the user dismisses it.
     ''' </summary>
     Private Sub ShowErrorMessage(ByVal value As String)
-        _waitForm.CloseWait()
+        _waitForm.StartFadeOut()
         Cursor = Cursors.Default
         Me.Enabled = True
         ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1281(), Environment.NewLine, value), LocalizedResources.GetText355(), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Button2.Enabled = True
         Button4.Enabled = True
-        btnCancel.Enabled = True
+        Button2.Enabled = True
         Button3.Enabled = True
     End Sub
 
@@ -284,13 +290,13 @@ Partial Public Class frmOptions
     ''' </summary>
     Private Sub ShowSuccessMessage()
 
-        _waitForm.CloseWait()
+        _waitForm.StartFadeOut()
         Cursor = Cursors.Default
         Me.Enabled = True
         ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(Me, LocalizedResources.GetText1073(), LocalizedResources.GetText610(), MessageBoxButtons.OK, MessageBoxIcon.Information)
         Button2.Enabled = True
         Button4.Enabled = True
-        btnCancel.Enabled = True
+        Button2.Enabled = True
         Button3.Enabled = True
     End Sub
 

@@ -20,12 +20,12 @@ Partial Class frmProperties
     Friend WithEvents btnOK As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents btnCancel As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents sttMain As SolroRa.ControlsV.SuperToolTip
-    Friend WithEvents tabMain As ComponentFactory.Krypton.Navigator.KryptonNavigator
+    Friend WithEvents tabProperties As ComponentFactory.Krypton.Navigator.KryptonNavigator
     Friend WithEvents tabProperites As ComponentFactory.Krypton.Navigator.KryptonPage
     Friend WithEvents pnlProperties As ComponentFactory.Krypton.Toolkit.KryptonPanel
     Friend WithEvents tabOptions As ComponentFactory.Krypton.Navigator.KryptonPage
     Friend WithEvents pnlOptions As ComponentFactory.Krypton.Toolkit.KryptonPanel
-    Friend WithEvents tabContent As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents tabDetails As ComponentFactory.Krypton.Navigator.KryptonPage
     Friend WithEvents tabSecurity As ComponentFactory.Krypton.Navigator.KryptonPage
     Friend WithEvents cmbURL As ComponentFactory.Krypton.Toolkit.KryptonComboBox
     Friend WithEvents dsrLastUpdated As ComponentFactory.Krypton.Toolkit.KryptonDateTimePicker
@@ -114,6 +114,11 @@ Partial Class frmProperties
     ''' </summary>
     Private _bookmarkRow As Bookmarks.peek_bookmarksRow
     Private _schedule As ScheduleItem
+
+    ''' <summary>
+    ''' Raised after OK saved a changed schedule.
+    ''' </summary>
+    Friend Event ScheduleUpdated(ByVal enable As Boolean)
 
 #End Region
 

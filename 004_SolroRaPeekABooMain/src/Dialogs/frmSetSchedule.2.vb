@@ -3,13 +3,6 @@ Partial Class frmSetSchedule
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     ''' <summary>
-    ''' WithEvents lets handlers attach through Handles clauses. Assigning a different control to
-    ''' any of these fields detaches the handlers from the old instance and attaches them to the new
-    ''' one. Assigning Nothing only detaches them.
-    ''' </summary>
-    Friend WithEvents _mainPanel As ComponentFactory.Krypton.Toolkit.KryptonPanel
-
-    ''' <summary>
     ''' Runs on the finalizer thread when the form was never disposed explicitly. The controls below
     ''' may already have been finalized by then, so cleanup goes through the non-disposing path
     ''' only.
@@ -72,40 +65,10 @@ Partial Class frmSetSchedule
     Public WithEvents lblDays As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Public WithEvents lblDailyStartDate As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Public WithEvents lblDailyStartTime As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents _intervalGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents _intervalOptionsLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents _dailyGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents _dailyOptionsLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents _monthlyGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents _monthlyOptionsLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents _weeklyGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents _weeklyOptionsLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents _okButton As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents _cancelButton As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents _oneTimeGroup As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents _oneTimeOptionsLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Public WithEvents lblOneTimeStartDate As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Public WithEvents lblOneTimeStartTime As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Public WithEvents lblWeeklyStartTime As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Public WithEvents lblMonthlyStartDate As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents _useDefaultButton As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents _superToolTip As SolroRa.ControlsV.SuperToolTip
-    Friend WithEvents _numericUpDown As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents _weeklyWeeksNumeric As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents _weeklyStartDatePicker As ComponentFactory.Krypton.Toolkit.KryptonDateTimePicker
-    Friend WithEvents _weeklyStartTimePicker As ComponentFactory.Krypton.Toolkit.KryptonDateTimePicker
-    Friend WithEvents _dailyMinutesNumeric As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents _dailyStartTimePicker As ComponentFactory.Krypton.Toolkit.KryptonDateTimePicker
-    Friend WithEvents _dailyStartDatePicker As ComponentFactory.Krypton.Toolkit.KryptonDateTimePicker
-    Friend WithEvents _monthlyStartDatePicker As ComponentFactory.Krypton.Toolkit.KryptonDateTimePicker
-    Friend WithEvents _monthlyStartTimePicker As ComponentFactory.Krypton.Toolkit.KryptonDateTimePicker
-    Friend WithEvents _oneTimeStartDatePicker As ComponentFactory.Krypton.Toolkit.KryptonDateTimePicker
-    Friend WithEvents _oneTimeStartTimePicker As ComponentFactory.Krypton.Toolkit.KryptonDateTimePicker
-    Friend WithEvents _dailyDaysNumeric As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents _dailyHoursNumeric As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
     Public WithEvents lblHoursH As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents _currentTimeButton As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents _oneTimeCurrentButton As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents _dailyCurrentButton As ComponentFactory.Krypton.Toolkit.KryptonButton
 End Class
 End Namespace

@@ -186,7 +186,6 @@ Partial Class frmSetSchedule
         Me.dtpMonthlyStartDate.CalendarTodayDate = New Date(2009, 1, 1, 0, 0, 0, 0)
         Me.dtpMonthlyStartDate.InputControlStyle = ComponentFactory.Krypton.Toolkit.InputControlStyle.Ribbon
         Me.dtpMonthlyStartDate.Location = New System.Drawing.Point(75, 32)
-        Me.dtpMonthlyStartDate.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
         Me.dtpMonthlyStartDate.MinDate = New Date(2008, 1, 1, 0, 0, 0, 0)
         Me.dtpMonthlyStartDate.Name = "dtpMonthlyStartDate"
         Me.dtpMonthlyStartDate.Size = New System.Drawing.Size(200, 21)
@@ -200,7 +199,6 @@ Partial Class frmSetSchedule
         Me.dtpMonthlyStartTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpMonthlyStartTime.InputControlStyle = ComponentFactory.Krypton.Toolkit.InputControlStyle.Ribbon
         Me.dtpMonthlyStartTime.Location = New System.Drawing.Point(75, 61)
-        Me.dtpMonthlyStartTime.MaxDate = New Date(2020, 12, 12, 0, 0, 0, 0)
         Me.dtpMonthlyStartTime.MinDate = New Date(2008, 1, 1, 0, 0, 0, 0)
         Me.dtpMonthlyStartTime.Name = "dtpMonthlyStartTime"
         Me.dtpMonthlyStartTime.ShowUpDown = True
@@ -562,7 +560,6 @@ Partial Class frmSetSchedule
         Me.dtpDailyStartDate.CalendarTodayDate = New Date(2009, 1, 1, 0, 0, 0, 0)
         Me.dtpDailyStartDate.InputControlStyle = ComponentFactory.Krypton.Toolkit.InputControlStyle.Ribbon
         Me.dtpDailyStartDate.Location = New System.Drawing.Point(75, 32)
-        Me.dtpDailyStartDate.MaxDate = New Date(2020, 12, 12, 0, 0, 0, 0)
         Me.dtpDailyStartDate.MinDate = New Date(2008, 1, 1, 0, 0, 0, 0)
         Me.dtpDailyStartDate.Name = "dtpDailyStartDate"
         Me.dtpDailyStartDate.Size = New System.Drawing.Size(200, 21)
@@ -588,7 +585,6 @@ Partial Class frmSetSchedule
         Me.dtpDailyStartTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpDailyStartTime.InputControlStyle = ComponentFactory.Krypton.Toolkit.InputControlStyle.Ribbon
         Me.dtpDailyStartTime.Location = New System.Drawing.Point(75, 61)
-        Me.dtpDailyStartTime.MaxDate = New Date(2020, 12, 12, 0, 0, 0, 0)
         Me.dtpDailyStartTime.MinDate = New Date(2008, 1, 1, 0, 0, 0, 0)
         Me.dtpDailyStartTime.Name = "dtpDailyStartTime"
         Me.dtpDailyStartTime.ShowUpDown = True
@@ -741,7 +737,6 @@ Partial Class frmSetSchedule
         Me.dtpOneTimeStartDate.CalendarTodayDate = New Date(2009, 1, 1, 0, 0, 0, 0)
         Me.dtpOneTimeStartDate.InputControlStyle = ComponentFactory.Krypton.Toolkit.InputControlStyle.Ribbon
         Me.dtpOneTimeStartDate.Location = New System.Drawing.Point(75, 32)
-        Me.dtpOneTimeStartDate.MaxDate = New Date(2020, 12, 12, 0, 0, 0, 0)
         Me.dtpOneTimeStartDate.MinDate = New Date(2008, 1, 1, 0, 0, 0, 0)
         Me.dtpOneTimeStartDate.Name = "dtpOneTimeStartDate"
         Me.dtpOneTimeStartDate.Size = New System.Drawing.Size(200, 21)
@@ -755,7 +750,6 @@ Partial Class frmSetSchedule
         Me.dtpOneTimeStartTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpOneTimeStartTime.InputControlStyle = ComponentFactory.Krypton.Toolkit.InputControlStyle.Ribbon
         Me.dtpOneTimeStartTime.Location = New System.Drawing.Point(75, 61)
-        Me.dtpOneTimeStartTime.MaxDate = New Date(2020, 12, 12, 0, 0, 0, 0)
         Me.dtpOneTimeStartTime.MinDate = New Date(2008, 1, 1, 0, 0, 0, 0)
         Me.dtpOneTimeStartTime.Name = "dtpOneTimeStartTime"
         Me.dtpOneTimeStartTime.ShowUpDown = True
@@ -810,7 +804,7 @@ Partial Class frmSetSchedule
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(90, 25)
         Me.btnOK.TabIndex = 7
-        Me.btnOK.Values.Text = "OK"
+        Me.btnOK.Values.Text = LocalizedResources.GetText123()
         '
         'grpWeekly
         '
@@ -859,7 +853,6 @@ Partial Class frmSetSchedule
         Me.dtpWeeklyStartDate.CalendarTodayDate = New Date(2009, 1, 1, 0, 0, 0, 0)
         Me.dtpWeeklyStartDate.InputControlStyle = ComponentFactory.Krypton.Toolkit.InputControlStyle.Ribbon
         Me.dtpWeeklyStartDate.Location = New System.Drawing.Point(75, 32)
-        Me.dtpWeeklyStartDate.MaxDate = New Date(2020, 12, 12, 0, 0, 0, 0)
         Me.dtpWeeklyStartDate.MinDate = New Date(2008, 1, 1, 0, 0, 0, 0)
         Me.dtpWeeklyStartDate.Name = "dtpWeeklyStartDate"
         Me.dtpWeeklyStartDate.Size = New System.Drawing.Size(200, 21)
@@ -873,7 +866,6 @@ Partial Class frmSetSchedule
         Me.dtpWeeklyStartTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpWeeklyStartTime.InputControlStyle = ComponentFactory.Krypton.Toolkit.InputControlStyle.Ribbon
         Me.dtpWeeklyStartTime.Location = New System.Drawing.Point(75, 61)
-        Me.dtpWeeklyStartTime.MaxDate = New Date(2020, 12, 12, 0, 0, 0, 0)
         Me.dtpWeeklyStartTime.MinDate = New Date(2008, 1, 1, 0, 0, 0, 0)
         Me.dtpWeeklyStartTime.Name = "dtpWeeklyStartTime"
         Me.dtpWeeklyStartTime.ShowUpDown = True

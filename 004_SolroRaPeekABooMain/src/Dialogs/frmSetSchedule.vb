@@ -1,4 +1,5 @@
 Imports System.ComponentModel
+Imports ComponentFactory.Krypton.Toolkit
 Imports SolroRa.PeekABoo.Data
 
 Namespace Dialogs
@@ -8,28 +9,6 @@ Partial Public Class frmSetSchedule
 
     'Required by the Windows Form Designer
     Private _components As IContainer
-
-    Friend WithEvents kgpInterval As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents lblIntervalOptions As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents kgpDaily As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents lblDailyOptions As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents kgpMonthly As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents lblMonthlyOptions As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents kgpWeekly As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents lblWeeklyOptions As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents kgpOneTime As ComponentFactory.Krypton.Toolkit.KryptonGroup
-    Friend WithEvents lblOneTimeOptions As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents btnUseDefault As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents sttMain As SolroRa.ControlsV.SuperToolTip
-    Friend WithEvents txtMonthyDayNo As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents txtWeeklyWeeks As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents txtDailyMinutes As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents txtDailyDays As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents txtDailyHours As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
-    Friend WithEvents btnCurrentTime As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents btnOneTimeCurrent As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents btnDailyCurrent As ComponentFactory.Krypton.Toolkit.KryptonButton
-    Friend WithEvents btnWeeklyCurrent As ComponentFactory.Krypton.Toolkit.KryptonButton
 
     ''' <summary>
     ''' Both flags start False; nothing in this file sets them.
@@ -57,6 +36,161 @@ Partial Public Class frmSetSchedule
         ' This call is required by the designer.
         InitializeComponent()
 
+    End Sub
+
+    ''' <summary>
+    ''' The schedule the dialog shows and, after OK, gives back. "Use default" gives back Nothing.
+    ''' Only OK writes to it, so Cancel leaves it as it was.
+    ''' </summary>
+    Friend Property Schedule() As ScheduleItem
+        Get
+            Return _scheduleItem
+        End Get
+        Set(ByVal value As ScheduleItem)
+            _scheduleItem = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' False hides the minute and hour intervals, which only the page checks use.
+    ''' </summary>
+    Friend Property ShowWebFields() As Boolean = True
+
+    Friend Sub PerformLoad(ByVal showWebFields As Boolean)
+        Me.ShowWebFields = showWebFields
+        LoadSchedule()
+    End Sub
+
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        LoadSchedule()
+    End Sub
+
+    Private Function WeekDayBoxes() As KryptonCheckBox()
+        Return {chkWeeklySunday, chkWeeklyMonday, chkWeeklyTuesday, chkWeeklyWednesday, chkWeeklyThursday, chkWeeklyFriday, chkWeeklySaturday}
+    End Function
+
+    Private Function MonthBoxes() As KryptonCheckBox()
+        Return {chkMonthlyJan, chkMonthlyFeb, chkMonthlyMar, chkMonthlyApr, chkMonthlyMay, chkMonthlyJun, chkMonthlyJul, chkMonthlyAug, chkMonthlySep, chkMonthlyOct, chkMonthlyNov, chkMonthlyDec}
+    End Function
+
+    ''' <summary>
+    ''' Each box's Tag is its day (0 Sunday) or month (0 January); the schedule keeps the upper case
+    ''' English name ("MONDAY", "JAN").
+    ''' </summary>
+    Private Shared Function BoxKey(ByVal box As Control, ByVal isMonth As Boolean) As String
+        Dim n As Integer = CInt(box.Tag)
+        Return If(isMonth, Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetAbbreviatedMonthName(n + 1), CType(n, DayOfWeek).ToString()).ToUpper()
+    End Function
+
+    Private Sub LoadSchedule()
+        If _scheduleItem Is Nothing Then _scheduleItem = New ScheduleItem()
+        Dim s As ScheduleItem = _scheduleItem
+        For Each c As Control In New Control() {optDailyMinute, nudDailyEveryNminutes, lblDailyMinutes, optDailyHour, nudDailyEveryNdays, lblHoursH}
+            c.Visible = ShowWebFields
+        Next
+        For Each dtp As KryptonDateTimePicker In New KryptonDateTimePicker() {dtpDailyStartDate, dtpDailyStartTime, dtpWeeklyStartDate, dtpWeeklyStartTime, dtpMonthlyStartDate, dtpMonthlyStartTime, dtpOneTimeStartDate, dtpOneTimeStartTime}
+            dtp.Value = s.ScheduleDateStart
+        Next
+        ' The daily numbers are matched by the row they sit on: minutes, hours (nudDailyEveryNdays)
+        ' and days (nudDailyEveryNhours).
+        optDailyMinute.Checked = s.ScheduleDailyOption = 0
+        optDailyHour.Checked = s.ScheduleDailyOption = 1
+        optDailyDay.Checked = s.ScheduleDailyOption = 2
+        optDailyWeek.Checked = s.ScheduleDailyOption = 3
+        optDailyDays.Checked = s.ScheduleDailyOption = 4
+        nudDailyEveryNminutes.Value = s.ScheduleDailyMinutes
+        nudDailyEveryNdays.Value = s.ScheduleDailyHours
+        nudDailyEveryNhours.Value = s.ScheduleDailyDays
+        For Each box As KryptonCheckBox In WeekDayBoxes()
+            box.Checked = s.ScheduleWeeklyDays.Contains(BoxKey(box, False))
+        Next
+        nudWeeklyEveryNWeeks.Value = s.ScheduleWeeklyWeeks
+        optMonthlyDay.Checked = s.ScheduleMonthlyOption = 0
+        optMonthlyThe.Checked = s.ScheduleMonthlyOption = 1
+        If s.ScheduleMonthlyDayNo > 0 Then nudMonthlyEveryNdays.Value = s.ScheduleMonthlyDayNo
+        If IsNumeric(s.ScheduleMonthlyPosition) Then cmbMonthly.SelectedIndex = CInt(s.ScheduleMonthlyPosition)
+        ' The day list starts on Monday, so Monday (1) is item 0 and Sunday (0) item 6.
+        If Not String.IsNullOrEmpty(s.ScheduleMonthlyDay) Then cmbMonthlyDay.SelectedIndex = (CInt([Enum].Parse(GetType(DayOfWeek), s.ScheduleMonthlyDay, True)) + 6) Mod 7
+        For Each box As KryptonCheckBox In MonthBoxes()
+            box.Checked = s.ScheduleMonthlyMonths.Contains(BoxKey(box, True))
+        Next
+        optIntervalScheduleDaily.Checked = s.ScheduleOption = 0
+        optIntervalScheduleWeekly.Checked = s.ScheduleOption = 1
+        optIntervalScheduleMonthly.Checked = s.ScheduleOption = 2
+        optIntervalScheduleOneTime.Checked = s.ScheduleOption = 3
+        ShowIntervalGroup()
+    End Sub
+
+    ''' <summary>
+    ''' The chosen interval's group is moved into view and the others off the form.
+    ''' </summary>
+    Private Sub ShowIntervalGroup() Handles optIntervalScheduleDaily.CheckedChanged, optIntervalScheduleWeekly.CheckedChanged, optIntervalScheduleMonthly.CheckedChanged, optIntervalScheduleOneTime.CheckedChanged
+        grpDaily.Left = If(optIntervalScheduleDaily.Checked, 145, -1000)
+        grpWeekly.Left = If(optIntervalScheduleWeekly.Checked, 145, -1000)
+        grpMonthly.Left = If(optIntervalScheduleMonthly.Checked, 145, -1000)
+        grpOneTime.Left = If(optIntervalScheduleOneTime.Checked, 145, -1000)
+    End Sub
+
+    Private Sub SaveSchedule()
+        Dim s As ScheduleItem = _scheduleItem
+        Dim startDate, startTime As KryptonDateTimePicker
+        If optIntervalScheduleWeekly.Checked Then
+            s.ScheduleOption = 1
+            startDate = dtpWeeklyStartDate : startTime = dtpWeeklyStartTime
+            s.ScheduleWeeklyDays = New Collection
+            For Each box As KryptonCheckBox In WeekDayBoxes()
+                If box.Checked Then s.ScheduleWeeklyDays.Add(BoxKey(box, False), BoxKey(box, False))
+            Next
+            s.ScheduleWeeklyWeeks = CInt(nudWeeklyEveryNWeeks.Value)
+        ElseIf optIntervalScheduleMonthly.Checked Then
+            s.ScheduleOption = 2
+            startDate = dtpMonthlyStartDate : startTime = dtpMonthlyStartTime
+            s.ScheduleMonthlyOption = If(optMonthlyThe.Checked, 1, 0)
+            s.ScheduleMonthlyDayNo = CInt(nudMonthlyEveryNdays.Value)
+            s.ScheduleMonthlyPosition = cmbMonthly.SelectedIndex.ToString()
+            If cmbMonthlyDay.SelectedIndex >= 0 Then s.ScheduleMonthlyDay = CType((cmbMonthlyDay.SelectedIndex + 1) Mod 7, DayOfWeek).ToString().ToLower()
+            s.ScheduleMonthlyMonths = New Collection
+            For Each box As KryptonCheckBox In MonthBoxes()
+                If box.Checked Then s.ScheduleMonthlyMonths.Add(BoxKey(box, True), BoxKey(box, True))
+            Next
+        ElseIf optIntervalScheduleOneTime.Checked Then
+            s.ScheduleOption = 3
+            startDate = dtpOneTimeStartDate : startTime = dtpOneTimeStartTime
+        Else
+            s.ScheduleOption = 0
+            startDate = dtpDailyStartDate : startTime = dtpDailyStartTime
+            s.ScheduleDailyOption = If(optDailyMinute.Checked, 0, If(optDailyHour.Checked, 1, If(optDailyDay.Checked, 2, If(optDailyWeek.Checked, 3, 4))))
+            s.ScheduleDailyMinutes = CInt(nudDailyEveryNminutes.Value)
+            s.ScheduleDailyHours = CInt(nudDailyEveryNdays.Value)
+            s.ScheduleDailyDays = CInt(nudDailyEveryNhours.Value)
+        End If
+        s.ScheduleDateStart = startDate.Value.Date.Add(startTime.Value.TimeOfDay)
+    End Sub
+
+    ''' <summary>
+    ''' btnCancel is the dialog's accept button (on the left, labelled OK); btnOK carries the Cancel
+    ''' result and closes without saving.
+    ''' </summary>
+    Private Sub OnOkClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
+        SaveSchedule()
+        Me.DialogResult = DialogResult.OK
+    End Sub
+
+    ''' <summary>
+    ''' The item keeps to the default schedule: the dialog gives back Nothing.
+    ''' </summary>
+    Private Sub OnUseDefaultClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnAdd.Click
+        _scheduleItem = Nothing
+        Me.DialogResult = DialogResult.OK
+    End Sub
+
+    ''' <summary>
+    ''' Sets the start date and time of the button's group to now.
+    ''' </summary>
+    Private Sub OnCurrentTimeClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnDiDeleteAll.Click, btnWeDeleteAll.Click, btnMoDeleteAllDay.Click, btnOneTimeDeleteAll.Click
+        For Each dtp As KryptonDateTimePicker In DirectCast(sender, Control).Parent.Controls.OfType(Of KryptonDateTimePicker)()
+            dtp.Value = Now
+        Next
     End Sub
 
     ''' <summary>
