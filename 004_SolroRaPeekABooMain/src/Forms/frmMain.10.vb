@@ -10,17 +10,6 @@ Partial Public Class frmMain
 
 #Region " Declarations "
 
-	Friend Declare Auto Function FindWindow Lib "user32.dll" Alias "FindWindow" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-
-	Friend Declare Function SetFocus Lib "user32" Alias "SetFocus" (ByVal hWnd As IntPtr) As IntPtr
-	<DllImport("user32.dll")>
-	Friend Shared Function SetForegroundWindow(ByVal hWnd As IntPtr) As Boolean
-	End Function
-	Private Declare Auto Function SetWindowPos Lib "user32.dll" Alias "SetWindowPos" (ByVal hwnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Boolean
-	Private Declare Auto Function DocumentProperties Lib "winspool.drv" Alias "DocumentProperties" (ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, <MarshalAs(UnmanagedType.VBByRefStr)> ByVal pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
-
-	Private Declare Auto Function GlobalFree Lib "kernel32.dll" Alias "GlobalFree" (ByVal hMem As IntPtr) As IntPtr
-
 #End Region
 
 #Region " Cut, Copy, Paste, and Delete events "
@@ -73,8 +62,8 @@ Partial Public Class frmMain
 		' Both watchers are switched off so the file copies, moves and deletes below do not raise
 		' watcher events while the move runs. They are switched back on at the bottom of the
 		' method.
-		GetFileWatcher.EnableRaisingEvents = False
-		FolderWatcher2.EnableRaisingEvents = False
+		_imageFilesWatcher.EnableRaisingEvents = False
+		_mhmlFilesWatcher.EnableRaisingEvents = False
 
 		If dragged.StartsWith(ResourceStrings.DecodeString(118735197)) Then
 			Try
@@ -104,8 +93,8 @@ Partial Public Class frmMain
 							' On a merge the dragged node's children move under the existing
 							' folder's node, and then the dragged node and row are removed.
 							If temp_int = -1 Then
-								Dim dragged_node As Node = GetEntryTree.GetNodeByKey(dragged)
-								Dim newParent As Node = GetEntryTree.GetNodeByKey(to_folder.Key)
+								Dim dragged_node As Node = _bookmarksTreeView.GetNodeByKey(dragged)
+								Dim newParent As Node = _bookmarksTreeView.GetNodeByKey(to_folder.Key)
 
 								' This runs backwards because MoveTo takes each node out of
 								' dragged_node.Nodes, which would shift the indexes of a forward
@@ -115,7 +104,7 @@ Partial Public Class frmMain
 									nodex.MoveTo(newParent)
 								Next
 
-								GetEntryTree.Nodes.Remove(dragged_node)
+								_bookmarksTreeView.Nodes.Remove(dragged_node)
 
 								Application.DoEvents()
 
@@ -134,14 +123,14 @@ Partial Public Class frmMain
 					' Only the first checked view button is refreshed, and it is shown at the
 					' folder the items ended in.
 					Select Case True
-						Case GetToolStripButtonPrimary.Checked
+						Case _viewByFolderButton.Checked
 							ShowFolderPrimary(to_folder.Key, True)
-						Case GetToolStripButtonSecondary.Checked
-							ShowFolderSecondary(to_folder.Key)
-						Case GetToolStripButtonTertiary.Checked
-							ShowFolderTertiary(to_folder.Key)
-						Case GetToolStripButtonFourth.Checked
-							ShowFolderFourth(to_folder.Key)
+						Case _viewByAtoZButton.Checked
+							ShowFolderPrimary(to_folder.Key)
+						Case _viewByWebSiteButton.Checked
+							ShowFolderPrimary(to_folder.Key)
+						Case _viewByTagsButton.Checked
+							ShowFolderPrimary(to_folder.Key)
 					End Select
 
 				Else
@@ -259,7 +248,7 @@ Partial Public Class frmMain
 
 					CollapseAllFolders()
 
-					Dim tree_node As Node = GetEntryTree.GetNodeByKey(dragged)
+					Dim tree_node As Node = _bookmarksTreeView.GetNodeByKey(dragged)
 					If Not tree_node Is Nothing Then
 						tree_node.Remove()
 
@@ -331,13 +320,13 @@ Partial Public Class frmMain
 
 					' The loop runs backwards because RemoveAt shifts the rows after it. Only the
 					' first row whose Tag equals the dragged key is removed.
-					For i As Integer = GetDataGridView2.Rows.Count - 1 To 0 Step -1
-						Dim row As DataGridViewRow = GetDataGridView2.Rows(i)
+					For i As Integer = _linksDataGridView.Rows.Count - 1 To 0 Step -1
+						Dim row As DataGridViewRow = _linksDataGridView.Rows(i)
 
 						If Not row.Tag Is Nothing Then
 							Dim dgv_fullname As String = MessageBoxHelper.ToText(row.Tag)
 							If dgv_fullname = dragged Then
-								GetDataGridView2.Rows.RemoveAt(i)
+								_linksDataGridView.Rows.RemoveAt(i)
 								Exit For
 							End If
 						End If
@@ -358,10 +347,10 @@ Partial Public Class frmMain
 			Catch ex As Exception
 			End Try
 		End If
-		GetDataGridView2.Tag = String.Empty
-		GetThumbnailPanel.Tag = String.Empty
-		GetFileWatcher.EnableRaisingEvents = True
-		FolderWatcher2.EnableRaisingEvents = True
+		_linksDataGridView.Tag = String.Empty
+		_thumbnailFlowPanel.Tag = String.Empty
+		_imageFilesWatcher.EnableRaisingEvents = True
+		_mhmlFilesWatcher.EnableRaisingEvents = True
 	End Sub
 
 	''' <summary>
@@ -376,46 +365,46 @@ Partial Public Class frmMain
 				' When show_details is true the saved page and preview are shown in the details
 				' pane. Otherwise the bookmark is opened.
 				If show_details Then
-					tmrDetails.Stop()
-					tmr_set_selected_row.Start()
+					_toolTipTimer.Stop()
+					_scheduleUpdateTimer.Start()
 
-					tmrBrowserNavigate.Stop()
-					tmrDocumentText.Start()
+					_browserStopTimer.Stop()
+					_browserStopTimer.Start()
 
 					ShowDetails(True, True)
 					ShowDetails(True, False)
-					_peekABooSearchForFilesToolStripMenuItem.Checked = False
+					_favoritePageChangesMenuItem.Checked = False
 
 					ToggleFolderPanelDock()
 
-					GetToolStripButtonEight.Visible = False
-					_last_scan_search_alexa.Visible = False
-					GetToolStripSeparatorFour.Visible = False
-					GetToolStripSeparatorThree.Visible = False
-					GetToolStripButtonEleven.Visible = False
-					GetToolStripButtonTen.Visible = False
+					_currentWebBackButton.Visible = False
+					_currentWebForwardButton.Visible = False
+					_webSeparator6.Visible = False
+					_webSeparator5.Visible = False
+					_currentWebBookmarkNextButton.Visible = False
+					_currentWebBookmarkPreviousButton.Visible = False
 
-					GetSplitContainer.Panel2Collapsed = False
+					_browserMainSplitContainer.Panel2Collapsed = False
 
 					' The splitter is set to three quarters of the height, so an 800 pixel
 					' container puts it at 600. The second splitter below is set to half the
 					' width.
-					GetSplitContainer.SplitterDistance = GetSplitContainer.Height * 0.75
+					_browserMainSplitContainer.SplitterDistance = _browserMainSplitContainer.Height * 0.75
 
-					GetSplitContainer2.Panel2Collapsed = False
-					GetSplitContainer2.SplitterDistance = GetSplitContainer2.Width * 0.5
+					_webBrowserSplitContainer.Panel2Collapsed = False
+					_webBrowserSplitContainer.SplitterDistance = _webBrowserSplitContainer.Width * 0.5
 
-					ElementHost5.HeaderVisiblePrimary = False
+					_bookmarkContentsGroup.HeaderVisiblePrimary = False
 
-					If GetRibbonButton34.Checked Then GetRibbonButton34.PerformClick()
+					If _viewDetailsPanelButton.Checked Then _viewDetailsPanelButton.PerformClick()
 
-					GetPanelThree.Visible = True
+					_browserPanel.Visible = True
 
-					GetPanelTwo.Visible = False
-					GetPanelFour.Visible = False
-					GetPanelOne.Visible = False
+					_gridListPanel.Visible = False
+					_thumbnailViewerPanel.Visible = False
+					_previewPanel.Visible = False
 
-					GetPanelFive.Refresh()
+					_mainRightPanel.Refresh()
 
 					If Not Me.Visible Then
 						ShowFromTray()
@@ -429,22 +418,22 @@ Partial Public Class frmMain
 
 					' The Tag holds the key of the page already loaded, which stops the same
 					' archive from being loaded again.
-					If Not MessageBoxHelper.ToText(GetWebBrowser2.Tag) = bookmark.Key AndAlso _
+					If Not MessageBoxHelper.ToText(_currentWebBrowser.Tag) = bookmark.Key AndAlso _
 					   IO.File.Exists(bookmark.MHTLMFilename(False)) Then
-						GetWebBrowser2.Navigate(bookmark.MHTLMFilename(False))
-						GetWebBrowser2.Tag = bookmark.Key
+						_currentWebBrowser.Navigate(bookmark.MHTLMFilename(False))
+						_currentWebBrowser.Tag = bookmark.Key
 
-						RefreshTimer.Start()
+						_browserStopTimer.Start()
 					Else
-						GetWebBrowser2.DocumentText = String.Empty
-						GetWebBrowser2.Document.Write(LocalizedResources.GetText659())
+						_currentWebBrowser.DocumentText = String.Empty
+						_currentWebBrowser.Document.Write(LocalizedResources.GetText659())
 					End If
 
 					If IO.File.Exists(bookmark.MHTLMFilename(True)) AndAlso IO.File.Exists(bookmark.MHTLMFilename(True)) Then
-						GetWebBrowser.Navigate(bookmark.MHTLMFilename(True))
+						_previousWebBrowser.Navigate(bookmark.MHTLMFilename(True))
 					Else
-						GetWebBrowser.DocumentText = String.Empty
-						GetWebBrowser.Document.Write(LocalizedResources.GetText638())
+						_previousWebBrowser.DocumentText = String.Empty
+						_previousWebBrowser.Document.Write(LocalizedResources.GetText638())
 					End If
 
 
@@ -471,8 +460,8 @@ Partial Public Class frmMain
 			' counter is declared inside the loop, so the tab limit applies to each folder or
 			' bookmark id on its own.
 			Dim counter As Integer
-			tmr_set_selected_row.Start()
-			tmDownload.Start()
+			_scheduleUpdateTimer.Start()
+			_scheduleUpdateTimer.Start()
 
 			Dim folder As Data.Bookmarks.peek_foldersRow = Nothing
 
@@ -507,7 +496,7 @@ Partial Public Class frmMain
 						If .is_updated Then
 							.is_updated = False
 
-							Dim nodeT As Node = GetEntryTree.GetNodeByKey(.Key)
+							Dim nodeT As Node = _bookmarksTreeView.GetNodeByKey(.Key)
 
 							If Not nodeT Is Nothing Then
 								If nodeT.NodeStyle Is Nothing Then
@@ -538,12 +527,12 @@ Partial Public Class frmMain
 
 					' Rows are matched by bookmark name in lower case, and every matching row is
 					' updated.
-					For Each row As DataGridViewRow In (From rw As DataGridViewRow In GetDataGridView2.Rows Select rw)
-						If CallByName(row.Cells(FirstTextColumn.Name).Value, ResourceStrings.DecodeString(118717763), CallType.Get) = bookmark.bookmark_name.ToLower Then
+					For Each row As DataGridViewRow In (From rw As DataGridViewRow In _linksDataGridView.Rows Select rw)
+						If CallByName(row.Cells(_pageNameColumn.Name).Value, ResourceStrings.DecodeString(118717763), CallType.Get) = bookmark.bookmark_name.ToLower Then
 							row.DefaultCellStyle.ForeColor = TextColor
 							row.DefaultCellStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Regular)
-							row.Cells(FifthTextColumn.Name).Value = bookmark.date_last_visited
-							row.Cells(FourthTextColumn.Name).Value = bookmark.count_visited
+							row.Cells(_pageLastVisitedColumn.Name).Value = bookmark.date_last_visited
+							row.Cells(_pageVisitedCountColumn.Name).Value = bookmark.count_visited
 						End If
 					Next
 
@@ -586,6 +575,53 @@ Partial Public Class frmMain
 				Next
 			End If
 		Next
+	End Sub
+
+	''' <summary>
+	''' Moves the files of a folder to its new place, merging into a folder already there.
+	''' </summary>
+	Private Sub PasteFile(ByVal source As String, ByVal destination As String)
+		If IO.Directory.Exists(source) AndAlso Not String.Equals(IO.Path.GetFullPath(source).TrimEnd("\"c, "/"c), IO.Path.GetFullPath(destination).TrimEnd("\"c, "/"c), StringComparison.OrdinalIgnoreCase) Then
+			My.Computer.FileSystem.MoveDirectory(source, destination, True)
+		End If
+	End Sub
+
+	''' <summary>
+	''' Saves the bookmark's page image when it has none yet and shows it in its thumbnail.
+	''' </summary>
+	Private Sub CreateThumbnail(ByVal key As String)
+		Dim bookmark As Data.Bookmarks.peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
+		If bookmark Is Nothing Then Exit Sub
+		Try
+			If Not IO.File.Exists(bookmark.HTMLImagePage(False)) Then
+				Using image As Image = bookmark.GetHTMLImage(512, 384, Nothing, True)
+					If image IsNot Nothing Then image.Save(bookmark.HTMLImagePage(False), Drawing.Imaging.ImageFormat.Jpeg)
+				End Using
+			End If
+		Catch ex As Exception
+			MessageBoxHelper.LogEntry(ex)
+		End Try
+		UpdateThumbViewer(key)
+	End Sub
+
+	''' <summary>
+	''' Shows or hides a details window: the bookmark's (primary) or the folder's.
+	''' </summary>
+	Private Sub ShowDetails(ByVal visible As Boolean, ByVal primary As Boolean)
+		SetDockedWindowVisible(If(primary, "Favorites", "Categories"), visible)
+	End Sub
+
+	''' <summary>
+	''' Opens a page in the default browser, or a file with the program it belongs to.
+	''' </summary>
+	Private Sub OpenDocument(ByVal target As String, ByVal isWebPage As Boolean)
+		If String.IsNullOrEmpty(target) Then Exit Sub
+		If isWebPage AndAlso Not target.Contains(":") Then target = "http://" & target
+		Try
+			Process.Start(target)
+		Catch ex As Exception
+			MessageBoxHelper.ShowMessage(String.Format("{0}{1}{2}", target, Environment.NewLine, ex.Message), LocalizedResources.GetText343(), True)
+		End Try
 	End Sub
 
 #End Region

@@ -30,34 +30,13 @@ Namespace Forms
 
 #Region "Signatures imported from user32.DLL"
 
-        Friend Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-        Friend Declare Function SetFocus Lib "user32" Alias "SetFocus" (ByVal hwnd As IntPtr) As IntPtr
-
-        Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr,
-            ByVal x As Integer,
-            ByVal y As Integer,
-            ByVal cx As Integer,
-            ByVal cy As Integer,
-            ByVal wFlags As Integer) As Boolean
-
 #End Region
 
 #Region "Signatures imported from winspool.drv (Print Spooler API)"
 
-        Private Declare Auto Function DocumentProperties Lib "winspool.drv" (
-                                                       ByVal hwnd As IntPtr,
-                                                       ByVal hPrinter As IntPtr,
-                                                       ByRef pDeviceName As String,
-                                                       ByVal pDevModeOutput As IntPtr,
-                                                       ByVal pDevModeInput As IntPtr,
-                                                       ByVal fMode As Int32) As Int32
-
 #End Region
 
 #Region "Kernel32.DLL"
-        Private Declare Auto Function GlobalFree Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
-        Private Declare Auto Function GlobalUnlock Lib "kernel32.dll" (ByVal hMem As IntPtr) As Int32
-
 #End Region
 
 #End Region
@@ -73,14 +52,14 @@ Namespace Forms
         ''' <param name="sender">The text of the selected zoom button.</param>
         Private Sub SetImageZoom(ByVal sender As String)
 
-            Dim pnl = GetPanelOne
+            Dim pnl = _previewPanel
             Dim image_height, image_width As Integer
             Dim p As New Point(0, 0)
 
             pnl.AutoScrollPosition = p
-            GetPanelOne.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
+            _previewPanel.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
 
-            With PreviewPictureBox
+            With _previewPictureBox
                 .SizeMode = PictureBoxSizeMode.AutoSize
                 .Location = New Point(0, 0)
                 image_width = .Width
@@ -89,35 +68,35 @@ Namespace Forms
 
             Select Case sender
 
-                Case btnScaleToFit_Height.Text
+                Case _previewDefaultButton.Text
 
-                    With PreviewPictureBox
-                        .Width = GetPanelOne.Height
-                        .Height = GetPanelOne.Height
+                    With _previewPictureBox
+                        .Width = _previewPanel.Height
+                        .Height = _previewPanel.Height
 
                     End With
 
-                Case ClearButtonGroup.Text
+                Case _previewHeightButton.Text
 
-                    With PreviewPictureBox
+                    With _previewPictureBox
                         .SizeMode = PictureBoxSizeMode.StretchImage
 
                         If (image_height > 0) AndAlso (image_width > 0) Then
-                            .Width = CInt((GetPanelOne.Height / image_height) * image_width)
+                            .Width = CInt((_previewPanel.Height / image_height) * image_width)
                         End If
-                        .Height = GetPanelOne.Height
+                        .Height = _previewPanel.Height
 
                     End With
 
-                Case btbScaleToFit.Text
+                Case _previewWidthButton.Text
 
-                    With PreviewPictureBox
+                    With _previewPictureBox
                         .SizeMode = PictureBoxSizeMode.StretchImage
 
-                        .Width = GetPanelOne.Width - 20
+                        .Width = _previewPanel.Width - 20
 
                         If image_width > 0 Then
-                            .Height = CInt((GetPanelOne.Width / image_width) * image_height)
+                            .Height = CInt((_previewPanel.Width / image_width) * image_height)
                         End If
 
 
@@ -144,7 +123,7 @@ Namespace Forms
                     If Me.Visible = True Then
                         .StartPosition = FormStartPosition.CenterParent
                     Else
-                        thrSplashScreen.Start()
+                        _popupMenuFadeOutTimer.Start()
                         .TopLevel = True
                         .StartPosition = FormStartPosition.CenterScreen
                     End If
@@ -166,7 +145,7 @@ Namespace Forms
                     If Me.Visible = True Then
                         .StartPosition = FormStartPosition.CenterParent
                     Else
-                        thrSplashScreen.Start()
+                        _popupMenuFadeOutTimer.Start()
                         .TopLevel = True
                         .StartPosition = FormStartPosition.CenterScreen
                     End If
@@ -231,7 +210,7 @@ Namespace Forms
                     IsParentFolder = True
                 End If
 
-                Dim tvnode = GetEntryTree.GetNodeByKey(eachKey)
+                Dim tvnode = _bookmarksTreeView.GetNodeByKey(eachKey)
 
                 ' Top-level tree nodes count as parent folders and are skipped even with a valid
                 ' key.
@@ -267,13 +246,13 @@ Namespace Forms
                             ' Rename; the thumbnail is loaded again further down.
                             _isClosing = True
 
-                            If PreviewPictureBox.Image IsNot Nothing Then
-                                PreviewPictureBox.Image.Dispose()
-                                PreviewPictureBox.Image = Nothing
+                            If _previewPictureBox.Image IsNot Nothing Then
+                                _previewPictureBox.Image.Dispose()
+                                _previewPictureBox.Image = Nothing
                             End If
 
                             'Dispose of the image.
-                            For Each vImage As ImageViewer In GetThumbnailPanel.Controls
+                            For Each vImage As ImageViewer In _thumbnailFlowPanel.Controls
                                 ' Only the first thumbnail whose Tag matches the key is released.
                                 If MessageBoxHelper.ToSafeString(vImage.Tag) = eachKey Then
                                     vImage.Image.Dispose()
@@ -287,7 +266,7 @@ Namespace Forms
 
                             ' The tooltip is rebuilt from the row after Rename so it shows the new
                             ' name.
-                            If tvnode IsNot Nothing Then tvnode.Tooltip = MenuToolTip(bookmark)
+                            If tvnode IsNot Nothing Then tvnode.Tooltip = MakeTooltip(bookmark)
 
                             ' Run after the images are disposed.
                             TrimWorkingSet()
@@ -312,7 +291,7 @@ Namespace Forms
                             Else
                                 folder.Rename(strnewname, True)
 
-                                If tvnode IsNot Nothing Then tvnode.Tooltip = MenuToolTip(folder)
+                                If tvnode IsNot Nothing Then tvnode.Tooltip = MakeTooltip(folder)
                             End If
 
                         End If
@@ -326,17 +305,17 @@ Namespace Forms
 
                     ' Walks every grid row, not only the selected ones, and stops at the first one
                     ' tagged with this key.
-                    Dim selectedRows = From r As DataGridViewRow In GetDataGridView2.Rows Select r
+                    Dim selectedRows = From r As DataGridViewRow In _linksDataGridView.Rows Select r
 
                     For Each SelRow In selectedRows
                         If SelRow.Tag IsNot Nothing AndAlso MessageBoxHelper.ToSafeString(SelRow.Tag) = eachKey Then
-                            SelRow.Cells(FirstTextColumn.Name).Value = strnewname
+                            SelRow.Cells(_pageNameColumn.Name).Value = strnewname
                             Exit For
                         End If
                     Next
 
                     'Give the matching thumbnail the new name
-                    For Each TVMainthumbnail As ImageViewer In GetThumbnailPanel.Controls
+                    For Each TVMainthumbnail As ImageViewer In _thumbnailFlowPanel.Controls
                         If MessageBoxHelper.ToSafeString(TVMainthumbnail.Tag) = eachKey Then
 
                             TVMainthumbnail.TitleName = strnewname
@@ -384,7 +363,7 @@ Namespace Forms
 
             ' Only Registered and Premium modes may edit schedules. Other modes are offered a web
             ' page instead.
-            If GetCommunitySelectMode() = Defaults.CommunitySelectMode.Registered OrElse GetCommunitySelectMode() = Defaults.CommunitySelectMode.Premium Then
+            If _viewSettings = Defaults.CommunitySelectMode.Registered OrElse _viewSettings = Defaults.CommunitySelectMode.Premium Then
 
                 For Each eachKey In key
                     If Not String.IsNullOrEmpty(eachKey) Then
@@ -410,10 +389,10 @@ Namespace Forms
                         ' A Nothing schedule from the dialog clears the stored one to an empty
                         ' string.
                         If schedule Is Nothing Then
-                            SupportLink.Text = LocalizedResources.GetText974()
+                            _scheduleLink.Text = LocalizedResources.GetText974()
                             bookmark.schedule = String.Empty
                         Else
-                            SupportLink.Text = LocalizedResources.GetText062()
+                            _scheduleLink.Text = LocalizedResources.GetText062()
 
                             ' MinValue means processing never started, so the start is stamped as
                             ' now.
@@ -433,7 +412,7 @@ Namespace Forms
             ElseIf KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText502(), Environment.NewLine), LocalizedResources.GetText1212(), MessageBoxButtons.YesNo, MessageBoxIcon.Information) =
                 Windows.Forms.DialogResult.Yes Then
 
-                OpenWebPage(ResourceStrings.DecodeString(118714566), False)
+                OpenDocument(ResourceStrings.DecodeString(118714566), False)
             End If
 
         End Sub
@@ -476,7 +455,7 @@ Namespace Forms
             ' Export happens only when radio button 3 is checked; otherwise the method does
             ' nothing.
             Select Case True
-                Case GetContextMenuRadioButton3.Checked
+                Case _exportOptionHtmlRadioButton.Checked
 
                     With vDialog
                         .Title = LocalizedResources.GetText405()
@@ -529,10 +508,10 @@ Namespace Forms
 
                 ' These four controls stay disabled until the load, refresh and sync below have
                 ' run.
-                GetRibbonGroupButton42.Enabled = False
-                GetRibbonGroupButton13.Enabled = False
-                GetRibbonButton21.Enabled = False
-                ListMenuItem.Enabled = False
+                _optionsToolsReindexButton.Enabled = False
+                _optionsStartButton.Enabled = False
+                _favoriteStartButton.Enabled = False
+                _favoriteUpdatePageMenuItem.Enabled = False
                 ' The child form and list are cleared before the collection is reloaded.
                 ShowChildForm(Nothing)
                 delList()
@@ -540,11 +519,11 @@ Namespace Forms
                 BookmarkDB.LoadBookmarks(True)
                 ' The folder view is rebuilt with the grouping saved in settings.
                 RefreshFolderView(CType(My.Settings.Option_Folder_View, Defaults.FolderGrouping), True)
-                Sync_Favs_Offline()
-                GetRibbonGroupButton42.Enabled = True
-                GetRibbonGroupButton13.Enabled = True
-                GetRibbonButton21.Enabled = True
-                ListMenuItem.Enabled = True
+                LoadBookmarks()
+                _optionsToolsReindexButton.Enabled = True
+                _optionsStartButton.Enabled = True
+                _favoriteStartButton.Enabled = True
+                _favoriteUpdatePageMenuItem.Enabled = True
             End If
 
         End Sub
@@ -595,13 +574,13 @@ Namespace Forms
             End Try
 
 
-            GetRibbonButton21.Enabled = False
-            GetRibbonGroupButton13.Enabled = False
-            GetRibbonGroupButton42.Enabled = False
+            _favoriteStartButton.Enabled = False
+            _optionsStartButton.Enabled = False
+            _optionsToolsReindexButton.Enabled = False
 
-            UpdateProgressBar.Value = 0
+            _updatesProgressBar.Value = 0
 
-            UpdateProgressBar.Visible = True
+            _updatesProgressBar.Visible = True
 
             ' The scan runs with _isShuttingDown set to the caller's flag.
             _isShuttingDown = useParam
@@ -609,29 +588,29 @@ Namespace Forms
             'Load only specific bookmarks.
             If k IsNot Nothing Then
                 SetProgressBarValue()
-                ScanWorker.RunWorkerAsync(k)
+                _updateAllBookmarksWorker.RunWorkerAsync(k)
             Else
                 ' Each checked browser puts its number (0, 1, 2) into the filter and each
                 ' unchecked one puts -1, so only rows of checked browsers are scanned.
                 Dim bkmrksParentFolder = CType(BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118718313),
-                        If(GetViewIeMenuItem.Checked, 0, -1),
-                        If(GetViewFirefoxMenuItem.Checked, 1, -1),
-                        If(GetViewChromeMenuItem.Checked, 2, -1))), peek_bookmarksRow())
+                        If(_viewIeMenuItem.Checked, 0, -1),
+                        If(_viewFirefoxMenuItem.Checked, 1, -1),
+                        If(_viewChromeMenuItem.Checked, 2, -1))), peek_bookmarksRow())
 
                 Dim SortedList As List(Of peek_bookmarksRow) = bkmrksParentFolder.ToList()
-                ScanWorker.RunWorkerAsync(SortedList)
+                _updateAllBookmarksWorker.RunWorkerAsync(SortedList)
             End If
 
 
             ' Button 13 was disabled above, so the popup gets update disabled. Button 14 is read
             ' before it is enabled below.
             With _menuPopup.MenuControl
-                .SetPreviewUpdateEnabled(GetRibbonGroupButton13.Enabled)
-                .SetPreviewStopEnabled(GetRibbonGroupButton14.Enabled)
+                .SetPreviewUpdateEnabled(_optionsStartButton.Enabled)
+                .SetPreviewStopEnabled(_optionsStopButton.Enabled)
             End With
 
-            GetRibbonGroupButton14.Enabled = True
-            GetRibbonButton22.Enabled = True
+            _optionsStopButton.Enabled = True
+            _favoriteStopButton.Enabled = True
 
         End Sub
 
@@ -650,15 +629,15 @@ Namespace Forms
             Dim b As New List(Of peek_bookmarksRow)
 
             ' While a browse is running, the new request is dropped, not queued.
-            If thrBrowseBookmarks.IsBusy = True Then Exit Sub
-            ListMenuItem.Enabled = False
-            GetRibbonButtonFour.Enabled = False
-            btnLoginOnline.Enabled = False
-            GetRibbonGroupButton42.Enabled = False
+            If _updateBookmarkWorker.IsBusy = True Then Exit Sub
+            _favoriteUpdatePageMenuItem.Enabled = False
+            _favoriteUpdatePageButton.Enabled = False
+            _favoriteWorkOfflineButton.Enabled = False
+            _optionsToolsReindexButton.Enabled = False
 
             SetProgressBarValue()
 
-            With LoadingMenuItem
+            With _busyLoadingCircle
                 .Visible = True
                 .LoadingCircleControl.Active = True
             End With
@@ -671,13 +650,13 @@ Namespace Forms
 
                     _bookmark = BookmarkDB.GetBookmarkByKey(eachKey)
                     ' The label shows each bookmark in turn, so it ends on the last one.
-                    Me.GetLabelTwo.Values.Text = String.Format(LocalizedResources.GetText1207(), _bookmark.bookmark_name)
+                    Me._statusHeaderLabel.Values.Text = String.Format(LocalizedResources.GetText1207(), _bookmark.bookmark_name)
 
-                    GetLabelTwo.Invalidate()
+                    _statusHeaderLabel.Invalidate()
 
                     ' The status line is only written while no scan is running.
-                    If ScanWorker.IsBusy = False Then
-                        StatusMessageLabel.Text = String.Format(LocalizedResources.GetText1207(), _bookmark.bookmark_name)
+                    If _updateAllBookmarksWorker.IsBusy = False Then
+                        _pageUpdateStatusLabel.Text = String.Format(LocalizedResources.GetText1207(), _bookmark.bookmark_name)
                     End If
 
                 ElseIf eachKey.StartsWith(ResourceStrings.DecodeString(118735197)) Then
@@ -699,7 +678,7 @@ Namespace Forms
 
                         Case Else
 
-                            _bookmarks = GetFolderBookmarks(eachKey)
+                            _bookmarks = GetAllBookmarks(eachKey)
 
                     End Select
 
@@ -718,11 +697,92 @@ Namespace Forms
 
             Next
 
-            TrayIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Update_Refresh
+            _trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Update_Refresh
 
             'Start the browsing of bookmarks
-            thrBrowseBookmarks.RunWorkerAsync(b)
+            _updateBookmarkWorker.RunWorkerAsync(b)
 
+        End Sub
+
+        ''' <summary>
+        ''' The bookmark of key, or every bookmark of the folder of key and of its subfolders.
+        ''' </summary>
+        Private Function GetAllBookmarks(ByVal key As String) As peek_bookmarksRow()
+            Dim bookmark As peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
+            If bookmark IsNot Nothing Then Return New peek_bookmarksRow() {bookmark}
+            Dim folder As peek_foldersRow = BookmarkDB.GetFolderByKey(key)
+            If folder Is Nothing Then Return New peek_bookmarksRow() {}
+            Dim bookmarks As New List(Of peek_bookmarksRow)(folder.Getpeek_bookmarksRows())
+            For Each subFolder As peek_foldersRow In BookmarkDB.GetFoldersByKey(folder.Key)
+                bookmarks.AddRange(GetAllBookmarks(subFolder.Key))
+            Next
+            Return bookmarks.ToArray()
+        End Function
+
+        ''' <summary>
+        ''' A web page listing the bookmarks of key with links, each with its page image copied
+        ''' beside the page when images are wanted. Each bookmark's key is added to itemsExported.
+        ''' </summary>
+        Private Function CreateSnapshotOfFolder(ByVal key As String, ByVal itemsExported As Collection, ByVal withImages As Boolean, ByVal imagePath As String) As String
+            Dim page As New System.Text.StringBuilder("<html><body><dl>")
+            For Each bookmark As peek_bookmarksRow In GetAllBookmarks(key)
+                page.AppendFormat("<dt><a href=""{0}"">{1}</a></dt>", Web.HttpUtility.HtmlAttributeEncode(bookmark.url), Web.HttpUtility.HtmlEncode(bookmark.bookmark_name))
+                If withImages AndAlso File.Exists(bookmark.HTMLImagePage(False)) Then
+                    Dim imageName As String = Path.GetFileName(bookmark.HTMLImagePage(False))
+                    File.Copy(bookmark.HTMLImagePage(False), Path.Combine(imagePath, imageName), True)
+                    page.AppendFormat("<dd><img src=""{0}""/></dd>", Web.HttpUtility.HtmlAttributeEncode(imageName))
+                End If
+                itemsExported.Add(bookmark.Key)
+            Next
+            Return page.Append("</dl></body></html>").ToString()
+        End Function
+
+        ''' <summary>
+        ''' Shows form inside the right-hand panel in place of the one there; Nothing just closes
+        ''' that one.
+        ''' </summary>
+        Private Sub ShowChildForm(ByVal form As Form)
+            For Each child As Form In _mainRightPanel.Controls.OfType(Of Form)().ToList()
+                child.Close()
+            Next
+            If form Is Nothing Then Exit Sub
+            form.TopLevel = False
+            form.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+            form.Dock = DockStyle.Fill
+            _mainRightPanel.Controls.Add(form)
+            form.BringToFront()
+            form.Show()
+        End Sub
+
+        ''' <summary>
+        ''' Empties the bookmark list and the thumbnails.
+        ''' </summary>
+        Private Sub delList()
+            _linksDataGridView.Rows.Clear()
+            _linksDataGridView.Tag = Nothing
+            For Each viewer As ImageViewer In _thumbnailFlowPanel.Controls.OfType(Of ImageViewer)().ToList()
+                RemoveImageViewer(MessageBoxHelper.ToSafeString(viewer.Tag))
+            Next
+            _thumbnailFlowPanel.Tag = Nothing
+        End Sub
+
+        ''' <summary>
+        ''' Starts the progress bar from zero for a new run of page updates.
+        ''' </summary>
+        Private Sub SetProgressBarValue()
+            _updatesProgressBar.Value = 0
+            _updatesProgressBar.Visible = True
+        End Sub
+
+        ''' <summary>
+        ''' Gives the renamed bookmark's entry in the recent list of the application menu its new name.
+        ''' </summary>
+        Private Sub Rename(ByVal key As String)
+            Dim bookmark As peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
+            If bookmark Is Nothing Then Exit Sub
+            For Each recent As KryptonRibbonRecentDoc In _mainRibbon.RibbonAppButton.AppButtonRecentDocs
+                If MessageBoxHelper.ToSafeString(recent.Tag) = key Then recent.Text = bookmark.MenuName(0)
+            Next
         End Sub
 
 #End Region

@@ -13,13 +13,6 @@ Namespace Forms
     Partial Public Class frmMain
         Inherits KryptonForm
 
-        Friend Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-        Friend Declare Function SetFocus Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
-        Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
-        Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
-        Private Declare Auto Function GlobalFree Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
-        Private Declare Auto Function GlobalLock Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
-
         ''' <summary>
         ''' Reads the value as whole seconds after midnight 1 January 1970, with DateTimeKind left
         ''' Unspecified. For example, 86400 gives 2 January 1970 00:00. A value past year 9999 makes
@@ -31,6 +24,13 @@ Namespace Forms
             Dim epoch As DateTime = New DateTime(1970, 1, 1)
             Return epoch.AddSeconds(CDbl(SecFrom1970))
 
+        End Function
+        ''' <summary>
+        ''' The reverse: a date as whole seconds after midnight 1 January 1970, the form
+        ''' ReadFile_DBStyle reads back. Dates before 1970 give 0.
+        ''' </summary>
+        Private Function ConvertToDateTime(ByVal value As DateTime) As ULong
+            Return CULng(Math.Max(0, Math.Floor((value - New DateTime(1970, 1, 1)).TotalSeconds)))
         End Function
         ''' <summary>
         ''' Writes the folder's bookmarks, then each subfolder as a folder line, a
@@ -363,7 +363,7 @@ Namespace Forms
 
                     ' Watcher events are off only while Add runs. If Add throws, they are not
                     ' turned back on.
-                    FolderWatcher.EnableRaisingEvents = False
+                    _shortCutsWatcher.EnableRaisingEvents = False
                     If fold.folder_type = 0 Then
                         ' ProperCase capitalises each word, so "my news" becomes "My News".
                         bookmark.Add(String.Format("javascript:Startup('+~1{0}|~2{1}')", _
@@ -372,7 +372,7 @@ Namespace Forms
                     Else
                         bookmark.Add(String.Empty)
                     End If
-                    FolderWatcher.EnableRaisingEvents = True
+                    _shortCutsWatcher.EnableRaisingEvents = True
 
                     BookmarkDB.ds.peek_bookmarks.Addpeek_bookmarksRow(bookmark)
                     SolroRa.PeekABoo.Data.DAL.BookMarkDB.UpdateBookmark(bookmark)
@@ -471,12 +471,12 @@ Namespace Forms
                     .CustomControl = p
 
                     If .Show = VDialog.VDialogResult.Yes Then
-                        SetOwnerForm(Nothing)
+                        OpeningLongForm(Nothing)
                         Dim exportstring As String
 
                         exportstring = CompareBookmarkFileToDB(FileName, p.GetPortSelection())
 
-                        NoProcess1()
+                        ClosingLongForm
                         KryptonMessageBox.Show(Me, exportstring, LocalizedResources.GetText402(), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
 
@@ -500,11 +500,11 @@ Namespace Forms
                         .CustomControl = p
 
                         If .Show = VDialog.VDialogResult.Yes Then
-                            SetOwnerForm(Me)
+                            OpeningLongForm(Me)
                             Dim exportstring As String
                             exportstring = CompareBookmarkFileToDB_DBStyle(FileName, p.GetPortSelection())
 
-                            NoProcess1()
+                            ClosingLongForm
                             KryptonMessageBox.Show(Me, exportstring, LocalizedResources.GetText496(), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
 
@@ -522,13 +522,13 @@ Namespace Forms
             If Not String.IsNullOrEmpty(bookmarkKey) Then
                 ' True opens a preview dialog; False sends the document straight to the printer.
                 If Printer Then
-                    If GetPanelTwo.Visible Then
+                    If _gridListPanel.Visible Then
                         If PreparePrintDocument(False) Then
                             With pp
                                 .ClientSize = New Size(Me.ClientSize.Width - 20, Me.ClientSize.Height - 20)
                                 .Left = Me.Left + 10
                                 .Top = Me.Top
-                                .Document = GetPrintDocument
+                                .Document = _printDocument
                                 .SetDesktopLocation(Me.Left + 10, Me.Top)
                                 .ShowDialog(Me)
                             End With
@@ -539,19 +539,19 @@ Namespace Forms
                         If bookmarkKey.StartsWith(ResourceStrings.DecodeString(118735197)) Then
                             Dim Bookmarks() As peek_bookmarksRow
 
-                            Bookmarks = DBPreviewOut(bookmarkKey)
+                            Bookmarks = GetAllBookmarks(bookmarkKey)
                             If Bookmarks IsNot Nothing Then
                                 Dim cdb As New BookmarkListPrinter(Bookmarks, Landscape)
                                 ' The first checked button decides the page. With none checked,
                                 ' the printer keeps its own starting page.
                                 Select Case True
-                                    Case GetToolStripButtonSecondary.Checked
+                                    Case _viewByAtoZButton.Checked
                                         cdb.SetCurrentPage(1)
-                                    Case GetToolStripButtonAlternate.Checked
+                                    Case _viewByFolderButton.Checked
                                         cdb.SetCurrentPage(2)
-                                    Case GetToolStripButtonTertiary.Checked
+                                    Case _viewByWebSiteButton.Checked
                                         cdb.SetCurrentPage(3)
-                                    Case GetToolStripButtonFourth.Checked
+                                    Case _viewByTagsButton.Checked
                                         cdb.SetCurrentPage(4)
                                 End Select
                                 pp.Document = cdb
@@ -580,9 +580,9 @@ Namespace Forms
                         End With
                     End If
 
-                ElseIf GetRibbonGroupButtonTwo.Checked Then
+                ElseIf _favoriteViewDetailsButton.Checked Then
                     If PreparePrintDocument(True) Then
-                        GetPrintDocument.Print()
+                        _printDocument.Print()
                     End If
 
                 ElseIf bookmarkKey.StartsWith(ResourceStrings.DecodeString(118735197)) Then
@@ -592,13 +592,13 @@ Namespace Forms
                     If folder IsNot Nothing Then
                         Dim cdb As New BookmarkListPrinter(folder.Getpeek_bookmarksRows, Landscape)
                         Select Case True
-                            Case GetToolStripButtonSecondary.Checked
+                            Case _viewByAtoZButton.Checked
                                 cdb.SetCurrentPage(1)
-                            Case GetToolStripButtonAlternate.Checked
+                            Case _viewByFolderButton.Checked
                                 cdb.SetCurrentPage(2)
-                            Case GetToolStripButtonTertiary.Checked
+                            Case _viewByWebSiteButton.Checked
                                 cdb.SetCurrentPage(3)
-                            Case GetToolStripButtonFourth.Checked
+                            Case _viewByTagsButton.Checked
                                 cdb.SetCurrentPage(4)
                         End Select
                         cdb.Print()
@@ -662,6 +662,101 @@ Namespace Forms
             ' last page ends the print job.
             If _gridPrinter.DrawDataGridView(e.Graphics) Then e.HasMorePages = True
 
+        End Sub
+
+        ''' <summary>
+        ''' Imports a bookmark file exported by a browser (the Netscape bookmark format) into the
+        ''' Internet Explorer favourites: each folder becomes a directory and each link a .url file
+        ''' in it. Links already there are skipped. With previews chosen, the pages are then read.
+        ''' </summary>
+        Private Function CompareBookmarkFileToDB(ByVal FileName As String, ByVal selection As PortSelectionPanel.PortSelection) As String
+            Dim folders As New Stack(Of String)
+            Dim pending As String = Nothing
+            Dim added, skipped As Integer
+            folders.Push(BookmarkDB.FavoritesFolder)
+            _shortCutsWatcher.EnableRaisingEvents = False
+            Try
+                For Each line As String In IO.File.ReadAllLines(FileName)
+                    Dim folder As Match = Regex.Match(line, "<H3[^>]*>(.*?)</H3>", RegexOptions.IgnoreCase)
+                    Dim link As Match = Regex.Match(line, "<A\s[^>]*HREF=""([^""]*)""[^>]*>(.*?)</A>", RegexOptions.IgnoreCase)
+                    If folder.Success Then
+                        pending = IO.Path.Combine(folders.Peek(), SafeFileName(folder.Groups(1).Value))
+                    ElseIf line.ToUpper().Contains("<DL>") AndAlso pending IsNot Nothing Then
+                        IO.Directory.CreateDirectory(pending)
+                        folders.Push(pending)
+                        pending = Nothing
+                    ElseIf line.ToUpper().Contains("</DL>") AndAlso folders.Count > 1 Then
+                        folders.Pop()
+                    ElseIf link.Success Then
+                        Dim target As String = IO.Path.Combine(folders.Peek(), SafeFileName(link.Groups(2).Value) & ".url")
+                        If IO.File.Exists(target) Then
+                            skipped += 1
+                        Else
+                            IO.File.WriteAllText(target, String.Format("[InternetShortcut]{0}URL={1}{0}", Environment.NewLine, Web.HttpUtility.HtmlDecode(link.Groups(1).Value)))
+                            added += 1
+                        End If
+                    End If
+                Next
+                BookmarkDB.LoadBookmarks(True)
+            Finally
+                _shortCutsWatcher.EnableRaisingEvents = True
+            End Try
+            If selection = PortSelectionPanel.PortSelection.PortPreviews OrElse selection = PortSelectionPanel.PortSelection.PortAll Then LoadThumbnails(False, Nothing)
+            Return String.Format(LocalizedResources.GetText094(), skipped, added)
+        End Function
+
+        Private Shared Function SafeFileName(ByVal name As String) As String
+            Return String.Join("_", Web.HttpUtility.HtmlDecode(name).Split(IO.Path.GetInvalidFileNameChars())).Trim()
+        End Function
+
+        ''' <summary>
+        ''' Imports a file written in the database style (see DBStyleFolder) and gives its summary.
+        ''' </summary>
+        Private Function CompareBookmarkFileToDB_DBStyle(ByVal FileName As String, ByVal selection As PortSelectionPanel.PortSelection) As String
+            Dim output As String = String.Empty
+            If ReadFile_DBStyle(FileName, output) AndAlso (selection = PortSelectionPanel.PortSelection.PortPreviews OrElse selection = PortSelectionPanel.PortSelection.PortAll) Then
+                LoadThumbnails(False, Nothing)
+            End If
+            Return output
+        End Function
+
+        ''' <summary>
+        ''' Readies the bookmark list for printing; with askPrinter the print dialog comes first,
+        ''' and cancelling it gives False. An empty list gives False too.
+        ''' </summary>
+        Private Function PreparePrintDocument(ByVal askPrinter As Boolean) As Boolean
+            If _linksDataGridView.Rows.Count = 0 Then Return False
+            If askPrinter Then
+                _printDialog.Document = _printDocument
+                If _printDialog.ShowDialog(Me) <> DialogResult.OK Then Return False
+            End If
+            Dim title As String = If(_bookmarksTreeView.SelectedNode Is Nothing, Me.Text, _bookmarksTreeView.SelectedNode.Text)
+            _gridPrinter = New DataGridViewPrinter(_linksDataGridView, _printDocument, True, True, title, New Font(SystemFonts.MenuFont, FontStyle.Bold), TextColor, True)
+            Return True
+        End Function
+
+        Private Function GetPrintMargins() As Printing.Margins
+            Return _printDocument.DefaultPageSettings.Margins
+        End Function
+
+        ''' <summary>
+        ''' Shows the wait window over owner, or over this form, while a long task runs.
+        ''' </summary>
+        Friend Sub OpeningLongForm(ByVal owner As Form)
+            If _isWaitVisible Then Exit Sub
+            _isWaitVisible = True
+            _waitDialog = New Dialogs.frmWait
+            _waitDialog.Show(If(owner, CType(Me, Form)))
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>
+        ''' Fades the wait window out, if it is shown.
+        ''' </summary>
+        Friend Sub ClosingLongForm()
+            If Not _isWaitVisible Then Exit Sub
+            _isWaitVisible = False
+            _waitDialog.StartFadeOut()
         End Sub
 
     End Class

@@ -10,11 +10,6 @@ Namespace Forms
     Partial Public Class frmMain
         Inherits KryptonForm
 
-        Friend Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-        Friend Declare Function SetFocus Lib "user32" (ByVal hWnd As IntPtr) As IntPtr
-        Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
-        Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hWnd As IntPtr, ByVal hPrinter As IntPtr, ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
-
 #Region "Update From External"
 
         ''' <summary>
@@ -45,13 +40,13 @@ Namespace Forms
                                         If menuItems.Length = 1 Then
                                             menuItems(0).Text = bookmarkRow.MenuName
                                         End If
-                                        Dim entryNode As Node = GetEntryTree().GetNodeByKey(bookmarkRow.Key)
+                                        Dim entryNode As Node = _bookmarksTreeView.GetNodeByKey(bookmarkRow.Key)
                                         If entryNode IsNot Nothing Then
                                             entryNode = BuildBookmarkNode(bookmarkRow, Nothing)
                                         End If
-                                        Dim rows = From row As DataGridViewRow In GetDataGridView2().Rows Select row
+                                        Dim rows = From row As DataGridViewRow In _linksDataGridView.Rows Select row
                                         For Each row As DataGridViewRow In rows
-                                            If CallByName(row.Cells(FirstTextColumn().Name).Value, _
+                                            If CallByName(row.Cells(_pageNameColumn.Name).Value, _
                                                 ResourceStrings.DecodeString(118717763), CallType.Get) = bookmarkRow.bookmark_name.ToLower Then
                                             End If
                                         Next
@@ -69,17 +64,17 @@ Namespace Forms
                                     Select Case True
                                         ' Select Case True adds the item only to the first checked
                                         ' view button, in this order.
-                                        Case GetToolStripButtonPrimary().Checked : AddToPrimaryView(bookmarkRow.Key, True)
-                                        Case GetToolStripButtonSecondary().Checked : AddToSecondaryView(bookmarkRow.Key)
-                                        Case GetToolStripButtonTertiary().Checked : AddToTertiaryView(bookmarkRow.Key)
-                                        Case GetToolStripButtonFourth().Checked : AddToFourthView(bookmarkRow.Key)
+                                        Case _viewByFolderButton.Checked : ShowFolderPrimary(bookmarkRow.Key, True)
+                                        Case _viewByAtoZButton.Checked : ShowFolderPrimary(bookmarkRow.Key)
+                                        Case _viewByWebSiteButton.Checked : ShowFolderPrimary(bookmarkRow.Key)
+                                        Case _viewByTagsButton.Checked : ShowFolderPrimary(bookmarkRow.Key)
                                     End Select
 
                                     ' When the affected folder is the one loaded in the thumbnail
                                     ' panel, both Tags are cleared and the folder is loaded again.
-                                    If GetThumbnailPanel().Tag = bookmarkRow.KeyFolder Then
-                                        GetDataGridView2().Tag = String.Empty
-                                        GetThumbnailPanel().Tag = String.Empty
+                                    If _thumbnailFlowPanel.Tag = bookmarkRow.KeyFolder Then
+                                        _linksDataGridView.Tag = String.Empty
+                                        _thumbnailFlowPanel.Tag = String.Empty
                                         LoadFolder(bookmarkRow.KeyFolder)
                                     End If
 
@@ -111,7 +106,7 @@ Namespace Forms
                             Case WatcherChangeTypes.Deleted
                                 If bookmarkRow IsNot Nothing Then
                                     RemoveMenuItem(_bookmarkMenu.Items, bookmarkRow.Key)
-                                    Dim entryNode As Node = GetEntryTree().GetNodeByKey(bookmarkRow.Key)
+                                    Dim entryNode As Node = _bookmarksTreeView.GetNodeByKey(bookmarkRow.Key)
                                     If entryNode IsNot Nothing Then
                                         entryNode.Visible = False
                                         entryNode.Remove()
@@ -119,10 +114,10 @@ Namespace Forms
                                     ' The loop runs backwards so RemoveAt does not shift rows that
                                     ' are still to be checked. Only the first matching row is
                                     ' removed.
-                                    For i As Integer = GetDataGridView2().Rows.Count - 1 To 0 Step -1
-                                        If CallByName(GetDataGridView2().Rows(i).Cells(FirstTextColumn().Name).Value, _
+                                    For i As Integer = _linksDataGridView.Rows.Count - 1 To 0 Step -1
+                                        If CallByName(_linksDataGridView.Rows(i).Cells(_pageNameColumn.Name).Value, _
                                             ResourceStrings.DecodeString(118717763), CallType.Get) = bookmarkRow.bookmark_name.ToLower Then
-                                            GetDataGridView2().Rows.RemoveAt(i)
+                                            _linksDataGridView.Rows.RemoveAt(i)
                                             Exit For
                                         End If
                                     Next
@@ -146,23 +141,23 @@ Namespace Forms
                                     BookmarkDB.UpdateDS()
                                     If folderRow IsNot Nothing Then
                                         Select Case True
-                                            Case GetToolStripButtonPrimary().Checked : AddToPrimaryView(folderRow.Key, True)
-                                            Case GetToolStripButtonSecondary().Checked : AddToSecondaryView(folderRow.Key)
-                                            Case GetToolStripButtonTertiary().Checked : AddToTertiaryView(folderRow.Key)
-                                            Case GetToolStripButtonFourth().Checked : AddToFourthView(folderRow.Key)
+                                            Case _viewByFolderButton.Checked : ShowFolderPrimary(folderRow.Key, True)
+                                            Case _viewByAtoZButton.Checked : ShowFolderPrimary(folderRow.Key)
+                                            Case _viewByWebSiteButton.Checked : ShowFolderPrimary(folderRow.Key)
+                                            Case _viewByTagsButton.Checked : ShowFolderPrimary(folderRow.Key)
                                         End Select
                                     End If
                                 End If
                             Case WatcherChangeTypes.Deleted
                                 If folderRow IsNot Nothing Then
                                     RemoveMenuItem(_bookmarkMenu.Items, folderRow.Key)
-                                    Dim folderNode As Node = GetEntryTree().GetNodeByKey(folderRow.Key)
+                                    Dim folderNode As Node = _bookmarksTreeView.GetNodeByKey(folderRow.Key)
                                     If folderNode IsNot Nothing Then
                                         ' The selection moves to the parent folder's node before
                                         ' the node is removed. If the parent is not in the tree,
                                         ' the lookup gives Nothing.
-                                        GetEntryTree().SelectedNode = _
-                                            GetEntryTree().GetNodeByKey(folderRow.KeyParent)
+                                        _bookmarksTreeView.SelectedNode = _
+                                            _bookmarksTreeView.GetNodeByKey(folderRow.KeyParent)
                                         folderNode.Visible = False
                                         folderNode.Remove()
                                     End If
@@ -175,8 +170,8 @@ Namespace Forms
                 End If
                 ' Both Tags are cleared after every handled event, even when _ignoreEvents skipped
                 ' it. They are not cleared when an exception is caught.
-                GetThumbnailPanel().Tag = String.Empty
-                GetDataGridView2().Tag = String.Empty
+                _thumbnailFlowPanel.Tag = String.Empty
+                _linksDataGridView.Tag = String.Empty
             Catch ex As Exception
                 ' Any failure is shown in a message box, and the rest of the update is skipped.
                 MessageBoxHelper.ShowMessage(String.Format("Error updating from external database source." & vbCrLf & _
@@ -207,7 +202,7 @@ Namespace Forms
                     If bookmarkRow.file_name <> info.Name Then
                         ' The node and menu items are found by the key before Rename. The node's
                         ' Key is then reset from the row afterwards.
-                        Dim entryNode As Node = GetEntryTree().GetNodeByKey(bookmarkRow.Key)
+                        Dim entryNode As Node = _bookmarksTreeView.GetNodeByKey(bookmarkRow.Key)
                         Dim menuItems() As ToolStripItem = _bookmarkMenu.Items.Find(bookmarkRow.Key, True)
                         ' The new name is cut at its last ".url". For example, "News.url" becomes
                         ' "News".
@@ -222,11 +217,11 @@ Namespace Forms
                             menuItems(0).Text = bookmarkRow.bookmark_name
                         End If
                         ' Make sure to change the name in the document listing
-                        Dim rows = From row As DataGridViewRow In GetDataGridView2().Rows Select row
+                        Dim rows = From row As DataGridViewRow In _linksDataGridView.Rows Select row
                         For Each row As DataGridViewRow In rows
                             If row.Tag IsNot Nothing Then
                                 If MessageBoxHelper.ToText(row.Tag) = bookmarkRow.Key Then
-                                    row.Cells(FirstTextColumn().Name).Value = bookmarkRow.bookmark_name
+                                    row.Cells(_pageNameColumn.Name).Value = bookmarkRow.bookmark_name
                                     Exit For
                                 End If
                             End If
@@ -234,7 +229,7 @@ Namespace Forms
 
                         ' Every control in the thumbnail panel is cast to ImageViewer, so the
                         ' panel must hold nothing else.
-                        For Each viewer As SolroRa.Controls.ThumbnailViewer.ImageViewer In GetThumbnailPanel().Controls
+                        For Each viewer As SolroRa.Controls.ThumbnailViewer.ImageViewer In _thumbnailFlowPanel.Controls
                             If MessageBoxHelper.ToText(viewer.Tag) = bookmarkRow.Key Then
                                 viewer.TitleName = bookmarkRow.bookmark_name
                                 ' A page image already on disk is loaded. Otherwise one is built
@@ -257,7 +252,7 @@ Namespace Forms
                     BookmarkDB.GetFolderByFolderName(m.OldFullPath)
                 If folderRow IsNot Nothing Then
                     If folderRow.folder_name <> m.Name Then
-                        Dim entryNode As Node = GetEntryTree().GetNodeByKey(folderRow.Key)
+                        Dim entryNode As Node = _bookmarksTreeView.GetNodeByKey(folderRow.Key)
                         Dim menuItems() As ToolStripItem = _bookmarkMenu.Items.Find(folderRow.Key, True)
                         folderRow.Rename(m.Name)
                         If entryNode IsNot Nothing Then
@@ -282,8 +277,8 @@ Namespace Forms
         ''' </summary>
         Private Sub ResetAndSearch(ByVal e As String)
             ApplySearchText(e)
-            TextBox().Tag = Nothing
-            GetSearchTextBox().Tag = Nothing
+            _notesTextBox.Tag = Nothing
+            _tagsTextBox.Tag = Nothing
             Search(e)
         End Sub
 
@@ -301,12 +296,12 @@ Namespace Forms
             ' The sender is matched against the three popups in this order. Only the matching
             ' popup's timers are touched.
             If TryCast(e, Popup) Is _menuPopup Then
-                GetMenuHideTimer().Start()
+                _popupMenuFadeOutTimer.Start()
             ElseIf TryCast(e, Popup) Is _activePopup Then
-                GetPopupShowTimer().Stop()
-                GetPopupHideTimer().Start()
+                _notifyFadeInTimer.Stop()
+                _notifyFadeOutTimer.Start()
             ElseIf TryCast(e, Popup) Is _contextPopup Then
-                GetContextHideTimer().Start()
+                _toolTipFadeOutTimer.Start()
             End If
         End Sub
 
@@ -318,19 +313,19 @@ Namespace Forms
         End Sub
 
         Private Sub OnTrayPopupOpened(ByVal e As Object, ByVal m As EventArgs)
-            GetContextHideTimer().Start()
+            _toolTipFadeOutTimer.Start()
         End Sub
 
         Private Sub RestartPopupTimers(ByVal e As Object, ByVal m As EventArgs)
             ' Each timer is tested for Nothing before use.
-            If GetContextShowTimer() IsNot Nothing Then
-                GetContextShowTimer().Stop()
+            If _toolTipFadeInTimer IsNot Nothing Then
+                _toolTipFadeInTimer.Stop()
             End If
-            If GetContextHideTimer() IsNot Nothing Then
-                GetContextHideTimer().Start()
+            If _toolTipFadeOutTimer IsNot Nothing Then
+                _toolTipFadeOutTimer.Start()
             End If
-            If GetMenuHideTimer() IsNot Nothing Then
-                GetMenuHideTimer().Start()
+            If _popupMenuFadeOutTimer IsNot Nothing Then
+                _popupMenuFadeOutTimer.Start()
             End If
         End Sub
 
@@ -341,8 +336,8 @@ Namespace Forms
             Select Case m.CloseReason
                 Case CloseReason.WindowsShutDown, _
                 CloseReason.FormOwnerClosing
-                    TrayIcon().Visible = False
-                    TrayIcon().Icon = Nothing
+                    _trayNotifyIcon.Visible = False
+                    _trayNotifyIcon.Icon = Nothing
                     Shutdown()
                 Case CloseReason.ApplicationExitCall
                     ' An error while saving settings is ignored so the exit goes ahead.
@@ -424,14 +419,14 @@ Namespace Forms
         Private Sub ApplyCheckedButtons(ByVal e As Object, ByVal m As EventArgs)
             ' SetImageZoom runs once for each unchecked button, in the order shown, with that
             ' button's Text.
-            If GetButtonSpecFirst().Checked = ButtonCheckState.Unchecked Then
-                SetImageZoom(GetButtonSpecFirst().Text)
+            If _previewDefaultButton.Checked = ButtonCheckState.Unchecked Then
+                SetImageZoom(_previewDefaultButton.Text)
             End If
-            If ClearButtonGroup().Checked = ButtonCheckState.Unchecked Then
-                SetImageZoom(ClearButtonGroup().Text)
+            If _previewHeightButton.Checked = ButtonCheckState.Unchecked Then
+                SetImageZoom(_previewHeightButton.Text)
             End If
-            If GetButtonSpecThird().Checked = ButtonCheckState.Unchecked Then
-                SetImageZoom(GetButtonSpecThird().Text)
+            If _previewWidthButton.Checked = ButtonCheckState.Unchecked Then
+                SetImageZoom(_previewWidthButton.Text)
             End If
         End Sub
 
@@ -440,18 +435,18 @@ Namespace Forms
         Private Sub ToggleBookmarkPanelDock()
             ' Checked docks the page and unchecked auto-hides it. The string is the page name
             ' passed to the docking manager.
-            If GetRibbonButton34().Checked Then
-                GetDockingManager().MakeDockedRequest("Favorites")
+            If _viewDetailsPanelButton.Checked Then
+                _dockingManager.MakeDockedRequest("Favorites")
             Else
-                GetDockingManager().MakeAutoHiddenRequest("Favorites")
+                _dockingManager.MakeAutoHiddenRequest("Favorites")
             End If
         End Sub
 
         Private Sub ToggleFolderPanelDock()
-            If GetFolderPanelButton().Checked Then
-                GetDockingManager().MakeDockedRequest("Categories")
+            If _viewTreeviewPanelButton.Checked Then
+                _dockingManager.MakeDockedRequest("Categories")
             Else
-                GetDockingManager().MakeAutoHiddenRequest("Categories")
+                _dockingManager.MakeAutoHiddenRequest("Categories")
             End If
         End Sub
 #End Region
@@ -462,7 +457,7 @@ Namespace Forms
         Private Sub OnPaletteModeChanged(ByVal e As Object, ByVal m As EventArgs)
             ' The index must follow the gallery's item order. An index outside 0 to 10 leaves the
             ' mode unchanged, but ApplyTheme still runs.
-            Select Case GetRibbonGroupGallery().SelectedIndex
+            Select Case _themeRibbonGroupGallery.SelectedIndex
                 Case 0 : ThemeManager().GlobalPaletteMode = PaletteModeManager.Office2010Blue
                 Case 1 : ThemeManager().GlobalPaletteMode = PaletteModeManager.Office2010Silver
                 Case 2 : ThemeManager().GlobalPaletteMode = PaletteModeManager.Office2010Black
@@ -477,6 +472,251 @@ Namespace Forms
             End Select
             ApplyTheme()
         End Sub
+        ''' <summary>
+        ''' The start of the main window: error logging, the program folders, the popups, the
+        ''' licence state that ValidateLicense gives for the registration kept in the registry, the
+        ''' database with the browsers' bookmarks synced in, the saved options and the chosen view,
+        ''' the online state, the file watchers and the update timer.
+        ''' </summary>
+        Private Sub InitializeMainWindow()
+            If Not _isStartupComplete Then
+                AddHandler Application.ThreadException, AddressOf OnThreadException
+                AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf OnUnhandledException
+            End If
+            EnsureAppDataFolders()
+            _pendingItems = New Collection
+            _pendingPaths = New List(Of String)
+            _bookmarkMenu = New ContextMenuStrip
+            _bookmarkTooltip = New SolroRa.ControlsV.TooltipPopup
+            _contextPopup = New Popup(_bookmarkTooltip)
+            _mainPanel2 = New BookmarkPopup
+            _activePopup = New Popup(_mainPanel2)
+            _menuPopup = New frmMenuPopup
+
+            ' The registration code and name that ShowRegistrationDialog keeps; a fresh machine has
+            ' none, which ValidateLicense answers with the trial.
+            Dim name As String = String.Empty
+            Dim regKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey(ResourceStrings.DecodeString(118715002))
+            If regKey IsNot Nothing Then
+                _accountFilter = CStr(regKey.GetValue(ResourceStrings.DecodeString(118715278)))
+                name = CStr(regKey.GetValue(ResourceStrings.DecodeString(118715346)))
+                regKey.Close()
+            End If
+            _viewSettings = ValidateLicense(_accountFilter, name)
+            _communityProxy = New WSCommunityProxy(_accountFilter)
+            AddHandler _communityProxy.AccountSummaryListCompleted, AddressOf OnAccountSummaryListCompleted
+
+            BookmarkDB.LoadBookmarks(True)
+            SetRibbonImages()
+            OptionsUpdate(Me, EventArgs.Empty)
+            _lastFolderView = SettingsAccessor.GetSettings().Option_Folder_View
+            RefreshFolderView(CType(_lastFolderView, Defaults.FolderGrouping), True)
+            SetOnlineState(Not _isLocked)
+            UpdateBookmarkCounts()
+            UpdateStatusBar()
+
+            ' The favourites folder is watched for .url files and folders, the program's folder for
+            ' page images and archives; events arrive on this form's thread.
+            Directory.CreateDirectory(BookmarkDB.FavoritesFolder)
+            For Each watcher As FileSystemWatcher In New FileSystemWatcher() {_shortCutsWatcher, _imageFilesWatcher, _mhmlFilesWatcher}
+                watcher.Path = If(watcher Is _shortCutsWatcher, BookmarkDB.FavoritesFolder, _appDataFolder)
+                watcher.IncludeSubdirectories = True
+                watcher.SynchronizingObject = Me
+                watcher.EnableRaisingEvents = True
+            Next
+            _scheduleUpdateTimer.Start()
+            _isFormLoaded = True
+            _isStartupComplete = True
+        End Sub
+
+        ''' <summary>
+        ''' Shows the bookmarks of the folder of key in the list and as thumbnails, unless that
+        ''' folder is shown already.
+        ''' </summary>
+        Private Sub LoadFolder(ByVal key As String)
+            If MessageBoxHelper.ToSafeString(_linksDataGridView.Tag) = key AndAlso MessageBoxHelper.ToSafeString(_thumbnailFlowPanel.Tag) = key Then Exit Sub
+            delList()
+            Dim folder As Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(key)
+            If folder Is Nothing Then Exit Sub
+            For Each bookmark As Bookmarks.peek_bookmarksRow In folder.Getpeek_bookmarksRows()
+                If Not IsTypeShown(bookmark.bookmark_type) Then Continue For
+                FillGridRow(_linksDataGridView.Rows(_linksDataGridView.Rows.Add()), bookmark)
+                Dim viewer As New SolroRa.Controls.ThumbnailViewer.ImageViewer
+                viewer.Tag = bookmark.Key
+                AddHandler viewer.MouseClick, AddressOf Preview_MouseClick
+                AddHandler viewer.MouseDoubleClick, AddressOf Preview_MouseDoubleClick
+                AddHandler viewer.DragEnter, AddressOf Preview_DragEnter
+                AddHandler viewer.MouseMove, AddressOf Preview_MouseMove
+                AddHandler viewer.MouseDown, AddressOf Preview_MouseDown
+                AddHandler viewer.MouseUp, AddressOf Preview_MouseUp
+                _thumbnailFlowPanel.Controls.Add(viewer)
+                UpdateThumbViewer(bookmark.Key)
+            Next
+            _linksDataGridView.Tag = key
+            _thumbnailFlowPanel.Tag = key
+        End Sub
+
+        ''' <summary>
+        ''' Writes the bookmark's values into its row of the bookmark list.
+        ''' </summary>
+        Private Sub FillGridRow(ByVal row As DataGridViewRow, ByVal bookmark As Bookmarks.peek_bookmarksRow)
+            row.Tag = bookmark.Key
+            row.Cells(_pageIconColumn.Index).Value = If(bookmark.WebSiteIcon, Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Page_IE_16)
+            row.Cells(_pageNameColumn.Index).Value = bookmark.bookmark_name
+            row.Cells(_pageWebSiteColumn.Index).Value = bookmark.web_site
+            row.Cells(_pageUrlColumn.Index).Value = bookmark.url
+            row.Cells(_pageContentChangedColumn.Index).Value = bookmark.html_changed_percent
+            row.Cells(_pageVisitedCountColumn.Index).Value = bookmark.count_visited
+            row.Cells(_pageLastVisitedColumn.Index).Value = bookmark.date_last_visited
+            row.Cells(_pageLastUpdatedColumn.Index).Value = bookmark.date_last_updated
+            row.Cells(_pageCreatedOnColumn.Index).Value = bookmark.date_created
+            row.Cells(_pageDirectoryColumn.Index).Value = If(bookmark.peek_foldersRow Is Nothing, String.Empty, bookmark.peek_foldersRow.folder_name)
+            row.Cells(_pageStarRatingColumn.Index).Value = bookmark.star_rating
+            row.Cells(_pageIsUpdatedColumn.Index).Value = bookmark.is_updated
+            row.Cells(_pageSiteLocationColumn.Index).Value = bookmark.web_site_location
+            row.Cells(_pageIsDeadColumn.Index).Value = bookmark.page_is_dead
+            row.Cells(_pageRequiredSecurityColumn.Index).Value = bookmark.page_req_security
+            row.Cells(_pageSoftErrorColumn.Index).Value = bookmark.page_soft_error
+            row.DefaultCellStyle.ForeColor = If(bookmark.page_is_dead, ErrorColor, If(bookmark.is_updated, HighlightColor2, TextColor))
+        End Sub
+
+        ''' <summary>
+        ''' Shows the bookmark's current values in its row of the list.
+        ''' </summary>
+        Private Sub ShowGridInfo(ByVal key As String)
+            Dim bookmark As Bookmarks.peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
+            If bookmark Is Nothing Then Exit Sub
+            For Each row As DataGridViewRow In _linksDataGridView.Rows
+                If MessageBoxHelper.ToSafeString(row.Tag) = key Then FillGridRow(row, bookmark)
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' Gives the thumbnail of key the bookmark's name and page image.
+        ''' </summary>
+        Private Sub UpdateThumbViewer(ByVal key As String)
+            Dim bookmark As Bookmarks.peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
+            If bookmark Is Nothing Then Exit Sub
+            For Each viewer As SolroRa.Controls.ThumbnailViewer.ImageViewer In _thumbnailFlowPanel.Controls
+                If MessageBoxHelper.ToSafeString(viewer.Tag) <> key Then Continue For
+                viewer.TitleName = bookmark.MenuName(0)
+                If File.Exists(bookmark.HTMLImagePage(False)) Then
+                    viewer.LoadImage(bookmark.HTMLImagePage(False), 512, 512)
+                Else
+                    viewer.Image = bookmark.GetHTMLImage(512, 512, Nothing, True)
+                End If
+            Next
+        End Sub
+
+        Private Sub Preview_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+            If _currentViewer IsNot Nothing Then _currentViewer.SelectedColor = Color.Empty
+            _currentViewer = CType(sender, SolroRa.Controls.ThumbnailViewer.ImageViewer)
+            _currentViewer.SelectedColor = _borderColor
+            Dim key As String = MessageBoxHelper.ToSafeString(_currentViewer.Tag)
+            SelectNodeByKey(key, Nothing)
+            UpdateCommandState(False, key)
+        End Sub
+
+        Private Sub Preview_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+            OpenBookmarks(New List(Of String)(New String() {MessageBoxHelper.ToSafeString(CType(sender, Control).Tag)}))
+        End Sub
+
+        Private Sub Preview_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs)
+            e.Effect = If(e.Data.GetDataPresent(DataFormats.Text), DragDropEffects.Move, DragDropEffects.None)
+        End Sub
+
+        Private Sub Preview_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+            _isMouseDown = True
+            _pressedButton = e.Button
+            _dragStartLocation = e.Location
+        End Sub
+
+        ''' <summary>
+        ''' Dragging a thumbnail far enough starts a move of its bookmark; resting on it shows its
+        ''' tooltip.
+        ''' </summary>
+        Private Sub Preview_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+            Dim viewer As Control = CType(sender, Control)
+            If _isMouseDown AndAlso Not _isDragActive AndAlso (Math.Abs(e.X - _dragStartLocation.X) > SystemInformation.DragSize.Width OrElse Math.Abs(e.Y - _dragStartLocation.Y) > SystemInformation.DragSize.Height) Then
+                _isDragActive = True
+                viewer.DoDragDrop(MessageBoxHelper.ToSafeString(viewer.Tag), DragDropEffects.Move)
+            ElseIf Not _isMouseDown AndAlso _focusedControl IsNot viewer Then
+                _focusedControl = viewer
+                _toolTipTimer.Tag = viewer.Tag
+                _toolTipTimer.Start()
+            End If
+        End Sub
+
+        Private Sub Preview_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+            _isMouseDown = False
+            _isDragActive = False
+        End Sub
+
+        ''' <summary>
+        ''' Brings the counts and the status bar up to date after the bookmarks changed.
+        ''' </summary>
+        Private Sub RefreshAfterChange()
+            UpdateBookmarkCounts()
+            UpdateStatusBar()
+        End Sub
+
+        ''' <summary>
+        ''' Puts the search text into the search box, first in its history.
+        ''' </summary>
+        Private Sub ApplySearchText(ByVal text As String)
+            _searchComboBox.Text = text
+            If String.IsNullOrEmpty(text) Then Exit Sub
+            _searchComboBox.Items.Remove(text)
+            _searchComboBox.Items.Insert(0, text)
+            While _searchComboBox.Items.Count > Math.Max(1, SettingsAccessor.GetSettings().Search_History_Max)
+                _searchComboBox.Items.RemoveAt(_searchComboBox.Items.Count - 1)
+            End While
+        End Sub
+
+        ''' <summary>
+        ''' Lists on the search page every bookmark whose name, address, and as chosen title, notes
+        ''' or saved page text match, with the number of matches.
+        ''' </summary>
+        Private Sub Search(ByVal text As String)
+            _searchDataGridView.Rows.Clear()
+            If String.IsNullOrEmpty(text) Then Exit Sub
+            Dim pattern As String = If(_useRegExCheckBox.Checked, text, System.Text.RegularExpressions.Regex.Escape(text))
+            If _wildcardsCheckBox.Checked AndAlso Not _useRegExCheckBox.Checked Then pattern = pattern.Replace("\*", ".*").Replace("\?", ".")
+            If _searchWholeWordCheckBox.Checked Then pattern = "\b" & pattern & "\b"
+            Dim finder As System.Text.RegularExpressions.Regex
+            Try
+                finder = New System.Text.RegularExpressions.Regex(pattern, If(_searchCaseCheckBox.Checked, System.Text.RegularExpressions.RegexOptions.None, System.Text.RegularExpressions.RegexOptions.IgnoreCase))
+            Catch ex As ArgumentException
+                MessageBoxHelper.ShowMessage(ex.Message, _searchPage.Text, True)
+                Exit Sub
+            End Try
+            _isSearching = True
+            For Each bookmark As Bookmarks.peek_bookmarksRow In BookmarkDB.ds.peek_bookmarks
+                Dim found As Integer = finder.Matches(bookmark.bookmark_name).Count + finder.Matches(If(bookmark.url, String.Empty)).Count
+                If _searchTitleCheckBox.Checked AndAlso Not bookmark.IstitleNull() Then found += finder.Matches(bookmark.title).Count
+                If _searchNotesCheckBox.Checked AndAlso Not bookmark.IsnotesNull() Then found += finder.Matches(bookmark.notes).Count
+                If _searchHtmlCheckBox.Checked Then
+                    For Each history As Bookmarks.peek_update_historyRow In bookmark.Getpeek_update_historyRows().Take(1)
+                        found += finder.Matches(If(history.bookmark_text, String.Empty)).Count
+                    Next
+                End If
+                If found > 0 Then _searchDataGridView.Rows(_searchDataGridView.Rows.Add(bookmark.bookmark_name, found, bookmark.url)).Tag = bookmark.Key
+            Next
+            _isSearching = False
+            _mainNavigator.SelectedPage = _searchPage
+        End Sub
+
+        ''' <summary>
+        ''' Shows or hides the docked window of that unique name.
+        ''' </summary>
+        Private Sub SetDockedWindowVisible(ByVal uniqueName As String, ByVal visible As Boolean)
+            If visible Then
+                _dockingManager.ShowPage(uniqueName)
+            Else
+                _dockingManager.HidePage(uniqueName)
+            End If
+        End Sub
+
     End Class
 
 End Namespace

@@ -28,19 +28,19 @@ Namespace Forms
             SecondaryBackColor = pal.GetBackColor2(CType(49, PaletteBackStyle), PaletteState.Normal)
 
             ' White is the default. The black and Sparkle themes replace it with Gainsboro.
-            GetThumbnailPanel().BackColor = Drawing.Color.White
-            GetStatusPanel().PanelBackStyle = CType(49, PaletteBackStyle)
-            socOnePageSearch.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
+            _thumbnailFlowPanel.BackColor = Drawing.Color.White
+            _searchPanel.PanelBackStyle = CType(49, PaletteBackStyle)
+            _searchPage.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
 
-            GetDataGridView2().GridStyles.StyleBackground = CType(49, PaletteBackStyle)
+            _linksDataGridView.GridStyles.StyleBackground = CType(49, PaletteBackStyle)
 
-            GetPanelOne().PanelBackStyle = CType(57, PaletteBackStyle)
+            _previewPanel.PanelBackStyle = CType(57, PaletteBackStyle)
 
             ' Orange is the default selection border. Only the three Sparkle themes replace it.
             _borderColor = Drawing.Color.Orange
             Dim defaultTextColor As Drawing.Color
 
-            With GetEntryTree().Style
+            With _bookmarksTreeView.Style
                 .NodeStyle.ForeColor = pal.GetContentShortTextColor1(CType(33, PaletteContentStyle), PaletteState.Normal)
                 .NodeStyle.Font = pal.GetRibbonTextFont(CType(0, PaletteState))
                 .BackColor = pal.GetBackColor1(CType(49, PaletteBackStyle), PaletteState.Normal)
@@ -68,40 +68,40 @@ Namespace Forms
             ' those defaults, including the first-pass panel styles and the tree colours.
             Select Case ThemeManager.GlobalPaletteMode
                 Case PaletteModeManager.Office2007Blue
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.office2007
-                    GetStatusPanel().PanelBackStyle = CType(49, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
-                    GetEntryTree().Style.NodeStyle.SelectedFillStyle = FillStyle.Simple
-                    GetEntryTree().Style.NodeStyle.ForeColor = shortcuttextColor
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.office2007
+                    _searchPanel.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _bookmarksTreeView.Style.NodeStyle.SelectedFillStyle = FillStyle.Simple
+                    _bookmarksTreeView.Style.NodeStyle.ForeColor = shortcuttextColor
                     CarouselView.GetTxtBookmark().Foreground = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(shortcuttextColor.A, shortcuttextColor.R, shortcuttextColor.G, shortcuttextColor.B))
                 Case PaletteModeManager.Office2010Blue
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.office2007
-                    GetStatusPanel().PanelBackStyle = CType(49, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
-                    GetEntryTree().Style.NodeStyle.SelectedFillStyle = FillStyle.Office
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.office2007
+                    _searchPanel.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _bookmarksTreeView.Style.NodeStyle.SelectedFillStyle = FillStyle.Office
                     CarouselView.GetTxtBookmark().Foreground = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(shortcuttextColor.A, shortcuttextColor.R, shortcuttextColor.G, shortcuttextColor.B))
                 Case PaletteModeManager.Office2007Silver
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.silver
-                    GetStatusPanel().PanelBackStyle = CType(49, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
-                    GetEntryTree().Style.NodeStyle.SelectedFillStyle = FillStyle.Simple
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.silver
+                    _searchPanel.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _bookmarksTreeView.Style.NodeStyle.SelectedFillStyle = FillStyle.Simple
                     CarouselView.GetTxtBookmark().Foreground = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(shortcuttextColor.A, shortcuttextColor.R, shortcuttextColor.G, shortcuttextColor.B))
                     TextColor = shortcuttextColor
                 Case PaletteModeManager.Office2010Silver
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.silver
-                    GetStatusPanel().PanelBackStyle = CType(49, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
-                    GetEntryTree().Style.NodeStyle.SelectedFillStyle = FillStyle.Gradient
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.silver
+                    _searchPanel.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _bookmarksTreeView.Style.NodeStyle.SelectedFillStyle = FillStyle.Gradient
                     CarouselView.GetTxtBookmark().Foreground = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(shortcuttextColor.A, shortcuttextColor.R, shortcuttextColor.G, shortcuttextColor.B))
                     ' Overrides the highlight-based colour set before the Select Case, for this
                     ' mode only.
                     CarouselView.GetGradientUpperBottom().Color = System.Windows.Media.Colors.White
                 Case PaletteModeManager.Office2007Black
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
-                    GetStatusPanel().PanelBackStyle = CType(49, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
-                    GetThumbnailPanel().BackColor = Drawing.Color.Gainsboro
-                    With GetEntryTree().Style
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
+                    _searchPanel.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _thumbnailFlowPanel.BackColor = Drawing.Color.Gainsboro
+                    With _bookmarksTreeView.Style
                         .NodeStyle.SelectedFillStyle = FillStyle.Simple
                         .NodeStyle.ForeColor = shortcuttextColor
                         .BackColor = pal.GetBackColor1(CType(49, PaletteBackStyle), PaletteState.Normal)
@@ -110,11 +110,11 @@ Namespace Forms
                     CarouselView.GetTxtBookmark().Foreground = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(shortcuttextColor.A, shortcuttextColor.R, shortcuttextColor.G, shortcuttextColor.B))
                     TextColor = shortcuttextColor
                 Case PaletteModeManager.Office2010Black
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
-                    GetStatusPanel().PanelBackStyle = CType(49, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
-                    GetThumbnailPanel().BackColor = Drawing.Color.Gainsboro
-                    With GetEntryTree().Style
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
+                    _searchPanel.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(49, PaletteBackStyle)
+                    _thumbnailFlowPanel.BackColor = Drawing.Color.Gainsboro
+                    With _bookmarksTreeView.Style
                         .NodeStyle.SelectedFillStyle = FillStyle.Gradient
                         .NodeStyle.ForeColor = Drawing.Color.Black
                         .BackColor = pal.GetBackColor1(CType(49, PaletteBackStyle), PaletteState.Normal)
@@ -122,91 +122,91 @@ Namespace Forms
                     End With
                     TextColor = Drawing.Color.White
                 Case PaletteModeManager.SparkleBlue
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
-                    GetStatusPanel().PanelBackStyle = CType(53, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(53, PaletteBackStyle)
-                    With GetEntryTree().Style.NodeStyle
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
+                    _searchPanel.PanelBackStyle = CType(53, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(53, PaletteBackStyle)
+                    With _bookmarksTreeView.Style.NodeStyle
                         .SelectedFillStyle = FillStyle.Gradient
                         .SelectedForeColor = Drawing.Color.White
                         .SelectedBackColor = Drawing.Color.FromArgb(31, 72, 164)
                         .HoverBackColor = Drawing.Color.FromArgb(79, 180, 228)
                     End With
-                    With GetEntryTree().Style
+                    With _bookmarksTreeView.Style
                         .BackColor = pal.GetBackColor1(CType(49, PaletteBackStyle), PaletteState.Normal)
                         .FadeColor = pal.GetBackColor2(CType(49, PaletteBackStyle), PaletteState.Normal)
                     End With
-                    GetThumbnailPanel().BackColor = Drawing.Color.Gainsboro
+                    _thumbnailFlowPanel.BackColor = Drawing.Color.Gainsboro
                     _borderColor = Drawing.Color.Blue
                     TextColor = Drawing.Color.White
                 Case PaletteModeManager.SparkleOrange
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
-                    GetStatusPanel().PanelBackStyle = CType(53, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(53, PaletteBackStyle)
-                    With GetEntryTree().Style.NodeStyle
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
+                    _searchPanel.PanelBackStyle = CType(53, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(53, PaletteBackStyle)
+                    With _bookmarksTreeView.Style.NodeStyle
                         .SelectedFillStyle = FillStyle.Gradient
                         .SelectedForeColor = Drawing.Color.White
                         .SelectedBackColor = Drawing.Color.FromArgb(162, 70, 30)
                         .HoverBackColor = Drawing.Color.FromArgb(219, 164, 72)
                     End With
-                    With GetEntryTree().Style
+                    With _bookmarksTreeView.Style
                         .BackColor = pal.GetBackColor1(CType(49, PaletteBackStyle), PaletteState.Normal)
                         .FadeColor = pal.GetBackColor2(CType(49, PaletteBackStyle), PaletteState.Normal)
                     End With
-                    GetThumbnailPanel().BackColor = Drawing.Color.Gainsboro
+                    _thumbnailFlowPanel.BackColor = Drawing.Color.Gainsboro
                     _borderColor = Drawing.Color.OrangeRed
                     TextColor = Drawing.Color.White
                 Case PaletteModeManager.SparklePurple
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
-                    GetStatusPanel().PanelBackStyle = CType(53, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(53, PaletteBackStyle)
-                    With GetEntryTree().Style.NodeStyle
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.classic
+                    _searchPanel.PanelBackStyle = CType(53, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(53, PaletteBackStyle)
+                    With _bookmarksTreeView.Style.NodeStyle
                         .SelectedFillStyle = FillStyle.Gradient
                         .SelectedForeColor = Drawing.Color.White
                         .SelectedBackColor = Drawing.Color.FromArgb(84, 36, 171)
                         .HoverBackColor = Drawing.Color.FromArgb(147, 111, 231)
                     End With
-                    With GetEntryTree().Style
+                    With _bookmarksTreeView.Style
                         .BackColor = pal.GetBackColor1(CType(49, PaletteBackStyle), PaletteState.Normal)
                         .FadeColor = pal.GetBackColor2(CType(49, PaletteBackStyle), PaletteState.Normal)
                     End With
-                    GetThumbnailPanel().BackColor = Drawing.Color.Gainsboro
+                    _thumbnailFlowPanel.BackColor = Drawing.Color.Gainsboro
                     _borderColor = Drawing.Color.Purple
                     TextColor = Drawing.Color.White
                 Case PaletteModeManager.Custom
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.blue
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.blue
                     ' Repeats the panel style set before the Select Case, so this mode keeps that
                     ' style even if the earlier default changes.
-                    GetPanelOne().PanelBackStyle = CType(57, PaletteBackStyle)
-                    GetStatusPanel().PanelBackStyle = CType(57, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(57, PaletteBackStyle)
-                    GetEntryTree().Style.NodeStyle.SelectedFillStyle = FillStyle.Solid
-                    With GetEntryTree().Style.NodeStyle
+                    _previewPanel.PanelBackStyle = CType(57, PaletteBackStyle)
+                    _searchPanel.PanelBackStyle = CType(57, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(57, PaletteBackStyle)
+                    _bookmarksTreeView.Style.NodeStyle.SelectedFillStyle = FillStyle.Solid
+                    With _bookmarksTreeView.Style.NodeStyle
                         .SelectedFillStyle = FillStyle.Solid
                         .ForeColor = Drawing.Color.Navy
                     End With
-                    With GetEntryTree().Style
+                    With _bookmarksTreeView.Style
                         .BackColor = pal.GetBackColor1(CType(57, PaletteBackStyle), PaletteState.Normal)
                         .FadeColor = pal.GetBackColor2(CType(57, PaletteBackStyle), PaletteState.Normal)
                     End With
                     ' Reads the tree style values assigned just above, so this must stay after
                     ' them. The carousel gradient then follows the tree background for this theme
                     ' instead of the values set before the Select Case.
-                    CarouselView.GetGradientUpperTop().Color = System.Windows.Media.Color.FromArgb(GetEntryTree().Style.BackColor.A, GetEntryTree().Style.BackColor.R, GetEntryTree().Style.BackColor.G, GetEntryTree().Style.BackColor.B)
-                    CarouselView.GetGradientUpperBottom().Color = System.Windows.Media.Color.FromArgb(GetEntryTree().Style.BackColor.A, GetEntryTree().Style.BackColor.R, GetEntryTree().Style.BackColor.G, GetEntryTree().Style.BackColor.B)
-                    CarouselView.GetGradientBottom().Color = System.Windows.Media.Color.FromArgb(GetEntryTree().Style.FadeColor.A, GetEntryTree().Style.FadeColor.R, GetEntryTree().Style.FadeColor.G, GetEntryTree().Style.FadeColor.B)
+                    CarouselView.GetGradientUpperTop().Color = System.Windows.Media.Color.FromArgb(_bookmarksTreeView.Style.BackColor.A, _bookmarksTreeView.Style.BackColor.R, _bookmarksTreeView.Style.BackColor.G, _bookmarksTreeView.Style.BackColor.B)
+                    CarouselView.GetGradientUpperBottom().Color = System.Windows.Media.Color.FromArgb(_bookmarksTreeView.Style.BackColor.A, _bookmarksTreeView.Style.BackColor.R, _bookmarksTreeView.Style.BackColor.G, _bookmarksTreeView.Style.BackColor.B)
+                    CarouselView.GetGradientBottom().Color = System.Windows.Media.Color.FromArgb(_bookmarksTreeView.Style.FadeColor.A, _bookmarksTreeView.Style.FadeColor.R, _bookmarksTreeView.Style.FadeColor.G, _bookmarksTreeView.Style.FadeColor.B)
                     CarouselView.GetTxtBookmark().Foreground = System.Windows.Media.Brushes.DarkBlue
                     TextColor = Drawing.Color.Navy
                 Case PaletteModeManager.ProfessionalSystem
-                    GetSuperToolTip().ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.professional
-                    GetPanelOne().PanelBackStyle = CType(57, PaletteBackStyle)
-                    GetStatusPanel().PanelBackStyle = CType(57, PaletteBackStyle)
-                    socOnePageSearch.PagePalette.PanelBackStyle = CType(57, PaletteBackStyle)
-                    GetEntryTree().Style.NodeStyle.SelectedFillStyle = FillStyle.Solid
-                    With GetEntryTree().Style.NodeStyle
+                    _superToolTip.ColorScheme = SolroRa.ControlsV.SuperToolTip.ColorSchemes.professional
+                    _previewPanel.PanelBackStyle = CType(57, PaletteBackStyle)
+                    _searchPanel.PanelBackStyle = CType(57, PaletteBackStyle)
+                    _searchPage.PagePalette.PanelBackStyle = CType(57, PaletteBackStyle)
+                    _bookmarksTreeView.Style.NodeStyle.SelectedFillStyle = FillStyle.Solid
+                    With _bookmarksTreeView.Style.NodeStyle
                         .SelectedFillStyle = FillStyle.Solid
                         .ForeColor = Drawing.Color.Black
                     End With
-                    With GetEntryTree().Style
+                    With _bookmarksTreeView.Style
                         .BackColor = pal.GetBackColor1(CType(57, PaletteBackStyle), PaletteState.Normal)
                         .FadeColor = pal.GetBackColor2(CType(57, PaletteBackStyle), PaletteState.Normal)
                     End With
@@ -221,52 +221,52 @@ Namespace Forms
             End Select
 
             ' The Sparkle themes get white text on all preview and info labels. Every other mode
-            ' gets defaultTextColor. HelpLink has only its short text set in both branches.
+            ' gets defaultTextColor. _changeStatusLink has only its short text set in both branches.
             Select Case ThemeManager.GlobalPaletteMode
                 Case PaletteModeManager.SparkleBlue, PaletteModeManager.SparkleOrange, PaletteModeManager.SparklePurple
-                    kryShortPreview.StateCommon.ShortText.Color1 = Drawing.Color.White
-                    kryShortPreview.StateCommon.LongText.Color1 = Drawing.Color.White
-                    selShortPreview.StateCommon.ShortText.Color1 = Drawing.Color.White
-                    selShortPreview.StateCommon.LongText.Color1 = Drawing.Color.White
-                    GetLabelOne().StateCommon.ShortText.Color1 = Drawing.Color.White
-                    GetLabelOne().StateCommon.LongText.Color1 = Drawing.Color.White
-                    AuthorLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
-                    AuthorLabel.StateCommon.LongText.Color1 = Drawing.Color.White
-                    SizeLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
-                    SizeLabel.StateCommon.LongText.Color1 = Drawing.Color.White
-                    QuickDredgeShortPreview.StateCommon.ShortText.Color1 = Drawing.Color.White
-                    QuickDredgeShortPreview.StateCommon.LongText.Color1 = Drawing.Color.White
-                    CountLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
-                    CountLabel.StateCommon.LongText.Color1 = Drawing.Color.White
-                    SubtitleLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
-                    SubtitleLabel.StateCommon.LongText.Color1 = Drawing.Color.White
-                    VersionLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
-                    VersionLabel.StateCommon.LongText.Color1 = Drawing.Color.White
-                    DateLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
-                    DateLabel.StateCommon.LongText.Color1 = Drawing.Color.White
-                    HelpLink.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _nameHeaderLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _nameHeaderLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _urlHeaderLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _urlHeaderLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _folderHeaderLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _folderHeaderLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _webSiteHeaderLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _webSiteHeaderLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _siteLocationLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _siteLocationLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _statusHeaderLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _statusHeaderLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _savedOnHeaderLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _savedOnHeaderLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _lastVisitedHeaderLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _lastVisitedHeaderLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _timesVisitedHeaderLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _timesVisitedHeaderLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _lastUpdatedHeaderLabel.StateCommon.ShortText.Color1 = Drawing.Color.White
+                    _lastUpdatedHeaderLabel.StateCommon.LongText.Color1 = Drawing.Color.White
+                    _changeStatusLink.StateCommon.ShortText.Color1 = Drawing.Color.White
                 Case Else
-                    kryShortPreview.StateCommon.ShortText.Color1 = defaultTextColor
-                    kryShortPreview.StateCommon.LongText.Color1 = defaultTextColor
-                    selShortPreview.StateCommon.ShortText.Color1 = defaultTextColor
-                    selShortPreview.StateCommon.LongText.Color1 = defaultTextColor
-                    GetLabelOne().StateCommon.ShortText.Color1 = defaultTextColor
-                    GetLabelOne().StateCommon.LongText.Color1 = defaultTextColor
-                    AuthorLabel.StateCommon.ShortText.Color1 = defaultTextColor
-                    AuthorLabel.StateCommon.LongText.Color1 = defaultTextColor
-                    SizeLabel.StateCommon.ShortText.Color1 = defaultTextColor
-                    SizeLabel.StateCommon.LongText.Color1 = defaultTextColor
-                    QuickDredgeShortPreview.StateCommon.ShortText.Color1 = defaultTextColor
-                    QuickDredgeShortPreview.StateCommon.LongText.Color1 = defaultTextColor
-                    CountLabel.StateCommon.ShortText.Color1 = defaultTextColor
-                    CountLabel.StateCommon.LongText.Color1 = defaultTextColor
-                    SubtitleLabel.StateCommon.ShortText.Color1 = defaultTextColor
-                    SubtitleLabel.StateCommon.LongText.Color1 = defaultTextColor
-                    VersionLabel.StateCommon.ShortText.Color1 = defaultTextColor
-                    VersionLabel.StateCommon.LongText.Color1 = defaultTextColor
-                    DateLabel.StateCommon.ShortText.Color1 = defaultTextColor
-                    DateLabel.StateCommon.LongText.Color1 = defaultTextColor
-                    HelpLink.StateCommon.ShortText.Color1 = defaultTextColor
+                    _nameHeaderLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _nameHeaderLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _urlHeaderLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _urlHeaderLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _folderHeaderLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _folderHeaderLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _webSiteHeaderLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _webSiteHeaderLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _siteLocationLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _siteLocationLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _statusHeaderLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _statusHeaderLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _savedOnHeaderLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _savedOnHeaderLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _lastVisitedHeaderLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _lastVisitedHeaderLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _timesVisitedHeaderLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _timesVisitedHeaderLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _lastUpdatedHeaderLabel.StateCommon.ShortText.Color1 = defaultTextColor
+                    _lastUpdatedHeaderLabel.StateCommon.LongText.Color1 = defaultTextColor
+                    _changeStatusLink.StateCommon.ShortText.Color1 = defaultTextColor
             End Select
             ' The border colour reaches a viewer only if one exists when the theme is applied. A
             ' viewer created later does not get it from here.
@@ -281,8 +281,8 @@ Namespace Forms
             CriticalColor = Drawing.Color.DarkRed
             ' Must come after the first Select Case, which is the only place TextColor is set per
             ' theme, and before TextColor is reassigned at the end of the method.
-            GetEntryTree().ForeColor = TextColor
-            SetTreeNodeColor(NodeColorMode.All, GetEntryTree().Nodes)
+            _bookmarksTreeView.ForeColor = TextColor
+            SetTreeNodeColor(NodeColorMode.All, _bookmarksTreeView.Nodes)
             ' This runs after the tree's ForeColor has been taken from TextColor, so the per-theme
             ' TextColor values above reach only the tree. Once the method returns, TextColor
             ' always holds the palette's button text colour. Themes that never assign TextColor in
@@ -314,13 +314,13 @@ Namespace Forms
         Private Function GetWindowSize() As Size
             Dim finalheight, finalwidth As Integer
 
-            If CastleNine.Checked = True Then
+            If _viewThumbnailHalfButton.Checked = True Then
                 finalwidth = 512
                 finalheight = 384
-            ElseIf GetRibbonButton42().Checked = True Then
+            ElseIf _viewThumbnailThirdButton.Checked = True Then
                 finalwidth = 341
                 finalheight = 256
-            ElseIf GetRibbonButton43().Checked = True Then
+            ElseIf _viewThumbnailQuarterButton.Checked = True Then
                 finalwidth = 256
                 finalheight = 192
             End If

@@ -10,11 +10,6 @@ Namespace Forms
 Partial Public Class frmMain
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Friend Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-    Friend Declare Function SetFocus Lib "user32" (ByVal hWnd As IntPtr) As IntPtr
-    Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
-    Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hWnd As IntPtr, ByVal hPrinter As IntPtr, ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
-
 #Region "Diff Engine"
 
     Private Sub ShowBookmarkDiff(ByVal bkey As String)
@@ -45,7 +40,7 @@ Partial Public Class frmMain
             Diffs = New DiffEngine
             ' The grid is cleared before the diff runs, so rows from a previously shown bookmark
             ' never mix with this one.
-            GetDataGridView().Rows.Clear()
+            _textDiffDataGridView.Rows.Clear()
             Diffs.ProcessDiff(oldDoc, newDoc, DiffEngineLevel.SlowPerfect)
             v = Diffs.DiffReport()
             ' The counters and iPageNum advance for every line even when its filter button is
@@ -55,13 +50,13 @@ Partial Public Class frmMain
                 Select Case change.Status
                     Case DiffResultSpanStatus.DeleteSource
                         For iLoop = 0 To change.Length - 1
-                            If GetToolStripButton().Checked Then
+                            If _filterDeleteButton.Checked Then
                                 ' A deleted line has no counterpart, so the new-text column is
                                 ' left empty and only the old-text column is filled.
-                                iIndex = GetDataGridView().Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), String.Empty, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
-                                With GetDataGridView().Rows(iIndex)
-                                    .Cells(GetColumnThree().Name).Style.ForeColor = Color.Red
-                                    .Cells(GetColumnTwo().Name).Style.BackColor = Color.LightGray
+                                iIndex = _textDiffDataGridView.Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), String.Empty, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
+                                With _textDiffDataGridView.Rows(iIndex)
+                                    .Cells(_textPreviousColumn.Name).Style.ForeColor = Color.Red
+                                    .Cells(_textColumn.Name).Style.BackColor = Color.LightGray
                                 End With
                             End If
                             iPageNum += 1
@@ -69,11 +64,11 @@ Partial Public Class frmMain
                         Next
                     Case DiffResultSpanStatus.AddDestination
                         For iLoop = 0 To change.Length - 1
-                            If GetToolStripButton2().Checked Then
-                                iIndex = GetDataGridView().Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, String.Empty)
-                                With GetDataGridView().Rows(iIndex)
-                                    .Cells(GetColumnThree().Name).Style.BackColor = Color.LightGray
-                                    .Cells(GetColumnTwo().Name).Style.ForeColor = Color.Green
+                            If _filterAddToButton.Checked Then
+                                iIndex = _textDiffDataGridView.Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, String.Empty)
+                                With _textDiffDataGridView.Rows(iIndex)
+                                    .Cells(_textPreviousColumn.Name).Style.BackColor = Color.LightGray
+                                    .Cells(_textColumn.Name).Style.ForeColor = Color.Green
                                 End With
                             End If
                             iPageNum += 1
@@ -81,13 +76,13 @@ Partial Public Class frmMain
                         Next
                     Case DiffResultSpanStatus.Replace
                         For iLoop = 0 To change.Length - 1
-                            If GetToolStripButton32().Checked Then
+                            If _filterReplacedButton.Checked Then
                                 ' A replaced span pairs line SourceIndex+i with DestIndex+i,
                                 ' walking both documents in step for the span's length.
-                                iIndex = GetDataGridView().Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
-                                With GetDataGridView().Rows(iIndex)
-                                    .Cells(GetColumnThree().Name).Style.ForeColor = Color.Red
-                                    .Cells(GetColumnTwo().Name).Style.ForeColor = Color.Green
+                                iIndex = _textDiffDataGridView.Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
+                                With _textDiffDataGridView.Rows(iIndex)
+                                    .Cells(_textPreviousColumn.Name).Style.ForeColor = Color.Red
+                                    .Cells(_textColumn.Name).Style.ForeColor = Color.Green
                                 End With
                             End If
                             iPageNum += 1
@@ -95,11 +90,11 @@ Partial Public Class frmMain
                         Next
                     Case DiffResultSpanStatus.NoChange
                         For iLoop = 0 To change.Length - 1
-                            If GetToolStripButton42().Checked Then
-                                iIndex = GetDataGridView().Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
-                                With GetDataGridView().Rows(iIndex)
-                                    .Cells(GetColumnThree().Name).Style.BackColor = Color.White
-                                    .Cells(GetColumnTwo().Name).Style.BackColor = Color.White
+                            If _filterNoChangeButton.Checked Then
+                                iIndex = _textDiffDataGridView.Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
+                                With _textDiffDataGridView.Rows(iIndex)
+                                    .Cells(_textPreviousColumn.Name).Style.BackColor = Color.White
+                                    .Cells(_textColumn.Name).Style.BackColor = Color.White
                                 End With
                             End If
                             iPageNum += 1
@@ -107,14 +102,14 @@ Partial Public Class frmMain
                         Next
                 End Select
             Next
-            GetToolStripButton().Text = String.Format(LocalizedResources.GetText224() & ResourceStrings.DecodeString(118704767), iDeleted)
-            GetToolStripButton2().Text = String.Format(LocalizedResources.GetText010(), iInserted)
-            GetToolStripButton32().Text = String.Format(LocalizedResources.GetText866(), iChanged)
-            GetToolStripButton42().Text = String.Format(LocalizedResources.GetText634() & ResourceStrings.DecodeString(118704767), iUnchanged)
+            _filterDeleteButton.Text = String.Format(LocalizedResources.GetText224() & ResourceStrings.DecodeString(118704767), iDeleted)
+            _filterAddToButton.Text = String.Format(LocalizedResources.GetText010(), iInserted)
+            _filterReplacedButton.Text = String.Format(LocalizedResources.GetText866(), iChanged)
+            _filterNoChangeButton.Text = String.Format(LocalizedResources.GetText634() & ResourceStrings.DecodeString(118704767), iUnchanged)
             ' The first figure is the line count of the new text: inserted + changed + unchanged.
             ' VB "/" on integers returns a Double, so the ratio is not truncated. For example, 2
             ' inserted, 1 changed, 1 deleted and 7 unchanged gives 10 lines and 4 / 10 * 100 = 40.
-            GetToolStripLabel2().Text = String.Format(LocalizedResources.GetText1171(), iInserted + iChanged + iUnchanged, ((iInserted + iChanged + iDeleted) / (iInserted + iChanged + iUnchanged) * 100).ToString(ResourceStrings.DecodeString(118737174)))
+            _differenceTotalLabel.Text = String.Format(LocalizedResources.GetText1171(), iInserted + iChanged + iUnchanged, ((iInserted + iChanged + iDeleted) / (iInserted + iChanged + iUnchanged) * 100).ToString(ResourceStrings.DecodeString(118737174)))
         End If
     End Sub
 
@@ -134,7 +129,7 @@ Partial Public Class frmMain
         Dim fUpdateAccount As Boolean
         Dim fOnline As Boolean
 
-        abkey = GetActiveBookmarkKeys()
+        abkey = GetSelectedKeys()
         fOnline = SettingsAccessor.GetSettings().Community_UserName.Length > 0
         fUpdateAccount = Me.GetKeepAccountSummary() = Defaults.CommunitySelectMode.KeepBoth Or Me.GetKeepAccountSummary() = Defaults.CommunitySelectMode.KeepSummary
         bm = Nothing
@@ -143,75 +138,75 @@ Partial Public Class frmMain
             ' other key leaves bm Nothing, which disables the compare buttons further down.
             If abkey(0).StartsWith(ResourceStrings.DecodeString(118743483)) Then bm = BookmarkDB.GetBookmarkByKey(abkey(0))
         End If
-        Me.GetRibbonButton28().Checked = Not v
+        Me._favoriteWorkOfflineButton.Checked = Not v
         Me._menuPopup.MenuControl().WorkOfflineItem().Checked = Not v
         ' The form is locked whenever it is offline.
         Me._isLocked = Not v
         ' This button also stays disabled while the folder view is busy. The two menu items that
         ' follow copy its state rather than v.
-        Me.GetRibbonButtonFour().Enabled = v And Not Me.GetFolderView().IsBusy
-        Me.ListMenuItem().Enabled = Me.GetRibbonButtonFour().Enabled
-        Me.GetAutoDeleteMenuItem().Enabled = Me.GetRibbonButtonFour().Enabled
-        Me.GetRibbonGroupButton42().Enabled = v
+        Me._favoriteUpdatePageButton.Enabled = v And Not Me._updateBookmarkWorker.IsBusy
+        Me._favoriteUpdatePageMenuItem.Enabled = Me._favoriteUpdatePageButton.Enabled
+        Me._favoriteUpdatePageMenuItem.Enabled = Me._favoriteUpdatePageButton.Enabled
+        Me._optionsToolsReindexButton.Enabled = v
         ' While a scan or a folder view load is running, these controls are left untouched, so
         ' going online does not re-enable them mid-run.
-        If Not Me.ScanWorker().IsBusy AndAlso Not Me.GetFolderView().IsBusy Then
-            Me.GetRibbonGroupButton13().Enabled = v
-            Me.GetRibbonButton21().Enabled = v
+        If Not Me._updateAllBookmarksWorker.IsBusy AndAlso Not Me._updateBookmarkWorker.IsBusy Then
+            Me._optionsStartButton.Enabled = v
+            Me._favoriteStartButton.Enabled = v
             Me._menuPopup.MenuControl().PreviewUpdateItem().Enabled = v
         End If
-        Me.GetRibbonGroupButton7().Enabled = v
-        Me.GetRibbonButton51().Enabled = v And Not fOnline
-        Me.PrimaryRibbonGroupButton().Enabled = v And Not fOnline
-        Me.SecondaryRibbonGroupButton().Enabled = v
-        Me.GetRibbonSecondAction().Enabled = v
-        Me.PrimaryRibbonGroupButton().Enabled = v
-        Me.GetRibbonFirstAction().Enabled = v
-        Me.GetRibbonGroupButton5().Enabled = v
-        Me.GetRibbonGroupButton1().Enabled = v
-        Me.GetRibbonButton53().Enabled = v
-        Me.GetRibbonGroupButton08().Enabled = v
-        Me.GetRibbonGroupButton09().Enabled = v
-        Me.GetRibbonGroupButton62().Enabled = v
-        Me.GetRibbonGroupButton07().Enabled = v
+        Me._communityLearnMoreButton.Enabled = v
+        Me._communityJoinButton.Enabled = v And Not fOnline
+        Me._communityUserCreateButton.Enabled = v And Not fOnline
+        Me._communityUserLoginButton.Enabled = v
+        Me._remoteUserLoginButton.Enabled = v
+        Me._communityUserCreateButton.Enabled = v
+        Me._remoteUserCreateButton.Enabled = v
+        Me._communityTopWebSitesButton.Enabled = v
+        Me._communitySyncLibraryButton.Enabled = v
+        Me._communityInterestButton.Enabled = v
+        Me._helpCheckUpdatesButton.Enabled = v
+        Me._helpVisitWebSiteButton.Enabled = v
+        Me._helpUpgradeButton.Enabled = v
+        Me._helpPurchaseButton.Enabled = v
         If v = False Then
-            Me.GetRibbonButton54().Enabled = v
-            Me.PrimaryContextMenuItem().Enabled = Me.GetRibbonButton54().Enabled
+            Me._communityAddButton.Enabled = v
+            Me._utilitySyncLibraryItem.Enabled = Me._communityAddButton.Enabled
             Me.SetSearchEnabled(v And fUpdateAccount)
         Else
             Me.UpdateMenuState()
             Try
                 ' Any failure of the account summary request is swallowed. The switch to online
                 ' still completes and the status bar still shows online.
-                Me._communityProxy.AccountSummaryListAsync(CInt(Me.GetAccountTypeKey(Defaults.AccountType.Any)), Me._accountFilter)
+                Me._communityProxy.AccountSummaryListAsync(CInt(Me.GetCommunityValue(Defaults.AccountType.Any)), Me._accountFilter)
             Catch ex As Exception
             End Try
         End If
-        If Not Me.GetFolderOptionsButton() Is Nothing Then
-            Me.GetFolderOptionsButton().Enabled = v
+        If Not Me._browserFilterButton Is Nothing Then
+            Me._browserFilterButton.Enabled = v
         End If
 
         If v Then
-            Me.GetStatusLabelFive().Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Network_Online_16
-            Me.GetStatusLabelFive().Text = LocalizedResources.GetText624()
+            Me._networkStatusLabel.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Network_Online_16
+            Me._networkStatusLabel.Text = LocalizedResources.GetText624()
         Else
-            Me.GetStatusLabelFive().Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Network_Offline_16
-            Me.GetStatusLabelFive().Text = LocalizedResources.GetText623()
+            Me._networkStatusLabel.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Network_Offline_16
+            Me._networkStatusLabel.Text = LocalizedResources.GetText623()
         End If
 
         ' The compare commands need a bookmark that has an update. Without one they stay disabled
         ' even when online.
         If bm Is Nothing OrElse Not bm.is_updated Then
-            Me.GetRibbonGroupButton().Enabled = False
-            Me.GetToolStripMenuItem().Enabled = False
-            Me.GetRibbonQATButton2().Enabled = False
+            Me._favoritePageChangesButton.Enabled = False
+            Me._favoritePageChangesMenuItem.Enabled = False
+            Me._quickAccessFavoriteChangesButton.Enabled = False
         Else
-            Me.GetRibbonGroupButton().Enabled = v
-            Me.GetToolStripMenuItem().Enabled = v
-            Me.GetRibbonQATButton2().Enabled = v
+            Me._favoritePageChangesButton.Enabled = v
+            Me._favoritePageChangesMenuItem.Enabled = v
+            Me._quickAccessFavoriteChangesButton.Enabled = v
         End If
         ' Caption and images are chosen from Checked, which was set to Not v above.
-        With Me.GetRibbonButton28()
+        With Me._favoriteWorkOfflineButton
             If Not .Checked Then
                 .TextLine2 = LocalizedResources.GetText685()
                 .ImageLarge = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Network_Online_32
@@ -232,15 +227,15 @@ Partial Public Class frmMain
             ' restarts both timers.
             Case ResourceStrings.DecodeString(118737828), ResourceStrings.DecodeString(118737840), ResourceStrings.DecodeString(118737794), ResourceStrings.DecodeString(118737603), ResourceStrings.DecodeString(118737464), ResourceStrings.DecodeString(118737660), ResourceStrings.DecodeString(118704738)
             Case Else
-                Me.GetRefreshTimer().Start()
-                Me.GetPopularTimer().Start()
+                Me._popupMenuFadeOutTimer.Start()
+                Me._popupMenuFadeInTimer.Start()
         End Select
         Dim c As String = dataitem.GetName()
         If c = ResourceStrings.DecodeString(118737431) Then
-            Me.m_ribAddNew_Click(Me.GetRibbonGroupButton04(), New EventArgs)
+            Me.OnRibbonGroupButton01Click(Me._showSearchButton, New EventArgs)
             Me.ShowFromTray()
-            Me.ComboBox().Text = CStr(dataitem.GetValue())
-            Me.GetPrimaryButtonSpec().PerformClick()
+            Me._searchComboBox.Text = CStr(dataitem.GetValue())
+            Me._searchComboButton.PerformClick()
             Dim a As Point
             a = Me.Location
             ' A window with a negative X lies off the left edge, so it is moved back to a fixed
@@ -258,21 +253,21 @@ Partial Public Class frmMain
         ElseIf c = ResourceStrings.DecodeString(118737419) Then
             Me.ShowConfirmDialog()
         ElseIf c = ResourceStrings.DecodeString(118737840) Then
-            Me.GetRibbonGroupGallery().SelectedIndex = CInt(dataitem.GetValue())
-            Me.OnPaletteModeChanged(Me.GetRibbonGroupGallery(), New EventArgs)
+            Me._themeRibbonGroupGallery.SelectedIndex = CInt(dataitem.GetValue())
+            Me.OnPaletteModeChanged(Me._themeRibbonGroupGallery, New EventArgs)
         ElseIf c = ResourceStrings.DecodeString(118737828) Then
             Dim s As String = CStr(dataitem.GetValue())
             If s = ResourceStrings.DecodeString(118745140) Then
                 ' Thumbnail view values are 0, 1 and 2. Any value that is not one of the first two
                 ' strings falls through to 2.
                 SettingsAccessor.GetSettings().Option_Thumbnail_View = 0
-                Me.GetThumbListButton().PerformClick()
+                Me._viewThumbnailHalfButton.PerformClick()
             ElseIf s = ResourceStrings.DecodeString(118735734) Then
                 SettingsAccessor.GetSettings().Option_Thumbnail_View = 1
-                Me.GetRibbonButton42().PerformClick()
+                Me._viewThumbnailThirdButton.PerformClick()
             Else
                 SettingsAccessor.GetSettings().Option_Thumbnail_View = 2
-                Me.GetRibbonButton43().PerformClick()
+                Me._viewThumbnailQuarterButton.PerformClick()
             End If
             Dim p As Popup
             p = Me._contextPopup
@@ -302,14 +297,14 @@ Partial Public Class frmMain
             ' when no caption matches.
             Select Case fsfv.Text
                 Case ResourceStrings.DecodeString(118705055)
-                    Me.GetIeOptionsButton().Checked = fsfv.Checked
-                    Me.GetViewIeMenuItem().Checked = fsfv.Checked
+                    Me._ieOptionsButton.Checked = fsfv.Checked
+                    Me._viewIeMenuItem.Checked = fsfv.Checked
                 Case ResourceStrings.DecodeString(118705079)
-                    Me.GetFirefoxOptionsButton().Checked = fsfv.Checked
-                    Me.GetViewFirefoxMenuItem().Checked = fsfv.Checked
+                    Me._firefoxOptionsButton.Checked = fsfv.Checked
+                    Me._viewFirefoxMenuItem.Checked = fsfv.Checked
                 Case ResourceStrings.DecodeString(118705061)
-                    Me.GetViewChromeMenuItem().Checked = fsfv.Checked
-                    Me.GetChromeOptionsButton().Checked = fsfv.Checked
+                    Me._viewChromeMenuItem.Checked = fsfv.Checked
+                    Me._chromeOptionsButton.Checked = fsfv.Checked
             End Select
             Me.RefreshFolderView(CType(SettingsAccessor.GetSettings().Option_Folder_View, Defaults.FolderGrouping), False)
         ElseIf c = ResourceStrings.DecodeString(118737794) Then
@@ -317,36 +312,36 @@ Partial Public Class frmMain
             ' 3. An unmatched value changes nothing.
             Dim m As String = CStr(dataitem.GetValue()).Trim
             If m = LocalizedResources.GetText240() Then
-                Me.GetRibbonButton15().Checked = True
+                Me._favoriteSortByFolderButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 0
-                Me.m_ribFolderDirect_DropDownItemClicked(Me.GetRibbonButton15(), New EventArgs)
+                Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByFolderButton, New EventArgs)
             ElseIf m = LocalizedResources.GetText1295() Then
-                Me.GetRibbonButton17().Checked = True
+                Me._favoriteSortByWebSiteButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 1
-                Me.m_ribFolderDirect_DropDownItemClicked(Me.GetRibbonButton17(), New EventArgs)
+                Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByWebSiteButton, New EventArgs)
             ElseIf m = LocalizedResources.GetText065() Then
-                Me.GetMergeGroupButton().Checked = True
+                Me._favoriteSortByAtoZButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 2
-                Me.m_ribFolderDirect_DropDownItemClicked(Me.GetMergeGroupButton(), New EventArgs)
+                Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByAtoZButton, New EventArgs)
             ElseIf m = LocalizedResources.GetText110() Then
-                Me.GetRibbonFourthAction().Checked = True
+                Me._favoriteSortByTagsButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 3
-                Me.m_ribFolderDirect_DropDownItemClicked(Me.GetRibbonFourthAction(), New EventArgs)
+                Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByTagsButton, New EventArgs)
             End If
         ElseIf c = ResourceStrings.DecodeString(118737492) Then
-            Me.GetRibbonGroupButton10().PerformClick()
+            Me._helpAboutButton.PerformClick()
         ElseIf c = ResourceStrings.DecodeString(118737496) Then
             Me.ShowOptions()
         ElseIf c = ResourceStrings.DecodeString(118737531) Then
-            Me.GetRibbonGroupButton13().PerformClick()
+            Me._optionsStartButton.PerformClick()
         ElseIf c = ResourceStrings.DecodeString(118737486) Then
-            Me.GetRibbonGroupButton14().PerformClick()
+            Me._optionsStopButton.PerformClick()
         ElseIf c = ResourceStrings.DecodeString(118737815) Then
             ' The two help placement buttons always end up opposite each other, and the ribbon
             ' button mirrors the second one.
-            Me.GetContextMenuRadioButtonTwo().Checked = CBool(dataitem.GetValue())
-            Me.GetHelpBottomButton().Checked = Not Me.GetContextMenuRadioButtonTwo().Checked
-            Me.TertiaryRibbonGroupButton().Checked = Me.GetHelpBottomButton().Checked
+            Me._updateNotifyRadioButton.Checked = CBool(dataitem.GetValue())
+            Me._updateSilentRadioButton.Checked = Not Me._updateNotifyRadioButton.Checked
+            Me._favoriteNotificationButton.Checked = Me._updateSilentRadioButton.Checked
         ElseIf c = ResourceStrings.DecodeString(118737862) Then
             ' The value means "offline", so it is inverted before being passed on.
             Me.SetOnlineState(Not CBool(dataitem.GetValue()))
@@ -355,7 +350,7 @@ Partial Public Class frmMain
             panel = Me._menuPopup.MenuControl()
             panel.BookmarksMenu().Close()
             panel.SettingsMenu().Close()
-            Me.GetPopularTimer().Start()
+            Me._popupMenuFadeInTimer.Start()
 
             Me._contextPopup.Close()
         ElseIf c = ResourceStrings.DecodeString(118737660) Then
@@ -384,11 +379,11 @@ Partial Public Class frmMain
     Private Sub ShowOptions()
         Dim dlg As New Dialogs.frmOptions
         ' Current UI state is synced into the settings before the dialog reads them.
-        Me.SyncOptionsState()
+        Me.Option_Closing()
         With dlg
             .StartPosition = FormStartPosition.CenterScreen
             .SetRunState(GetKeepAccountSummary())
-            .AddSettingsChangedHandler(AddressOf Me.OnOptionsChanged)
+            .AddSettingsChangedHandler(AddressOf Me.OptionsUpdate)
         End With
         ' The folder view is recorded before the modal dialog opens, so it holds the value from
         ' before any change made in the dialog.
@@ -397,7 +392,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ShowAbout()
-        Me.GetPrintDialog().ShowDialog()
+        Me._printDialog.ShowDialog()
     End Sub
 
 #Region "Menu Popup Functions"
@@ -445,7 +440,7 @@ Partial Public Class frmMain
         If key.StartsWith(ResourceStrings.DecodeString(118743483)) Then
 
             If u1 Is Nothing Then
-                Me._previousBookmarkNode = Me.GetEntryTree().GetNodeByKey(key)
+                Me._previousBookmarkNode = Me._bookmarksTreeView.GetNodeByKey(key)
             Else
                 Me._previousBookmarkNode = u1
             End If
@@ -467,7 +462,7 @@ Partial Public Class frmMain
                 Me._isDriveScanning = False
             End If
         ElseIf key.StartsWith(ResourceStrings.DecodeString(118735197)) Then
-            Me._previousBookmarkNode = Me.GetEntryTree().GetNodeByKey(key)
+            Me._previousBookmarkNode = Me._bookmarksTreeView.GetNodeByKey(key)
             Me._isDriveScanning = True
             If Not Me._previousBookmarkNode Is Nothing Then Me._previousBookmarkNode.IsSelected = True
             Me._isDriveScanning = False
@@ -489,6 +484,47 @@ Partial Public Class frmMain
 #End Region
 
 #End Region
+
+    ''' <summary>
+    ''' The Manage, Duplicates, Dead and Search buttons each bring their page of the main
+    ''' navigator forward.
+    ''' </summary>
+    Private Sub OnRibbonGroupButton01Click(ByVal sender As Object, ByVal e As EventArgs)
+        Select Case True
+            Case sender Is Me._showManageButton : Me._mainNavigator.SelectedPage = Me._managePage
+            Case sender Is Me._showDuplicatesButton : Me._mainNavigator.SelectedPage = Me._duplicatesPage
+            Case sender Is Me._showDeadButton : Me._mainNavigator.SelectedPage = Me._deadPage
+            Case sender Is Me._showSearchButton : Me._mainNavigator.SelectedPage = Me._searchPage
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' A sort button was chosen: the tree is rebuilt in the grouping Option_Folder_View now holds.
+    ''' </summary>
+    Private Sub m_ribFolderDirect_DropDownItemClicked(ByVal sender As Object, ByVal e As EventArgs)
+        Me.RefreshFolderView(CType(SettingsAccessor.GetSettings().Option_Folder_View, Defaults.FolderGrouping), True)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the popup's top web sites menu with the community's most visited sites, by rank.
+    ''' </summary>
+    Friend Sub BuildTopWebSitesMenu()
+        With Me._menuPopup.MenuControl.GetTopWebSitesMenu()
+            .Items.Clear()
+            .Items.Add(New ToolStripMenuItemEx(Me._communityTopWebSitesButton.TextLine1) With {.Header = True, .ForeColor = Color.White, .BackColor = Color.Gray})
+            For Each bookmark As Bookmarks.peek_bookmarksRow In BookmarkDB.ds.peek_bookmarks.Select(String.Format("bookmark_type = {0}", CInt(TypeOfBookmark.TopWebSite)), "type_rank")
+                Me.AddToolStripMenuItemEx(.Items, bookmark, True, False)
+            Next
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' A signed-in community user keeps both the account summary and the bookmarks; without an
+    ''' account the account features are restricted.
+    ''' </summary>
+    Private Function GetKeepAccountSummary() As Defaults.CommunitySelectMode
+        Return If(SettingsAccessor.GetSettings().Community_UserName.Length > 0, Defaults.CommunitySelectMode.KeepBoth, Defaults.CommunitySelectMode.Restricted)
+    End Function
 
 End Class
 End Namespace

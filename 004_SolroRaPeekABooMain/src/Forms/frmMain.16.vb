@@ -16,16 +16,6 @@ Namespace Forms
 
 #Region "Declarations"
 
-        Friend Declare Auto Function FindWindow Lib "user32.dll" Alias "FindWindow" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-
-        Friend Declare Function SetFocus Lib "user32" (ByVal hWnd As IntPtr) As IntPtr
-
-        Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
-
-        Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hWnd As IntPtr, ByVal hPrinter As IntPtr, ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
-
-        Private Declare Auto Function GlobalFree Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
-
         Private _retryCount As Integer
 
 #End Region
@@ -282,7 +272,7 @@ Namespace Forms
             Dim MyItem As New ScheduleItem
             ' Stopping the timer keeps a second tick from starting while this long handler runs.
             ' It is restarted at the end.
-            UpdateTimer.Stop()
+            _scheduleUpdateTimer.Stop()
 
             Dim BookmarkRow As Bookmarks.peek_bookmarksRow
 
@@ -323,7 +313,7 @@ Namespace Forms
 Time_To_Update_Display:
                 If GetCurrentSelectedStartView() = Defaults.CommunitySelectMode.icWelcome Then
                     SetHelpDocument(Nothing)
-                    CType(GetWebBrowser3, System.Windows.Forms.WebBrowser).Refresh()
+                    CType(_mainWebBrowser, System.Windows.Forms.WebBrowser).Refresh()
                 End If
                 LoadBookmarks()
             End If
@@ -347,14 +337,14 @@ Time_To_Update_Display:
                 If arr_both.Count > 0 Then
                     ' If the scan worker is busy, the collected rows are dropped. They are
                     ' gathered again on a later tick.
-                    If ScanWorker.IsBusy = False Then
+                    If _updateAllBookmarksWorker.IsBusy = False Then
                         LoadThumbnails(False, arr_both)
-                        TrayIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Update_Refresh
+                        _trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Update_Refresh
                     End If
                 End If
             End If
 
-            If Not ScanWorker.IsBusy Then
+            If Not _updateAllBookmarksWorker.IsBusy Then
                 MyItem = New ScheduleItem
                 MyItem.LastUpdateDate = SettingsAccessor.GetSettings().Update_Schedule_Last_RunDate
                 MyItem.StartedProcessingDate = Now
@@ -366,11 +356,11 @@ Time_To_Update_Display:
                     MessageBoxHelper.ErrorLogDebug(ResourceStrings.DecodeString(118705105), ResourceStrings.DecodeString(118722900), False)
 
                     LoadThumbnails(False, Nothing)
-                    TrayIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Update_Refresh
+                    _trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Update_Refresh
                 End If
             End If
 
-            If Not UpdateSearchEngines.IsBusy Then
+            If Not _syncServicesWorker.IsBusy Then
                 MyItem = New ScheduleItem
                 MyItem.LastUpdateDate = SettingsAccessor.GetSettings().Update_Services_Last_RunDate
                 MyItem.StartedProcessingDate = Now
@@ -381,16 +371,16 @@ Time_To_Update_Display:
                     ' The buttons are disabled before starting, so no second start can be
                     ' requested while the worker runs. RunWorkerAsync throws if the worker is
                     ' already busy, which the IsBusy check guards against.
-                    GetRibbonButton54.Enabled = False
-                    PrimaryContextMenuItem.Enabled = False
-                    UpdateSearchEngines.RunWorkerAsync()
+                    _communityAddButton.Enabled = False
+                    _utilitySyncLibraryItem.Enabled = False
+                    _syncServicesWorker.RunWorkerAsync()
                 End If
             End If
             MyItem = Nothing
 
             If GetCurrentSelectedStartView() = Defaults.CommunitySelectMode.icDownload OrElse GetCurrentSelectedStartView() = Defaults.CommunitySelectMode.icSearch Then
                 ' Do backup if it's enabled, the schedule is ready, and we're not checking for any bookmark updates.
-                If SettingsAccessor.GetSettings().Backup_Enabled AndAlso Not DownloadBackups.IsBusy Then
+                If SettingsAccessor.GetSettings().Backup_Enabled AndAlso Not _backupWorker.IsBusy Then
                     Dim BackupItem As New ScheduleItem
                     BackupItem.SetData(SettingsAccessor.GetSettings().Backup_Schedule)
                     BackupItem.StartedProcessingDate = Now
@@ -400,9 +390,9 @@ Time_To_Update_Display:
                         SettingsAccessor.GetSettings().Backup_Last_Time = Now
                         MessageBoxHelper.ErrorLogDebug(ResourceStrings.DecodeString(118704959), ResourceStrings.DecodeString(118722900), False)
 
-                        GetContextMenuItemThree.Enabled = False
-                        GetContextMenuItemFour.Enabled = False
-                        DownloadBackups.RunWorkerAsync()
+                        _utilityBackupItem.Enabled = False
+                        _utilityRestoreItem.Enabled = False
+                        _backupWorker.RunWorkerAsync()
                     End If
                 End If
             End If
@@ -444,12 +434,12 @@ Time_To_Update_Display:
                 End Try
             End If
 
-            UpdateTimer.Start()
+            _scheduleUpdateTimer.Start()
         End Sub
 
         Private Sub ShowStatusBalloon(ByVal sender As Object, ByVal e As EventArgs)
             ' Need to make sure that this mouse hasn't left the area while we were sleeping
-            IconPopdownTimer.Stop()
+            _toolTipNotifyTimer.Stop()
             Dim tmpScreenPos As Point = Cursor.Position
             ' The cursor must still be near the hover anchor: X from anchor-9 to anchor+9 and Y
             ' from anchor-14 to anchor+9. For anchor (100,200), a cursor at (109,209) shows the
@@ -469,34 +459,34 @@ Time_To_Update_Display:
                                           _columnWidth.ToString.PadLeft(3), _
                                           _columnHeight.ToString.PadLeft(3), _
                                           _dragOffset.ToString.PadLeft(3), _
-                                          If(GetViewIeMenuItem.Checked, _
+                                          If(_viewIeMenuItem.Checked, _
                                              String.Format(ResourceStrings.DecodeString(118705001), _
                                                            _addedCount.ToString.PadLeft(3), _
                                                            Environment.NewLine), _
                                              String.Empty), _
                                           If(BookmarkDB.FirefoxInstalled _
-                                           AndAlso GetViewFirefoxMenuItem.Checked, _
+                                           AndAlso _viewFirefoxMenuItem.Checked, _
                                              String.Format(LocalizedResources.GetText434(), _
                                                            _firefoxCount.ToString.PadLeft(3), _
                                                            Environment.NewLine), _
                                              String.Empty), _
                                           If(BookmarkDB.ChromeInstalled AndAlso _
-                                           GetViewChromeMenuItem.Checked, _
+                                           _viewChromeMenuItem.Checked, _
                                              String.Format(ResourceStrings.DecodeString(118729927) & LocalizedResources.GetText147() & ResourceStrings.DecodeString(118704281), _
                                                            _chromeCount.ToString.PadLeft(3), _
                                                            Environment.NewLine), _
                                              String.Empty))
 
                 ' If an update is now in progress with the cache manger then shove this message into that dialog
-                If ScanWorker.IsBusy Then
-                    formatstr = String.Format(LocalizedResources.GetText651(), formatstr, Environment.NewLine, UpdateProgressBar.Value)
+                If _updateAllBookmarksWorker.IsBusy Then
+                    formatstr = String.Format(LocalizedResources.GetText651(), formatstr, Environment.NewLine, _updatesProgressBar.Value)
                 Else
                     formatstr = String.Format(LocalizedResources.GetText652(), formatstr, Environment.NewLine, _
                      MessageBoxHelper.FormatBookmarkLastCheckedTooltip(SettingsAccessor.GetSettings().Update_Schedule_Last_RunDate, String.Empty, LocalizedResources.GetText1319(), Nothing))
                 End If
                 ' Windows applies its own minimum display time to balloon tips, so the value 10
                 ' does not set a 10 ms display.
-                TrayIcon.ShowBalloonTip(10, String.Format(LocalizedResources.GetText650(), My.Application.Info.Title, String.Format(ResourceStrings.DecodeString(118704259), My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build)), formatstr, ToolTipIcon.Info)
+                _trayNotifyIcon.ShowBalloonTip(10, String.Format(LocalizedResources.GetText650(), My.Application.Info.Title, String.Format(ResourceStrings.DecodeString(118704259), My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build)), formatstr, ToolTipIcon.Info)
             End If
             tmpScreenPos = Nothing
         End Sub
@@ -513,19 +503,19 @@ Time_To_Update_Display:
                     SettingsAccessor.GetSettings().Option_Column_List_Display = .GetSelectedMask()
                     ' Stops one short of the last column and skips column 0, so neither is ever
                     ' changed here.
-                    For intI As Integer = 0 To GetDataGridView2.ColumnCount - 2
+                    For intI As Integer = 0 To _linksDataGridView.ColumnCount - 2
                         If intI = 0 Then Continue For
-                        If GetDataGridView2.Columns(intI).Visible = False Then
+                        If _linksDataGridView.Columns(intI).Visible = False Then
                             ' A hidden column is shown when its bit is set in the mask. For
                             ' example, column 3 tests bit value 8.
-                            GetDataGridView2.Columns(intI).Visible = _
+                            _linksDataGridView.Columns(intI).Visible = _
                              (SettingsAccessor.GetSettings().Option_Column_List_Display And _
                                CInt(2 ^ intI)) <> 0
-                            CType(GetContextMenuStrip2.Items(intI), ToolStripMenuItem).Checked = GetDataGridView2.Columns(intI).Visible
+                            CType(_columnsContextMenu.Items(intI), ToolStripMenuItem).Checked = _linksDataGridView.Columns(intI).Visible
                         ElseIf _
                          Not .GetColumnsList.Items(intI - 1).Checked Then
-                            GetDataGridView2.Columns(intI).Visible = False
-                            CType(GetContextMenuStrip2.Items(intI), ToolStripMenuItem).Checked = False
+                            _linksDataGridView.Columns(intI).Visible = False
+                            CType(_columnsContextMenu.Items(intI), ToolStripMenuItem).Checked = False
                         End If
                     Next
 
@@ -540,21 +530,21 @@ Time_To_Update_Display:
             ' Matches by button text, so if two buttons shared a text, the first matching case
             ' would win.
             Select Case itm.Text
-                Case LeftSearchButtonSpec.Text
-                    ClearButtonGroup.Checked = ButtonCheckState.Checked
-                    RightOptionsButtonSpec.Checked = ButtonCheckState.Checked
-                Case ClearButtonGroup.Text
-                    LeftSearchButtonSpec.Checked = ButtonCheckState.Checked
-                    RightOptionsButtonSpec.Checked = ButtonCheckState.Checked
-                Case RightOptionsButtonSpec.Text
-                    LeftSearchButtonSpec.Checked = ButtonCheckState.Checked
-                    ClearButtonGroup.Checked = ButtonCheckState.Checked
+                Case _previewDefaultButton.Text
+                    _previewHeightButton.Checked = ButtonCheckState.Checked
+                    _previewWidthButton.Checked = ButtonCheckState.Checked
+                Case _previewHeightButton.Text
+                    _previewDefaultButton.Checked = ButtonCheckState.Checked
+                    _previewWidthButton.Checked = ButtonCheckState.Checked
+                Case _previewWidthButton.Text
+                    _previewDefaultButton.Checked = ButtonCheckState.Checked
+                    _previewHeightButton.Checked = ButtonCheckState.Checked
             End Select
         End Sub
 
         Private Sub OpenTaggedUrl(ByVal sender As Object, ByVal e As EventArgs)
-            If GetWebBrowser2.Tag IsNot Nothing Then
-                ShowBookmarkDiff(MessageBoxHelper.ToSafeString(GetWebBrowser2.Tag))
+            If _currentWebBrowser.Tag IsNot Nothing Then
+                ShowBookmarkDiff(MessageBoxHelper.ToSafeString(_currentWebBrowser.Tag))
             End If
         End Sub
 
@@ -574,15 +564,15 @@ Time_To_Update_Display:
                 Select Case _pressedButton
                     Case Windows.Forms.MouseButtons.Left
                         _bookmarkMenu.Close()
-                        ClipboardResumeTimer.Start()
+                        _popupMenuFadeOutTimer.Start()
                         OpenBookmarks(urls)
                     Case Windows.Forms.MouseButtons.Right
                         ShowBookmarkTooltip(ClipBoardStr)
                     Case Windows.Forms.MouseButtons.Middle
-                        Timer2.Start()
+                        _popupMenuFadeInTimer.Start()
                     Case Else
                         _bookmarkMenu.Close()
-                        ClipboardResumeTimer.Start()
+                        _popupMenuFadeOutTimer.Start()
                         OpenBookmarks(urls)
                 End Select
 
@@ -590,18 +580,18 @@ Time_To_Update_Display:
         End Sub
 
         Private Sub StopSearchTimer(ByVal sender As Object, ByVal e As EventArgs)
-            SearchTimer.Stop()
+            _toolTipTimer.Stop()
         End Sub
 
         Private Sub OnAddressSubmitted(ByVal sender As Object, ByVal e As EventArgs)
             Dim ClipBoardStr As String = MessageBoxHelper.ToSafeString(sender.Tag)
             If Not String.IsNullOrEmpty(ClipBoardStr) Then
-                PendingUrls.Clear()
-                PendingUrls.Add(ClipBoardStr)
+                _pendingPaths.Clear()
+                _pendingPaths.Add(ClipBoardStr)
                 If ClipBoardStr.StartsWith(ResourceStrings.DecodeString(118735197)) Then
-                    Timer2.Start()
+                    _popupMenuFadeInTimer.Start()
                 Else
-                    SearchTimer.Interval = 10
+                    _toolTipTimer.Interval = 10
                     ' Invoke runs synchronously on the UI thread.
                     Invoke(New NavigateInvoker(AddressOf ShowBookmarkTooltip), ClipBoardStr)
                 End If
@@ -609,6 +599,40 @@ Time_To_Update_Display:
             End If
         End Sub
 
+
+        ''' <summary>
+        ''' The view the main window shows: the start page while its browser is in front, the
+        ''' search page while that is selected, otherwise the bookmarks.
+        ''' </summary>
+        Private Function GetCurrentSelectedStartView() As Defaults.CommunitySelectMode
+            If _mainWebBrowser IsNot Nothing AndAlso _mainWebBrowser.Visible Then Return Defaults.CommunitySelectMode.icWelcome
+            If _mainNavigator IsNot Nothing AndAlso _mainNavigator.SelectedPage Is _searchPage Then Return Defaults.CommunitySelectMode.icSearch
+            Return Defaults.CommunitySelectMode.icDownload
+        End Function
+
+        ''' <summary>
+        ''' Shows a page in the start page browser; Nothing shows the program's home page.
+        ''' </summary>
+        Private Sub SetHelpDocument(ByVal url As String)
+            If String.IsNullOrEmpty(url) Then url = SettingsAccessor.GetSettings().HostIPUrl
+            If Not String.IsNullOrEmpty(url) Then _mainWebBrowser.Navigate(url)
+        End Sub
+
+        ''' <summary>
+        ''' Keeps the widths of the bookmark list's columns with the shown columns already kept.
+        ''' </summary>
+        Private Sub SaveColumnSettings()
+            Dim widths As New System.Text.StringBuilder
+            For Each column As DataGridViewColumn In _linksDataGridView.Columns
+                widths.Append(column.Width).Append(","c)
+            Next
+            SettingsAccessor.GetSettings().Option_Column_List_Widths = widths.ToString()
+            Try
+                SettingsAccessor.GetSettings().Save()
+            Catch ex As Exception
+                MessageBoxHelper.LogEntry(ex)
+            End Try
+        End Sub
 
 #End Region
 

@@ -11,10 +11,6 @@ Partial Public Class frmMain
 
 #Region "Declarations"
 
-    Friend Declare Auto Function FindWindow Lib "user32.dll" Alias "FindWindow" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-    Friend Declare Function SetFocus Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
-    Private Declare Auto Function SetWindowPos Lib "user32.dll" Alias "SetWindowPos" (ByVal hwnd As IntPtr, ByVal hwndInsertAfter As IntPtr, ByVal x As Int32, ByVal y As Int32, ByVal cx As Int32, ByVal cy As Int32, ByVal wFlags As Int32) As Boolean
-    Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
 #End Region
 
 #Region "TaskDialogs"
@@ -43,7 +39,7 @@ Partial Public Class frmMain
             key = MessageBoxHelper.ObjectToString(parent.OwnerItem.Tag)
 
             Dim tagmenu As ToolStripItemCollection
-            tagmenu = GetMenu(Me._bookmarkMenu.Items, key)
+            tagmenu = AddMenu(Me._bookmarkMenu.Items, key)
 
             For Each menuitem As ToolStripItem In tagmenu
                 key = MessageBoxHelper.ObjectToString(menuitem.Tag)
@@ -59,7 +55,7 @@ Partial Public Class frmMain
                     ' count toward the window limit.
                     If Not row.PageError Then
                         If row.url IsNot Nothing Then
-                            If Not Me.GetRibbonButton28.Checked Then
+                            If Not Me._favoriteWorkOfflineButton.Checked Then
                                 Process.Start(row.url)
                                 ' This spaces browser launches one second apart. The handler runs
                                 ' on the UI thread, so opening 8 urls keeps the form unresponsive
@@ -104,7 +100,7 @@ Partial Public Class frmMain
         _isDialogOpen = True
         ' The search-folder icon marks the rebuild in the tray. Each view case replaces it with
         ' that view's own icon.
-        Me.TrayIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Search_Folder_Icon
+        Me._trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Search_Folder_Icon
         ' we must handle exceptions
         Try
             Me._bookmarkMenu.Items.Clear()
@@ -112,11 +108,11 @@ Partial Public Class frmMain
 
         End Try
 
-        Me.GetEntryTree.Nodes.Clear()
-        Me.GetThumbnailPanel.Controls.Clear()
+        Me._bookmarksTreeView.Nodes.Clear()
+        Me._thumbnailFlowPanel.Controls.Clear()
         ' clear listview just in case user wonders what happened
-        Me.GetDataGridView2.Rows.Clear()
-        Me.ViewerManager.CloseAllViewers()
+        Me._linksDataGridView.Rows.Clear()
+        Me._cloudTags.ClearPages()
 
         ' tag views on the quickview need to be removed or they stay on the old view
         CarouselView.GetElementFlow.ItemsSource = Nothing
@@ -140,10 +136,10 @@ Partial Public Class frmMain
         ' Start with every edit, sync, delete and toolbar command disabled, so nothing stays
         ' enabled for a node that was just removed.
         SetDeadVisibility()
-        Me.GetEntryTree.Visible = True
-        Me.ViewerManager.Visible = False
-        Me.GetThumbnailPanel.Tag = Nothing
-        Me.GetDataGridView2.Tag = Nothing
+        Me._bookmarksTreeView.Visible = True
+        Me._cloudTags.Visible = False
+        Me._thumbnailFlowPanel.Tag = Nothing
+        Me._linksDataGridView.Tag = Nothing
         SetFolderEditEnabled(False)
         SetSyncEnabled(False)
         SetDeleteEnabled(False)
@@ -153,40 +149,40 @@ Partial Public Class frmMain
         Try
             Select Case viewchange
                 Case Defaults.FolderGrouping.DirectoryView
-                    Me.TrayIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_Dir_Icon
+                    Me._trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_Dir_Icon
                     ' update the ribbon
-                    Me.GetRibbonButton15.Checked = True
-                    Me.DirectoryViewToolStripMenuItem.Checked = True
-                    Me.kbtnDirectoryView.Checked = True
+                    Me._favoriteSortByFolderButton.Checked = True
+                    Me._sortByFolderRadioButton.Checked = True
+                    Me._viewByFolderButton.Checked = True
                     ' refresh display by rebuilding treeview
                     ResetDirectory(String.Empty, True)
                 Case Defaults.FolderGrouping.WebsiteView
-                    Me.TrayIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_WebSite_Icon
+                    Me._trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_WebSite_Icon
                     ' update the ribbon
-                    Me.GetRibbonButton17.Checked = True
-                    Me.DetailsMenuItem.Checked = True
-                    Me.GetToolStripButtonTertiary.Checked = True
+                    Me._favoriteSortByWebSiteButton.Checked = True
+                    Me._sortBySiteNameRadioButton.Checked = True
+                    Me._viewByWebSiteButton.Checked = True
                     ' refresh display by rebuilding treeview
                     ResetTree(String.Empty)
                 Case Defaults.FolderGrouping.AlphabeticView
-                    Me.TrayIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_AToZ_Icon
+                    Me._trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_AToZ_Icon
                     ' update the ribbon
-                    Me.AlphabeticViewRibbonButton.Checked = True
-                    Me.AlphabeticViewToolStripMenuItem.Checked = True
-                    Me.GetToolStripButtonSecondary.Checked = True
+                    Me._favoriteSortByAtoZButton.Checked = True
+                    Me._sortByAtoZRadioButton.Checked = True
+                    Me._viewByAtoZButton.Checked = True
                     ' refresh display by rebuilding treeview
                     ResetAlphabetic(String.Empty)
-                ' The tag view hides the tree and shows ViewerManager instead. Every other case
-                ' keeps the tree shown and ViewerManager hidden, as set above.
+                ' The tag view hides the tree and shows _cloudTags instead. Every other case
+                ' keeps the tree shown and _cloudTags hidden, as set above.
                 Case Defaults.FolderGrouping.TaggedItemsView
-                    Me.TrayIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_Tag_Icon
+                    Me._trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_Tag_Icon
                     ' update the ribbon
-                    Me.GetToolStripButtonFourth.Checked = True
-                    Me.GetRadioMenuItem.Checked = True
-                    Me.GetRibbonFourthAction.Checked = True
+                    Me._viewByTagsButton.Checked = True
+                    Me._sortByTagsRadioButton.Checked = True
+                    Me._favoriteSortByTagsButton.Checked = True
                     ' we do not show the tree, but the tags view
-                    Me.GetEntryTree.Visible = False
-                    Me.ViewerManager.Visible = True
+                    Me._bookmarksTreeView.Visible = False
+                    Me._cloudTags.Visible = True
                     ResetTags(String.Empty)
             End Select
         Catch ex As OutOfMemoryException
@@ -195,17 +191,17 @@ Partial Public Class frmMain
         End Try
 
         _isDialogOpen = False
-        Me.TrayIcon.Visible = True
+        Me._trayNotifyIcon.Visible = True
         ' The balloon is shown only on a rebuild. The first number is the sum of the three browser
         ' counts, padded to width 3: 4 + 7 + 1 gives " 12". PadLeft never truncates, so 1000
         ' prints as "1000". Each per-browser line appears only when its view item is checked, and
         ' for Firefox and Chrome only when that browser is installed.
         If rebuild Then
             txt = String.Format(LocalizedResources.GetText650(), My.Application.Info.Title, String.Format(ResourceStrings.DecodeString(118704259), My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build))
-            Me.TrayIcon.ShowBalloonTip(10, txt, String.Format(LocalizedResources.GetText1167(), (_addedCount + _firefoxCount + _chromeCount).ToString.PadLeft(3), Environment.NewLine, _deadCount.ToString.PadLeft(3), _errorCount.ToString.PadLeft(3), _errorCount2.ToString.PadLeft(3), MessageBoxHelper.ObjectToString(SettingsAccessor.GetSettings().Update_Schedule_Last_RunDate, LocalizedResources.GetText543(), LocalizedResources.GetText1319(), Nothing), _columnWidth.ToString.PadLeft(3), _columnHeight.ToString.PadLeft(3), _dragOffset.ToString.PadLeft(3), If(Me.GetViewIeMenuItem.Checked, String.Format(ResourceStrings.DecodeString(118704216), _addedCount.ToString.PadLeft(3)), String.Empty), If(Data.BLL.BookmarkDB.FirefoxInstalled AndAlso Me.GetViewFirefoxMenuItem.Checked, String.Format(LocalizedResources.GetText434(), _firefoxCount.ToString.PadLeft(3), Environment.NewLine), String.Empty), If(Data.BLL.BookmarkDB.ChromeInstalled AndAlso Me.GetViewChromeMenuItem.Checked, String.Format(ResourceStrings.DecodeString(118729927) & LocalizedResources.GetText147() & ResourceStrings.DecodeString(118704281), _chromeCount.ToString.PadLeft(3), Environment.NewLine), String.Empty)), ToolTipIcon.Info)
+            Me._trayNotifyIcon.ShowBalloonTip(10, txt, String.Format(LocalizedResources.GetText1167(), (_addedCount + _firefoxCount + _chromeCount).ToString.PadLeft(3), Environment.NewLine, _deadCount.ToString.PadLeft(3), _errorCount.ToString.PadLeft(3), _errorCount2.ToString.PadLeft(3), MessageBoxHelper.ObjectToString(SettingsAccessor.GetSettings().Update_Schedule_Last_RunDate, LocalizedResources.GetText543(), LocalizedResources.GetText1319(), Nothing), _columnWidth.ToString.PadLeft(3), _columnHeight.ToString.PadLeft(3), _dragOffset.ToString.PadLeft(3), If(Me._viewIeMenuItem.Checked, String.Format(ResourceStrings.DecodeString(118704216), _addedCount.ToString.PadLeft(3)), String.Empty), If(Data.BLL.BookmarkDB.FirefoxInstalled AndAlso Me._viewFirefoxMenuItem.Checked, String.Format(LocalizedResources.GetText434(), _firefoxCount.ToString.PadLeft(3), Environment.NewLine), String.Empty), If(Data.BLL.BookmarkDB.ChromeInstalled AndAlso Me._viewChromeMenuItem.Checked, String.Format(ResourceStrings.DecodeString(118729927) & LocalizedResources.GetText147() & ResourceStrings.DecodeString(118704281), _chromeCount.ToString.PadLeft(3), Environment.NewLine), String.Empty)), ToolTipIcon.Info)
         End If
         ' set the tooltip text
-        Me.TrayIcon.Text = String.Format(LocalizedResources.GetText733(), Environment.NewLine)
+        Me._trayNotifyIcon.Text = String.Format(LocalizedResources.GetText733(), Environment.NewLine)
         TrimWorkingSet()
     End Sub
 
@@ -247,56 +243,56 @@ Partial Public Class frmMain
             End If
         End If
 
-        Me.GetRibbonButtonSix.Enabled = (row IsNot Nothing)
-        Me.FileMenuItem.Enabled = Me.GetRibbonButtonSix.Enabled
+        Me._favoriteAddNotesButton.Enabled = (row IsNot Nothing)
+        Me._favoriteAddNotesMenuItem.Enabled = Me._favoriteAddNotesButton.Enabled
         ' This ButtonSpec is enabled exactly when no bookmark is selected, the opposite of
-        ' GetRibbonButtonSix.
-        Me.GetButtonSpec.Enabled = CType(Not Me.GetRibbonButtonSix.Enabled, ButtonEnabled)
-        Me.BookmarkButtonSpec.Enabled = CType(True, ButtonEnabled)
-        Me.GetButtonSpecTwo.Enabled = CType(True, ButtonEnabled)
+        ' _favoriteAddNotesButton.
+        Me._notesGetButton.Enabled = CType(Not Me._favoriteAddNotesButton.Enabled, ButtonEnabled)
+        Me._notesSaveButton.Enabled = CType(True, ButtonEnabled)
+        Me._notesUndoButton.Enabled = CType(True, ButtonEnabled)
         ' These two buttons are managed here only while their Tag holds the marker string.
         ' Otherwise their state is left untouched.
-        If MessageBoxHelper.ObjectToString(Me.GetRibbonButtonFive.Tag) = ResourceStrings.DecodeString(118704207) Then
-            Me.GetRibbonButtonFive.Enabled = force_update And (Not _isLocked)
-            Me.kribClipboards.Enabled = Me.GetRibbonButtonFive.Enabled
+        If MessageBoxHelper.ObjectToString(Me._favoriteScheduleButton.Tag) = ResourceStrings.DecodeString(118704207) Then
+            Me._favoriteScheduleButton.Enabled = force_update And (Not _isLocked)
+            Me._favoriteScheduleMenuItem.Enabled = Me._favoriteScheduleButton.Enabled
         End If
 
         'set label
-        Me.GetMenuItem2.Text = LocalizedResources.GetText017()
-        Me.GetRibbonGroupButton2.TextLine1 = LocalizedResources.GetText016()
+        Me._favoriteNewBookmarkMenuItem.Text = LocalizedResources.GetText017()
+        Me._favoriteNewBookmarkButton.TextLine1 = LocalizedResources.GetText016()
         If force_update Then
-            Me.ListMenuItem.Text = LocalizedResources.GetText1199()
-            Me.GetRibbonButtonFour.TextLine2 = LocalizedResources.GetText699()
+            Me._favoriteUpdatePageMenuItem.Text = LocalizedResources.GetText1199()
+            Me._favoriteUpdatePageButton.TextLine2 = LocalizedResources.GetText699()
         Else
-            Me.ListMenuItem.Text = LocalizedResources.GetText1190()
-            Me.GetRibbonButtonFour.TextLine2 = LocalizedResources.GetText040()
+            Me._favoriteUpdatePageMenuItem.Text = LocalizedResources.GetText1190()
+            Me._favoriteUpdatePageButton.TextLine2 = LocalizedResources.GetText040()
         End If
-        Me.GetRibbonButtonFour.Enabled = (Not _isLocked) And (Not Me.BookmarkWorker.IsBusy)
-        Me.ListMenuItem.Enabled = Me.GetRibbonButtonFour.Enabled
-        Me.ToolStripAddBookmarkSubFolder.Enabled = Me.GetRibbonButtonFour.Enabled
-        Me.GetToolStripMenuItem2.Enabled = Me.kbtnDirectoryView.Checked
-        Me.GetToolStripMenuItem4.Enabled = force_update
-        Me.GetContextMenuItem03.Enabled = force_update
-        Me.GetContextMenuItem04.Enabled = force_update
-        Me.GetContextMenuItem05.Enabled = force_update
+        Me._favoriteUpdatePageButton.Enabled = (Not _isLocked) And (Not Me._updateBookmarkWorker.IsBusy)
+        Me._favoriteUpdatePageMenuItem.Enabled = Me._favoriteUpdatePageButton.Enabled
+        Me._favoriteUpdatePageMenuItem.Enabled = Me._favoriteUpdatePageButton.Enabled
+        Me._favoritePropertiesMenuItem.Enabled = Me._viewByFolderButton.Checked
+        Me._favoriteOptionsMenuItem.Enabled = force_update
+        Me._saveToImageContextMenuItem.Enabled = force_update
+        Me._saveToMhtmlContextMenuItem.Enabled = force_update
+        Me._saveToTextContextMenuItem.Enabled = force_update
         SetToolbarEnabled(bIsFolder)
         If Not force_update Then
-            Me.ExitMenuItem.Text = LocalizedResources.GetText414()
-            Me.GetRibbonButtonOne.TextLine2 = LocalizedResources.GetText040()
-            Me.GetRibbonButtonOne.ToolTipTitle = LocalizedResources.GetText415()
-            Me.GetQatButton01.ToolTipTitle = LocalizedResources.GetText415()
+            Me._favoriteOpenMenuItem.Text = LocalizedResources.GetText414()
+            Me._favoriteOpenButton.TextLine2 = LocalizedResources.GetText040()
+            Me._favoriteOpenButton.ToolTipTitle = LocalizedResources.GetText415()
+            Me._quickAccessFavoriteOpenButton.ToolTipTitle = LocalizedResources.GetText415()
             ' When not forcing an update, these commands need at least one bookmark under the key.
-            Me.ExitMenuItem.Enabled = hasBookmarks
-            Me.GetRibbonButtonOne.Enabled = hasBookmarks
-            Me.GetQatButton01.Enabled = hasBookmarks
+            Me._favoriteOpenMenuItem.Enabled = hasBookmarks
+            Me._favoriteOpenButton.Enabled = hasBookmarks
+            Me._quickAccessFavoriteOpenButton.Enabled = hasBookmarks
         Else
-            Me.ExitMenuItem.Text = LocalizedResources.GetText413()
-            Me.GetRibbonButtonOne.TextLine2 = String.Empty
-            Me.GetRibbonButtonOne.ToolTipTitle = LocalizedResources.GetText416()
-            Me.GetQatButton01.ToolTipTitle = LocalizedResources.GetText416()
-            Me.ExitMenuItem.Enabled = force_update
-            Me.GetRibbonButtonOne.Enabled = force_update
-            Me.GetQatButton01.Enabled = force_update
+            Me._favoriteOpenMenuItem.Text = LocalizedResources.GetText413()
+            Me._favoriteOpenButton.TextLine2 = String.Empty
+            Me._favoriteOpenButton.ToolTipTitle = LocalizedResources.GetText416()
+            Me._quickAccessFavoriteOpenButton.ToolTipTitle = LocalizedResources.GetText416()
+            Me._favoriteOpenMenuItem.Enabled = force_update
+            Me._favoriteOpenButton.Enabled = force_update
+            Me._quickAccessFavoriteOpenButton.Enabled = force_update
         End If
 
         ' turn on/off tag features
@@ -309,13 +305,13 @@ Partial Public Class frmMain
                 bUpdate = False
             End If
         End If
-        Me.GetToolStripMenuItem.Enabled = bUpdate
-        Me.GetRibbonGroupButton.Enabled = bUpdate
-        Me.GetRibbonQATButton2.Enabled = bUpdate
+        Me._favoritePageChangesMenuItem.Enabled = bUpdate
+        Me._favoritePageChangesButton.Enabled = bUpdate
+        Me._quickAccessFavoriteChangesButton.Enabled = bUpdate
         Me._mainPanel2.BtnViewChanges.Enabled = bUpdate
-        Me.GetMenuItemSecondary.Enabled = True
-        Me.GetMenuItemTertiary.Enabled = True
-        Me.GetMenuItemQuaternary.Enabled = True
+        Me._syncWithIeMenuItem.Enabled = True
+        Me._syncWithFirefoxMenuItem.Enabled = True
+        Me._syncWithChromeMenuItem.Enabled = True
 
         ' if it is a folder, then these options are different
         If row_folder IsNot Nothing Then
@@ -323,29 +319,29 @@ Partial Public Class frmMain
             ' all three enabled.
             Select Case row_folder.folder_type
                 Case 0
-                    Me.GetMenuItemSecondary.Enabled = False
+                    Me._syncWithIeMenuItem.Enabled = False
                 Case 1
-                    Me.GetMenuItemTertiary.Enabled = False
+                    Me._syncWithFirefoxMenuItem.Enabled = False
                 Case 2
-                    Me.GetMenuItemQuaternary.Enabled = False
+                    Me._syncWithChromeMenuItem.Enabled = False
             End Select
         End If
 
         ' The first checked view button wins. If none is checked, no case runs and the states set
         ' above remain.
         Select Case True
-            Case Me.kbtnDirectoryView.Checked
-                If Me.GetEntryTree.SelectedNode IsNot Nothing AndAlso row_folder IsNot Nothing Then
+            Case Me._viewByFolderButton.Checked
+                If Me._bookmarksTreeView.SelectedNode IsNot Nothing AndAlso row_folder IsNot Nothing Then
                     Select Case row_folder.folder_type
                         ' Types 0, 5, 6 and 7 can be deleted below the root, and types 1 and 2
                         ' only from depth 2 down. A type 1 folder at IndentLevel 1 therefore stays
                         ' undeletable. Types 3 and 4 leave canDelete False.
                         Case 0, 5, 6, 7
-                            canDelete = (Me.GetEntryTree.SelectedNode.IndentLevel > 0)
+                            canDelete = (Me._bookmarksTreeView.SelectedNode.IndentLevel > 0)
                         Case 1
-                            canDelete = (Me.GetEntryTree.SelectedNode.IndentLevel > 1)
+                            canDelete = (Me._bookmarksTreeView.SelectedNode.IndentLevel > 1)
                         Case 2
-                            canDelete = (Me.GetEntryTree.SelectedNode.IndentLevel > 1)
+                            canDelete = (Me._bookmarksTreeView.SelectedNode.IndentLevel > 1)
                         Case 3, 4
                     End Select
 
@@ -361,8 +357,8 @@ Partial Public Class frmMain
                     SetMoveEnabled(canDelete)
                 Else
                     If row_folder IsNot Nothing Then
-                        Me.GetMenuItem2.Text = LocalizedResources.GetText031()
-                        Me.GetRibbonGroupButton2.TextLine1 = ResourceStrings.DecodeString(118704253)
+                        Me._favoriteNewBookmarkMenuItem.Text = LocalizedResources.GetText031()
+                        Me._favoriteNewBookmarkButton.TextLine1 = ResourceStrings.DecodeString(118704253)
                     End If
                     SetNavigationEnabled(True)
                     SetMoveEnabled(False)
@@ -392,7 +388,7 @@ Partial Public Class frmMain
                 Select Case True
                     ' Either of these two radio choices turns sync off regardless of the
                     ' selection.
-                    Case Me.GetContextMenuRadioButton03.Checked, Me.ContextMenuRadioButton04.Checked
+                    Case Me._pasteMenuUrlRadioButton.Checked, Me._pasteMenuImageRadioButton.Checked
                         SetSyncEnabled(False)
 
                     Case Else
@@ -406,21 +402,21 @@ Partial Public Class frmMain
                         Case 1, 2
                             ' Types 1 and 2 show properties only for a selected node below the
                             ' root. Types 3 and 4 leave the properties state as it was.
-                            SetPropertyEnabled((row_folder IsNot Nothing) And (Me.GetEntryTree.SelectedNode IsNot Nothing AndAlso Me.GetEntryTree.SelectedNode.IndentLevel > 0))
+                            SetPropertyEnabled((row_folder IsNot Nothing) And (Me._bookmarksTreeView.SelectedNode IsNot Nothing AndAlso Me._bookmarksTreeView.SelectedNode.IndentLevel > 0))
                         Case 3, 4
                     End Select
                 Else
                     SetPropertyEnabled(row_folder IsNot Nothing)
                 End If
 
-                If MessageBoxHelper.ObjectToString(Me.GetRibbonSixthAction.Tag) = ResourceStrings.DecodeString(118704207) Then
-                    Me.GetRibbonSixthAction.Enabled = True
-                    Me.GetMenuItemPrimary.Enabled = True
+                If MessageBoxHelper.ObjectToString(Me._favoriteSyncWithButton.Tag) = ResourceStrings.DecodeString(118704207) Then
+                    Me._favoriteSyncWithButton.Enabled = True
+                    Me._syncWithMenuItem.Enabled = True
                 End If
 
             ' In the alphabetic, website and tag views there is no delete, sync or properties.
             ' Move follows force_update alone.
-            Case Me.GetToolStripButtonSecondary.Checked, Me.GetToolStripButtonTertiary.Checked, Me.GetToolStripButtonFourth.Checked
+            Case Me._viewByAtoZButton.Checked, Me._viewByWebSiteButton.Checked, Me._viewByTagsButton.Checked
                 If row Is Nothing OrElse row.bookmark_type <= 2 Then
                     SetNavigationEnabled(force_update)
                 Else
@@ -431,8 +427,8 @@ Partial Public Class frmMain
                 SetSyncEnabled(False)
                 SetFolderEditEnabled(row IsNot Nothing)
                 SetPropertyEnabled(False)
-                Me.GetRibbonSixthAction.Enabled = False
-                Me.GetMenuItemPrimary.Enabled = False
+                Me._favoriteSyncWithButton.Enabled = False
+                Me._syncWithMenuItem.Enabled = False
         End Select
     End Sub
 
@@ -441,10 +437,10 @@ Partial Public Class frmMain
         Dim key As String
 
         Dim mi As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
-        key = MessageBoxHelper.ObjectToString(Me.ListContextMenu.Tag)
+        key = MessageBoxHelper.ObjectToString(Me._favoriteContextMenu.Tag)
 
         ' The timer starts before the key is checked, so it also runs when no bookmark matches.
-        Me.SavingTimer.Start()
+        Me._scheduleUpdateTimer.Start()
 
         If key.StartsWith(ResourceStrings.DecodeString(118743483)) Then
             row = Data.BLL.BookmarkDB.GetBookmarkByKey(key)
@@ -452,24 +448,24 @@ Partial Public Class frmMain
                 ' The three do_not flags store the opposite of the check mark: a checked item
                 ' means notify, sync or update is on. The other flags take the check state as is.
                 Select Case mi.Name
-                    Case Me.GetToolStripMenuItem6.Name
+                    Case Me._optionsNotifyChangesMenuItem.Name
                         ' invert the setting!!!
                         row.do_not_notify = Not mi.Checked
-                    Case Me.GetToolStripMenuItem7.Name
+                    Case Me._optionsSyncMenuItem.Name
                         ' invert the setting!!!
                         row.do_not_sync = Not mi.Checked
-                    Case Me.GetToolStripMenuItem5.Name
+                    Case Me._optionsUpdateMenuItem.Name
                         ' invert the setting!!!
                         row.do_not_update = Not mi.Checked
-                    Case Me.GetToolStripMenuItem8.Name
+                    Case Me._optionsDeadMenuItem.Name
                         row.page_is_dead = mi.Checked
                         ' this also affects the visibility of this bookmark
                         SetDeadVisibility()
-                    Case Me.GetToolStripMenuItem9.Name
+                    Case Me._optionsSecurityRequiredMenuItem.Name
                         row.page_req_security = mi.Checked
-                    Case Me.GetToolStripMenuItem10.Name
+                    Case Me._optionsSoftErrorMenuItem.Name
                         row.page_soft_error = mi.Checked
-                    Case Me.GetMenuItem3.Name
+                    Case Me._optionsMhtMenuItem.Name
                         row.use_ie_web_archive = mi.Checked
                 End Select
 
@@ -484,19 +480,19 @@ Partial Public Class frmMain
     ''' step.
     ''' </summary>
     Private Sub SetNavigationEnabled(ByVal Enable As Boolean)
-        Me.NavigationRibbonButton.Enabled = Enable
-        Me.ViewMenuItem.Enabled = Enable
-        Me.GetQatButton02.Enabled = Enable
+        Me._favoriteDeleteButton.Enabled = Enable
+        Me._favoriteDeleteMenuItem.Enabled = Enable
+        Me._quickAccessFavoriteDeleteButton.Enabled = Enable
     End Sub
 
     Private Sub SetFolderEditEnabled(ByVal Enable As Boolean)
-        Me.GetRibbonButton12.Enabled = Enable
-        Me.ToolsMenuItem.Enabled = Enable
+        Me._favoriteEditCopyButton.Enabled = Enable
+        Me._favoriteEditCopyMenuItem.Enabled = Enable
     End Sub
 
     Private Sub SetSyncEnabled(ByVal Enable As Boolean)
-        Me.GetRibbonButton11.Enabled = Enable
-        Me.SyncToolStripMenuItem.Enabled = Enable
+        Me._favoriteEditCutButton.Enabled = Enable
+        Me._favoriteEditCutMenuItem.Enabled = Enable
     End Sub
 
     Private Sub SetAllEditEnabled(ByVal Enable As Boolean)
@@ -510,54 +506,80 @@ Partial Public Class frmMain
     ''' UpdateCommandState.
     ''' </summary>
     Private Sub SetDeleteEnabled(ByVal Enable As Boolean)
-        Me.GetRibbonButton09.Enabled = Enable
-        Me.AboutMenuItem.Enabled = Enable
-        Me.GetMenuItem4.Enabled = Enable
+        Me._favoriteEditPasteButton.Enabled = Enable
+        Me._favoriteEditPasteMenuItem.Enabled = Enable
+        Me._editPasteMenuItem.Enabled = Enable
     End Sub
 
     Private Sub SetPropertyEnabled(ByVal Enable As Boolean)
-        Me.GetRibbonGroupButton2.Enabled = Enable
-        Me.GetMenuItem2.Enabled = Enable
-        Me.GetQatButton1.Enabled = Enable
-        Me.GetRibbonGroupButton32.Enabled = Enable
-        Me.PropertiesContextMenuItem.Enabled = Enable
-        Me.GetQatButton2.Enabled = Enable
+        Me._favoriteNewBookmarkButton.Enabled = Enable
+        Me._favoriteNewBookmarkMenuItem.Enabled = Enable
+        Me._quickAccessFavoriteNewBookmarkButton.Enabled = Enable
+        Me._favoriteNewFolderButton.Enabled = Enable
+        Me._favoriteNewFolderMenuItem.Enabled = Enable
+        Me._quickAccessFavoriteNewFolderButton.Enabled = Enable
     End Sub
 
     ''' <summary>
     ''' The tooltips are adjusted again on every call, whatever Enable is.
     ''' </summary>
     Private Sub SetToolbarEnabled(ByVal Enable As Boolean)
-        Me.GetContextMenuItem.Enabled = Enable
-        Me.GetContextMenuItem2.Enabled = Enable
-        Me.GetRibbonButton06.Enabled = Enable
-        Me.GetRibbonButton05.Enabled = Enable
-        Me.GetRibbonButton06.ToolTipBody = AdjustTooltipText(Me.GetRibbonButton06.ToolTipBody)
-        Me.GetRibbonButton05.ToolTipBody = AdjustTooltipText(Me.GetRibbonButton05.ToolTipBody)
-        Me.GetRibbonGroupButton8.Enabled = Enable
-        Me.GetRibbonGroupButton9.Enabled = Enable
-        Me.GetRibbonGroupButton8.ToolTipBody = AdjustTooltipText(Me.GetRibbonGroupButton8.ToolTipBody)
-        Me.GetRibbonGroupButton9.ToolTipBody = AdjustTooltipText(Me.GetRibbonGroupButton9.ToolTipBody)
-        ' GetRibbonButton03 also requires a machine not rated Slow. ComputerFastEnough is called
+        Me._printToItemContextMenuItem.Enabled = Enable
+        Me._printToPreviewContextMenuItem.Enabled = Enable
+        Me._favoritePrintButton.Enabled = Enable
+        Me._favoritePreviewButton.Enabled = Enable
+        Me._favoritePrintButton.ToolTipBody = AdjustTooltipText(Me._favoritePrintButton.ToolTipBody)
+        Me._favoritePreviewButton.ToolTipBody = AdjustTooltipText(Me._favoritePreviewButton.ToolTipBody)
+        Me._favoritePrintOptionsButton.Enabled = Enable
+        Me._favoriteExportButton.Enabled = Enable
+        Me._favoritePrintOptionsButton.ToolTipBody = AdjustTooltipText(Me._favoritePrintOptionsButton.ToolTipBody)
+        Me._favoriteExportButton.ToolTipBody = AdjustTooltipText(Me._favoriteExportButton.ToolTipBody)
+        ' _favoriteEmailButton also requires a machine not rated Slow. ComputerFastEnough is called
         ' even when Enable is False.
-        Me.GetRibbonButton03.Enabled = (Not (ComputerFastEnough() = Defaults.CommunitySelectMode.Slow)) And Enable
-        Me.GetRibbonButton03.ToolTipBody = AdjustTooltipText(Me.GetRibbonButton03.ToolTipBody)
+        Me._favoriteEmailButton.Enabled = (Not (ComputerFastEnough() = Defaults.CommunitySelectMode.Slow)) And Enable
+        Me._favoriteEmailButton.ToolTipBody = AdjustTooltipText(Me._favoriteEmailButton.ToolTipBody)
     End Sub
 
     Private Sub SetSearchEnabled(ByVal Enable As Boolean)
-        Me.GetRibbonGroupButtonThree.Enabled = Enable
-        Me.SecondaryContextMenuItem.Enabled = Enable
-        Me.SearchToolStripMenuItem.Enabled = Enable
-        Me.SearchToolStripButton.Enabled = Enable
+        Me._remoteSyncAccountButton.Enabled = Enable
+        Me._utilitySyncAccountItem.Enabled = Enable
+        Me._syncWithAccountItem.Enabled = Enable
+        Me._syncWithAccountItem.Enabled = Enable
     End Sub
 
     Private Sub SetMoveEnabled(ByVal Enable As Boolean)
-        Me.GetRibbonButtonThree.Enabled = Enable
-        Me.MoveToolStripMenuItem.Enabled = Enable
-        Me.GetQatButton03.Enabled = Enable
+        Me._favoriteRenameButton.Enabled = Enable
+        Me._favoriteRenameMenuItem.Enabled = Enable
+        Me._quickAccessFavoriteRenameButton.Enabled = Enable
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' Keeps viewchange as the grouping the tree is shown in.
+    ''' </summary>
+    Private Sub SetCurrentView(ByVal viewchange As Defaults.FolderGrouping)
+        SettingsAccessor.GetSettings().Option_Folder_View = CInt(viewchange)
+        _lastFolderView = CInt(viewchange)
+    End Sub
+
+    ''' <summary>
+    ''' The dead links entry of the status bar shows only while dead pages exist.
+    ''' </summary>
+    Private Sub SetDeadVisibility()
+        _deadLinksStatusLabel.Visible = Data.BLL.BookmarkDB.ds.peek_bookmarks.Select("page_is_dead = True").Length > 0
+    End Sub
+
+    Private Function IsFolderview() As Boolean
+        Return _viewByFolderButton.Checked
+    End Function
+
+    ''' <summary>
+    ''' Slow on a single processor, Fast with more.
+    ''' </summary>
+    Private Function ComputerFastEnough() As Defaults.CommunitySelectMode
+        Return If(Environment.ProcessorCount > 1, Defaults.CommunitySelectMode.Fast, Defaults.CommunitySelectMode.Slow)
+    End Function
 
 End Class
 End Namespace

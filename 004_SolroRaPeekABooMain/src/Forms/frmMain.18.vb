@@ -28,9 +28,9 @@ Partial Public Class frmMain
         Dim rect As Rectangle
         Dim bookmark_id As String
 
-        ' Stopping first means one start of PopupTimer gives at most one popup. An early Exit Sub
+        ' Stopping first means one start of _toolTipTimer gives at most one popup. An early Exit Sub
         ' below therefore leaves nothing pending.
-        PopupTimer.Stop()
+        _toolTipTimer.Stop()
 
         ' The popup is sized before positioning because every placement below uses its Height or
         ' Width.
@@ -45,12 +45,12 @@ Partial Public Class frmMain
             tt_Left = (Screen.GetWorkingArea(Me.Location).Left) + 30
             tt_top = Screen.GetWorkingArea(Me.Location).Height - (_contextPopup.Height + 10)
         ElseIf TypeOf _focusedControl Is DataGridView
-            InnerPoint = GetDataGridView2.PointToClient(Cursor.Position)
-            li = GetDataGridView2.HitTest(InnerPoint.X, InnerPoint.Y)
-            rect = GetDataGridView2.GetCellDisplayRectangle(li.ColumnIndex, li.RowIndex, False)
+            InnerPoint = _linksDataGridView.PointToClient(Cursor.Position)
+            li = _linksDataGridView.HitTest(InnerPoint.X, InnerPoint.Y)
+            rect = _linksDataGridView.GetCellDisplayRectangle(li.ColumnIndex, li.RowIndex, False)
 
-            dgv = GetDataGridView2
-            Dim LocToPoint As Point = New Point(CInt(GetDataGridView2.Left), CInt(GetDataGridView2.Top + rect.Top))
+            dgv = _linksDataGridView
+            Dim LocToPoint As Point = New Point(CInt(_linksDataGridView.Left), CInt(_linksDataGridView.Top + rect.Top))
             Dim tt_origin As Point = dgv.PointToScreen(LocToPoint)
 
             ' The halves come from the primary screen's working area. In the left half the popup's
@@ -78,11 +78,11 @@ Partial Public Class frmMain
             End If
 
             ' The mouse is no longer over the grid
-            InnerPoint = GetDataGridView2.PointToClient(Cursor.Position)
+            InnerPoint = _linksDataGridView.PointToClient(Cursor.Position)
             ' A cursor left of or above the grid shows no popup. The timer is already stopped, so
             ' nothing appears until it is started again.
             If (InnerPoint.X < 0) Then Exit Sub
-            InnerPoint = GetDataGridView2.PointToClient(Cursor.Position)
+            InnerPoint = _linksDataGridView.PointToClient(Cursor.Position)
             If (InnerPoint.Y < 0) Then Exit Sub
         ElseIf TypeOf _focusedControl Is ImageViewer
 
@@ -116,15 +116,15 @@ Partial Public Class frmMain
             End If
         End If
 
-        bookmark_id = MessageBoxHelper.ToText(PopupTimer.Tag)
-        _bookmarkTooltip.BookmarkID = MessageBoxHelper.ToText(PopupTimer.Tag)
+        bookmark_id = MessageBoxHelper.ToText(_toolTipTimer.Tag)
+        _bookmarkTooltip.BookmarkID = MessageBoxHelper.ToText(_toolTipTimer.Tag)
         ' The same prefix test as in OnMoveBookmarkClick separates bookmark keys from folder keys.
         ' A folder key still sets BookmarkID, but it does not refresh the tooltip.
         If bookmark_id.StartsWith(ResourceStrings.DecodeString(118743483)) Then
             _bookmarkTooltip.SetToolTip()
         End If
         _contextPopup.Show(New Point(tt_Left, tt_top))
-        PopupTime.Start()
+        _toolTipFadeInTimer.Start()
 
         If Not _focusedControl Is Nothing Then
             Dim f As Form = _focusedControl.FindForm()
@@ -139,15 +139,15 @@ Partial Public Class frmMain
         ' screen.
         _focusedControl = Nothing
 
-        ' An open popup is refreshed in place. Otherwise the id travels in PopupTimer.Tag and the
+        ' An open popup is refreshed in place. Otherwise the id travels in _toolTipTimer.Tag and the
         ' popup appears when the timer fires.
         If _contextPopup.Visible = True Then
             _bookmarkTooltip.BookmarkID = bookmark_id
             _bookmarkTooltip.SetToolTip()
         Else
-            PopupTimer.Tag = bookmark_id
+            _toolTipTimer.Tag = bookmark_id
 
-            PopupTimer.Start()
+            _toolTipTimer.Start()
         End If
 
     End Sub
@@ -160,48 +160,48 @@ Partial Public Class frmMain
 
         Dim FolderList_for_Post As List(Of String) = GetSelectedKeys()
         ' This starts for every sender, including one that no branch matches.
-        HidePopupTimer.Start()
+        _toolTipFadeOutTimer.Start()
         ' Because this flag is always True, each test below reduces to "sender Is X". The first
         ' match wins, and a menu item and its ribbon button share one action.
         Dim cd_ap_Send As Boolean = True
 
-        If cd_ap_Send = (sender Is GetToolStripMenuItem) OrElse
-            cd_ap_Send = (sender Is GetRibbonGroupButton) Then
+        If cd_ap_Send = (sender Is _favoritePageChangesMenuItem) OrElse
+            cd_ap_Send = (sender Is _favoritePageChangesButton) Then
             ShowBookmarks(FolderList_for_Post, True)
-        ElseIf cd_ap_Send = (sender Is ViewMenuItem) OrElse
-            cd_ap_Send = (sender Is ViewRibbonButton) Then
+        ElseIf cd_ap_Send = (sender Is _favoriteDeleteMenuItem) OrElse
+            cd_ap_Send = (sender Is _favoriteDeleteButton) Then
             ' Ignore the action while the user is typing in one of the text fields
-            If Not TextBox.Focused AndAlso Not GetSearchTextBox.Focused AndAlso Not ComboBox.Focused Then
+            If Not _notesTextBox.Focused AndAlso Not _tagsTextBox.Focused AndAlso Not _searchComboBox.Focused Then
                 RemoveBookmarks(FolderList_for_Post, True)
             End If
-        ElseIf cd_ap_Send = (sender Is ListMenuItem) OrElse
-            cd_ap_Send = (sender Is GetRibbonButtonFour) Then
+        ElseIf cd_ap_Send = (sender Is _favoriteUpdatePageMenuItem) OrElse
+            cd_ap_Send = (sender Is _favoriteUpdatePageButton) Then
             QueueBookmarkLoad(FolderList_for_Post)
-        ElseIf cd_ap_Send = (sender Is ExitMenuItem) OrElse
-            cd_ap_Send = (sender Is GetRibbonButtonOne) Then
+        ElseIf cd_ap_Send = (sender Is _favoriteOpenMenuItem) OrElse
+            cd_ap_Send = (sender Is _favoriteOpenButton) Then
             OpenBookmarks(FolderList_for_Post)
-        ElseIf cd_ap_Send = (sender Is GetMenuItem2) OrElse
-            cd_ap_Send = (sender Is GetRibbonGroupButton2) Then
+        ElseIf cd_ap_Send = (sender Is _favoriteNewBookmarkMenuItem) OrElse
+            cd_ap_Send = (sender Is _favoriteNewBookmarkButton) Then
             CopyBookmarks(FolderList_for_Post)
-        ElseIf cd_ap_Send = (sender Is ExportMenuItem) OrElse
-            cd_ap_Send = (sender Is GetRibbonGroupButton32) Then
-            ExportBookmarks(FolderList_for_Post)
-        ElseIf cd_ap_Send = (sender Is RenameMenuItem) OrElse
-            cd_ap_Send = (sender Is GetRibbonButtonThree) Then
+        ElseIf cd_ap_Send = (sender Is _favoriteNewFolderMenuItem) OrElse
+            cd_ap_Send = (sender Is _favoriteNewFolderButton) Then
+            AddFolder(FolderList_for_Post)
+        ElseIf cd_ap_Send = (sender Is _favoriteRenameMenuItem) OrElse
+            cd_ap_Send = (sender Is _favoriteRenameButton) Then
             RenameBookmarks(FolderList_for_Post)
-        ElseIf cd_ap_Send = (sender Is ScheduleMenuItem) OrElse
-            cd_ap_Send = (sender Is GetRibbonButtonFive) Then
+        ElseIf cd_ap_Send = (sender Is _favoriteScheduleMenuItem) OrElse
+            cd_ap_Send = (sender Is _favoriteScheduleButton) Then
             EditSchedules(FolderList_for_Post)
-        ElseIf cd_ap_Send = (sender Is FileMenuItem) OrElse
-            cd_ap_Send = (sender Is GetRibbonButtonSix) Then
+        ElseIf cd_ap_Send = (sender Is _favoriteAddNotesMenuItem) OrElse
+            cd_ap_Send = (sender Is _favoriteAddNotesButton) Then
             EditBookmarks(FolderList_for_Post)
-        ElseIf cd_ap_Send = (sender Is GetToolStripMenuItem2) Then
+        ElseIf cd_ap_Send = (sender Is _favoritePropertiesMenuItem) Then
             ' Properties open for the first selected key only. An empty selection does nothing.
             If FolderList_for_Post.Count > 0 Then
                 ShowProperties(FolderList_for_Post(0), False)
             End If
-        ElseIf cd_ap_Send = (sender Is CloseMenuItem) Then
-            ListContextMenu.Close()
+        ElseIf cd_ap_Send = (sender Is _closeMenuItem) Then
+            _favoriteContextMenu.Close()
             _menuPopup.Hide()
         End If
 
@@ -229,13 +229,13 @@ Partial Public Class frmMain
                         SaveCommunityUser(.GetUserName(), .UserID, .GetEmail(), .GetPassword())
                         UpdateMenuState()
                         _communityProxy.AccountSummaryListAsync(CInt(GetCommunityValue(Defaults.AccountType.AccountID)), _accountFilter)
-                        GetRibbonButton51.Enabled = False
-                        PrimaryRibbonGroupButton.Enabled = False
+                        _communityJoinButton.Enabled = False
+                        _communityUserCreateButton.Enabled = False
                         Return True
                     End If
 
-                    GetRibbonButton51.Enabled = True
-                    PrimaryRibbonGroupButton.Enabled = True
+                    _communityJoinButton.Enabled = True
+                    _communityUserCreateButton.Enabled = True
                 End With
             End Using
         Else
@@ -249,13 +249,13 @@ Partial Public Class frmMain
                         SaveCommunityUser(.GetNewUserName(), .UserID, .GetUserEmail(), .GetUserPassword())
                         UpdateMenuState()
                         _communityProxy.AccountSummaryListAsync(CInt(GetCommunityValue(Defaults.AccountType.AccountID)), _accountFilter)
-                        GetRibbonButton51.Enabled = False
-                        PrimaryRibbonGroupButton.Enabled = False
+                        _communityJoinButton.Enabled = False
+                        _communityUserCreateButton.Enabled = False
                         Return True
                     End If
 
-                    GetRibbonButton51.Enabled = True
-                    PrimaryRibbonGroupButton.Enabled = True
+                    _communityJoinButton.Enabled = True
+                    _communityUserCreateButton.Enabled = True
                 End With
             End Using
         End If
@@ -272,10 +272,10 @@ Partial Public Class frmMain
         ' The first checked item in this order wins. If none is checked, nothing is rebuilt, and
         ' the event is never cancelled.
         Select Case True
-            Case GetContextMenuItem6.Checked : RebuildRecentByDayOfWeek(False)
-            Case GetContextMenuItem1.Checked : RebuildRecentByUpdated(False)
-            Case GetContextMenuItem4.Checked : RebuildRecentDocuments(False)
-            Case GetContextMenuItem5.Checked : RebuildRecentByVisits(False)
+            Case _recentListHistoryContextMenuItem.Checked : RebuildRecentByDayOfWeek(False)
+            Case _recentListUpdatedContextMenuItem.Checked : RebuildRecentByUpdated(False)
+            Case _recentListChangedContextMenuItem.Checked : RebuildRecentDocuments(False)
+            Case _recentListPopularContextMenuItem.Checked : RebuildRecentByVisits(False)
         End Select
     End Sub
 
@@ -285,8 +285,8 @@ Partial Public Class frmMain
 
     Private Sub OnRibbonMinimizedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        If TypeOf sender Is KryptonRibbon AndAlso RibbonCollapseButton.Checked = False Then
-            Dim d As Boolean = GetRibbon.MinimizedMode
+        If TypeOf sender Is KryptonRibbon AndAlso _viewFullScreenButton.Checked = False Then
+            Dim d As Boolean = _mainRibbon.MinimizedMode
         End If
 
     End Sub
@@ -305,9 +305,9 @@ Partial Public Class frmMain
         Dim GalleryMenu As ButtonSpecAppMenu = CType(sender, ButtonSpecAppMenu)
 
         Select Case True
-            Case GalleryMenu Is GetAppMenuButton02 : ShowConfirmDialog()
-            Case GalleryMenu Is GetAppMenuButton01 : ShowOptions()
-            Case GalleryMenu Is AppMenuButton : SaveWindowState()
+            Case GalleryMenu Is _appMenuExitButton : ShowConfirmDialog()
+            Case GalleryMenu Is _appMenuOptionsButton : ShowOptions()
+            Case GalleryMenu Is _appMenuHideButton : SaveWindowState()
         End Select
     End Sub
 
@@ -325,15 +325,15 @@ Partial Public Class frmMain
 
         Select Case True
 
-            Case b_KryptonHelper Is GetRibbonButton51
+            Case b_KryptonHelper Is _communityJoinButton
                 ' The dialog has already disabled these buttons on success; setting them again
                 ' changes nothing.
                 If ShowCommunityUserDialog(True) Then
-                    GetRibbonButton51.Enabled = False
-                    PrimaryRibbonGroupButton.Enabled = False
+                    _communityJoinButton.Enabled = False
+                    _communityUserCreateButton.Enabled = False
                 End If
 
-            Case b_KryptonHelper Is GetRibbonGroupButton1
+            Case b_KryptonHelper Is _communitySyncLibraryButton
                 Using frm_CommunityJoin As New frmCommunityJoin()
                     With frm_CommunityJoin
                         .RegistrationCode = _accountFilter
@@ -352,12 +352,12 @@ Partial Public Class frmMain
                     End With
                 End Using
 
-            Case b_KryptonHelper Is DeleteAccountButton
+            Case b_KryptonHelper Is _remoteDeleteButton
                 Dim frmCD As New frmCommunityDelete
                 With frmCD
                     .RegistrationCode = _accountFilter
 
-                    For Each kbi As KryptonContextMenuItem In GetContextMenuItemsFive.Items
+                    For Each kbi As KryptonContextMenuItem In _syncBookmarksItems.Items
                         Dim li As New KryptonListItem
                         With li
                             .ShortText = CStr(kbi.Tag)
@@ -378,7 +378,7 @@ Partial Public Class frmMain
                     .ShowDialog()
                 End With
 
-            Case b_KryptonHelper Is SecondaryRibbonGroupButton Or b_KryptonHelper Is GetRibbonSecondAction
+            Case b_KryptonHelper Is _communityUserLoginButton Or b_KryptonHelper Is _remoteUserLoginButton
 
                 Using frmUser As New frmCommunityUser
                     With frmUser
@@ -394,8 +394,8 @@ Partial Public Class frmMain
                             SaveCommunityUser(.GetNewUserName(), .UserID, .GetUserEmail(), .GetUserPassword())
                             _communityProxy.AccountSummaryListAsync(CInt(GetCommunityValue(Defaults.AccountType.AccountID)), _accountFilter)
 
-                            GetRibbonButton51.Enabled = False
-                            PrimaryRibbonGroupButton.Enabled = False
+                            _communityJoinButton.Enabled = False
+                            _communityUserCreateButton.Enabled = False
                         Else
                             'If the user credentials are empty, clear all user data
                             If String.IsNullOrEmpty(.GetNewUserName()) AndAlso String.IsNullOrEmpty(.GetUserEmail()) AndAlso String.IsNullOrEmpty(.GetUserPassword()) Then
@@ -404,16 +404,16 @@ Partial Public Class frmMain
                                 SettingsAccessor.GetSettings().Community_UserPassword = String.Empty
                                 SettingsAccessor.GetSettings().Community_UserID = String.Empty
 
-                                GetRibbonButton51.Enabled = True
-                                PrimaryRibbonGroupButton.Enabled = True
+                                _communityJoinButton.Enabled = True
+                                _communityUserCreateButton.Enabled = True
                             End If
 
-                            GetRibbonGroupLabelOne.TextLine1 = LocalizedResources.GetText745() & ResourceStrings.DecodeString(118704558)
-                            GetRibbonGroupLabelTwo.TextLine1 = LocalizedResources.GetText1079() & ResourceStrings.DecodeString(118704592)
+                            _favoriteTotalLabel.TextLine1 = LocalizedResources.GetText745() & ResourceStrings.DecodeString(118704558)
+                            _favoriteDateLabel.TextLine1 = LocalizedResources.GetText1079() & ResourceStrings.DecodeString(118704592)
 
-                            ' This is the same collection that SecondaryWorker receives and that
+                            ' This is the same collection that _remoteSyncWorker receives and that
                             ' the delete dialog lists.
-                            GetContextMenuItemsFive.Items.Clear()
+                            _syncBookmarksItems.Items.Clear()
                         End If
 
                     End With
@@ -422,7 +422,7 @@ Partial Public Class frmMain
                 ' This runs whether the dialog was accepted or cancelled.
                 UpdateMenuState()
 
-            Case b_KryptonHelper Is PrimaryRibbonGroupButton Or b_KryptonHelper Is GetRibbonFirstAction
+            Case b_KryptonHelper Is _communityUserCreateButton Or b_KryptonHelper Is _remoteUserCreateButton
                 Using frmCreateUser As New frmCommunityCreateUser
                     With frmCreateUser
                         .RegistrationCode = _accountFilter
@@ -436,24 +436,24 @@ Partial Public Class frmMain
                         If dr = Windows.Forms.DialogResult.OK Then
                             SaveCommunityUser(.GetUserName(), .UserID, .GetEmail(), .GetPassword())
                             _communityProxy.AccountSummaryListAsync(CInt(GetCommunityValue(Defaults.AccountType.AccountID)), _accountFilter)
-                            GetRibbonButton51.Enabled = False
-                            PrimaryRibbonGroupButton.Enabled = False
+                            _communityJoinButton.Enabled = False
+                            _communityUserCreateButton.Enabled = False
                         Else
-                            GetRibbonButton51.Enabled = True
-                            PrimaryRibbonGroupButton.Enabled = True
+                            _communityJoinButton.Enabled = True
+                            _communityUserCreateButton.Enabled = True
                         End If
                     End With
                 End Using
 
-            Case b_KryptonHelper Is GetRibbonGroupButton7
+            Case b_KryptonHelper Is _communityLearnMoreButton
                 Process.Start(ResourceStrings.DecodeString(118704580))
 
-            Case b_KryptonHelper Is GetRibbonButton53
+            Case b_KryptonHelper Is _communityInterestButton
 
                 ' A user who has no account yet must create one or log in first
                 If IsPeekABoo_User = False AndAlso ShowCommunityUserDialog(False) = False Then Exit Sub
 
-                SetModalForm(Nothing)
+                ClosingLongForm()
                 ResetCommunitySearch()
 
                 Using frmGroup As New frmCommunitySelect
@@ -469,9 +469,9 @@ Partial Public Class frmMain
                     End With
                 End Using
 
-            Case b_KryptonHelper Is GetRibbonGroupButton5
+            Case b_KryptonHelper Is _communityTopWebSitesButton
 
-                SetModalForm(Nothing)
+                ClosingLongForm()
                 ResetCommunitySearch()
 
                 Using frmStudy As New frmCommunitySelect
@@ -487,24 +487,24 @@ Partial Public Class frmMain
                     End With
                 End Using
 
-            Case b_KryptonHelper Is GetRibbonButton54
+            Case b_KryptonHelper Is _communityAddButton
                 ' RunWorkerAsync throws while a BackgroundWorker is busy. A second click during a
                 ' run is therefore ignored.
-                If Not CommunityWorker.IsBusy Then
+                If Not _syncServicesWorker.IsBusy Then
                     ' Disable the buttons until the operation is completed.
-                    GetRibbonButton54.Enabled = False
-                    PrimaryContextMenuItem.Enabled = False
+                    _communityAddButton.Enabled = False
+                    _utilitySyncLibraryItem.Enabled = False
 
-                    GetStatusLabelFour.Image = Nothing
-                    LoadingSpinnerMenuItem.Visible = True
-                    CommunityWorker.RunWorkerAsync()
+                    _syncBookmarksStatusLabel.Image = Nothing
+                    _usbBusyLoadingCircle.Visible = True
+                    _syncServicesWorker.RunWorkerAsync()
                 End If
 
-            Case b_KryptonHelper Is DiscoverMembersButton
+            Case b_KryptonHelper Is _remoteAccountSelectButton
 
                 If IsPeekABoo_User = False AndAlso ShowCommunityUserDialog(False) = False Then Exit Sub
 
-                SetModalForm(Nothing)
+                ClosingLongForm()
 
                 Using frmSelect As New frmCommunitySelect
                     With frmSelect
@@ -512,7 +512,7 @@ Partial Public Class frmMain
                         ._accountId = GetCommunityValue(Defaults.AccountType.AccountID)
                         .SelectionMode = GetUserList()
                         ._searchMode = Defaults.CommunitySelection.Members_for_Selected_Groups
-                        .SetIconList(GetImageList)
+                        .SetIconList(_themesImageList)
 
                         If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                             ' The account id is read back from the dialog after it closes.
@@ -521,15 +521,15 @@ Partial Public Class frmMain
                     End With
                 End Using
 
-            Case b_KryptonHelper Is GetRibbonGroupButtonThree
+            Case b_KryptonHelper Is _remoteSyncAccountButton
 
                 If IsPeekABoo_User = False AndAlso ShowCommunityUserDialog(False) = False Then Exit Sub
 
                 SetSearchEnabled(False)
                 ResetCommunitySearch()
-                If Not SecondaryWorker.IsBusy Then
+                If Not _remoteSyncWorker.IsBusy Then
                     ' The worker receives the menu's own Items collection, not a snapshot.
-                    SecondaryWorker.RunWorkerAsync(GetContextMenuItemsFive.Items)
+                    _remoteSyncWorker.RunWorkerAsync(_syncBookmarksItems.Items)
                 End If
 
         End Select
@@ -559,7 +559,7 @@ Partial Public Class frmMain
                 folderRow = BookmarkDB.GetFolderByKey(key)
             End If
 
-            If sender Is GetRibbonSixthAction Then
+            If sender Is _favoriteSyncWithButton Then
                 Dim dialog As New SolroRa.ControlsV.VDialog.VDialog
                 Dim syncPanel As New BookmarkSyncPanel
 
@@ -602,24 +602,24 @@ Partial Public Class frmMain
 
             ' The file watchers stay off while the move and the reload run. They are switched back
             ' on only after the target root is reloaded.
-            FolderWatcher.EnableRaisingEvents = False
+            _shortCutsWatcher.EnableRaisingEvents = False
             Me.Enabled = False
-            SetModalForm(Nothing)
+            ClosingLongForm()
 
             ' Only the three menu items set the browser here. A ribbon click matches none of them,
             ' so the choice made in the dialog above is kept.
             Select Case True
-                Case sender Is GetMenuItemQuaternary
+                Case sender Is _syncWithChromeMenuItem
                     bookmarkType = TypeOfBookmark.Chrome
-                Case sender Is GetMenuItemTertiary
+                Case sender Is _syncWithFirefoxMenuItem
                     bookmarkType = TypeOfBookmark.Firefox
-                Case sender Is GetMenuItemSecondary
+                Case sender Is _syncWithIeMenuItem
                     bookmarkType = TypeOfBookmark.IE
             End Select
 
-            GetFileWatcher.EnableRaisingEvents = False
-            FolderWatcher2.EnableRaisingEvents = False
-            FolderWatcher.EnableRaisingEvents = False
+            _imageFilesWatcher.EnableRaisingEvents = False
+            _mhmlFilesWatcher.EnableRaisingEvents = False
+            _shortCutsWatcher.EnableRaisingEvents = False
             Me.Cursor = Cursors.WaitCursor
 
             SolroRa.PeekABoo.Data.DAL.BookMarkDB.TransactionStart()
@@ -642,12 +642,12 @@ Partial Public Class frmMain
                     ReloadRootFolder(BookmarkDB.RootID_Chrome, False)
             End Select
 
-            GetFileWatcher.EnableRaisingEvents = True
-            FolderWatcher2.EnableRaisingEvents = True
-            FolderWatcher.EnableRaisingEvents = True
+            _imageFilesWatcher.EnableRaisingEvents = True
+            _mhmlFilesWatcher.EnableRaisingEvents = True
+            _shortCutsWatcher.EnableRaisingEvents = True
 
-            GetThumbnailPanel.Tag = Nothing
-            GetDataGridView2.Tag = Nothing
+            _thumbnailFlowPanel.Tag = Nothing
+            _linksDataGridView.Tag = Nothing
             Me.Enabled = True
 
             UpdateStatusBar()
@@ -655,6 +655,225 @@ Partial Public Class frmMain
         End If
 
     End Sub
+
+#End Region
+
+#Region " Selection and Bookmark Actions "
+
+    ''' <summary>
+    ''' The keys the bookmark commands work on: the selected rows of the list, else the chosen
+    ''' thumbnail, else the selected tree node.
+    ''' </summary>
+    Private Function GetSelectedKeys() As List(Of String)
+        Dim keys As New List(Of String)
+        If _linksDataGridView.Visible Then
+            For Each row As DataGridViewRow In _linksDataGridView.SelectedRows
+                If row.Tag IsNot Nothing Then keys.Add(MessageBoxHelper.ToSafeString(row.Tag))
+            Next
+        End If
+        If keys.Count = 0 AndAlso _currentViewer IsNot Nothing AndAlso _currentViewer.Parent IsNot Nothing Then
+            keys.Add(MessageBoxHelper.ToSafeString(_currentViewer.Tag))
+        ElseIf keys.Count = 0 AndAlso _bookmarksTreeView.SelectedNode IsNot Nothing Then
+            keys.Add(MessageBoxHelper.ToSafeString(_bookmarksTreeView.SelectedNode.Tag))
+        End If
+        Return keys
+    End Function
+
+    ''' <summary>
+    ''' Deletes the bookmarks and folders of keys, each after the user agrees when confirm is set,
+    ''' and takes them out of the tree, the menu, the list and the thumbnails.
+    ''' </summary>
+    Private Sub RemoveBookmarks(ByVal keys As List(Of String), ByVal confirm As Boolean)
+        For Each key As String In keys
+            If confirm Then
+                Using dialog As New SolroRa.PeekABoo.Main.Dialogs.frmBookmarkDelete(key)
+                    If dialog.ShowDialog(Me) <> DialogResult.Yes Then Continue For
+                End Using
+            End If
+            Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
+            Dim folder As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(key)
+            If bookmark Is Nothing AndAlso folder Is Nothing Then Continue For
+            Dim node As SolroRa.EntrySet.Lists.Node = _bookmarksTreeView.GetNodeByKey(key)
+            If node IsNot Nothing Then node.Remove()
+            RemoveMenuItem(_bookmarkMenu.Items, key)
+            RemoveImageViewer(key)
+            For i As Integer = _linksDataGridView.Rows.Count - 1 To 0 Step -1
+                If MessageBoxHelper.ToSafeString(_linksDataGridView.Rows(i).Tag) = key Then _linksDataGridView.Rows.RemoveAt(i)
+            Next
+            If bookmark IsNot Nothing Then bookmark.Delete(True) Else folder.Delete(True)
+        Next
+        BookmarkDB.UpdateDS(False)
+        RefreshAfterChange()
+    End Sub
+
+    ''' <summary>
+    ''' Copies the selected community bookmarks into the favourites. Without one, the new bookmark
+    ''' dialog adds a bookmark to the folder chosen in it.
+    ''' </summary>
+    Private Sub CopyBookmarks(ByVal keys As List(Of String))
+        Dim copied As Boolean = False
+        For Each key As String In keys
+            Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
+            If bookmark IsNot Nothing AndAlso bookmark.bookmark_type > TypeOfBookmark.Chrome Then
+                SaveFavorite(BookmarkDB.FavoritesFolder, bookmark.bookmark_name, bookmark.url)
+                copied = True
+            End If
+        Next
+        If copied Then Exit Sub
+        Using dialog As New SolroRa.PeekABoo.Main.Dialogs.frmAddNewBookmark(_favoriteNewBookmarkButton.TextLine1)
+            dialog.SetTreeVisible(True)
+            If dialog.ShowDialog(Me) <> DialogResult.Yes Then Exit Sub
+            Dim folder As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(dialog.GetSelectedFolderKey())
+            Dim folderPath As String = BookmarkDB.FavoritesFolder
+            If folder IsNot Nothing AndAlso folder.folder_type = TypeOfBookmark.IE Then folderPath = folder.PathFull
+            SaveFavorite(folderPath, dialog.txtNewName.Text, dialog.cmbNewURL.Text)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Writes an Internet Explorer favourite (.url file) and adds it as a bookmark.
+    ''' </summary>
+    Private Sub SaveFavorite(ByVal folderPath As String, ByVal name As String, ByVal url As String)
+        Dim fileName As String = IO.Path.Combine(folderPath, SafeFileName(name) & ".url")
+        _shortCutsWatcher.EnableRaisingEvents = False
+        Try
+            IO.File.WriteAllText(fileName, String.Format("[InternetShortcut]{0}URL={1}{0}", Environment.NewLine, url))
+            Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow = If(BookmarkDB.GetBookmarkByFileName(fileName), BookmarkDB.BookmarkAddIE(fileName))
+            ShowFolderPrimary(bookmark.Key)
+        Finally
+            _shortCutsWatcher.EnableRaisingEvents = True
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a name and makes a new folder in the folder of the first key (the folder of the
+    ''' bookmark, for a bookmark key), or in the favourites when there is none.
+    ''' </summary>
+    Friend Sub AddFolder(ByVal keys As List(Of String))
+        Dim parent As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = Nothing
+        If keys.Count > 0 Then
+            parent = BookmarkDB.GetFolderByKey(keys(0))
+            Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(keys(0))
+            If parent Is Nothing AndAlso bookmark IsNot Nothing Then parent = bookmark.peek_foldersRow
+        End If
+        If parent Is Nothing Then parent = BookmarkDB.GetFolderByKey(BookmarkDB.RootID_IE)
+        Dim name As String
+        Using dialog As New SolroRa.PeekABoo.Main.Dialogs.frmBookmarkRename(parent)
+            dialog.NewNameBox.Text = String.Empty
+            If dialog.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            name = dialog.NewNameBox.Text.Trim()
+        End Using
+        If name.Length = 0 Then Exit Sub
+        _shortCutsWatcher.EnableRaisingEvents = False
+        Try
+            Dim id As Integer = BookmarkDB.CreateNewFolder(name, parent.computer_name, CInt(parent.folder_type), CInt(parent.folder_id))
+            Dim folder As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = CType(BookmarkDB.ds.peek_folders.Select(String.Format("folder_id = {0}", id)), SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow())(0)
+            Select Case CType(folder.folder_type, TypeOfBookmark)
+                Case TypeOfBookmark.FireFox : BookmarkDB.FirefoxFolderAdd(folder)
+                Case TypeOfBookmark.Chrome : BookmarkDB.ChromeFolderAdd(folder)
+            End Select
+            BookmarkDB.UpdateDS(False)
+            ShowFolderPrimary(folder.Key, True)
+        Finally
+            _shortCutsWatcher.EnableRaisingEvents = True
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens each bookmark's properties on their details, where its notes are kept.
+    ''' </summary>
+    Private Sub EditBookmarks(ByVal keys As List(Of String))
+        For Each key As String In keys
+            ShowProperties(key, True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Moves a bookmark or a folder to the root of another browser's bookmarks.
+    ''' </summary>
+    Private Sub MoveToBrowser(ByVal row As Object, ByVal bookmarkType As TypeOfBookmark, ByVal isFolder As Boolean)
+        Dim key As String
+        If isFolder Then
+            key = CType(row, SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow).Key
+        Else
+            key = CType(row, SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow).Key
+        End If
+        Select Case bookmarkType
+            Case TypeOfBookmark.FireFox : MoveItem(key, BookmarkDB.RootID_Firefox, True)
+            Case TypeOfBookmark.Chrome : MoveItem(key, BookmarkDB.RootID_Chrome, True)
+            Case Else : MoveItem(key, BookmarkDB.RootID_IE, True)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Counts the bookmarks of each browser and the dead, password and soft error pages.
+    ''' </summary>
+    Private Sub UpdateBookmarkCounts()
+        With BookmarkDB.ds.peek_bookmarks
+            _addedCount = .Select(String.Format("bookmark_type = {0}", CInt(TypeOfBookmark.IE))).Length
+            _firefoxCount = .Select(String.Format("bookmark_type = {0}", CInt(TypeOfBookmark.FireFox))).Length
+            _chromeCount = .Select(String.Format("bookmark_type = {0}", CInt(TypeOfBookmark.Chrome))).Length
+            _deadCount = .Select("page_is_dead = True").Length
+            _errorCount = .Select("page_req_security = True").Length
+            _errorCount2 = .Select("page_soft_error = True").Length
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Shows the number of bookmarks, dead pages and duplicates in the status bar.
+    ''' </summary>
+    Private Sub UpdateStatusBar()
+        _bookmarksStatusLabel.Text = (_addedCount + _firefoxCount + _chromeCount).ToString()
+        _deadLinksStatusLabel.Text = _deadCount.ToString()
+        _duplicatesStatusLabel.Text = BookmarkDB.CountDuplicates(String.Empty).ToString()
+        SetDeadVisibility()
+    End Sub
+
+#End Region
+
+#Region " Community Account "
+
+    ''' <summary>
+    ''' The community account values kept in the settings; the account id and password are kept
+    ''' encrypted as SaveCommunityUser writes them. Without an account the id is "0".
+    ''' </summary>
+    Private Function GetCommunityValue(ByVal type As Defaults.AccountType) As String
+        Dim settings As My.MySettings = SettingsAccessor.GetSettings()
+        Select Case type
+            Case Defaults.AccountType.Account_User_Name : Return settings.Community_UserName
+            Case Defaults.AccountType.Account_User_Email : Return settings.Community_UserEmail
+            Case Defaults.AccountType.Account_User_Password : Return DecryptSetting(settings.Community_UserPassword)
+            Case Else
+                Dim id As String = DecryptSetting(settings.Community_UserID)
+                Return If(String.IsNullOrEmpty(id), "0", id)
+        End Select
+    End Function
+
+    Private Function DecryptSetting(ByVal value As String) As String
+        If String.IsNullOrEmpty(value) Then Return String.Empty
+        Try
+            Dim info As New Encryption.Symmetric(Encryption.Symmetric.Provider.Rijndael, True)
+            Dim decrypted As Encryption.Data = info.Decrypt(New Encryption.Data(value), New Encryption.Data(AutoKey()))
+            Return If(decrypted Is Nothing, String.Empty, decrypted.Text)
+        Catch ex As Exception
+            Return String.Empty
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' A new community search starts without the filter of the last one.
+    ''' </summary>
+    Private Sub ResetCommunitySearch()
+        _lastFilterText = String.Empty
+    End Sub
+
+    ''' <summary>
+    ''' Registered copies search the community without limit; others get the limited search.
+    ''' </summary>
+    Private Function GetUserList() As Defaults.CommunitySelectMode
+        If _viewSettings = Defaults.CommunitySelectMode.Registered OrElse _viewSettings = Defaults.CommunitySelectMode.Premium Then Return Defaults.CommunitySelectMode.TopSearch
+        Return Defaults.CommunitySelectMode.Limited
+    End Function
 
 #End Region
 

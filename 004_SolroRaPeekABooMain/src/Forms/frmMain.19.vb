@@ -150,7 +150,7 @@ Partial Public Class frmMain
 
                 Select Case .Show()
                     Case ControlsV.VDialog.VDialogResult.Cancel
-                        RunCommand(ResourceStrings.DecodeString(118714566), False)
+                        OpenDocument(ResourceStrings.DecodeString(118714566), False)
                         Return Defaults.CommunitySelectMode.TrialExpired
 
                     Case ControlsV.VDialog.VDialogResult.Retry
@@ -163,7 +163,7 @@ Partial Public Class frmMain
 
                     Case ControlsV.VDialog.VDialogResult.Yes
                         ShowRegistrationDialog()
-                        Return GetLicenseState()
+                        Return _viewSettings
 
                     Case ControlsV.VDialog.VDialogResult.OK
                         _isDialogOpen = False
@@ -188,7 +188,7 @@ Partial Public Class frmMain
 
                 If Not _isRegisteredBuild AndAlso Not dText Is Nothing AndAlso dText.Text.StartsWith(strName.ToLower(), StringComparison.OrdinalIgnoreCase) Then
                     Me.Text = My.Application.Info.Title + ResourceStrings.DecodeString(118707040)
-                    GetRibbonGroupButton11().Enabled = False
+                    _helpRegisterButton.Enabled = False
                     Return Defaults.CommunitySelectMode.Unknown
                 End If
             Catch ex As Exception
@@ -205,19 +205,19 @@ Partial Public Class frmMain
 
                 If _isRegisteredBuild OrElse (Not dText Is Nothing AndAlso dText.Text.StartsWith(strName.Trim().ToLower(), StringComparison.OrdinalIgnoreCase)) Then
                     Me.Text = My.Application.Info.Title + LocalizedResources.GetText818()
-                    GetRibbonGroupButton11().Enabled = False
-                    GetRibbonGroupButton12().Enabled = True
-                    GetRibbonGroupButton07().Enabled = False
-                    GetRibbonGroupButton62().Enabled = False
+                    _helpRegisterButton.Enabled = False
+                    _helpRegistrationCodeButton.Enabled = True
+                    _helpPurchaseButton.Enabled = False
+                    _helpUpgradeButton.Enabled = False
                     Return Defaults.CommunitySelectMode.Registered
                 End If
 
                 If Not dText Is Nothing AndAlso dText.Text.StartsWith(My.Application.Info.CompanyName, StringComparison.OrdinalIgnoreCase) Then
                     Me.Text = My.Application.Info.Title + LocalizedResources.GetText818()
-                    GetRibbonGroupButton11().Enabled = False
-                    GetRibbonGroupButton12().Enabled = True
-                    GetRibbonGroupButton07().Enabled = False
-                    GetRibbonGroupButton62().Enabled = False
+                    _helpRegisterButton.Enabled = False
+                    _helpRegistrationCodeButton.Enabled = True
+                    _helpPurchaseButton.Enabled = False
+                    _helpUpgradeButton.Enabled = False
                     Return Defaults.CommunitySelectMode.Registered
                 End If
 
@@ -244,38 +244,27 @@ Partial Public Class frmMain
 #End Region
 
     Private Sub InvokeBookmarkUpdate(ByVal e As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow)
-        If GetDataGridView2().Handle <> IntPtr.Zero Then
-            GetDataGridView2().BeginInvoke(New BookmarkRowAction(AddressOf UpdateBookmarkEntry), New Object() {e})
+        If _linksDataGridView.Handle <> IntPtr.Zero Then
+            _linksDataGridView.BeginInvoke(New BookmarkRowAction(AddressOf UpdateBookmarkEntry), New Object() {e})
         End If
     End Sub
 
 #Region "Windows Interop"
 
-    Friend Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-
-    Friend Declare Function SetFocus Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
-
-    Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As System.IntPtr, ByVal hWndInsertAfter As System.IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Boolean
-
-    Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Int32) As Int32
-
-    Private Declare Auto Function GlobalFree Lib "kernel32.dll" (ByVal hMem As System.IntPtr) As System.IntPtr
-    Private Declare Auto Function GlobalLock Lib "kernel32.dll" (ByVal hMem As System.IntPtr) As System.IntPtr
-
 #End Region
 
     Private Sub UpdateBookmarkEntry(ByVal e As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow)
 
-        Dim _strClickURL As String = AddBookmarkTooltip(e)
+        Dim _strClickURL As String = MakeTooltip(e)
         Dim kni As EntrySet.Lists.Node
         Dim kroe As KryptonRibbonRecentDoc
 
-        kni = GetEntryTree().GetNodeByKey(e.Key)
+        kni = _bookmarksTreeView.GetNodeByKey(e.Key)
         If kni IsNot Nothing Then
             kni.Tooltip = _strClickURL
         End If
 
-        Dim goir As ControlsV.ToolStripMenuItemEx = GetToolStripItems(_bookmarkMenu.Items, e.Key)
+        Dim goir As ControlsV.ToolStripMenuItemEx = FindMenuItem(_bookmarkMenu.Items, e.Key)
         If goir IsNot Nothing Then
             goir.Text = e.bookmark_name
             If Not e.WebSiteIcon Is Nothing Then
@@ -284,12 +273,12 @@ Partial Public Class frmMain
         End If
 
         ' Objects in panels..
-        For Each c As Control In GetPanelFour().Controls(0).Controls
+        For Each c As Control In _thumbnailViewerPanel.Controls(0).Controls
             Dim iv As SolroRa.Controls.ThumbnailViewer.ImageViewer
             iv = TryCast(c, SolroRa.Controls.ThumbnailViewer.ImageViewer)
             If Not iv Is Nothing Then
                 If MessageBoxHelper.GetTag(iv.Tag) = e.Key Then
-                    GetSuperToolTip().SetSuperToolTipText(iv, _strClickURL)
+                    _superToolTip.SetSuperToolTipText(iv, _strClickURL)
                 End If
             End If
         Next
@@ -304,8 +293,8 @@ Partial Public Class frmMain
             .ExtraText = String.Format(ResourceStrings.DecodeString(118709847), Now())
             .Tag = e.Key
         End With
-        AddHandler kroe.Click, AddressOf kroe_Click
-        GetRibbon().RibbonAppButton.AppButtonRecentDocs.Insert(0, kroe)
+        AddHandler kroe.Click, AddressOf OnRecentItemClick
+        _mainRibbon.RibbonAppButton.AppButtonRecentDocs.Insert(0, kroe)
     End Sub
 
     Private Sub ShowRegistrationDialog()
@@ -339,7 +328,7 @@ Partial Public Class frmMain
         Try
 
             If Not String.IsNullOrEmpty(_accountFilter) Then
-                ApplyLicenseState(ValidateLicense(_accountFilter, strCode))
+                _viewSettings = ValidateLicense(_accountFilter, strCode)
 
                 ' next we should persist the info
                 Try
@@ -353,7 +342,7 @@ Partial Public Class frmMain
                     regKey.SetValue(ResourceStrings.DecodeString(118715278), _accountFilter)
                     regKey.SetValue(ResourceStrings.DecodeString(118715346), strCode)
                     System.Security.CodeAccessPermission.RevertAssert()
-                    Select Case GetLicenseState()
+                    Select Case _viewSettings
 
                         Case Defaults.CommunitySelectMode.Registered
                             KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1115(), Environment.NewLine), LocalizedResources.GetText1074(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -375,7 +364,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Function AdjustTooltipText(ByVal strText As String) As String
-        If GetLicenseState() = Defaults.CommunitySelectMode.Unknown Then
+        If _viewSettings = Defaults.CommunitySelectMode.Unknown Then
             If Not strText.EndsWith(LocalizedResources.GetText640()) Then
                 strText = strText & Environment.NewLine & Environment.NewLine & LocalizedResources.GetText640()
             End If
@@ -386,10 +375,10 @@ Partial Public Class frmMain
     End Function
 
     Private Sub UpdateMenuState()
-        Dim bEnable As Boolean = Not (GetLicenseState() = Defaults.CommunitySelectMode.Unknown)
+        Dim bEnable As Boolean = Not (_viewSettings = Defaults.CommunitySelectMode.Unknown)
         Dim bLicensed As Boolean
         Dim bHasUser As Boolean = My.Settings.Community_UserName.Length > 0
-        bLicensed = GetLicenseState() = Defaults.CommunitySelectMode.Registered Or GetLicenseState() = Defaults.CommunitySelectMode.TrialLicense
+        bLicensed = _viewSettings = Defaults.CommunitySelectMode.Registered Or _viewSettings = Defaults.CommunitySelectMode.TrialLicense
 
         With _menuPopup
             If bEnable Then
@@ -401,56 +390,56 @@ Partial Public Class frmMain
             .Height = _menuPopup.MenuControl().Height
         End With
 
-        GetRibbonGroupButton04().Enabled = bEnable
-        QuaternaryPage().Enabled = bEnable
-        GetRibbonGroupButton04().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton04().ToolTipBody)
-        QuaternaryPage().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton04().ToolTipBody)
-        GetRibbonGroupButton03().Enabled = bEnable
-        TertiaryPage().Enabled = bEnable
-        GetRibbonGroupButton03().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton03().ToolTipBody)
-        TertiaryPage().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton03().ToolTipBody)
-        GetRibbonGroupButton02().Enabled = bEnable
-        SecondaryPage().Enabled = bEnable
-        GetRibbonGroupButton02().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton02().ToolTipBody)
-        SecondaryPage().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton02().ToolTipBody)
-        GetToolStripMenuItem().Enabled = bEnable
-        GetRibbonGroupButton().Enabled = bEnable
-        GetRibbonQATButton2().Enabled = bEnable
-        HelpLink().Enabled = bEnable
+        _showSearchButton.Enabled = bEnable
+        _searchPage.Enabled = bEnable
+        _showSearchButton.ToolTipBody = AdjustTooltipText(_showSearchButton.ToolTipBody)
+        _searchPage.ToolTipBody = AdjustTooltipText(_showSearchButton.ToolTipBody)
+        _showDeadButton.Enabled = bEnable
+        _deadPage.Enabled = bEnable
+        _showDeadButton.ToolTipBody = AdjustTooltipText(_showDeadButton.ToolTipBody)
+        _deadPage.ToolTipBody = AdjustTooltipText(_showDeadButton.ToolTipBody)
+        _showDuplicatesButton.Enabled = bEnable
+        _duplicatesPage.Enabled = bEnable
+        _showDuplicatesButton.ToolTipBody = AdjustTooltipText(_showDuplicatesButton.ToolTipBody)
+        _duplicatesPage.ToolTipBody = AdjustTooltipText(_showDuplicatesButton.ToolTipBody)
+        _favoritePageChangesMenuItem.Enabled = bEnable
+        _favoritePageChangesButton.Enabled = bEnable
+        _quickAccessFavoriteChangesButton.Enabled = bEnable
+        _changeStatusLink.Enabled = bEnable
         _mainPanel2.BtnViewChanges().Enabled = bEnable
-        GetRibbonGroupButton().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton().ToolTipBody)
-        GetRibbonQATButton2().ToolTipBody = AdjustTooltipText(GetRibbonQATButton2().ToolTipBody)
-        SecondaryRibbonGroupButton().Enabled = True
-        GetRibbonSecondAction().Enabled = True
-        PrimaryRibbonGroupButton().Enabled = Not bHasUser
-        GetRibbonFirstAction().Enabled = Not bHasUser
-        GetRibbonButton51().Enabled = Not bHasUser
-        GetRibbonSixthAction().Enabled = (BookmarkDB.ChromeInstalled Or BookmarkDB.FirefoxInstalled) And bLicensed
-        GetMenuItemPrimary().Enabled = GetRibbonSixthAction().Enabled
-        If GetRibbonSixthAction().Enabled Then
-            GetRibbonSixthAction().Tag = ResourceStrings.DecodeString(118704207)
+        _favoritePageChangesButton.ToolTipBody = AdjustTooltipText(_favoritePageChangesButton.ToolTipBody)
+        _quickAccessFavoriteChangesButton.ToolTipBody = AdjustTooltipText(_quickAccessFavoriteChangesButton.ToolTipBody)
+        _communityUserLoginButton.Enabled = True
+        _remoteUserLoginButton.Enabled = True
+        _communityUserCreateButton.Enabled = Not bHasUser
+        _remoteUserCreateButton.Enabled = Not bHasUser
+        _communityJoinButton.Enabled = Not bHasUser
+        _favoriteSyncWithButton.Enabled = (BookmarkDB.ChromeInstalled Or BookmarkDB.FirefoxInstalled) And bLicensed
+        _syncWithMenuItem.Enabled = _favoriteSyncWithButton.Enabled
+        If _favoriteSyncWithButton.Enabled Then
+            _favoriteSyncWithButton.Tag = ResourceStrings.DecodeString(118704207)
         End If
-        GetRibbonSixthAction().ToolTipBody = AdjustTooltipText(GetRibbonSixthAction().ToolTipBody)
-        GetRibbonButtonFive().Enabled = bLicensed
-        GetMenuItemSecondary().Enabled = bLicensed
-        If GetRibbonButtonFive().Enabled Then
-            GetRibbonButtonFive().Tag = ResourceStrings.DecodeString(118704207)
+        _favoriteSyncWithButton.ToolTipBody = AdjustTooltipText(_favoriteSyncWithButton.ToolTipBody)
+        _favoriteScheduleButton.Enabled = bLicensed
+        _syncWithIeMenuItem.Enabled = bLicensed
+        If _favoriteScheduleButton.Enabled Then
+            _favoriteScheduleButton.Tag = ResourceStrings.DecodeString(118704207)
         End If
-        GetRibbonButtonFive().ToolTipBody = AdjustTooltipText(GetRibbonButtonFive().ToolTipBody)
-        GetRibbonGroupButton62().Enabled = Not (GetLicenseState() = Defaults.CommunitySelectMode.Registered)
-        GetRibbonGroupButton07().Enabled = Not (GetLicenseState() = Defaults.CommunitySelectMode.Registered)
+        _favoriteScheduleButton.ToolTipBody = AdjustTooltipText(_favoriteScheduleButton.ToolTipBody)
+        _helpUpgradeButton.Enabled = Not (_viewSettings = Defaults.CommunitySelectMode.Registered)
+        _helpPurchaseButton.Enabled = Not (_viewSettings = Defaults.CommunitySelectMode.Registered)
         SetSearchEnabled(bLicensed)
-        GetRibbonGroupLabelOne().Enabled = GetRibbonGroupButtonThree().Enabled
-        GetRibbonGroupLabelTwo().Enabled = GetRibbonGroupButtonThree().Enabled
+        _favoriteTotalLabel.Enabled = _remoteSyncAccountButton.Enabled
+        _favoriteDateLabel.Enabled = _remoteSyncAccountButton.Enabled
         _menuPopup.MenuControl().GetAccountButton().Enabled = bHasUser And bEnable
         _menuPopup.MenuControl().GetShareButton().Enabled = bHasUser And bEnable And bLicensed
         _menuPopup.MenuControl().GetSyncButton().Enabled = bHasUser And bEnable And bLicensed
         _communityProxy2 = New WSCommunityProxy(_accountFilter)
-        GetRibbonGroupButton08().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton08().ToolTipBody)
-        GetRibbonGroupButton09().ToolTipBody = AdjustTooltipText(GetRibbonGroupButton09().ToolTipBody)
-        GetRibbonGroupButtonThree().ToolTipBody = AdjustTooltipText(GetRibbonGroupButtonThree().ToolTipBody)
-        GetMenuItemQuaternary().Visible = BookmarkDB.ChromeInstalled
-        GetMenuItemTertiary().Visible = BookmarkDB.FirefoxInstalled
+        _helpCheckUpdatesButton.ToolTipBody = AdjustTooltipText(_helpCheckUpdatesButton.ToolTipBody)
+        _helpVisitWebSiteButton.ToolTipBody = AdjustTooltipText(_helpVisitWebSiteButton.ToolTipBody)
+        _remoteSyncAccountButton.ToolTipBody = AdjustTooltipText(_remoteSyncAccountButton.ToolTipBody)
+        _syncWithChromeMenuItem.Visible = BookmarkDB.ChromeInstalled
+        _syncWithFirefoxMenuItem.Visible = BookmarkDB.FirefoxInstalled
         Try
             AddHandler _communityProxy2.CommunityStatisticsCompleted, AddressOf OnCommunityStatisticsCompleted
             If Not _isLocked Then
@@ -486,9 +475,9 @@ Partial Public Class frmMain
 
         Try
         If e.Error Is Nothing Then
-            GetRibbonGroupLabel22().TextLine1 = String.Format(LocalizedResources.GetText1173() & ResourceStrings.DecodeString(118714669), e.TotalMembers)
-            GetRibbonGroupLabel3().TextLine1 = String.Format(LocalizedResources.GetText1174() & ResourceStrings.DecodeString(118714669), e.TotalSites)
-            GetRibbonGroupLabel2().TextLine1 = String.Format(LocalizedResources.GetText1166() & ResourceStrings.DecodeString(118714669), e.TotalFavorites)
+            _communityMembersLabel.TextLine1 = String.Format(LocalizedResources.GetText1173() & ResourceStrings.DecodeString(118714669), e.TotalMembers)
+            _communitySitesLabel.TextLine1 = String.Format(LocalizedResources.GetText1174() & ResourceStrings.DecodeString(118714669), e.TotalSites)
+            _communityTotalLabel.TextLine1 = String.Format(LocalizedResources.GetText1166() & ResourceStrings.DecodeString(118714669), e.TotalFavorites)
 
         End If
 
@@ -503,6 +492,44 @@ Partial Public Class frmMain
 
     End Sub
 
+
+#End Region
+
+#Region " Keys and Restore "
+
+    ''' <summary>
+    ''' The key text the trial dates, the registration code and the community account are
+    ''' encrypted with: the product's name and this computer's.
+    ''' </summary>
+    Private Function AutoKey() As String
+        Return My.Application.Info.ProductName & My.Computer.Name
+    End Function
+
+    ''' <summary>
+    ''' Offers the online registration again; True when the user completed it.
+    ''' </summary>
+    Private Function RetryRegistration() As Boolean
+        Using dialog As New SolroRa.PeekABoo.Main.Dialogs.frmRegister
+            Return dialog.ShowDialog(Me) = DialogResult.OK
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Replaces the database with a backup copy and shows its bookmarks; with previews chosen the
+    ''' pages are read again.
+    ''' </summary>
+    Friend Sub FileRestoreDatabase(ByVal fileName As String, ByVal selection As PortSelectionPanel.PortSelection)
+        OpeningLongForm(Me)
+        Try
+            BookmarkDB.PeekABooDBClose()
+            File.Copy(fileName, SolroRa.PeekABoo.Data.DAL.BookMarkDB.DBFileName, True)
+            BookmarkDB.LoadBookmarks(False)
+        Finally
+            ClosingLongForm()
+        End Try
+        RefreshFolderView(CType(My.Settings.Option_Folder_View, Defaults.FolderGrouping), True)
+        If selection = PortSelectionPanel.PortSelection.PortPreviews OrElse selection = PortSelectionPanel.PortSelection.PortAll Then LoadThumbnails(False, Nothing)
+    End Sub
 
 #End Region
 

@@ -12,9 +12,9 @@ Partial Public Class frmMain
 	Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 		If disposing AndAlso _components IsNot Nothing Then
 			_components.Dispose()
-			If Not (m_dialogNew Is Nothing) Then m_dialogNew.Dispose()
-			If Not (m_dialogExisting Is Nothing) Then m_dialogExisting.Dispose()
-			If Not (m_dialogConnectTo Is Nothing) Then m_dialogConnectTo.Dispose()
+			If Not (_menuPopup Is Nothing) Then _menuPopup.Dispose()
+			If Not (_contextPopup Is Nothing) Then _contextPopup.Dispose()
+			If Not (_activePopup Is Nothing) Then _activePopup.Dispose()
 		End If
 		' Runs even when disposing is False, so base cleanup always happens.
 		MyBase.Dispose(disposing)

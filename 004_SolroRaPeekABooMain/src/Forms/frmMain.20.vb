@@ -30,35 +30,6 @@ Namespace Forms
 
 #Region " Import native functions "
 
-    Friend Declare Auto Function FindWindow Lib "user32.dll" _
-    Alias "FindWindow" (ByVal lpClassName As String, _
-    ByVal lpWindowName As String) As IntPtr
-
-    Friend Declare Function SetFocus Lib "user32" _
-     Alias "SetFocus" (ByVal hwnd As IntPtr) As IntPtr
-
-    <DllImport("user32.dll", EntryPoint:="SetForegroundWindow")>
-    Friend Shared Function SetForegroundWindow(ByVal hwnd As IntPtr) As Boolean
-    End Function
-
-    Private Declare Auto Function SetWindowPos Lib "user32.dll" ( _
-      ByVal hWnd As IntPtr, _
-      ByVal hWndInsertAfter As IntPtr, _
-      ByVal X As Int32, _
-      ByVal Y As Int32, _
-      ByVal cx As Int32, _
-      ByVal cy As Int32, _
-      ByVal uFlags As Int32 _
-    ) As Boolean
-    Private Declare Auto Function DocumentProperties Lib "winspool.drv" ( _
-      ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, _
-      <MarshalAs(UnmanagedType.VBByRefStr)> ByRef pDeviceName As String, _
-      ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, _
-      ByVal fMode As Integer) As Integer
-    Private Declare Auto Function GlobalFree Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
-    Private Declare Auto Function GlobalLock Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
-    Private Declare Auto Function GlobalUnlock Lib "kernel32.dll" (ByVal hMem As IntPtr) As Integer
-
 #End Region
 
 #Region " Device Notification Events "
@@ -68,7 +39,7 @@ Namespace Forms
     ''' </summary>
     Private Sub OnDriveInserted(ByVal sender As Object, ByVal e As SolroRa.Controls.DriveDetection.DriveDetectorEventArgs)
       Try
-        If GetCommunitySelectMode() = Defaults.CommunitySelectMode.BackupSynchronize OrElse GetCommunitySelectMode() = Defaults.CommunitySelectMode.Synchronize Then
+        If _viewSettings = Defaults.CommunitySelectMode.BackupSynchronize OrElse _viewSettings = Defaults.CommunitySelectMode.Synchronize Then
           Dim d As String = String.Empty
           Dim s As IO.DriveInfo = Nothing
           For Each sDrive As IO.DriveInfo In IO.DriveInfo.GetDrives()
@@ -85,10 +56,10 @@ Namespace Forms
               '  then if it does not exist do something about it.
               '  We will remain to backup to the same drive unless its not
               '  connected and we need to say something.
-              GetRibbonGroupButton16().Enabled = True
-              GetStartImportExportButton().Enabled = True
+              _optionsSyncUsbButton.Enabled = True
+              _utilitySyncUsbItem.Enabled = True
               Dim bFound As Boolean = False
-              For Each kcm As KryptonContextMenuItem In GetContextMenuItemsTwo().Items
+              For Each kcm As KryptonContextMenuItem In _syncUsbItems.Items
                 If kcm.Text.StartsWith(_activeBookmarkUrl) Then
                   bFound = True
                 End If
@@ -98,7 +69,7 @@ Namespace Forms
                 Dim iNewItem As New KryptonContextMenuItem(String.Format(ResourceStrings.DecodeString(118718509), _activeBookmarkUrl, d))
                 iNewItem.Checked = True
                 iNewItem.Tag = _activeBookmarkUrl
-                GetContextMenuItemsTwo().Items.Add(iNewItem)
+                _syncUsbItems.Items.Add(iNewItem)
               End If
               UpdateDriveSizeLabel(s.TotalSize, s.AvailableFreeSpace)
               HandleNewUsbDrive(d, e.Drive)
@@ -115,16 +86,16 @@ Namespace Forms
     ''' </summary>
     Private Sub OnDriveRemoved(ByVal sender As Object, ByVal e As SolroRa.Controls.DriveDetection.DriveDetectorEventArgs)
       Try
-        If GetCommunitySelectMode() = Defaults.CommunitySelectMode.BackupSynchronize OrElse GetCommunitySelectMode() = Defaults.CommunitySelectMode.Synchronize Then
-          For idx As Integer = GetContextMenuItemsTwo().Items.Count - 1 To 0 Step -1
-            Dim iInt As KryptonContextMenuItem = DirectCast(GetContextMenuItemsTwo().Items(idx), KryptonContextMenuItem)
+        If _viewSettings = Defaults.CommunitySelectMode.BackupSynchronize OrElse _viewSettings = Defaults.CommunitySelectMode.Synchronize Then
+          For idx As Integer = _syncUsbItems.Items.Count - 1 To 0 Step -1
+            Dim iInt As KryptonContextMenuItem = DirectCast(_syncUsbItems.Items(idx), KryptonContextMenuItem)
             If iInt.Text.StartsWith(_activeBookmarkUrl) Then
-              GetContextMenuItemsTwo().Items.Remove(iInt)
+              _syncUsbItems.Items.Remove(iInt)
             End If
           Next
-          If GetContextMenuItemsTwo().Items.Count = 0 Then
-            GetRibbonGroupButton16().Enabled = False
-            GetStartImportExportButton().Enabled = False
+          If _syncUsbItems.Items.Count = 0 Then
+            _optionsSyncUsbButton.Enabled = False
+            _utilitySyncUsbItem.Enabled = False
           End If
           If _activeBookmarkUrl = e.Drive Then
             _activeBookmarkUrl = String.Empty
@@ -140,9 +111,9 @@ Namespace Forms
     ''' </summary>
     Private Sub OnDriveQueryRemove(ByVal sender As Object, ByVal e As SolroRa.Controls.DriveDetection.DriveDetectorEventArgs)
       Try
-        If GetCommunitySelectMode() = Defaults.CommunitySelectMode.BackupSynchronize OrElse GetCommunitySelectMode() = Defaults.CommunitySelectMode.Synchronize Then
-          If SaveWorker.IsBusy Then
-            SaveWorker.CancelAsync()
+        If _viewSettings = Defaults.CommunitySelectMode.BackupSynchronize OrElse _viewSettings = Defaults.CommunitySelectMode.Synchronize Then
+          If _usbSyncWorker.IsBusy Then
+            _usbSyncWorker.CancelAsync()
           End If
         End If
       Catch Ex As Exception
@@ -195,19 +166,19 @@ Namespace Forms
             Catch
             End Try
             If _addedCount + _firefoxCount + _chromeCount > 0 Then
-              SaveWorker.ReportProgress(CInt(((i) / (_addedCount + _firefoxCount + _chromeCount)) * 100))
+              _usbSyncWorker.ReportProgress(CInt(((i) / (_addedCount + _firefoxCount + _chromeCount)) * 100))
             End If
-            If SaveWorker.CancellationPending Then
-              SaveWorker.CancelAsync()
+            If _usbSyncWorker.CancellationPending Then
+              _usbSyncWorker.CancelAsync()
             End If
           End If
         Next
-        SaveWorker.ReportProgress(-1, ResourceStrings.DecodeString(118695483))
+        _usbSyncWorker.ReportProgress(-1, ResourceStrings.DecodeString(118695483))
         If File.Exists(DAL.BookMarkDB.DBFileName) Then
           File.Copy(DAL.BookMarkDB.DBFileName, String.Format(ResourceStrings.DecodeString(118695518), DAL.BookMarkDB.DBFileName), True)
           z.AddFile(String.Format(ResourceStrings.DecodeString(118695518), DAL.BookMarkDB.DBFileName), True)
         End If
-        SaveWorker.ReportProgress(-1, ResourceStrings.DecodeString(118695497))
+        _usbSyncWorker.ReportProgress(-1, ResourceStrings.DecodeString(118695497))
         z.Save()
         Try
           If File.Exists(String.Format(ResourceStrings.DecodeString(118695518), DAL.BookMarkDB.DBFileName)) Then
@@ -217,7 +188,7 @@ Namespace Forms
         End Try
         Dim sFiles(9) As String
         Try
-          SaveWorker.ReportProgress(-1, ResourceStrings.DecodeString(118695524))
+          _usbSyncWorker.ReportProgress(-1, ResourceStrings.DecodeString(118695524))
           Dim s1 As String = String.Empty
           If Debugger.IsAttached AndAlso File.Exists(ResourceStrings.DecodeString(118695835)) Then
             s1 = ResourceStrings.DecodeString(118695835)
@@ -257,12 +228,12 @@ Namespace Forms
             File.Copy(String.Format(ResourceStrings.DecodeString(118695259), s1), String.Format(ResourceStrings.DecodeString(118695278), sDrive, AppServices.Application.Info.ProductName), True)
           End Select
         Catch Ex As Exception
-          SaveWorker.ReportProgress(-1, ResourceStrings.DecodeString(118694590))
+          _usbSyncWorker.ReportProgress(-1, ResourceStrings.DecodeString(118694590))
         End Try
       Catch eErr1 As IOException
-        SaveWorker.ReportProgress(-1, ResourceStrings.DecodeString(118694610))
+        _usbSyncWorker.ReportProgress(-1, ResourceStrings.DecodeString(118694610))
       Catch eErr As Exception
-        SaveWorker.ReportProgress(-1, ResourceStrings.DecodeString(118694600))
+        _usbSyncWorker.ReportProgress(-1, ResourceStrings.DecodeString(118694600))
         MessageBoxHelper.ShowMessage(String.Format(ResourceStrings.DecodeString(118694629), eErr.Message), LocalizedResources.GetText356(), True)
       End Try
     End Sub
@@ -286,14 +257,14 @@ Namespace Forms
       End If
       If Not bNotToUse Then
         If bKnown Then
-          LoadingSpinnerMenuItem.Visible = True
-          LoadingSpinnerMenuItem.LoadingCircleControl.Active = True
-          With GetStatusLabelFour()
+          _usbBusyLoadingCircle.Visible = True
+          _usbBusyLoadingCircle.LoadingCircleControl.Active = True
+          With _syncBookmarksStatusLabel
             .Image = Nothing
             .Tag = driveName
             .Text = LocalizedResources.GetText1076()
           End With
-          SaveWorker.RunWorkerAsync(driveName)
+          _usbSyncWorker.RunWorkerAsync(driveName)
         Else
           Dim DialogR As New VDialog
           With DialogR
@@ -316,14 +287,14 @@ Namespace Forms
                 SettingsAccessor.GetSettings().Save()
               Catch eErr As Exception
               End Try
-              LoadingSpinnerMenuItem.Visible = True
-              With GetStatusLabelFour()
+              _usbBusyLoadingCircle.Visible = True
+              With _syncBookmarksStatusLabel
                 .Image = Nothing
                 .Tag = driveName
                 .Text = LocalizedResources.GetText1076()
               End With
-              If Not SaveWorker.IsBusy Then
-                SaveWorker.RunWorkerAsync(driveName)
+              If Not _usbSyncWorker.IsBusy Then
+                _usbSyncWorker.RunWorkerAsync(driveName)
               End If
             Else
               If SettingsAccessor.GetSettings().Known_USB_Drives_NotToUse Is Nothing Then
@@ -367,7 +338,7 @@ Namespace Forms
         dTotal = (eFree / 1000)
         sFree = dTotal.ToString(ResourceStrings.DecodeString(118694672))
       End Select
-      With GetStatusLabelFour()
+      With _syncBookmarksStatusLabel
         .Text = String.Format(ResourceStrings.DecodeString(118694660), sFree, sTotal)
       End With
     End Sub
@@ -379,10 +350,10 @@ Namespace Forms
     Private Sub OnExportProgressChanged(ByVal sender As Object, ByVal e As ProgressChangedEventArgs)
       Try
         If e.ProgressPercentage = -1 Then
-          GetStatusLabelFour().Text = e.UserState.ToString
+          _syncBookmarksStatusLabel.Text = e.UserState.ToString
           Exit Sub
         End If
-        GetStatusLabelFour().Text = String.Format(LocalizedResources.GetText1082(), e.ProgressPercentage)
+        _syncBookmarksStatusLabel.Text = String.Format(LocalizedResources.GetText1082(), e.ProgressPercentage)
       Catch eErr As Exception
       End Try
     End Sub
@@ -392,17 +363,17 @@ Namespace Forms
       Try
         Dim s As IO.DriveInfo
         For Each s In IO.DriveInfo.GetDrives()
-          If s.Name = GetStatusLabelFour().Tag Then
+          If s.Name = _syncBookmarksStatusLabel.Tag Then
             UpdateDriveSizeLabel(s.TotalSize, s.AvailableFreeSpace)
           End If
         Next
       Catch Ex As Exception
       End Try
-      GetRibbonGroupButton16().Enabled = True
-      GetStartImportExportButton().Enabled = True
-      GetStatusLabelFour().Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.SocialSync16
-      GetStatusLabelFour().Text = LocalizedResources.GetText1081()
-      LoadingSpinnerMenuItem.Visible = False
+      _optionsSyncUsbButton.Enabled = True
+      _utilitySyncUsbItem.Enabled = True
+      _syncBookmarksStatusLabel.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.SocialSync16
+      _syncBookmarksStatusLabel.Text = LocalizedResources.GetText1081()
+      _usbBusyLoadingCircle.Visible = False
     End Sub
 
     Private Sub OnExportDoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)
@@ -432,7 +403,7 @@ Namespace Forms
       If Not e.GetMessage() = AppServices.Computer.Name Then
         For Each DR As Bookmarks.peek_bookmarksRow In CType(BLL.BookmarkDB.ds.peek_bookmarks, DataTable).Select(String.Format(ResourceStrings.DecodeString(118694721), e.GetMessage()))
           DR.Delete(True)
-          Dim lvw As SolroRa.EntrySet.Lists.Node = GetEntryTree().GetNodeByKey(DR.Key)
+          Dim lvw As SolroRa.EntrySet.Lists.Node = _bookmarksTreeView.GetNodeByKey(DR.Key)
           If lvw IsNot Nothing Then
             lvw.Visible = False
             lvw.Remove()
@@ -452,15 +423,15 @@ Namespace Forms
     End Sub
 
     Private Sub RemoveAccountEntry(ByVal sender As Object, ByVal e As MessageEventArgs)
-      For idx As Integer = GetContextMenuItemsFive().Items.Count - 1 To 0 Step -1
-        Dim iInt As KryptonContextMenuItem = DirectCast(GetContextMenuItemsFive().Items(idx), KryptonContextMenuItem)
+      For idx As Integer = _syncBookmarksItems.Items.Count - 1 To 0 Step -1
+        Dim iInt As KryptonContextMenuItem = DirectCast(_syncBookmarksItems.Items(idx), KryptonContextMenuItem)
         If iInt.Tag = CObj(e.GetMessage()) Then
-          GetContextMenuItemsFive().Items.Remove(iInt)
+          _syncBookmarksItems.Items.Remove(iInt)
           Exit For
         End If
       Next
-      _communityProxy.AccountRemoveAll(CInt(GetAccountTypeValue(Defaults.AccountType.Community)), e.GetMessage())
-      _communityProxy.AccountSummaryListAsync(CInt(GetAccountTypeValue(Defaults.AccountType.Community)), _accountFilter)
+      _communityProxy.AccountRemoveAll(CInt(GetCommunityValue(Defaults.AccountType.Community)), e.GetMessage())
+      _communityProxy.AccountSummaryListAsync(CInt(GetCommunityValue(Defaults.AccountType.Community)), _accountFilter)
     End Sub
 
 #End Region

@@ -18,20 +18,16 @@ Partial Public Class frmMain
 
     Private _lastSearchText As String
 
+    ''' <summary>
+    ''' The registry key, under the current user, of the programs Windows starts at logon, and the
+    ''' command kept there for this program.
+    ''' </summary>
+    Private Const STARTUP_SUBKEY As String = "Software\Microsoft\Windows\CurrentVersion\Run"
+    Private Const StartUpParameters As String = """{0}"""
+
 #End Region ' Members
 
 #Region "Dll Imports"
-
-    ''' <summary>Finds a top level window by class and window name</summary>
-    <DllImport("user32.dll", CharSet:=CharSet.Auto, SetLastError:=True)>
-    Friend Shared Function FindWindow(ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-    End Function
-    ''' <summary>Sets the keyboard focus to a window</summary>
-    Friend Declare Function SetFocus Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
-    ''' <summary>Changes position of a window</summary>
-    Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal Width As Integer, ByVal Height As Integer, ByVal wFlags As Integer) As Boolean
-    ''' <summary>Retrieves or modifies printer initialization information</summary>
-    Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hwnd As IntPtr, ByVal hPrinter As IntPtr, ByVal pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
 
 #End Region ' Dll Imports
 
@@ -111,10 +107,10 @@ Partial Public Class frmMain
 
         ' When the saved list is Nothing, the combo box keeps its current items.
         If Not My.Settings.Search_String_List Is Nothing Then
-            ComboBox.Items.Clear()
+            _searchComboBox.Items.Clear()
             Dim FileItem As String
             For Each FileItem In My.Settings.Search_String_List
-                ComboBox.Items.Add(FileItem)
+                _searchComboBox.Items.Add(FileItem)
             Next
         End If
     End Sub
@@ -124,156 +120,156 @@ Partial Public Class frmMain
 
         ' Everything is cleared and then one item is checked, so exactly one thumbnail size shows.
         ' Values other than 0 and 1 select the third button, which Option_Closing saves as 2.
-        MMenu_View_Thumbnail_Small_Size.Checked = False
-        GetRibbonButton42.Checked = False
-        GetRibbonButton43.Checked = False
+        _viewThumbnailHalfButton.Checked = False
+        _viewThumbnailThirdButton.Checked = False
+        _viewThumbnailQuarterButton.Checked = False
         Select Case My.Settings.Option_Thumbnail_View
             Case 0
-                MMenu_View_Thumbnail_Small_Size.Checked = True
+                _viewThumbnailHalfButton.Checked = True
             Case 1
-                GetRibbonButton42.Checked = True
+                _viewThumbnailThirdButton.Checked = True
             Case Else
-                GetRibbonButton43.Checked = True
+                _viewThumbnailQuarterButton.Checked = True
         End Select
 
-        MMenu_View_List_Records.Checked = False
-        GetToolStripButtonSecondary.Checked = False
-        GetToolStripButtonTertiary.Checked = False
-        GetToolStripButtonFourth.Checked = False
-        GetRibbonButton15.Checked = False
-        GetRibbonButton17.Checked = False
-        MMenu_View_Small_Icon.Checked = False
-        GetRibbonFourthAction.Checked = False
+        _viewByFolderButton.Checked = False
+        _viewByAtoZButton.Checked = False
+        _viewByWebSiteButton.Checked = False
+        _viewByTagsButton.Checked = False
+        _favoriteSortByFolderButton.Checked = False
+        _favoriteSortByWebSiteButton.Checked = False
+        _favoriteSortByAtoZButton.Checked = False
+        _favoriteSortByTagsButton.Checked = False
 
         ' Browser filter
         If My.Settings.Option_Browser_Filter = 0 Then
             My.Settings.Option_Browser_Filter = 7
         End If
 
-        GetIeOptionsButton.Checked = (My.Settings.Option_Browser_Filter And 1) <> 0
-        GetViewIeMenuItem.Checked = (My.Settings.Option_Browser_Filter And 1) <> 0
+        _ieOptionsButton.Checked = (My.Settings.Option_Browser_Filter And 1) <> 0
+        _viewIeMenuItem.Checked = (My.Settings.Option_Browser_Filter And 1) <> 0
 
-        GetFirefoxOptionsButton.Checked = (My.Settings.Option_Browser_Filter And 2) <> 0
-        GetViewFirefoxMenuItem.Checked = (My.Settings.Option_Browser_Filter And 2) <> 0
+        _firefoxOptionsButton.Checked = (My.Settings.Option_Browser_Filter And 2) <> 0
+        _viewFirefoxMenuItem.Checked = (My.Settings.Option_Browser_Filter And 2) <> 0
 
-        GetChromeOptionsButton.Checked = (My.Settings.Option_Browser_Filter And 4) <> 0
-        GetViewChromeMenuItem.Checked = (My.Settings.Option_Browser_Filter And 4) <> 0
+        _chromeOptionsButton.Checked = (My.Settings.Option_Browser_Filter And 4) <> 0
+        _viewChromeMenuItem.Checked = (My.Settings.Option_Browser_Filter And 4) <> 0
 
         ' Folder Viewby
         Select Case e
             ' Option_Closing saves these views as 0 to 3 (button 15, button 17, Small Icon,
             ' Fourth), and the cast must map those numbers back to these cases.
             Case Defaults.FolderGrouping.List
-                MMenu_View_List_Records.Checked = True
-                GetRibbonButton15.Checked = True
-                CType(Context_List_View_List, ToolStripMenuItem).Checked = True
+                _viewByFolderButton.Checked = True
+                _favoriteSortByFolderButton.Checked = True
+                CType(_sortByFolderRadioButton, ToolStripMenuItem).Checked = True
             Case Defaults.FolderGrouping.Thumbnail
-                GetToolStripButtonTertiary.Checked = True
-                GetRibbonButton17.Checked = True
-                CType(DetailsMenuItem, ToolStripMenuItem).Checked = True
+                _viewByWebSiteButton.Checked = True
+                _favoriteSortByWebSiteButton.Checked = True
+                CType(_sortBySiteNameRadioButton, ToolStripMenuItem).Checked = True
             Case Defaults.FolderGrouping.Icon
-                GetToolStripButtonSecondary.Checked = True
-                MMenu_View_Small_Icon.Checked = True
-                CType(Context_List_View_Thumbnail, ToolStripMenuItem).Checked = True
+                _viewByAtoZButton.Checked = True
+                _favoriteSortByAtoZButton.Checked = True
+                CType(_sortByAtoZRadioButton, ToolStripMenuItem).Checked = True
             Case Defaults.FolderGrouping.Detail
-                GetToolStripButtonFourth.Checked = True
-                GetRibbonFourthAction.Checked = True
-                CType(GetRadioMenuItem, ToolStripMenuItem).Checked = True
+                _viewByTagsButton.Checked = True
+                _favoriteSortByTagsButton.Checked = True
+                CType(_sortByTagsRadioButton, ToolStripMenuItem).Checked = True
         End Select
 
         Select Case My.Settings.Option_Theme
             Case 0
-                GetRibbonGroupGallery.SelectedIndex = 0
+                _themeRibbonGroupGallery.SelectedIndex = 0
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Blue
             Case 1
-                GetRibbonGroupGallery.SelectedIndex = 1
+                _themeRibbonGroupGallery.SelectedIndex = 1
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Silver
             Case 2
-                GetRibbonGroupGallery.SelectedIndex = 2
+                _themeRibbonGroupGallery.SelectedIndex = 2
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2010Black
             Case 3
-                GetRibbonGroupGallery.SelectedIndex = 3
+                _themeRibbonGroupGallery.SelectedIndex = 3
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Blue
             Case 4
-                GetRibbonGroupGallery.SelectedIndex = 4
+                _themeRibbonGroupGallery.SelectedIndex = 4
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Silver
             Case 5
-                GetRibbonGroupGallery.SelectedIndex = 5
+                _themeRibbonGroupGallery.SelectedIndex = 5
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Black
             Case 6
-                GetRibbonGroupGallery.SelectedIndex = 6
+                _themeRibbonGroupGallery.SelectedIndex = 6
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.SparkleBlue
             Case 7
-                GetRibbonGroupGallery.SelectedIndex = 7
+                _themeRibbonGroupGallery.SelectedIndex = 7
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.SparkleOrange
             Case 8
-                GetRibbonGroupGallery.SelectedIndex = 8
+                _themeRibbonGroupGallery.SelectedIndex = 8
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.SparklePurple
             Case 9
-                GetRibbonGroupGallery.SelectedIndex = 9
+                _themeRibbonGroupGallery.SelectedIndex = 9
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.ProfessionalOffice2003
             Case 10
-                GetRibbonGroupGallery.SelectedIndex = 10
+                _themeRibbonGroupGallery.SelectedIndex = 10
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.ProfessionalSystem
                 ' Only the system theme also sets a custom palette.
-                ThemeManager.GlobalPalette = GetPalette
+                ThemeManager.GlobalPalette = _office2003Palette
             Case Else
-                GetRibbonGroupGallery.SelectedIndex = 0
+                _themeRibbonGroupGallery.SelectedIndex = 0
                 ThemeManager.GlobalPaletteMode = PaletteModeManager.Office2007Blue
         End Select
         ApplyTheme()
 
         ' Type 0 leaves both of these unchecked.
-        GetRibbonRadioButton39.Checked = My.Settings.Option_View_By_Type = 1
-        MMenu_View_Directory.Checked = My.Settings.Option_View_By_Type = 2
+        _previewByWebArchiveRadioButton.Checked = My.Settings.Option_View_By_Type = 1
+        _previewByUrlRadioButton.Checked = My.Settings.Option_View_By_Type = 2
 
         ' Widths are saved with a trailing comma, for example "20,20,180,120,". The empty last
         ' item, non-numeric items and zeros fail the checks below and leave the default width.
         Dim ListColumn() As String = My.Settings.Option_Column_List_Widths.Split(CChar(","))
-        For Count As Integer = 1 To CType(GetDataGridView2.ColumnCount - 2, Integer)
+        For Count As Integer = 1 To CType(_linksDataGridView.ColumnCount - 2, Integer)
             ' Bit Count of Option_Column_List_Display shows column Count. For example, 6 (2+4)
             ' shows columns 1 and 2. Columns 0 and the last one are never toggled here.
-            GetDataGridView2.Columns(Count).Visible = (My.Settings.Option_Column_List_Display And Math.Pow(2, Count)) <> 0
+            _linksDataGridView.Columns(Count).Visible = (My.Settings.Option_Column_List_Display And Math.Pow(2, Count)) <> 0
             ' Context menu item Count must match grid column Count.
-            CType(GetContextMenuStrip2.Items(Count), ToolStripMenuItem).Checked = (My.Settings.Option_Column_List_Display And Math.Pow(2, Count)) <> 0
+            CType(_columnsContextMenu.Items(Count), ToolStripMenuItem).Checked = (My.Settings.Option_Column_List_Display And Math.Pow(2, Count)) <> 0
             If ListColumn.Length > Count AndAlso IsNumeric(ListColumn(Count)) AndAlso Integer.Parse(ListColumn(Count)) <> 0 Then
-                GetDataGridView2.Columns(Count).Width = Integer.Parse(ListColumn(Count))
+                _linksDataGridView.Columns(Count).Width = Integer.Parse(ListColumn(Count))
             End If
-            If Not GetDataGridView2.Columns(1).Width = 20 Then
-                GetDataGridView2.Columns(0).Width = 20
-                GetDataGridView2.Columns(1).Width = 20
-                GetDataGridView2.Columns(2).Width = 180
-                GetDataGridView2.Columns(3).Width = 120
+            If Not _linksDataGridView.Columns(1).Width = 20 Then
+                _linksDataGridView.Columns(0).Width = 20
+                _linksDataGridView.Columns(1).Width = 20
+                _linksDataGridView.Columns(2).Width = 180
+                _linksDataGridView.Columns(3).Width = 120
             End If
         Next Count
 
         ' The six search defaults are bits 1, 2, 4, 8, 16 and 32. For example, 9 checks Septenary
         ' and Secondary.
-        SeptenaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 1)
-        SenaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 2)
-        TertiaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 4)
-        SecondaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 8)
-        kMMenu_Options_Default_Search_Directory.Checked = CBool(My.Settings.Option_Default_Search_Settings And 16)
-        QuinaryCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 32)
+        _searchCaseCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 1)
+        _searchWholeWordCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 2)
+        _searchTitleCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 4)
+        _searchHtmlCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 8)
+        _searchNotesCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 16)
+        _useRegExCheckBox.Checked = CBool(My.Settings.Option_Default_Search_Settings And 32)
 
         ' Preview Default Layout
         Select Case My.Settings.Option_Preview_View
             ' The saved number picks which button is Unchecked. Option_Closing reads back the
             ' first Unchecked button in the order Image, Multimedia, Clear.
             Case 1
-                CType(pageView_Image, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
+                CType(_previewDefaultButton, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
             Case 2
-                CType(pageView_Multimedia, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
+                CType(_previewWidthButton, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
             Case Else
-                CType(ClearButtonGroup, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
+                CType(_previewHeightButton, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
         End Select
 
         'Set the Preview View
-        GetPanelTwo.Visible = False
-        GetPanelFour.Visible = False
-        GetPanelThree.Visible = False
-        GetPanelOne.Visible = False
-        With Option_Preview_Menu_KryptonTracker.Tracker
+        _gridListPanel.Visible = False
+        _thumbnailViewerPanel.Visible = False
+        _browserPanel.Visible = False
+        _previewPanel.Visible = False
+        With _thumbnailZoomSliderBar.Tracker
             .Range = 7
             .Steps = 1
             ' Only values from -3 to 3 are kept, and anything else becomes 0. For example, 5 shows
@@ -282,7 +278,7 @@ Partial Public Class frmMain
             .Margin = New Padding(0)
         End With
 
-        With GetSlider
+        With _thumbnailZoomBSlider
             .Range = 7
             .Steps = 1
             .Value = CInt(IIf((My.Settings.Option_Display_Size > -4 AndAlso My.Settings.Option_Display_Size < 4), My.Settings.Option_Display_Size, 0))
@@ -293,81 +289,81 @@ Partial Public Class frmMain
         ' button's click handler.
         Select Case My.Settings.Option_Display_ViewBy
             Case 1
-                GetPanelFour.Visible = True
-                GetRibbonGroupButton52.Checked = True
-                GetRibbonGroupButtonOne.Checked = True
-                GetRibbonGroupButton6.Checked = False
-                GetRibbonGroupButtonTwo.Checked = False
-                Option_Preview_View_Large.Enabled = False
-                Option_Preview_Menu_KryptonTracker.Tracker.Visible = True
-                GetSlider.Enabled = True
+                _thumbnailViewerPanel.Visible = True
+                _viewViewThumbnailButton.Checked = True
+                _favoriteViewThumbnailButton.Checked = True
+                _viewViewDetailsButton.Checked = False
+                _favoriteViewDetailsButton.Checked = False
+                _zoomLevelRibbonGroupCustomControl.Enabled = False
+                _thumbnailZoomSliderBar.Tracker.Visible = True
+                _thumbnailZoomBSlider.Enabled = True
 
                 ' The footer takes whatever width is left. For example, 1000 - (300 + 400) = 300.
-                GetFooterLayoutPanel.Width = GetFlowPanel.Width - (GetMainLayoutPanel.Width + GetDetailLayoutPanel.Width)
-                GetPreviewPage.Visible = False
+                _notesTableLayoutPanel.Width = _flowPanel.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width)
+                _previewPage.Visible = False
 
             Case 2
-                GetPanelTwo.Visible = True
-                GetRibbonGroupButton52.Checked = False
-                GetRibbonGroupButtonOne.Checked = False
-                GetRibbonGroupButton6.Checked = True
-                GetRibbonGroupButtonTwo.Checked = True
-                Option_Preview_View_Large.Enabled = True
+                _gridListPanel.Visible = True
+                _viewViewThumbnailButton.Checked = False
+                _favoriteViewThumbnailButton.Checked = False
+                _viewViewDetailsButton.Checked = True
+                _favoriteViewDetailsButton.Checked = True
+                _zoomLevelRibbonGroupCustomControl.Enabled = True
                 UpdateSliderLayout()
 
-                GetFooterLayoutPanel.Width = 0
-                GetFooterLayoutPanel.Width = GetFlowPanel.Width - (GetMainLayoutPanel.Width + GetDetailLayoutPanel.Width)
-                GetPreviewPage.Visible = True
+                _notesTableLayoutPanel.Width = 0
+                _notesTableLayoutPanel.Width = _flowPanel.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width)
+                _previewPage.Visible = True
 
             Case 3
-                GetRibbonGroupButton72.PerformClick()
+                _viewViewCarouselButton.PerformClick()
         End Select
 
         Select Case My.Settings.Option_RecentList_Display
             Case 1
-                GetContextMenuItem1.Checked = True
+                _recentListUpdatedContextMenuItem.Checked = True
                 RebuildRecentByUpdated(False)
             Case 2
-                GetContextMenuItem4.Checked = True
+                _recentListChangedContextMenuItem.Checked = True
                 RebuildRecentDocuments(False)
             Case 3
-                GetContextMenuItem5.Checked = True
+                _recentListPopularContextMenuItem.Checked = True
                 RebuildRecentByVisits(False)
             Case 4
-                GetContextMenuItem6.Checked = True
+                _recentListHistoryContextMenuItem.Checked = True
                 RebuildRecentByDayOfWeek(False)
             ' Unknown values fall back to sorting by visits, the same as 3.
             Case Else
-                GetContextMenuItem5.Checked = True
+                _recentListPopularContextMenuItem.Checked = True
                 RebuildRecentByVisits(False)
         End Select
 
         ' The menu is clicked only when the saved value is True, so its handler does the
         ' switching.
-        If My.Settings.Option_FullScreen Then OptionsMenu_FullScreen.PerformClick()
+        If My.Settings.Option_FullScreen Then _viewFullScreenButton.PerformClick()
 
         _currentPageIndex = My.Settings.Option_NotifyWindow_SliderValue
 
         Select Case My.Settings.Option_Print_View
             Case 0
-                GetContextMenuRadioButton2.Checked = True
+                _printOptionStandardRadioButton.Checked = True
             Case Else
-                GetContextMenuRadioButton1.Checked = True
+                _printOptionDetailRadioButton.Checked = True
         End Select
 
         ' Values other than 0 and 1 leave both items as they are.
         Select Case My.Settings.Option_Update_Notification
             Case 0
-                Option_Update_None.Checked = True
+                _updateSilentRadioButton.Checked = True
             Case 1
-                GetContextMenuRadioButtonTwo.Checked = True
+                _updateNotifyRadioButton.Checked = True
         End Select
 
         If Not My.Settings.Search_String_List Is Nothing Then
-            ComboBox.Items.Clear()
+            _searchComboBox.Items.Clear()
             Dim k As String
             For Each k In My.Settings.Search_String_List
-                ComboBox.Items.Add(k)
+                _searchComboBox.Items.Add(k)
             Next
         Else
             ' This leaves a non-null list, so later code can add to it directly.
@@ -376,6 +372,14 @@ Partial Public Class frmMain
     End Sub
 
 #End Region ' Options
+
+    ''' <summary>
+    ''' The details list has no thumbnails, so their zoom slider and tracker rest.
+    ''' </summary>
+    Private Sub UpdateSliderLayout()
+        _thumbnailZoomSliderBar.Tracker.Visible = False
+        _thumbnailZoomBSlider.Enabled = False
+    End Sub
 
     ' Saves the current options when closing
     Private Sub Option_Closing()
@@ -388,78 +392,78 @@ Partial Public Class frmMain
         ' Each Select Case True stores the first checked item. If none is checked, the setting
         ' keeps its earlier value.
         Select Case True
-            Case MMenu_View_Thumbnail_Small_Size.Checked
+            Case _viewThumbnailHalfButton.Checked
                 My.Settings.Option_Thumbnail_View = 0
-            Case GetRibbonButton42.Checked
+            Case _viewThumbnailThirdButton.Checked
                 My.Settings.Option_Thumbnail_View = 1
-            Case GetRibbonButton43.Checked
+            Case _viewThumbnailQuarterButton.Checked
                 My.Settings.Option_Thumbnail_View = 2
         End Select
 
         Select Case True
-            Case GetRibbonButton15.Checked
+            Case _favoriteSortByFolderButton.Checked
                 My.Settings.Option_Folder_View = 0
-            Case GetRibbonButton17.Checked
+            Case _favoriteSortByWebSiteButton.Checked
                 My.Settings.Option_Folder_View = 1
-            Case MMenu_View_Small_Icon.Checked
+            Case _favoriteSortByAtoZButton.Checked
                 My.Settings.Option_Folder_View = 2
-            Case GetRibbonFourthAction.Checked
+            Case _favoriteSortByTagsButton.Checked
                 My.Settings.Option_Folder_View = 3
         End Select
 
         ' OptionsUpdate reads this index through its theme case list.
-        My.Settings.Option_Theme = GetRibbonGroupGallery.SelectedIndex
+        My.Settings.Option_Theme = _themeRibbonGroupGallery.SelectedIndex
 
         Dim ColumnWidths As New System.Text.StringBuilder
         ' This writes columns 0 to ColumnCount-2, each followed by a comma, in the index order the
         ' loader reads.
-        For count As Integer = 0 To CType(GetDataGridView2.ColumnCount - 2, Integer)
-            ColumnWidths.Append(GetDataGridView2.Columns(count).Width)
+        For count As Integer = 0 To CType(_linksDataGridView.ColumnCount - 2, Integer)
+            ColumnWidths.Append(_linksDataGridView.Columns(count).Width)
             ColumnWidths.Append(",")
         Next count
         My.Settings.Option_Column_List_Widths = ColumnWidths.ToString
 
         ' The first button whose state equals Unchecked wins.
         Select Case ButtonCheckState.Unchecked
-            Case CType(pageView_Image, ButtonSpecAny).Checked
+            Case CType(_previewDefaultButton, ButtonSpecAny).Checked
                 My.Settings.Option_Preview_View = 1
-            Case CType(pageView_Multimedia, ButtonSpecAny).Checked
+            Case CType(_previewWidthButton, ButtonSpecAny).Checked
                 My.Settings.Option_Preview_View = 2
-            Case CType(ClearButtonGroup, ButtonSpecAny).Checked
+            Case CType(_previewHeightButton, ButtonSpecAny).Checked
                 My.Settings.Option_Preview_View = 3
         End Select
 
         Select Case True
-            Case GetRibbonGroupButton52.Checked
+            Case _viewViewThumbnailButton.Checked
                 My.Settings.Option_Display_ViewBy = 1
-            Case GetRibbonGroupButton6.Checked
+            Case _viewViewDetailsButton.Checked
                 My.Settings.Option_Display_ViewBy = 2
-            Case GetRibbonGroupButton72.Checked
+            Case _viewViewCarouselButton.Checked
                 My.Settings.Option_Display_ViewBy = 3
         End Select
         ' On load, anything outside -3 to 3 is reset to 0.
-        My.Settings.Option_Display_Size = Option_Preview_Menu_KryptonTracker.Value
+        My.Settings.Option_Display_Size = _thumbnailZoomSliderBar.Value
 
         Select Case True
-            Case GetContextMenuItem1.Checked
+            Case _recentListUpdatedContextMenuItem.Checked
                 My.Settings.Option_RecentList_Display = 1
-            Case GetContextMenuItem4.Checked
+            Case _recentListChangedContextMenuItem.Checked
                 My.Settings.Option_RecentList_Display = 2
-            Case GetContextMenuItem5.Checked
+            Case _recentListPopularContextMenuItem.Checked
                 My.Settings.Option_RecentList_Display = 3
-            Case GetContextMenuItem6.Checked
+            Case _recentListHistoryContextMenuItem.Checked
                 My.Settings.Option_RecentList_Display = 4
         End Select
 
         Select Case True
-            Case GetRibbonRadioButton38.Checked
+            Case _previewByImageRadioButton.Checked
                 My.Settings.Option_View_By_Type = 0
-            Case GetRibbonRadioButton39.Checked
+            Case _previewByWebArchiveRadioButton.Checked
                 My.Settings.Option_View_By_Type = 1
-            Case RadioButtonGroup.Checked
+            Case _previewByUrlRadioButton.Checked
                 My.Settings.Option_View_By_Type = 2
         End Select
-        My.Settings.Option_FullScreen = OptionsMenu_FullScreen.Checked
+        My.Settings.Option_FullScreen = _viewFullScreenButton.Checked
 
         ' NotifyWindow
         My.Settings.Option_NotifyWindow_Size = _activePopup.Size
@@ -467,13 +471,13 @@ Partial Public Class frmMain
         My.Settings.Option_NotifyWindow_Location = _anchorPoint
 
         ' Print View
-        My.Settings.Option_Print_View = If(GetContextMenuRadioButton2.Checked, 0, 1)
+        My.Settings.Option_Print_View = If(_printOptionStandardRadioButton.Checked, 0, 1)
 
         ' Update Notification
         Select Case True
-            Case Option_Update_None.Checked
+            Case _updateSilentRadioButton.Checked
                 My.Settings.Option_Update_Notification = 0
-            Case GetContextMenuRadioButtonTwo.Checked
+            Case _updateNotifyRadioButton.Checked
                 My.Settings.Option_Update_Notification = 1
         End Select
 
@@ -485,20 +489,20 @@ Partial Public Class frmMain
             My.Settings.Search_String_List.Clear()
         End If
         Dim k As String
-        For Each k In ComboBox.Items
+        For Each k In _searchComboBox.Items
             My.Settings.Search_String_List.Add(k)
         Next
 
         ' The bitmask is rebuilt from the three buttons. All unchecked saves 0, which the next
         ' load turns into 7.
         My.Settings.Option_Browser_Filter = 0
-        If GetIeOptionsButton.Checked Then
+        If _ieOptionsButton.Checked Then
             My.Settings.Option_Browser_Filter = 1
         End If
-        If GetFirefoxOptionsButton.Checked Then
+        If _firefoxOptionsButton.Checked Then
             My.Settings.Option_Browser_Filter += 2
         End If
-        If GetChromeOptionsButton.Checked Then
+        If _chromeOptionsButton.Checked Then
             My.Settings.Option_Browser_Filter += 4
         End If
 
@@ -514,11 +518,11 @@ Partial Public Class frmMain
     Private Function ListPageFind(ByVal Text As String, ByVal Down As Boolean, ByVal MatchCase As Boolean, ByVal WholeWord As Boolean) As Boolean
         Dim Found As Boolean = False
         Try
-            If GetWebBrowser2.Document IsNot Nothing Then
+            If _currentWebBrowser.Document IsNot Nothing Then
                 Dim Body As mshtml.IHTMLBodyElement
                 ' If the document is not an IHTMLDocument2, reading body throws and the outer
                 ' Catch returns False.
-                Dim HtmlDocument As mshtml.IHTMLDocument2 = TryCast(GetWebBrowser2.Document.DomDocument, mshtml.IHTMLDocument2)
+                Dim HtmlDocument As mshtml.IHTMLDocument2 = TryCast(_currentWebBrowser.Document.DomDocument, mshtml.IHTMLDocument2)
                 Body = TryCast(HtmlDocument.body, mshtml.IHTMLBodyElement)
                 If Body IsNot Nothing Then
                     ' A failure here is swallowed and Found is returned as it stands, so it can be

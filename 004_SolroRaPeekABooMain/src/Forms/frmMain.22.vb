@@ -10,41 +10,6 @@ Partial Public Class frmMain
 
 #Region "WINAPI Declarations "
 
-    ''' <summary>
-    ''' Auto picks the Unicode or ANSI entry point that fits the platform for the string arguments.
-    ''' </summary>
-    Friend Declare Auto Function FindWindow Lib "user32.dll" ( _
-    ByVal lpClassName As String, _
-    ByVal lpWindowName As String) As IntPtr
-
-    Friend Declare Function SetFocus Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
-
-    Private Declare Auto Function SetWindowPos Lib "user32.dll" ( _
-    ByVal hWnd As IntPtr, _
-    ByVal hWndInsertAfter As IntPtr, _
-    ByVal X As Int32, _
-    ByVal Y As Int32, _
-    ByVal cx As Int32, _
-    ByVal cy As Int32, _
-    ByVal flags As Int32) _
-    As Boolean
-
-
-    Private Declare Auto Function DocumentProperties Lib "winspool.drv" ( _
-    ByVal hwnd As IntPtr, _
-    ByVal hPrinter As IntPtr, _
-    ByVal pDeviceName As String, _
-    ByVal pDevModeOutput As IntPtr, _
-    ByVal pDevModeInput As IntPtr, _
-    ByVal fMode As Int32) _
-    As Int32
-
-    Private Declare Auto Function GlobalFree Lib "kernel32.dll" ( _
-    ByVal hMem As IntPtr) As IntPtr
-
-    Private Declare Auto Function GlobalLock Lib "kernel32.dll" ( _
-    ByVal hMem As IntPtr) As IntPtr
-
 #End Region
 
 #Region "Local Variables "
@@ -78,8 +43,8 @@ Partial Public Class frmMain
 
             _commandLineArgs = searchString
 
-            If SeptenaryCheckBox.Checked Then countOption += 4
-            If SenaryCheckBox.Checked Then countOption += 2
+            If _searchCaseCheckBox.Checked Then countOption += 4
+            If _searchWholeWordCheckBox.Checked Then countOption += 2
 
             _pendingItems.Clear()
             cntDummy = 0
@@ -226,66 +191,66 @@ Partial Public Class frmMain
     '''</summary>
     Private Sub OnToolbarClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim zoomCValue As Integer
-        If (CType(GetWebBrowser2(), WebBrowser).Document IsNot Nothing) _
-            AndAlso (CType(GetWebBrowser2(), WebBrowser).Document.Body IsNot Nothing) Then
+        If (CType(_currentWebBrowser, WebBrowser).Document IsNot Nothing) _
+            AndAlso (CType(_currentWebBrowser, WebBrowser).Document.Body IsNot Nothing) Then
             Select Case True
-                Case sender Is GetToolStripButtonEight() : CType(GetWebBrowser2(), WebBrowser).GoBack()
-                Case sender Is GetToolStripButtonNine() : CType(GetWebBrowser2(), WebBrowser).GoForward()
+                Case sender Is _currentWebBackButton : CType(_currentWebBrowser, WebBrowser).GoBack()
+                Case sender Is _currentWebForwardButton : CType(_currentWebBrowser, WebBrowser).GoForward()
                 ' The page is reset to 100 first so the measured size is the natural one. The
                 ' fitted zoom is ceil(viewer height / measured size * 100); for example 600 / 1200
                 ' gives 50.
-                Case sender Is GetToolStripButtonTwo() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
-                    zoomCValue = CInt(Math.Ceiling(CType(GetWebBrowser2(), WebBrowser).Height / (CDbl(CType(GetWebBrowser2(), WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694287))) / 1) * 100))
-                    CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
-                Case sender Is GetToolStripButtonThree() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                Case sender Is _currentWebFitHeightButton : CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                    zoomCValue = CInt(Math.Ceiling(CType(_currentWebBrowser, WebBrowser).Height / (CDbl(CType(_currentWebBrowser, WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694287))) / 1) * 100))
+                    CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
+                Case sender Is _currentWebFitWidthButton : CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
                     ' The same fit is done on width. A viewer 800 wide showing content 1000 wide
                     ' gives ceil(80), which is 80.
-                    zoomCValue = CInt(Math.Ceiling(CType(GetWebBrowser2(), WebBrowser).Width / CDbl(CType(GetWebBrowser2(), WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694328))) * 100))
-                    CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
-                Case sender Is GetToolStripButtonOne() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
-                Case sender Is GetToolStripButtonSix() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Print()
-                Case sender Is GetToolStripButtonSeven() : CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).ShowPrintPreviewDialog()
+                    zoomCValue = CInt(Math.Ceiling(CType(_currentWebBrowser, WebBrowser).Width / CDbl(CType(_currentWebBrowser, WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694328))) * 100))
+                    CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
+                Case sender Is _currentWebNormalButton : CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                Case sender Is _currentWebPrintButton : CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Print()
+                Case sender Is _currentWebPrintPreviewButton : CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).ShowPrintPreviewDialog()
 
-                Case sender Is GetToolStripButtonFour()
+                Case sender Is _currentWebZoomInButton
                     ' Steps are 5 percent. Zooming in stops once the value reaches 500, and
                     ' zooming out stops once it reaches 10.
                     If (_primaryZoomPercent < 500) Then
                         _primaryZoomPercent += 5
-                        TryCast(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _primaryZoomPercent)
+                        TryCast(_currentWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _primaryZoomPercent)
                     End If
-                Case sender Is GetToolStripButtonFive()
+                Case sender Is _currentWebZoomOutButton
                     If (_primaryZoomPercent > 10) Then
                         _primaryZoomPercent -= 5
-                        TryCast(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _primaryZoomPercent)
+                        TryCast(_currentWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _primaryZoomPercent)
                     End If
-                Case sender Is GetToolStripButtonTen()
+                Case sender Is _currentWebBookmarkPreviousButton
                     ' Moving back happens only while the index is above 1 and not past the count.
                     ' The button is disabled once the index reaches 1.
                     If _currentMatchCount >= _currentMatchIndex AndAlso _currentMatchIndex > 1 Then
                         _currentMatchIndex -= 1
-                        ScrollToMatch(_currentMatchIndex, GetWebBrowser2())
+                        ScrollToMatch(_currentMatchIndex, _currentWebBrowser)
                     End If
-                    GetToolStripButtonTen().Enabled = _currentMatchIndex <> 1
-                    GetToolStripButtonEleven().Enabled = True
+                    _currentWebBookmarkPreviousButton.Enabled = _currentMatchIndex <> 1
+                    _currentWebBookmarkNextButton.Enabled = True
 
-                Case sender Is GetToolStripButtonEleven()
+                Case sender Is _currentWebBookmarkNextButton
                     ' Moving forward stops at the count, and the button is disabled once the last
                     ' match is reached.
                     If _currentMatchCount > _currentMatchIndex Then
                         _currentMatchIndex += 1
-                        ScrollToMatch(_currentMatchIndex, GetWebBrowser2())
+                        ScrollToMatch(_currentMatchIndex, _currentWebBrowser)
                     End If
 
-                    GetToolStripButtonEleven().Enabled = _currentMatchIndex <> _currentMatchCount
-                    GetToolStripButtonTen().Enabled = _currentMatchIndex > 0
+                    _currentWebBookmarkNextButton.Enabled = _currentMatchIndex <> _currentMatchCount
+                    _currentWebBookmarkPreviousButton.Enabled = _currentMatchIndex > 0
 
-                Case sender Is GetToolStripButton1()
+                Case sender Is _currentWebFindButton
                     ' The text is added to the drop-down history before its length is checked.
-                    If GetToolStripComboBox().Items.Contains(GetToolStripComboBox().Text) = False Then
-                        GetToolStripComboBox().Items.Add(GetToolStripComboBox().Text)
+                    If _currentWebSearchComboBox.Items.Contains(_currentWebSearchComboBox.Text) = False Then
+                        _currentWebSearchComboBox.Items.Add(_currentWebSearchComboBox.Text)
                     End If
-                    If GetToolStripComboBox().Text.Length > 0 Then
-                        If SearchDocuments(GetToolStripComboBox().Text, True, True, False) = False Then
+                    If _currentWebSearchComboBox.Text.Length > 0 Then
+                        If ListPageFind(_currentWebSearchComboBox.Text, True, True, False) = False Then
                             KryptonMessageBox.Show(Me, ResourceStrings.DecodeString(118694314), ResourceStrings.DecodeString(118694385), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         End If
                     Else
@@ -295,33 +260,33 @@ Partial Public Class frmMain
         End If
 
         '-----------------------------------------------------------------------
-        If (CType(GetWebBrowser(), ExtendedWebBrowser).Document IsNot Nothing) _
-            AndAlso (CType(GetWebBrowser(), ExtendedWebBrowser).Document.Body IsNot Nothing) Then
+        If (CType(_previousWebBrowser, ExtendedWebBrowser).Document IsNot Nothing) _
+            AndAlso (CType(_previousWebBrowser, ExtendedWebBrowser).Document.Body IsNot Nothing) Then
             Select Case True
-                Case sender Is GetToolStripButton3()
-                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
-                    zoomCValue = CInt(Math.Ceiling(CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Height / (CDbl(CType(GetWebBrowser(), WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694287))) / 1) * 100))
-                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
-                Case sender Is GetToolStripButton4()
-                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
-                    zoomCValue = CInt(Math.Ceiling(CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Width / CDbl(CType(GetWebBrowser(), WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694328))) * 100))
-                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
-                Case sender Is GetToolStripButton22()
-                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
-                Case sender Is GetToolStripButton7()
-                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).Print()
-                Case sender Is GetToolStripButton8()
-                    CType(GetWebBrowser(), System.Windows.Forms.WebBrowser).ShowPrintPreviewDialog()
+                Case sender Is _previousWebFitHeightButton
+                    CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                    zoomCValue = CInt(Math.Ceiling(CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).Height / (CDbl(CType(_previousWebBrowser, WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694287))) / 1) * 100))
+                    CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
+                Case sender Is _previousWebFitWidthButton
+                    CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                    zoomCValue = CInt(Math.Ceiling(CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).Width / CDbl(CType(_previousWebBrowser, WebBrowser).Document.Body.GetAttribute(ResourceStrings.DecodeString(118694328))) * 100))
+                    CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), zoomCValue)
+                Case sender Is _previousWebNormalButton
+                    CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
+                Case sender Is _previousWebPrintButton
+                    CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).Print()
+                Case sender Is _previousWebPrintPreviewButton
+                    CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).ShowPrintPreviewDialog()
 
-                Case sender Is GetToolStripButton5()
+                Case sender Is _previousWebZoomInButton
                     If (_secondaryZoomPercent < 500) Then
                         _secondaryZoomPercent += 5
-                        TryCast(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _secondaryZoomPercent)
+                        TryCast(_previousWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _secondaryZoomPercent)
                     End If
-                Case sender Is GetToolStripButton6()
+                Case sender Is _previousWebZoomOutButton
                     If (_secondaryZoomPercent > 10) Then
                         _secondaryZoomPercent -= 5
-                        TryCast(GetWebBrowser(), System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _secondaryZoomPercent)
+                        TryCast(_previousWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), _secondaryZoomPercent)
                     End If
             End Select
         End If
@@ -396,12 +361,25 @@ Partial Public Class frmMain
 
 #End Region
 
+    ''' <summary>
+    ''' Marks the words of the search box in the current page, or in the previous one, once it has
+    ''' loaded; without highlight, or without words, the marks of that page are taken off.
+    ''' </summary>
+    Private Sub HighlightSearchResults(ByVal highlight As Boolean, ByVal current As Boolean)
+        Dim browser As ExtendedWebBrowser = If(current, _currentWebBrowser, _previousWebBrowser)
+        If highlight AndAlso _searchComboBox.Text.Trim().Length > 0 Then
+            ApplySearchTerm(_searchComboBox.Text.Trim().Replace(" "c, "|"c), browser)
+        ElseIf _commandLineArgs IsNot Nothing Then
+            ClearHighlights(_commandLineArgs, browser)
+        End If
+    End Sub
+
     Private Sub OnBackEnabledUpdate(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetToolStripButtonEight().Enabled = CType(GetWebBrowser2(), WebBrowser).CanGoBack
+        _currentWebBackButton.Enabled = CType(_currentWebBrowser, WebBrowser).CanGoBack
     End Sub
 
     Private Sub OnForwardEnabledUpdate(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetToolStripButtonNine().Enabled = CType(GetWebBrowser2(), WebBrowser).CanGoForward
+        _currentWebForwardButton.Enabled = CType(_currentWebBrowser, WebBrowser).CanGoForward
 
     End Sub
 
@@ -409,15 +387,15 @@ Partial Public Class frmMain
         ' Runs before the page check below, so it fires on every completed load.
         HighlightSearchResults(True, True)
         Dim sKey As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow
-        sKey = BookmarkDB.GetBookmarkByKey(MessageBoxHelper.ToInteger(GetWebBrowser2().Tag))
+        sKey = BookmarkDB.GetBookmarkByKey(MessageBoxHelper.ToInteger(_currentWebBrowser.Tag))
         ' Terms are highlighted only when that page is selected and the loaded address equals the
         ' stored bookmark's url.
-        If (Me.PageNavigator.SelectedPage Is Me.QuaternaryPage) AndAlso (CType(GetWebBrowser2(), System.Windows.Forms.WebBrowser).Url.AbsoluteUri = sKey.url) Then
-            _currentMatchCount = HighlightTerms(Me.ComboBox.Text, GetWebBrowser2())
+        If (Me._mainNavigator.SelectedPage Is Me._searchPage) AndAlso (CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Url.AbsoluteUri = sKey.url) Then
+            _currentMatchCount = HighlightTerms(Me._searchComboBox.Text, _currentWebBrowser)
             ' After a new highlight, back starts disabled and next is enabled only if something
             ' matched.
-            GetToolStripButtonTen().Enabled = False
-            GetToolStripButtonEleven().Enabled = _currentMatchCount > 0
+            _currentWebBookmarkPreviousButton.Enabled = False
+            _currentWebBookmarkNextButton.Enabled = _currentMatchCount > 0
         End If
 
     End Sub

@@ -28,14 +28,6 @@ Namespace Forms
 
         Private WithEvents _currentDocument As HtmlDocument
 
-        Friend Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-
-        Friend Declare Function SetFocus Lib "user32" (ByVal hWnd As IntPtr) As IntPtr
-
-        Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
-
-        Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hWnd As IntPtr, ByVal hPrinter As IntPtr, ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
-
         ''' <summary>
         ''' Returns the bookmark whose image page matches the carousel's selected page. Returns
         ''' Nothing when there is no key list, no selection or no match.
@@ -71,18 +63,18 @@ Namespace Forms
             ' Mirror the menu item and its options button so both show the same state. An unknown
             ' sender skips mirroring, but the filter is still recomputed.
             Select Case True
-                Case sender Is GetViewIeMenuItem()
-                    GetIeOptionsButton().Checked = GetViewIeMenuItem().Checked
-                Case sender Is GetIeOptionsButton()
-                    GetViewIeMenuItem().Checked = GetIeOptionsButton().Checked
-                Case sender Is GetViewFirefoxMenuItem()
-                    GetFirefoxOptionsButton().Checked = GetViewFirefoxMenuItem().Checked
-                Case sender Is GetFirefoxOptionsButton()
-                    GetViewFirefoxMenuItem().Checked = GetFirefoxOptionsButton().Checked
-                Case sender Is GetViewChromeMenuItem()
-                    GetChromeOptionsButton().Checked = GetViewChromeMenuItem().Checked
-                Case sender Is GetChromeOptionsButton()
-                    GetViewChromeMenuItem().Checked = GetChromeOptionsButton().Checked
+                Case sender Is _viewIeMenuItem
+                    _ieOptionsButton.Checked = _viewIeMenuItem.Checked
+                Case sender Is _ieOptionsButton
+                    _viewIeMenuItem.Checked = _ieOptionsButton.Checked
+                Case sender Is _viewFirefoxMenuItem
+                    _firefoxOptionsButton.Checked = _viewFirefoxMenuItem.Checked
+                Case sender Is _firefoxOptionsButton
+                    _viewFirefoxMenuItem.Checked = _firefoxOptionsButton.Checked
+                Case sender Is _viewChromeMenuItem
+                    _chromeOptionsButton.Checked = _viewChromeMenuItem.Checked
+                Case sender Is _chromeOptionsButton
+                    _viewChromeMenuItem.Checked = _chromeOptionsButton.Checked
             End Select
 
             ' The filter is a bit set: IE is 1, Firefox is 2 and Chrome is 4. Resetting to 0 first
@@ -90,13 +82,13 @@ Namespace Forms
             ' checked gives 0.
             SettingsAccessor.GetSettings().Option_Browser_Filter = 0
 
-            If GetIeOptionsButton().Checked Then
+            If _ieOptionsButton.Checked Then
                 SettingsAccessor.GetSettings().Option_Browser_Filter = 1
             End If
-            If GetFirefoxOptionsButton().Checked Then
+            If _firefoxOptionsButton.Checked Then
                 SettingsAccessor.GetSettings().Option_Browser_Filter += 2
             End If
-            If GetChromeOptionsButton().Checked Then
+            If _chromeOptionsButton.Checked Then
                 SettingsAccessor.GetSettings().Option_Browser_Filter += 4
             End If
 
@@ -108,12 +100,12 @@ Namespace Forms
         Private Sub HandleMenuClick(ByVal sender As Object, ByVal e As EventArgs)
 
             Select Case True
-                Case sender Is GetStatusLabelThree()
-                    OnRibbonGroupButton01Click(GetRibbonGroupButton01(), New EventArgs)
-                Case sender Is GetStatusLabelOne()
-                    GetRibbonGroupButton03().PerformClick()
-                Case sender Is GetStatusLabelTwo()
-                    GetRibbonGroupButton02().PerformClick()
+                Case sender Is _bookmarksStatusLabel
+                    OnRibbonGroupButton01Click(_showManageButton, New EventArgs)
+                Case sender Is _deadLinksStatusLabel
+                    _showDeadButton.PerformClick()
+                Case sender Is _duplicatesStatusLabel
+                    _showDuplicatesButton.PerformClick()
             End Select
 
         End Sub
@@ -121,28 +113,28 @@ Namespace Forms
         Private Sub ToggleDropDown(ByVal sender As Object, ByVal e As EventArgs)
 
             ' No toggling while the drop-down part of the button is selected.
-            If GetMenuToolButton().DropDownButtonSelected Then Exit Sub
+            If _browserFilterButton.DropDownButtonSelected Then Exit Sub
 
             ' Tag remembers whether the drop-down is open, so each click flips between showing and
             ' hiding it.
-            If GetMenuToolButton().Tag = ResourceStrings.DecodeString(118697014) Then
-                GetMenuToolButton().HideDropDown()
-                GetMenuToolButton().Tag = ResourceStrings.DecodeString(118697018)
+            If _browserFilterButton.Tag = ResourceStrings.DecodeString(118697014) Then
+                _browserFilterButton.HideDropDown()
+                _browserFilterButton.Tag = ResourceStrings.DecodeString(118697018)
             Else
-                GetMenuToolButton().ShowDropDown()
-                GetMenuToolButton().Tag = ResourceStrings.DecodeString(118697014)
+                _browserFilterButton.ShowDropDown()
+                _browserFilterButton.Tag = ResourceStrings.DecodeString(118697014)
             End If
 
         End Sub
 
         Private Sub HandleButtonClick(ByVal sender As Object, ByVal e As EventArgs)
-            GetRibbonGroupButton62().PerformClick()
+            _helpUpgradeButton.PerformClick()
         End Sub
 
         Private Sub OnDocumentNavigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs)
             ' Reassigning the WithEvents field moves the Click handler from the old document to
             ' the new one.
-            _currentDocument = GetWebBrowser3().Document
+            _currentDocument = _mainWebBrowser.Document
         End Sub
 
         Private Sub OnDocumentClick(ByVal sender As Object, ByVal e As HtmlElementEventArgs) Handles _currentDocument.Click
@@ -156,7 +148,7 @@ Namespace Forms
 
                 Select Case src
                     ' Only these two tag names open a link, taken from the element's attribute.
-                    Case ResourceStrings.DecodeString(118726217), ResourceStrings.DecodeString(118697001) : OpenLink(el.GetAttribute(ResourceStrings.DecodeString(118697043)), False)
+                    Case ResourceStrings.DecodeString(118726217), ResourceStrings.DecodeString(118697001) : OpenDocument(el.GetAttribute(ResourceStrings.DecodeString(118697043)), False)
                 End Select
 
             Catch ex As Exception
@@ -170,7 +162,7 @@ Namespace Forms
             If Not _currentDocument Is Nothing Then
 
                 ' Two hosts may load inside the control. Any other navigation is cancelled and
-                ' opened through OpenLink instead.
+                ' opened through OpenDocument instead.
                 Select Case e.Url.Host
 
                     Case ResourceStrings.DecodeString(118697028)
@@ -178,7 +170,7 @@ Namespace Forms
 
                     Case Else
                         e.Cancel = True
-                        OpenLink(e.Url.AbsoluteUri, False)
+                        OpenDocument(e.Url.AbsoluteUri, False)
 
                 End Select
 

@@ -17,31 +17,6 @@ Namespace Forms
 
 #Region " Controls "
 
-      Friend WithEvents utilityMenuItems As KryptonContextMenuItems
-      Friend WithEvents previewPage As KryptonPage
-      Friend WithEvents importMenuItem As KryptonContextMenuItem
-      Friend WithEvents exportMenuItem As KryptonContextMenuItem
-      Friend WithEvents menuSeparator18 As KryptonContextMenuSeparator
-      Friend WithEvents firstToolSeparator As ToolStripSeparator
-      Friend WithEvents browserFilterButton As ToolStripSplitButton
-      Friend WithEvents viewIeMenuItem As ToolStripMenuItem
-      Friend WithEvents entryNode As Node
-      Friend WithEvents viewFirefoxMenuItem As ToolStripMenuItem
-      Friend WithEvents viewChromeMenuItem As ToolStripMenuItem
-      Friend WithEvents browserOptionsGroup As KryptonRibbonGroup
-      Friend WithEvents browserOptionsTriple As KryptonRibbonGroupTriple
-      Friend WithEvents ieOptionsButton As KryptonRibbonGroupButton
-      Friend WithEvents firefoxOptionsButton As KryptonRibbonGroupButton
-      Friend WithEvents chromeOptionsButton As KryptonRibbonGroupButton
-      Friend WithEvents secondToolSeparator As ToolStripSeparator
-      Friend WithEvents adsenseHeaderGroup As KryptonHeaderGroup
-      Friend WithEvents removeAdSponsorsButton As ButtonSpecHeaderGroup
-      Friend WithEvents mainWebBrowser As ExtendedWebBrowser
-      Friend WithEvents socialBookmarkingHeading As KryptonContextMenuHeading
-      Friend WithEvents socialMenuItems As KryptonContextMenuItems
-      Friend WithEvents addRemoveSocialItem As KryptonContextMenuItem
-      Friend WithEvents contextSeparator3 As KryptonContextMenuSeparator
-      Friend WithEvents socialContextSeparator As KryptonContextMenuSeparator
 
 #End Region
 
@@ -54,24 +29,6 @@ Namespace Forms
 #End Region
 
 #Region " Native Methods "
-
-      Friend Declare Auto Function FindWindow Lib "user32.dll" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-
-      Friend Declare Function SetFocus Lib "user32" (ByVal hWnd As IntPtr) As IntPtr
-
-      <DllImport("user32.dll", EntryPoint:="SetForegroundWindow")>
-      Friend Shared Function SetForegroundWindow(ByVal hWnd As IntPtr) As Boolean
-      End Function
-
-      Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
-
-      Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hWnd As IntPtr, ByVal hPrinter As IntPtr, ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
-
-      Private Declare Auto Function GlobalFree Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
-
-      Private Declare Auto Function GlobalLock Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
-
-      Private Declare Auto Function GlobalUnlock Lib "kernel32.dll" (ByVal hMem As IntPtr) As Integer
 
 #End Region
 
@@ -116,7 +73,7 @@ Namespace Forms
       ''' <remarks></remarks>
       Private Sub Shutdown()
 
-         UnpackStub(True)
+         Option_Closing()
 
          _menuPopup.Close()
          _contextPopup.Close()
@@ -125,38 +82,38 @@ Namespace Forms
 
          ' CancelAsync only requests cancellation, so a worker may still be finishing when
          ' Application.Exit runs.
-         If prvNotification.IsBusy Then
-            prvNotification.CancelAsync()
+         If _clearCacheWorker.IsBusy Then
+            _clearCacheWorker.CancelAsync()
          End If
 
-         If prvPreview.IsBusy Then
-            prvPreview.CancelAsync()
+         If _searchWorker.IsBusy Then
+            _searchWorker.CancelAsync()
          End If
 
-         If ScanWorker.IsBusy Then
-            ScanWorker.CancelAsync()
+         If _updateAllBookmarksWorker.IsBusy Then
+            _updateAllBookmarksWorker.CancelAsync()
          End If
 
-         If LoadWorker.IsBusy Then
-            LoadWorker.CancelAsync()
+         If _updateBookmarkWorker.IsBusy Then
+            _updateBookmarkWorker.CancelAsync()
          End If
          ' Hiding the tray icon and clearing its image before exit keeps a stale icon from staying
          ' in the notification area.
-         TrayIcon.Visible = False
-         TrayIcon.Icon = Nothing
+         _trayNotifyIcon.Visible = False
+         _trayNotifyIcon.Icon = Nothing
 
          CloseThemeManager()
 
          ' The drive is disposed and set to Nothing, so a second Shutdown call skips it.
-         If CurrentUSBDrive IsNot Nothing Then
-            CurrentUSBDrive.Dispose()
-            CurrentUSBDrive = Nothing
+         If _driveDetector IsNot Nothing Then
+            _driveDetector.Dispose()
+            _driveDetector = Nothing
          End If
 
          ' Failures while removing the hooks are caught, so Application.Exit is still reached.
          Try
-            KeyboardHook1.RemoveHook(False)
-            MouseHook1.RemoveHook(False)
+            _keyboardHook.RemoveHook(False)
+            _mouseHook.RemoveHook(False)
          Catch ex As Exception
 
          End Try
@@ -234,10 +191,10 @@ Namespace Forms
          _contextPopup.Close()
          _menuPopup.Hide()
 
-         ListContextMenu.Close()
+         _favoriteContextMenu.Close()
 
          ' Full screen is left here; ShowFromTray turns it back on when Option_FullScreen is set.
-         If mnu_Options_FullScreen.Checked Then
+         If _viewFullScreenButton.Checked Then
             FullScreen()
          End If
          TrimWorkingSet()
@@ -254,16 +211,16 @@ Namespace Forms
             ' This flag blocks a second reveal while one is running. It is cleared once the window
             ' has been shown.
             _isActivating = True
-            TrayIcon.BalloonTipText = String.Empty
+            _trayNotifyIcon.BalloonTipText = String.Empty
             _menuPopup.Hide()
 
             'Reset The current Session Tab
-            GetRibbon.SelectedTab = GetRibbonTab
+            _mainRibbon.SelectedTab = _bookmarksRibbonTab
 
             With Me
                If My.Settings.Option_FullScreen Then
-                  If Not mnu_Options_FullScreen.Checked Then
-                     mnu_Options_FullScreen.PerformClick()
+                  If Not _viewFullScreenButton.Checked Then
+                     _viewFullScreenButton.PerformClick()
                   End If
                End If
 
@@ -283,16 +240,16 @@ Namespace Forms
                   _isSyncing = True
 
                   ' The first node is selected only when nothing is selected yet, the tree has
-                  ' nodes and GetToolStripButtonFourth is unchecked.
-                  If GetEntryTree.SelectedNode Is Nothing AndAlso GetEntryTree.Nodes.Count > 0 AndAlso Not GetToolStripButtonFourth.Checked Then
-                     GetEntryTree.SelectedNode = GetEntryTree.Nodes(0)
-                     GetEntryTree.Nodes(0).EnsureVisible()
+                  ' nodes and _viewByTagsButton is unchecked.
+                  If _bookmarksTreeView.SelectedNode Is Nothing AndAlso _bookmarksTreeView.Nodes.Count > 0 AndAlso Not _viewByTagsButton.Checked Then
+                     _bookmarksTreeView.SelectedNode = _bookmarksTreeView.Nodes(0)
+                     _bookmarksTreeView.Nodes(0).EnsureVisible()
                   End If
 
                   ' The node is keyed by the computer name and expands only when auto-expand is
                   ' checked and the node exists.
-                  Dim ctlNode As Node = GetEntryTree.GetNodeByKey(My.Computer.Name)
-                  If mnu_Options_AccountsAutoExpand.Checked AndAlso ctlNode IsNot Nothing Then
+                  Dim ctlNode As Node = _bookmarksTreeView.GetNodeByKey(My.Computer.Name)
+                  If _favoriteOptionsMenuItem.Checked AndAlso ctlNode IsNot Nothing Then
 
                      ctlNode.Expand()
                   End If
@@ -302,16 +259,43 @@ Namespace Forms
             _isActivating = False
 
             ' The timer may be Nothing, so it is checked before Stop.
-            If PreviewImageTimer IsNot Nothing Then
-               PreviewImageTimer.Stop()
+            If _popupMenuFadeInTimer IsNot Nothing Then
+               _popupMenuFadeInTimer.Stop()
             End If
 
-            If mnu_Options_FullScreen.Checked Then
+            If _viewFullScreenButton.Checked Then
                UpdatePeekAboo()
             End If
 
             Me.Focus()
          End If
+      End Sub
+
+      ''' <summary>
+      ''' Switches full screen on or off: a borderless, maximized window with the ribbon folded.
+      ''' </summary>
+      Private Sub FullScreen()
+         Dim entering As Boolean = Me.FormBorderStyle <> Windows.Forms.FormBorderStyle.None
+         _viewFullScreenButton.Checked = entering
+         Me.FormBorderStyle = If(entering, Windows.Forms.FormBorderStyle.None, Windows.Forms.FormBorderStyle.Sizable)
+         Me.WindowState = If(entering, FormWindowState.Maximized, FormWindowState.Normal)
+         _mainRibbon.MinimizedMode = entering
+      End Sub
+
+      ''' <summary>
+      ''' A window shown again in full screen covers the screen and is drawn afresh.
+      ''' </summary>
+      Private Sub UpdatePeekAboo()
+         Me.WindowState = FormWindowState.Maximized
+         Me.BringToFront()
+         Me.Refresh()
+      End Sub
+
+      ''' <summary>
+      ''' Releases the window's theme manager before the program ends.
+      ''' </summary>
+      Private Sub CloseThemeManager()
+         If _kryptonManager IsNot Nothing Then _kryptonManager.Dispose()
       End Sub
 
 #End Region

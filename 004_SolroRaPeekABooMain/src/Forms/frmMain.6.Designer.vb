@@ -3,6 +3,10 @@ Partial Public Class frmMain
 	Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
 	#Region " Component Designer Generated Code "
+	''' <summary>
+	''' This is a separate worker from syncServicesWorker, so a backup and a sync can run at the
+	''' same time. Any state both of them touch must allow for that.
+	''' </summary>
 	Friend WithEvents _backupWorker As System.ComponentModel.BackgroundWorker
 	Friend WithEvents _utilitySyncLibraryItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
 	Friend WithEvents _utilitySyncAccountItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem

@@ -27,22 +27,11 @@ Namespace Forms
 
 #Region "  Workspace plumbing APIs "
 
-    <DllImport("user32.dll", CharSet:=CharSet.Auto, SetLastError:=True)> _
-    Friend Shared Function FindWindow(ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
-    End Function
+    ''' <summary>
+    ''' The file, in the program's data folder, that keeps the layout of the docked windows.
+    ''' </summary>
+    Private Const gWorkspaceConfigFilename As String = "\Workspace.xml"
 
-    <DllImport("user32", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> _
-    Friend Shared Function SetFocus(ByVal hWnd As IntPtr) As IntPtr
-    End Function
-
-    Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal uFlags As Integer) As Boolean
-
-    Private Declare Auto Function DocumentProperties Lib "winspool.Drv" ( _
-     ByVal hWnd As IntPtr, ByVal hPrinter As IntPtr, _
-     ByRef pDeviceName As String, ByVal pDevModeOutput As IntPtr, _
-     ByVal pDevModeInput As IntPtr, _
-     ByVal fMode As Integer) _
-     As Integer
 #End Region
 
     Private Sub LoadOrSaveConfig(ByVal load As Boolean)
@@ -57,11 +46,11 @@ Namespace Forms
             If load Then
                 ' On first run there is no file yet, so the layout built in code is kept.
                 If File.Exists(configFile) Then
-                    GetDockingManager().LoadConfigFromFile(configFile)
+                    _dockingManager.LoadConfigFromFile(configFile)
                 End If
             Else
                 ' write the cells to the configuration file.
-                GetDockingManager().SaveConfigToFile(configFile)
+                _dockingManager.SaveConfigToFile(configFile)
             End If
         Catch ex As Exception
 
@@ -70,32 +59,32 @@ Namespace Forms
 
 
     Private Sub BuildDockingLayout()
-        GetAdsenseHeaderGroup().Dock = DockStyle.Right
+        _adsenseHeaderGroup.Dock = DockStyle.Right
 
-        GetDockableWorkspace().Dock = DockStyle.Fill
-        Dim dwMain As KryptonDockingWorkspace = GetDockingManager().ManageWorkspace(GetDockableWorkspace())
+        _dockableWorkspace.Dock = DockStyle.Fill
+        Dim dwMain As KryptonDockingWorkspace = _dockingManager.ManageWorkspace(_dockableWorkspace)
 
         ' Add the content panel so it can be either docked or floated
-        GetDockingManager().ManageControl(GetContentPanel(), dwMain)
-        GetDockingManager().ManageFloating(Me)
+        _dockingManager.ManageControl(_mainPanel, dwMain)
+        _dockingManager.ManageFloating(Me)
 
         ' Create a page that contains the main grid
         _deferredPage1 = New KryptonPage("frmMain_pageList_Name")
 
         With _deferredPage1
-            .Controls.Add(GetMainGrid())
+            .Controls.Add(_linksDataGridView)
             .Name = "pageList"
             ' The docking manager matches pages by UniqueName, including when it loads a saved
             ' layout, so these names must stay stable.
             .UniqueName = _deferredPage1.Name
         End With
-        GetMainGrid().Dock = DockStyle.Fill
+        _linksDataGridView.Dock = DockStyle.Fill
 
-        GetDockingManager().AddToWorkspace("Workspace", New KryptonPage() {_deferredPage1})
+        _dockingManager.AddToWorkspace("Workspace", New KryptonPage() {_deferredPage1})
 
         ' Cells(0) is the workspace cell just created for the list page; hiding its close button
         ' keeps the main list from being closed.
-        With GetDockingManager().Cells(0)
+        With _dockingManager.Cells(0)
             .Button.CloseButtonDisplay = ButtonDisplay.Hide
             .Button.ContextButtonAction = ContextButtonAction.None
             .NavigatorMode = NavigatorMode.Panel
@@ -111,10 +100,10 @@ Namespace Forms
 
             ' Remove Features from the page flags so default context is not presented
             .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.AllowConfigSave Or KryptonPageFlags.DockingAllowWorkspace)
-            .Controls.Add(GetStatusPanel())
+            .Controls.Add(_searchPanel)
         End With
-        GetStatusPanel().Dock = DockStyle.Fill
-        GetDockingManager().AddDockspace("Control", DockingEdge.Right, New KryptonPage() {_deferredPage2})
+        _searchPanel.Dock = DockStyle.Fill
+        _dockingManager.AddDockspace("Control", DockingEdge.Right, New KryptonPage() {_deferredPage2})
 
         ' Create a page that shows the tips
         _deferredPage3 = New KryptonPage("frmMain_pageTips_Name")
@@ -126,17 +115,17 @@ Namespace Forms
 
             ' Remove Features from the page flags so default context is not presented
             .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.AllowConfigSave Or KryptonPageFlags.DockingAllowWorkspace)
-            .Controls.Add(GetTipsBrowser())
+            .Controls.Add(_mainWebBrowser)
         End With
-        GetTipsBrowser().Dock = DockStyle.Fill
-        GetDockingManager().AddDockspace("Control", DockingEdge.Top, New KryptonPage() {_deferredPage3})
+        _mainWebBrowser.Dock = DockStyle.Fill
+        _dockingManager.AddDockspace("Control", DockingEdge.Top, New KryptonPage() {_deferredPage3})
 
         ' Cells(2) is the tips cell only because it is the third cell created, after the workspace
         ' and the right dockspace; reordering those calls changes the index.
-        GetDockingManager().Cells(2).StarSize = "60"
+        _dockingManager.Cells(2).StarSize = "60"
 
         ' Only the docked cells get header groups; the workspace cell stays in Panel mode.
-        For Each cell As KryptonWorkspaceCell In GetDockingManager().CellsDocked
+        For Each cell As KryptonWorkspaceCell In _dockingManager.CellsDocked
             cell.NavigatorMode = NavigatorMode.HeaderGroup
         Next
 
@@ -145,39 +134,39 @@ Namespace Forms
         LoadOrSaveConfig(True)
 
         ' Enabled again after loading, whatever state the saved layout left the cells in.
-        GetDockingManager().Cells(0).Enabled = True
-        GetDockingManager().Cells(1).Enabled = True
-        GetDockingManager().Cells(2).Enabled = True
+        _dockingManager.Cells(0).Enabled = True
+        _dockingManager.Cells(1).Enabled = True
+        _dockingManager.Cells(2).Enabled = True
     End Sub
 
     ' Restore our cells to our default docking positions
     Private Sub ResetDockingLayout()
         ' Remove all content from across the whole workspace
-        GetDockingManager().RemovePages(New KryptonPage() {_deferredPage1, _deferredPage2, _deferredPage3}, False)
+        _dockingManager.RemovePages(New KryptonPage() {_deferredPage1, _deferredPage2, _deferredPage3}, False)
 
         ' Add the main page back into the workspace
-        GetDockingManager().AddToWorkspace("Workspace", New KryptonPage() {_deferredPage1})
+        _dockingManager.AddToWorkspace("Workspace", New KryptonPage() {_deferredPage1})
 
         ' Set correct properties for the workspace cells
-        With GetDockingManager().Cells(0).Button
+        With _dockingManager.Cells(0).Button
             .CloseButtonDisplay = ButtonDisplay.Hide
             .ContextButtonAction = ContextButtonAction.None
         End With
 
-        GetDockingManager().Cells(0).NavigatorMode = NavigatorMode.Panel
-        GetDockingManager().Cells(0).Enabled = True
+        _dockingManager.Cells(0).NavigatorMode = NavigatorMode.Panel
+        _dockingManager.Cells(0).Enabled = True
 
         ' Add server session and tips back into spaces
-        GetDockingManager().AddDockspace("Control", DockingEdge.Right, New KryptonPage() {_deferredPage2})
-        GetDockingManager().AddDockspace("Control", DockingEdge.Top, New KryptonPage() {_deferredPage3})
+        _dockingManager.AddDockspace("Control", DockingEdge.Right, New KryptonPage() {_deferredPage2})
+        _dockingManager.AddDockspace("Control", DockingEdge.Top, New KryptonPage() {_deferredPage3})
 
         ' The reset uses 75 where the first build uses 60.
-        GetDockingManager().Cells(2).StarSize = "75"
+        _dockingManager.Cells(2).StarSize = "75"
 
-        GetDockingManager().Cells(1).Enabled = True
-        GetDockingManager().Cells(2).Enabled = True
+        _dockingManager.Cells(1).Enabled = True
+        _dockingManager.Cells(2).Enabled = True
 
-        For Each cell As KryptonWorkspaceCell In GetDockingManager().CellsDocked
+        For Each cell As KryptonWorkspaceCell In _dockingManager.CellsDocked
             cell.NavigatorMode = NavigatorMode.HeaderGroup
         Next
     End Sub
@@ -195,7 +184,7 @@ Namespace Forms
         Dim smallerFont As New System.Drawing.Font(SystemFonts.MenuFont.FontFamily.Name, smallFont.Size - 2, FontStyle.Regular)
 
         ' Cleared first so a repeated completion does not add the same products twice.
-        GetContextMenuItemsFive().Items.Clear()
+        _syncBookmarksItems.Items.Clear()
 
         ' Sum over all rows, for example rows of 3 and 2 users give 5.
         Dim userCount As Integer
@@ -225,18 +214,18 @@ Namespace Forms
                         .CheckOnClick = True
                     End With
 
-                    GetContextMenuItemsFive().Items.Add(kb)
+                    _syncBookmarksItems.Items.Add(kb)
                 Next
             End If
 
             ' This also runs when e.Error is set, so the labels then show 0 users and the first
             ' payment text.
-            GetRibbonGroupLabelOne().TextLine1 = String.Format(LocalizedResources.GetText745() & ": {0}", userCount)
+            _favoriteTotalLabel.TextLine1 = String.Format(LocalizedResources.GetText745() & ": {0}", userCount)
 
             If LastRenewal.Year = 1 Then
-                GetRibbonGroupLabelTwo().TextLine1 = "(First Payment Outstanding)"
+                _favoriteDateLabel.TextLine1 = "(First Payment Outstanding)"
             Else
-                GetRibbonGroupLabelTwo().TextLine1 = String.Format(LocalizedResources.GetText1079() & ": {0} {1}", LastRenewal.ToShortDateString, LastRenewal.ToShortTimeString)
+                _favoriteDateLabel.TextLine1 = String.Format(LocalizedResources.GetText1079() & ": {0} {1}", LastRenewal.ToShortDateString, LastRenewal.ToShortTimeString)
             End If
         Catch cex As WebException
             ' A WebException ends the handler with no message, and the labels keep their previous

@@ -53,9 +53,9 @@ Partial Public Class frmMain
 
         Select Case strKey
             Case ResourceStrings.DecodeString(118714755)
-                GetRibbonButton34().Checked = False
+                _viewDetailsPanelButton.Checked = False
             Case ResourceStrings.DecodeString(118718093)
-                GetRibbonButton35().Checked = False
+                _viewTreeviewPanelButton.Checked = False
         End Select
 
     End Sub
@@ -65,9 +65,9 @@ Partial Public Class frmMain
 
         Select Case strKey
             Case ResourceStrings.DecodeString(118714755)
-                GetRibbonButton34().Checked = True
+                _viewDetailsPanelButton.Checked = True
             Case ResourceStrings.DecodeString(118718093)
-                GetRibbonButton35().Checked = True
+                _viewTreeviewPanelButton.Checked = True
         End Select
 
     End Sub
@@ -86,24 +86,24 @@ Partial Public Class frmMain
 
             ' Populate Recent Documents Dialog ************************************************************
 
-            MainWindow.GetRecentItemsForm().GetRecentDocumentsMenu().Items.Clear()
+            _menuPopup.MenuControl.GetRecentDocumentsMenu().Items.Clear()
 
             iniToolStripMenuItemEx = New ToolStripMenuItemEx(LocalizedResources.GetText604())
             iniToolStripMenuItemEx.Header = True
             iniToolStripMenuItemEx.ForeColor = Color.White
             iniToolStripMenuItemEx.BackColor = Color.Gray
 
-            MainWindow.GetRecentItemsForm().GetRecentDocumentsMenu().Items.Add(iniToolStripMenuItemEx)
+            _menuPopup.MenuControl.GetRecentDocumentsMenu().Items.Add(iniToolStripMenuItemEx)
 
         Else
 
             ' Populate Recent Documents Ribbon Menu ********************************************************
 
-            Me.GetRibbon().RibbonStrings.RecentDocuments = LocalizedResources.GetText604()
+            Me._mainRibbon.RibbonStrings.RecentDocuments = LocalizedResources.GetText604()
 
             ' The ribbon list is cleared before it is filled, so calling this again does not
             ' duplicate entries.
-            Me.GetRibbon().RibbonAppButton.AppButtonRecentDocs.Clear()
+            Me._mainRibbon.RibbonAppButton.AppButtonRecentDocs.Clear()
 
         End If
 
@@ -121,7 +121,7 @@ Partial Public Class frmMain
 
             If bLoadMenu Then
                 iniToolStripMenuItemEx = Me.AddToolStripMenuItemEx(
-                    MainWindow.GetRecentItemsForm().GetRecentDocumentsMenu().Items,
+                    _menuPopup.MenuControl.GetRecentDocumentsMenu().Items,
                     drBookmarkProduct, False, False)
 
                 ' Names of 60 or more characters keep only their first 58 before formatting;
@@ -143,13 +143,13 @@ Partial Public Class frmMain
                     .Text = drBookmarkProduct.MenuName(0)
                     .ExtraText = String.Format(ResourceStrings.DecodeString(118717956),
                         drBookmarkProduct.html_changed_percent.ToString(ResourceStrings.DecodeString(118737174)))
-                    ' RecentItem_Click uses the Tag key to find the bookmark row.
+                    ' OnRecentItemClick uses the Tag key to find the bookmark row.
                     .Tag = drBookmarkProduct.Key
                 End With
 
-                AddHandler kbrdRecentDoc.Click, AddressOf RecentItem_Click
+                AddHandler kbrdRecentDoc.Click, AddressOf OnRecentItemClick
 
-                Me.GetRibbon().RibbonAppButton.AppButtonRecentDocs.Add(kbrdRecentDoc)
+                Me._mainRibbon.RibbonAppButton.AppButtonRecentDocs.Add(kbrdRecentDoc)
             End If
 
             iBookmark += 1
@@ -178,20 +178,20 @@ Partial Public Class frmMain
         Dim iniToolStripMenuItem As ToolStripMenuItemEx
         Dim iniDayMenuItem As ToolStripMenuItemEx
 
-        MainWindow.GetRecentItemsForm().Cursor = Cursors.WaitCursor
+        _menuPopup.MenuControl.Cursor = Cursors.WaitCursor
 
         If bLoadMenu Then
 
             ' Populate Recent Documents Dialog ************************************************************
 
-            MainWindow.GetRecentItemsForm().GetRecentByDayMenu().Items.Clear()
+            _menuPopup.MenuControl.GetRecentByDayMenu().Items.Clear()
 
             iniToolStripMenuItem = New ToolStripMenuItemEx(LocalizedResources.GetText830())
             iniToolStripMenuItem.Header = True
             iniToolStripMenuItem.ForeColor = Color.White
             iniToolStripMenuItem.BackColor = Color.Gray
 
-            MainWindow.GetRecentItemsForm().GetRecentByDayMenu().Items.Add(iniToolStripMenuItem)
+            _menuPopup.MenuControl.GetRecentByDayMenu().Items.Add(iniToolStripMenuItem)
 
             ' Build the interface in reverse visited date
             For iIndex As Integer = 6 To 0 Step -1
@@ -202,14 +202,14 @@ Partial Public Class frmMain
                 iniDayMenuItem.Name = String.Format(LocalizedResources.GetText209(), iniDayMenuItem.Text)
                 iniDayMenuItem.ExtraText = Now.Subtract(New TimeSpan(iIndex, 0, 0, 0)).Date.ToString(ResourceStrings.DecodeString(118717963)) &
                     ResourceStrings.DecodeString(118718014)
-                MainWindow.GetRecentItemsForm().GetRecentByDayMenu().Items.Add(iniDayMenuItem)
+                _menuPopup.MenuControl.GetRecentByDayMenu().Items.Add(iniDayMenuItem)
             Next
 
         Else
 
-            Me.GetRibbon().RibbonStrings.RecentDocuments = LocalizedResources.GetText830()
+            Me._mainRibbon.RibbonStrings.RecentDocuments = LocalizedResources.GetText830()
 
-            Me.GetRibbon().RibbonAppButton.AppButtonRecentDocs.Clear()
+            Me._mainRibbon.RibbonAppButton.AppButtonRecentDocs.Clear()
 
         End If
 
@@ -281,7 +281,7 @@ Partial Public Class frmMain
 
                                             ' Find the day's menu displaying recent entries
                                             iniDayMenuItem =
-                                                CType(MainWindow.GetRecentItemsForm().GetRecentByDayMenu().
+                                                CType(_menuPopup.MenuControl.GetRecentByDayMenu().
                                                       Items(String.Format(LocalizedResources.GetText209(), WinInetNative.ConvertFileTimeToTime(lpEntry._lastModifiedTime).DayOfWeek)),
                                                       ToolStripMenuItemEx)
 
@@ -307,7 +307,7 @@ Partial Public Class frmMain
                                             ' Several cache entries can match the same bookmark,
                                             ' so a name already in the ribbon list is not added
                                             ' again.
-                                            For Each item As KryptonRibbonRecentDoc In GetRibbon().RibbonAppButton.AppButtonRecentDocs
+                                            For Each item As KryptonRibbonRecentDoc In _mainRibbon.RibbonAppButton.AppButtonRecentDocs
                                                 If item.Text = drBookmarkProduct.MenuName(0) Then
                                                     bAdd = False
                                                     Exit For
@@ -326,11 +326,11 @@ Partial Public Class frmMain
                                                         .Tag = drBookmarkProduct.Key
                                                     End With
 
-                                                    AddHandler kbrdRecentDoc.Click, AddressOf RecentItem_Click
+                                                    AddHandler kbrdRecentDoc.Click, AddressOf OnRecentItemClick
 
                                                     ' Inserting at the front puts each newly found match
                                                     ' above the earlier ones.
-                                                    GetRibbon().RibbonAppButton.AppButtonRecentDocs.Insert(0, kbrdRecentDoc)
+                                                    _mainRibbon.RibbonAppButton.AppButtonRecentDocs.Insert(0, kbrdRecentDoc)
                                                 End Using
 
                                                 intTotal += 1
@@ -381,9 +381,9 @@ Partial Public Class frmMain
         Marshal.FreeHGlobal(hBuffer)
 
         ' The ribbon app button is told to redraw so the changed recent list shows up.
-        GetRibbon().RibbonAppButton.PerformNeedPaint(True)
+        _mainRibbon.RibbonAppButton.PerformNeedPaint(True)
 
-        MainWindow.GetRecentItemsForm().Cursor = Cursors.Default
+        _menuPopup.MenuControl.Cursor = Cursors.Default
 
     End Sub
 
@@ -401,22 +401,22 @@ Partial Public Class frmMain
 
             ' Populate Recent Documents Dialog ************************************************************
 
-            MainWindow.GetRecentItemsForm().GetRecentUpdatedMenu().Items.Clear()
+            _menuPopup.MenuControl.GetRecentUpdatedMenu().Items.Clear()
 
             iniToolStripMenuItemEx = New ToolStripMenuItemEx(LocalizedResources.GetText606())
             iniToolStripMenuItemEx.Header = True
             iniToolStripMenuItemEx.ForeColor = Color.White
             iniToolStripMenuItemEx.BackColor = Color.Gray
 
-            MainWindow.GetRecentItemsForm().GetRecentUpdatedMenu().Items.Add(iniToolStripMenuItemEx)
+            _menuPopup.MenuControl.GetRecentUpdatedMenu().Items.Add(iniToolStripMenuItemEx)
 
         Else
 
             ' Populate Recent Documents Ribbon Menu ********************************************************
 
-            Me.GetRibbon().RibbonStrings.RecentDocuments = LocalizedResources.GetText606()
+            Me._mainRibbon.RibbonStrings.RecentDocuments = LocalizedResources.GetText606()
 
-            Me.GetRibbon().RibbonAppButton.AppButtonRecentDocs.Clear()
+            Me._mainRibbon.RibbonAppButton.AppButtonRecentDocs.Clear()
 
         End If
 
@@ -437,7 +437,7 @@ Partial Public Class frmMain
                 If drBookmarkProduct.html_changed_percent > 0 Then
 
                     iniToolStripMenuItemEx = Me.AddToolStripMenuItemEx(
-                        MainWindow.GetRecentItemsForm().GetRecentUpdatedMenu().Items,
+                        _menuPopup.MenuControl.GetRecentUpdatedMenu().Items,
                         drBookmarkProduct, False, False)
 
                     If iniToolStripMenuItemEx.Text.Length >= 60 Then
@@ -475,9 +475,9 @@ Partial Public Class frmMain
                     .Tag = drBookmarkProduct.Key
                 End With
 
-                AddHandler kbrdRecentDoc.Click, AddressOf RecentItem_Click
+                AddHandler kbrdRecentDoc.Click, AddressOf OnRecentItemClick
 
-                Me.GetRibbon().RibbonAppButton.AppButtonRecentDocs.Add(kbrdRecentDoc)
+                Me._mainRibbon.RibbonAppButton.AppButtonRecentDocs.Add(kbrdRecentDoc)
             End If
 
             iBookmark += 1
@@ -500,22 +500,22 @@ Partial Public Class frmMain
 
             ' Populate Recent Documents Dialog ************************************************************
 
-            MainWindow.GetRecentItemsForm().GetRecentVisitedMenu().Items.Clear()
+            _menuPopup.MenuControl.GetRecentVisitedMenu().Items.Clear()
 
             iniToolStripMenuItemEx = New ToolStripMenuItemEx(LocalizedResources.GetText612())
             iniToolStripMenuItemEx.Header = True
             iniToolStripMenuItemEx.ForeColor = Color.White
             iniToolStripMenuItemEx.BackColor = Color.Gray
 
-            MainWindow.GetRecentItemsForm().GetRecentVisitedMenu().Items.Add(iniToolStripMenuItemEx)
+            _menuPopup.MenuControl.GetRecentVisitedMenu().Items.Add(iniToolStripMenuItemEx)
 
         Else
 
             ' Populate Recent Documents Ribbon Menu ********************************************************
 
-            Me.GetRibbon().RibbonStrings.RecentDocuments = LocalizedResources.GetText612()
+            Me._mainRibbon.RibbonStrings.RecentDocuments = LocalizedResources.GetText612()
 
-            Me.GetRibbon().RibbonAppButton.AppButtonRecentDocs.Clear()
+            Me._mainRibbon.RibbonAppButton.AppButtonRecentDocs.Clear()
 
         End If
 
@@ -537,7 +537,7 @@ Partial Public Class frmMain
                 If bLoadMenu Then
 
                     iniToolStripMenuItemEx = Me.AddToolStripMenuItemEx(
-                        MainWindow.GetRecentItemsForm().GetRecentVisitedMenu().Items,
+                        _menuPopup.MenuControl.GetRecentVisitedMenu().Items,
                         drBookmarkProduct, False, False)
 
                     If iniToolStripMenuItemEx.Text.Length >= 60 Then
@@ -558,9 +558,9 @@ Partial Public Class frmMain
                         .Tag = drBookmarkProduct.Key
                     End With
 
-                    AddHandler kbrdRecentDoc.Click, AddressOf RecentItem_Click
+                    AddHandler kbrdRecentDoc.Click, AddressOf OnRecentItemClick
 
-                    Me.GetRibbon().RibbonAppButton.AppButtonRecentDocs.Add(kbrdRecentDoc)
+                    Me._mainRibbon.RibbonAppButton.AppButtonRecentDocs.Add(kbrdRecentDoc)
                 End If
 
                 iBookmark += 1
@@ -584,7 +584,7 @@ Partial Public Class frmMain
         aBookmarks = DirectCast(BookmarkDB.ds.peek_bookmarks.Select(
             String.Format(ResourceStrings.DecodeString(118736741), 6)), peek_bookmarksRow())
 
-        MainWindow.GetRecentItemsForm().GetCommunityTypeMenu().Items.Clear()
+        _menuPopup.MenuControl.GetCommunityTypeMenu().Items.Clear()
 
         iniToolStripMenuItem = New ToolStripMenuItemEx(LocalizedResources.GetText173())
 
@@ -594,7 +594,7 @@ Partial Public Class frmMain
             .BackColor = Color.Gray
         End With
 
-        MainWindow.GetRecentItemsForm().GetCommunityTypeMenu().Items.Add(iniToolStripMenuItem)
+        _menuPopup.MenuControl.GetCommunityTypeMenu().Items.Add(iniToolStripMenuItem)
 
         For Each peekBookmark As peek_bookmarksRow In aBookmarks
 
@@ -603,7 +603,7 @@ Partial Public Class frmMain
 
             ' Every item in this menu is cast to ToolStripMenuItem, so only menu items may be
             ' added to it. A separator or other ToolStripItem would throw here.
-            For Each item As ToolStripMenuItem In MainWindow.GetRecentItemsForm().GetCommunityTypeMenu().Items
+            For Each item As ToolStripMenuItem In _menuPopup.MenuControl.GetCommunityTypeMenu().Items
                 ' Group items are matched by display text, so this text must be built exactly as
                 ' it is when the group is created below. Otherwise every bookmark would start a
                 ' new group.
@@ -625,7 +625,7 @@ Partial Public Class frmMain
                     .Tag = peekBookmark.Key
                     .Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.Community_Library_16
                 End With
-                MainWindow.GetRecentItemsForm().GetCommunityTypeMenu().Items.Add(iniToolStripMenuItemEx)
+                _menuPopup.MenuControl.GetCommunityTypeMenu().Items.Add(iniToolStripMenuItemEx)
                 Me.AddToolStripMenuItemEx(iniToolStripMenuItemEx.DropDownItems, peekBookmark, True, False)
             End If
 
@@ -647,7 +647,7 @@ Partial Public Class frmMain
         aBookmarks = DirectCast(BookmarkDB.ds.peek_bookmarks.Select(
             String.Format(ResourceStrings.DecodeString(118736741), 7)), peek_bookmarksRow())
 
-        MainWindow.GetRecentItemsForm().GetComputerTypeMenu().Items.Clear()
+        _menuPopup.MenuControl.GetComputerTypeMenu().Items.Clear()
 
         iniToolStripMenuItem = New ToolStripMenuItemEx(LocalizedResources.GetText852())
 
@@ -657,14 +657,14 @@ Partial Public Class frmMain
             .BackColor = Color.Gray
         End With
 
-        MainWindow.GetRecentItemsForm().GetComputerTypeMenu().Items.Add(iniToolStripMenuItem)
+        _menuPopup.MenuControl.GetComputerTypeMenu().Items.Add(iniToolStripMenuItem)
 
         For Each peekBookmark As peek_bookmarksRow In aBookmarks
 
             ' Look for a type menu already created
             items = Nothing
 
-            For Each item As ToolStripMenuItem In MainWindow.GetRecentItemsForm().GetComputerTypeMenu().Items
+            For Each item As ToolStripMenuItem In _menuPopup.MenuControl.GetComputerTypeMenu().Items
 
                 ' The text must match the one built when the group is created below: the same
                 ' resource text, suffix and type name.
@@ -684,7 +684,7 @@ Partial Public Class frmMain
                 With iniToolStripMenuItemEx
                     .Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Folder_Computer_16
                 End With
-                MainWindow.GetRecentItemsForm().GetComputerTypeMenu().Items.Add(iniToolStripMenuItemEx)
+                _menuPopup.MenuControl.GetComputerTypeMenu().Items.Add(iniToolStripMenuItemEx)
                 Me.AddToolStripMenuItemEx(iniToolStripMenuItemEx.DropDownItems, peekBookmark, True, False)
             End If
 

@@ -12,36 +12,6 @@ Namespace Forms
 
 #Region "Module Variables"
 
-        ''' <summary>
-        ''' SetLastError lets the failure code be read through Marshal.GetLastWin32Error after a
-        ''' zero result.
-        ''' </summary>
-        <DllImport("user32.dll", CharSet:=CharSet.Auto, SetLastError:=True)> _
-        Friend Shared Function FindWindow(ByVal strClass As String, ByVal strWindow As String) As IntPtr
-        End Function
-
-        Friend Declare Function SetFocus Lib "user32" (ByVal hWnd As IntPtr) As IntPtr
-
-        Private Declare Auto Function SetWindowPos Lib "user32.dll" (ByVal hwnd As IntPtr, ByVal _
-          hWndInsertAfter As IntPtr, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, _
-          ByVal cy As Integer, ByVal wFlags As Integer) As Boolean
-
-        ' ===============================================================================================================================================
-        '   API name    : DocumentProperties
-        ' ===============================================================================================================================================
-        ' Description   : Retrieves or modifies printer initialization information.
-        Private Declare Auto Function DocumentProperties Lib "winspool.drv" (ByVal hwnd As IntPtr, _
-           ByVal hPrinter As IntPtr, _
-           ByVal pDeviceName As String, ByVal pDevModeOutput As IntPtr, _
-           ByVal pDevModeInput As IntPtr, ByVal fMode As Integer) As Integer
-
-        ''' <summary>
-        ''' Every GlobalLock must be matched by a GlobalUnlock on the same handle.
-        ''' </summary>
-        Private Declare Auto Function GlobalLock Lib "kernel32.dll" (ByVal hMem As IntPtr) As IntPtr
-
-        Private Declare Auto Function GlobalUnlock Lib "kernel32.dll" (ByVal hMem As IntPtr) As Integer
-
 #End Region ' Module Variables
 
 #Region "Reading Bookmarks"
@@ -61,7 +31,7 @@ Namespace Forms
             ' Each node gets its own style object, so the per-node colors and fonts below do not
             ' change the tree's shared style. Only the checkbox style is copied from it.
             Dim style As New EntrySet.Lists.NodeStyle()
-            style.CheckBoxStyle = GetEntryTree().Style.NodeStyle.CheckBoxStyle
+            style.CheckBoxStyle = _bookmarksTreeView.Style.NodeStyle.CheckBoxStyle
             With node
                 .Tag = peek_bookmark.Key
                 .Tooltip = MakeTooltip(peek_bookmark)
@@ -216,6 +186,225 @@ Namespace Forms
         End Sub
 
 
+        ''' <summary>
+        ''' Adds a folder node under parent, or at the top of the tree when parent is Nothing,
+        ''' sorted among its folder siblings or appended.
+        ''' </summary>
+        Private Function CreateChildFolder(ByVal key As String, ByVal text As String, ByVal image As Image, ByVal sorted As Boolean, ByVal parent As EntrySet.Lists.Node) As EntrySet.Lists.Node
+            Dim node As New EntrySet.Lists.Node(text)
+            node.Tag = key
+            node.Image = image
+            Dim nodes As EntrySet.Lists.NodeCollection = If(parent Is Nothing, _bookmarksTreeView.Nodes, parent.Nodes)
+            If sorted Then
+                InsertFolderNodeSorted(nodes, node, key)
+            Else
+                nodes.Add(node)
+                node.Key = key.ToLower()
+            End If
+            Return node
+        End Function
+
+        ''' <summary>
+        ''' Adds a submenu named by key to the tray bookmark menu and returns its items.
+        ''' </summary>
+        Private Function AddChildMenu(ByVal items As ToolStripItemCollection, ByVal text As String, ByVal image As Image, ByVal key As String, ByVal sorted As Boolean) As ToolStripItemCollection
+            Dim menu As New ToolStripMenuItemEx(text)
+            menu.Name = key
+            menu.Tag = key
+            menu.Image = image
+            Dim position As Integer = items.Count
+            If sorted Then
+                ' Submenus stay in alphabetical order ahead of the bookmark items.
+                position = 0
+                While position < items.Count AndAlso TypeOf items(position) Is ToolStripMenuItem AndAlso CType(items(position), ToolStripMenuItem).DropDownItems.Count > 0 _
+                    AndAlso String.Compare(items(position).Text, text, True) < 0
+                    position += 1
+                End While
+            End If
+            items.Insert(position, menu)
+            Return menu.DropDownItems
+        End Function
+
+        ''' <summary>
+        ''' The items of the submenu named by key, or items itself when there is none.
+        ''' </summary>
+        Private Function AddMenu(ByVal items As ToolStripItemCollection, ByVal key As String) As ToolStripItemCollection
+            Dim menu As ToolStripMenuItem = FindMenuItem(items, key)
+            Return If(menu Is Nothing, items, menu.DropDownItems)
+        End Function
+
+        Private Function FindMenuItem(ByVal items As ToolStripItemCollection, ByVal key As String) As ToolStripMenuItem
+            For Each item As ToolStripItem In items.Find(key, True)
+                If TypeOf item Is ToolStripMenuItem Then Return CType(item, ToolStripMenuItem)
+            Next
+            Return Nothing
+        End Function
+
+        ''' <summary>
+        ''' Adds a menu item for the bookmark: a click opens it, pointing at it shows its tooltip.
+        ''' </summary>
+        Private Function AddToolStripMenuItemEx(ByVal items As ToolStripItemCollection, ByVal bookmark As Bookmarks.peek_bookmarksRow, ByVal showIcon As Boolean, ByVal showNotes As Boolean) As ToolStripMenuItemEx
+            Dim item As New ToolStripMenuItemEx(bookmark.MenuName(_menuNameWidth))
+            item.Name = bookmark.Key
+            item.Tag = bookmark.Key
+            If showIcon Then item.Image = If(bookmark.WebSiteIcon, ResourceFiles.App_Page_IE_16)
+            If showNotes AndAlso Not bookmark.IsnotesNull() Then item.ToolTipText = bookmark.notes
+            If bookmark.page_is_dead Then
+                item.ForeColor = ErrorColor
+            ElseIf bookmark.is_updated Then
+                item.Font = New Font(SystemFonts.MenuFont, FontStyle.Bold)
+            End If
+            AddHandler item.MouseUp, AddressOf OnItemMouseUp
+            AddHandler item.MouseEnter, AddressOf OnAddressSubmitted
+            items.Add(item)
+            Return item
+        End Function
+
+        Private Function MakeTooltip(ByVal bookmark As Bookmarks.peek_bookmarksRow) As String
+            Dim text As String = String.Format("{0}{1}{2}", bookmark.bookmark_name, Environment.NewLine, bookmark.url)
+            If Not bookmark.IsnotesNull() AndAlso bookmark.notes.Length > 0 Then text &= Environment.NewLine & bookmark.notes
+            Return text
+        End Function
+
+        Private Function MakeTooltip(ByVal folder As Bookmarks.peek_foldersRow) As String
+            Return String.Format("{0}{1}{2}", folder.MenuName(0), Environment.NewLine, folder.Getpeek_bookmarksRows().Length)
+        End Function
+
+        ''' <summary>
+        ''' True when the browser filter shows bookmarks of this type; types past Chrome always show.
+        ''' </summary>
+        Private Function IsTypeShown(ByVal bookmarkType As Long) As Boolean
+            Return bookmarkType > 2 OrElse (SettingsAccessor.GetSettings().Option_Browser_Filter And (1 << CInt(bookmarkType))) <> 0
+        End Function
+
+        ''' <summary>
+        ''' Folder view: each shown browser with its folders under their parents and every bookmark
+        ''' in its folder; the tray menu gets the same folders.
+        ''' </summary>
+        Private Sub ResetDirectory(ByVal key As String, ByVal expand As Boolean)
+            Dim names() As String = {ResourceStrings.DecodeString(118705055), ResourceStrings.DecodeString(118705079), ResourceStrings.DecodeString(118705061)}
+            Dim images() As Image = {ResourceFiles.App_IE_16, ResourceFiles.App_Firefox_16, ResourceFiles.App_Chrome_16}
+            ' Ordered by id, so a parent is in the tree before the folders made in it.
+            For Each folder As Bookmarks.peek_foldersRow In BLL.BookmarkDB.ds.peek_folders.Select("folder_type <= 2", "folder_id")
+                If Not IsTypeShown(folder.folder_type) Then Continue For
+                Dim parent As EntrySet.Lists.Node = Nothing
+                If folder.parent_id <> 0 Then
+                    parent = _bookmarksTreeView.GetNodeByKey(folder.KeyParent)
+                    If parent Is Nothing Then Continue For
+                End If
+                Dim node As EntrySet.Lists.Node = CreateChildFolder(folder.Key, If(parent Is Nothing, names(CInt(folder.folder_type)), folder.folder_name), _
+                    If(parent Is Nothing, images(CInt(folder.folder_type)), ResourceFiles.App_Folder_16), parent IsNot Nothing, parent)
+                node.Tooltip = MakeTooltip(folder)
+                AddChildMenu(If(parent Is Nothing, _bookmarkMenu.Items, AddMenu(_bookmarkMenu.Items, folder.KeyParent)), node.Text, ResourceFiles.App_Folder_Dir_16, folder.Key, True)
+            Next
+            For Each bookmark As Bookmarks.peek_bookmarksRow In BLL.BookmarkDB.ds.peek_bookmarks.Select("bookmark_type <= 2")
+                Dim folder As EntrySet.Lists.Node = _bookmarksTreeView.GetNodeByKey(bookmark.KeyFolder)
+                If folder Is Nothing Then Continue For
+                InsertNodeSorted(folder.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
+                AddToolStripMenuItemEx(AddMenu(_bookmarkMenu.Items, bookmark.KeyFolder), bookmark, True, False)
+            Next
+            For Each root As EntrySet.Lists.Node In _bookmarksTreeView.Nodes
+                root.Expand()
+            Next
+            ShowFolderNode(key, expand)
+            RebuildBookmarkTree()
+        End Sub
+
+        ''' <summary>
+        ''' Groups the shown bookmarks under a folder named by the group each belongs to.
+        ''' </summary>
+        Private Sub ResetGrouped(ByVal groupOf As Func(Of Bookmarks.peek_bookmarksRow, String), ByVal image As Image, ByVal key As String)
+            For Each bookmark As Bookmarks.peek_bookmarksRow In BLL.BookmarkDB.ds.peek_bookmarks.Select("bookmark_type <= 2")
+                If Not IsTypeShown(bookmark.bookmark_type) Then Continue For
+                Dim group As String = groupOf(bookmark)
+                Dim groupKey As String = String.Format("folderid:{0}:{1}", bookmark.computer_name, group).ToLower()
+                Dim folder As EntrySet.Lists.Node = _bookmarksTreeView.GetNodeByKey(groupKey)
+                If folder Is Nothing Then
+                    folder = CreateChildFolder(groupKey, group, image, True, Nothing)
+                    AddChildMenu(_bookmarkMenu.Items, group, image, groupKey, True)
+                End If
+                InsertNodeSorted(folder.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
+                AddToolStripMenuItemEx(AddMenu(_bookmarkMenu.Items, groupKey), bookmark, True, False)
+            Next
+            ShowFolderNode(key, False)
+            RebuildBookmarkTree()
+        End Sub
+
+        Private Sub ResetTree(ByVal key As String)
+            ResetGrouped(Function(b) If(b.Isweb_siteNull() OrElse b.web_site.Length = 0, "?", b.web_site), ResourceFiles.App_Folder_WebSite_16, key)
+        End Sub
+
+        ''' <summary>
+        ''' A to Z view: each bookmark under the first letter A to Z of its name, others under "#".
+        ''' </summary>
+        Private Sub ResetAlphabetic(ByVal key As String)
+            ResetGrouped(Function(b)
+                             Dim letter As Char = b.bookmark_name.ToUpper().FirstOrDefault(Function(c) c >= "A"c AndAlso c <= "Z"c)
+                             Return If(letter = Nothing, "#", CStr(letter))
+                         End Function, ResourceFiles.App_Folder_AToZ_16, key)
+        End Sub
+
+        ''' <summary>
+        ''' Tag view: one page button per tag, each listing the bookmarks with that tag.
+        ''' </summary>
+        Private Sub ResetTags(ByVal key As String)
+            _cloudTags.ClearPages()
+            For Each tag As String In (From t As Bookmarks.peek_tagsRow In BLL.BookmarkDB.ds.peek_tags Where Not t.IstagNull() Select name = t.tag.ToLower() Distinct Order By name)
+                _cloudTags.AddPageButton(tag, tag, String.Format("tag:{0}", tag))
+            Next
+            If Not String.IsNullOrEmpty(key) Then _cloudTags.SetSelectedPage(key) Else _cloudTags.SelectFirstPage()
+        End Sub
+
+        ''' <summary>
+        ''' Selects the node of key, if it is in the tree, and brings it into view.
+        ''' </summary>
+        Private Sub ShowFolderNode(ByVal key As String, ByVal expand As Boolean)
+            If String.IsNullOrEmpty(key) Then Exit Sub
+            Dim node As EntrySet.Lists.Node = _bookmarksTreeView.GetNodeByKey(key.ToLower())
+            If node Is Nothing Then Exit Sub
+            _bookmarksTreeView.SelectedNode = node
+            node.EnsureVisible()
+            If expand Then node.Expand()
+        End Sub
+
+        ''' <summary>
+        ''' Rebuilds the current view after a change and shows the item of key in it.
+        ''' </summary>
+        Private Sub ShowFolderPrimary(ByVal key As String, Optional ByVal expand As Boolean = False)
+            RefreshFolderView(CType(SettingsAccessor.GetSettings().Option_Folder_View, Defaults.FolderGrouping), False)
+            ShowFolderNode(key, expand)
+        End Sub
+
+        Private Sub ReloadRootFolder(ByVal key As String, ByVal expand As Boolean)
+            BLL.BookmarkDB.UpdateDS(True)
+            ShowFolderPrimary(key, expand)
+        End Sub
+
+        Private Sub CollapseAllFolders()
+            For Each node As EntrySet.Lists.Node In _bookmarksTreeView.Nodes
+                node.Collapse()
+            Next
+        End Sub
+
+        Private Enum NodeColorMode
+            All
+        End Enum
+
+        ''' <summary>
+        ''' Gives every bookmark node below nodes the colours of the current theme again.
+        ''' </summary>
+        Private Sub SetTreeNodeColor(ByVal mode As NodeColorMode, ByVal nodes As EntrySet.Lists.NodeCollection)
+            For Each node As EntrySet.Lists.Node In nodes
+                Dim bookmark As Bookmarks.peek_bookmarksRow = BLL.BookmarkDB.GetBookmarkByKey(MessageBoxHelper.ToSafeString(node.Tag))
+                If bookmark IsNot Nothing Then
+                    BuildBookmarkNode(bookmark, node)
+                Else
+                    node.NodeStyle = _bookmarksTreeView.Style.NodeStyle
+                End If
+                SetTreeNodeColor(mode, node.Nodes)
+            Next
+        End Sub
+
 #End Region ' Reading Bookmarks
 
 #Region "Show Dialogs"
@@ -279,7 +468,7 @@ Namespace Forms
                 ' Only rows matched by this filter, formatted with 2, are rebuilt. The cast
                 ' requires the Select result to hold peek_bookmarks rows.
                 bookmark_list = CType(BLL.BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118717517), 2)), Bookmarks.peek_bookmarksRow())
-                With GetEntryTree()
+                With _bookmarksTreeView
                     For Each bookmark As Bookmarks.peek_bookmarksRow In bookmark_list
                         Select Case bookmark.bookmark_type
                             Case BookMarkTypes.SuggestedSite
@@ -298,7 +487,7 @@ Namespace Forms
                                 ' in_items6 is reassigned from the lookup by folder key, so the
                                 ' child menu created just above is found again here.
                                 in_items6 = AddMenu(in_items5, bookmark.peek_foldersRow.Key)
-                                AddWebsiteChildren(in_items6, bookmark, True, True)
+                                AddToolStripMenuItemEx(in_items6, bookmark, True, True)
                                 InsertNodeSorted(Node.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
                             Case BookMarkTypes.GuideLibrary
                                 node_parent = .GetNodeByKey(bookmark.peek_foldersRow.KeyParent)
@@ -315,7 +504,7 @@ Namespace Forms
                                     in_items6 = AddChildMenu(in_items4, bookmark.type_name.PadRight(45, " "c), ResourceFiles.App_Folder_Dir_16, menu_name, True)
                                 End If
                                 in_items6 = AddMenu(in_items4, menu_name)
-                                AddWebsiteChildren(in_items6, bookmark, True, True)
+                                AddToolStripMenuItemEx(in_items6, bookmark, True, True)
                                 InsertNodeSorted(Node.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
                             Case BookMarkTypes.GuideLibraryCompany
                                 ' The first lookup finds the record for the company folder on this
@@ -357,7 +546,7 @@ Namespace Forms
                                     ' Sub-folders are built only when the computer node is new in
                                     ' this pass. Switching the view buttons later does not add
                                     ' them to an existing computer node.
-                                    If GetToolStripButtonPrimary().Checked Then
+                                    If _viewByFolderButton.Checked Then
                                         folders = CType(BLL.BookmarkDB.ds.peek_folders.Select(String.Format(ResourceStrings.DecodeString(118717829), bookmark.computer_name.ToLower(), CInt(BookMarkTypes.GuideLibraryCompany))), Bookmarks.peek_foldersRow())
                                         For Each folder_row As Bookmarks.peek_foldersRow In folders
                                             node_child = .GetNodeByKey(folder_row.Key)
@@ -369,7 +558,7 @@ Namespace Forms
                                                     .Tag = folder_row.Key
                                                     .Text = folder_row.folder_name
                                                     .Image = ResourceFiles.App_Folder_16
-                                                    .NodeStyle = GetEntryTree().Style.NodeStyle
+                                                    .NodeStyle = _bookmarksTreeView.Style.NodeStyle
                                                     .Tooltip = MakeTooltip(folder_row)
                                                 End With
                                                 ' A folder nests under its parent only if the parent
@@ -384,7 +573,7 @@ Namespace Forms
                                                 End If
                                             End If
                                         Next
-                                    ElseIf GetToolStripButtonSecondary().Checked Then
+                                    ElseIf _viewByAtoZButton.Checked Then
                                         ' Codes 65 to 90 are "A" to "Z", giving 26 letter folders.
                                         ' Their keys are lowercased to match the lookup made when
                                         ' bookmarks are sorted into them.
@@ -412,7 +601,7 @@ Namespace Forms
                                 ' button is checked. The first checked button wins, in the order
                                 ' Secondary, Tertiary, Primary. If none is checked, the bookmark
                                 ' is not placed under this computer.
-                                If sort_method = GetToolStripButtonSecondary().Checked Then
+                                If sort_method = _viewByAtoZButton.Checked Then
                                     'sort into secondary menu by first letter in bookmark
                                     Dim value As Integer = 0
                                     Dim key As String = ResourceStrings.DecodeString(118743513)
@@ -428,7 +617,7 @@ Namespace Forms
                                         value += 1
                                     End While
                                     in_items6 = AddMenu(in_items2, String.Format(ResourceStrings.DecodeString(118717543), bookmark.computer_name, key))
-                                    AddWebsiteChildren(in_items6, bookmark, True, False)
+                                    AddToolStripMenuItemEx(in_items6, bookmark, True, False)
                                     node_child = .GetNodeByKey(String.Format(ResourceStrings.DecodeString(118717543), bookmark.computer_name, key).ToLower())
                                     If Not node_child Is Nothing Then
                                         InsertNodeSorted(node_child.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
@@ -436,7 +625,7 @@ Namespace Forms
                                         ' always carries the current child count.
                                         node_child.Text = String.Format(ResourceStrings.DecodeString(118734917), key, node_child.Nodes.Count)
                                     End If
-                                ElseIf sort_method = GetToolStripButtonTertiary().Checked Then
+                                ElseIf sort_method = _viewByWebSiteButton.Checked Then
                                     'sub folders to main parent folder
                                     in_items6 = AddMenu(in_items2, String.Format(ResourceStrings.DecodeString(118717543), bookmark.computer_name, bookmark.web_site))
                                     ' AddMenu handing back the same collection it was given is
@@ -445,23 +634,23 @@ Namespace Forms
                                     If in_items6 Is in_items2 Then
                                         in_items6 = AddChildMenu(in_items2, bookmark.web_site.PadRight(_menuNameWidth, " "c), ResourceFiles.App_Folder_WebSite_16, String.Format(ResourceStrings.DecodeString(118717543), bookmark.computer_name, bookmark.web_site), True)
                                     End If
-                                    AddWebsiteChildren(in_items6, bookmark, True, False)
-                                    node_child = GetEntryTree().GetNodeByKey(String.Format(ResourceStrings.DecodeString(118717543), bookmark.computer_name, bookmark.web_site))
+                                    AddToolStripMenuItemEx(in_items6, bookmark, True, False)
+                                    node_child = _bookmarksTreeView.GetNodeByKey(String.Format(ResourceStrings.DecodeString(118717543), bookmark.computer_name, bookmark.web_site))
                                     If node_child Is Nothing Then
                                         node_child = CreateChildFolder(String.Format(ResourceStrings.DecodeString(118717543), bookmark.computer_name, bookmark.web_site), bookmark.web_site, ResourceFiles.App_Folder_Dir_16, True, Node)
                                     End If
                                     InsertNodeSorted(node_child.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
                                     node_child.Text = String.Format(ResourceStrings.DecodeString(118734917), bookmark.web_site, node_child.Nodes.Count)
-                                ElseIf sort_method = GetToolStripButtonPrimary().Checked Then
-                                    menubar = GetEntryTree().GetNodeByKey(bookmark.KeyFolder)
+                                ElseIf sort_method = _viewByFolderButton.Checked Then
+                                    menubar = _bookmarksTreeView.GetNodeByKey(bookmark.KeyFolder)
                                     in_items6 = AddMenu(in_items2, bookmark.KeyFolder)
                                     If menubar Is Nothing Then
-                                        menubar = GetEntryTree().GetNodeByKey(bookmark.peek_foldersRow.Key)
+                                        menubar = _bookmarksTreeView.GetNodeByKey(bookmark.peek_foldersRow.Key)
                                     End If
                                     If Not menubar Is Nothing Then
                                         InsertNodeSorted(menubar.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
                                     End If
-                                    AddWebsiteChildren(in_items6, bookmark, True, False)
+                                    AddToolStripMenuItemEx(in_items6, bookmark, True, False)
                                 End If
                         End Select
                         ' DoEvents lets queued UI messages, including user clicks, run between
@@ -481,7 +670,7 @@ Namespace Forms
             preview = Nothing
             ' The typed loop variable casts every child of the panel, so the panel must hold only
             ' ImageViewer controls. Only the first viewer whose Tag matches Key is taken.
-            For Each ctl As ImageViewer In GetThumbnailPanel().Controls
+            For Each ctl As ImageViewer In _thumbnailFlowPanel.Controls
                 Dim key2 As String
                 key2 = MessageBoxHelper.Describe(ctl.Tag)
                 If key2 = Key Then
@@ -499,7 +688,7 @@ Namespace Forms
                 RemoveHandler preview.MouseMove, AddressOf Preview_MouseMove
                 RemoveHandler preview.MouseDown, AddressOf Preview_MouseDown
                 RemoveHandler preview.MouseUp, AddressOf Preview_MouseUp
-                GetThumbnailPanel().Controls.Remove(preview)
+                _thumbnailFlowPanel.Controls.Remove(preview)
             End If
         End Sub
 

@@ -55,6 +55,11 @@ Partial Class frmMain
     Friend WithEvents _updatesProgressBar As SolroRa.ControlsV.ProgressBarEx
     Friend WithEvents _previewPictureBox As PictureBox
     Friend WithEvents _starPictureBox1 As PictureBox
+    ''' <summary>
+    ''' These fields are WithEvents so handlers can bind with Handles clauses. Assigning a new
+    ''' control to one moves those handlers onto the new instance and off the old one. Renaming a
+    ''' field means updating every Handles clause that names it.
+    ''' </summary>
     Friend WithEvents _starPictureBox2 As PictureBox
 End Class
 End Namespace

@@ -44,6 +44,10 @@ Namespace Forms
 		Friend WithEvents _browserPanel As KryptonPanel
 		Friend WithEvents _thumbnailViewerPanel As KryptonPanel
 		Friend WithEvents _mainRightPanel As KryptonPanel
+		''' <summary>
+		''' Windows Forms controls are not thread-safe. These Friend fields are reachable from anywhere
+		''' in the assembly, but must only be touched on the UI thread.
+		''' </summary>
 		Friend WithEvents _statusStrip As StatusStrip
 		Friend WithEvents _superToolTip As SolroRa.ControlsV.SuperToolTip
 		Friend WithEvents _deadLinksStatusLabel As ToolStripStatusLabel
@@ -52,7 +56,15 @@ Namespace Forms
 		Friend WithEvents _syncBookmarksStatusLabel As ToolStripStatusLabel
 		Friend WithEvents _currentWebBrowser As ExtendedWebBrowser
 		Friend WithEvents _linksDataGridView As KryptonDataGridView
+		''' <summary>
+		''' The HelpProvider shows help for a control on F1 only after a help string or topic is set for
+		''' that control.
+		''' </summary>
 		Friend WithEvents _helpProvider As System.Windows.Forms.HelpProvider
+		''' <summary>
+		''' The column menu items show in the menu only once they are added to the Items of
+		''' columnsContextMenu.
+		''' </summary>
 		Friend WithEvents _columnsContextMenu As System.Windows.Forms.ContextMenuStrip
 		Friend WithEvents _columnsNameMenuItem As System.Windows.Forms.ToolStripMenuItem
 		Friend WithEvents _columnsIconMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -73,6 +85,10 @@ Namespace Forms
 		Friend WithEvents _networkStatusLabel As System.Windows.Forms.ToolStripStatusLabel
 		Friend WithEvents _columnsSecurityRequiredMenuItem As System.Windows.Forms.ToolStripMenuItem
 		Friend WithEvents _columnsSoftErrorMenuItem As System.Windows.Forms.ToolStripMenuItem
+		''' <summary>
+		''' The ribbon nests tab, then group, then triple, then buttons. A KryptonRibbonGroupTriple
+		''' holds at most three items, so a fourth command in a group needs another triple.
+		''' </summary>
 		Friend WithEvents _mainRibbon As ComponentFactory.Krypton.Ribbon.KryptonRibbon
 		Friend WithEvents _bookmarksRibbonTab As ComponentFactory.Krypton.Ribbon.KryptonRibbonTab
 		Friend WithEvents _commandsRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
@@ -154,6 +170,10 @@ Namespace Forms
 		Friend WithEvents _bookmarksRibbonGroupTriple As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupTriple
 		Friend WithEvents _favoriteNewBookmarkButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
 		Friend WithEvents _favoriteNewFolderButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton
+		''' <summary>
+		''' The quick access buttons are separate objects from the ribbon buttons. A handler must
+		''' list both in its Handles clause to respond to either one.
+		''' </summary>
 		Friend WithEvents _quickAccessFavoriteNewBookmarkButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonQATButton
 		Friend WithEvents _quickAccessFavoriteNewFolderButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonQATButton
 		Friend WithEvents _optionsToolsRibbonGroup As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroup
@@ -191,6 +211,12 @@ Namespace Forms
 		Friend WithEvents _exportOptionHtmlRadioButton As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
 		Friend WithEvents _favoriteEditContextMenu As ContextMenuStrip
 		Friend WithEvents _editPasteMenuItem As ToolStripMenuItem
+		''' <summary>
+		''' BackgroundWorker runs DoWork on a thread-pool thread. Calling RunWorkerAsync while
+		''' IsBusy is True throws InvalidOperationException, so every start must be guarded.
+		''' ProgressChanged and RunWorkerCompleted return on the UI thread only when RunWorkerAsync
+		''' was called from it.
+		''' </summary>
 		Friend WithEvents _syncServicesWorker As System.ComponentModel.BackgroundWorker
 		Friend WithEvents _viewThumbnailZoomRibbonGroupLines As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLines
 		Friend WithEvents _zoomLevelRibbonGroupCustomControl As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupCustomControl
