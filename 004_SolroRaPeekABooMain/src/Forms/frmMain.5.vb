@@ -17,6 +17,31 @@ Namespace Forms
 
 #Region " Controls "
 
+      Friend WithEvents _utilityMenuItems As KryptonContextMenuItems
+      Friend WithEvents _previewPage As KryptonPage
+      Friend WithEvents _importMenuItem As KryptonContextMenuItem
+      Friend WithEvents _exportMenuItem As KryptonContextMenuItem
+      Friend WithEvents _menuSeparator18 As KryptonContextMenuSeparator
+      Friend WithEvents _firstToolSeparator As ToolStripSeparator
+      Friend WithEvents _browserFilterButton As ToolStripSplitButton
+      Friend WithEvents _viewIeMenuItem As ToolStripMenuItem
+      Friend WithEvents _entryNode As Node
+      Friend WithEvents _viewFirefoxMenuItem As ToolStripMenuItem
+      Friend WithEvents _viewChromeMenuItem As ToolStripMenuItem
+      Friend WithEvents _browserOptionsGroup As KryptonRibbonGroup
+      Friend WithEvents _browserOptionsTriple As KryptonRibbonGroupTriple
+      Friend WithEvents _ieOptionsButton As KryptonRibbonGroupButton
+      Friend WithEvents _firefoxOptionsButton As KryptonRibbonGroupButton
+      Friend WithEvents _chromeOptionsButton As KryptonRibbonGroupButton
+      Friend WithEvents _secondToolSeparator As ToolStripSeparator
+      Friend WithEvents _adsenseHeaderGroup As KryptonHeaderGroup
+      Friend WithEvents _removeAdSponsorsButton As ButtonSpecHeaderGroup
+      Friend WithEvents _mainWebBrowser As ExtendedWebBrowser
+      Friend WithEvents _socialBookmarkingHeading As KryptonContextMenuHeading
+      Friend WithEvents _socialMenuItems As KryptonContextMenuItems
+      Friend WithEvents _addRemoveSocialItem As KryptonContextMenuItem
+      Friend WithEvents _contextSeparator3 As KryptonContextMenuSeparator
+      Friend WithEvents _socialContextSeparator As KryptonContextMenuSeparator
 
 #End Region
 
