@@ -513,7 +513,7 @@ Time_To_Update_Display:
                                CInt(2 ^ intI)) <> 0
                             CType(_columnsContextMenu.Items(intI), ToolStripMenuItem).Checked = _linksDataGridView.Columns(intI).Visible
                         ElseIf _
-                         Not .GetColumnsList.Items(intI - 1).Checked Then
+                         Not .lstColumns.Items(intI - 1).Checked Then
                             _linksDataGridView.Columns(intI).Visible = False
                             CType(_columnsContextMenu.Items(intI), ToolStripMenuItem).Checked = False
                         End If

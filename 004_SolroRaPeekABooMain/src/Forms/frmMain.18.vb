@@ -573,8 +573,8 @@ Partial Public Class frmMain
                     .Content = LocalizedResources.GetText766()
                     .CustomControl = syncPanel
 
-                    syncPanel.GetSyncChromeLink.Visible = BookmarkDB.ChromeInstalled
-                    syncPanel.GetSyncFirefoxLink.Visible = BookmarkDB.FirefoxInstalled
+                    syncPanel.lnkSyncWithChrome.Visible = BookmarkDB.ChromeInstalled
+                    syncPanel.lnkSyncWithFirefox.Visible = BookmarkDB.FirefoxInstalled
 
                     ' A folder cannot be moved to the browser it already belongs to
                     If folderRow IsNot Nothing Then
@@ -582,13 +582,13 @@ Partial Public Class frmMain
                         ' respectively.
                         Select Case folderRow.folder_type
                             Case 0
-                                syncPanel.GetSyncIELink.Enabled = False
+                                syncPanel.lnkSyncWithIE.Enabled = False
                             Case 1
-                                syncPanel.GetSyncFirefoxLink.Enabled = False
-                                syncPanel.GetSyncFirefoxLink.Visible = BookmarkDB.FirefoxInstalled
+                                syncPanel.lnkSyncWithFirefox.Enabled = False
+                                syncPanel.lnkSyncWithFirefox.Visible = BookmarkDB.FirefoxInstalled
                             Case 2
-                                syncPanel.GetSyncChromeLink.Enabled = False
-                                syncPanel.GetSyncChromeLink.Visible = BookmarkDB.ChromeInstalled
+                                syncPanel.lnkSyncWithChrome.Enabled = False
+                                syncPanel.lnkSyncWithChrome.Visible = BookmarkDB.ChromeInstalled
                         End Select
                     End If
 
