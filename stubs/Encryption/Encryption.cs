@@ -98,14 +98,10 @@ namespace Encryption
             set { _b = value ?? new byte[0]; }
         }
 
-        /// <summary>The bytes as text, up to the first zero byte.</summary>
+        /// <summary>The bytes as text, one character a byte, so any bytes survive the trip through text.</summary>
         public string Text
         {
-            get
-            {
-                int i = Array.IndexOf(_b, (byte)0);
-                return Encoding.GetString(_b, 0, i >= 0 ? i : _b.Length);
-            }
+            get { return Encoding.GetString(_b); }
             set { _b = Encoding.GetBytes(value ?? ""); }
         }
 
