@@ -390,10 +390,11 @@ Namespace Community
         End Sub
 
         ''' <summary>
-        ''' Runs on form load. It counts saved top-search bookmarks per group and country into the
-        ''' grid and adds grid rows for pairs not yet shown.
+        ''' Runs when the form loads the gallery, once the country lists are in. It counts saved
+        ''' top-search bookmarks per group and country into the grid and adds grid rows for pairs not
+        ''' yet shown.
         ''' </summary>
-        Private Sub RefreshCommunityRows() Handles MyBase.Load
+        Private Sub RefreshCommunityRows()
             Dim typeMatches As Boolean
             Dim countryMatches As Boolean
             Dim found As Boolean

@@ -42,7 +42,7 @@ Partial Public Class frmSetSchedule
     ''' The schedule the dialog shows and, after OK, gives back. "Use default" gives back Nothing.
     ''' Only OK writes to it, so Cancel leaves it as it was.
     ''' </summary>
-    Friend Property Schedule() As ScheduleItem
+    Public Property Schedule() As ScheduleItem
         Get
             Return _scheduleItem
         End Get
