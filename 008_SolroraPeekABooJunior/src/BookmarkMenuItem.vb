@@ -132,15 +132,15 @@ Partial Public NotInheritable Class BookmarkMenuItem
 
         If ShowItemCount AndAlso DropDownItems.Count > 0 Then
             intCount = Me.CountDropDownItems(DropDownItems)
-            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, String.Format(StringResources.GetString(910715710), intCount), TextDisplayRectangle, ForeColor, New Font(Font.FontFamily, 6.75F, FontStyle.Regular, GraphicsUnit.Point), ContentAlignment.MiddleRight))
+            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, String.Format(StringResources.GetString(910715710), intCount), ContentRectangle, ForeColor, New Font(Font.FontFamily, 6.75F, FontStyle.Regular, GraphicsUnit.Point), ContentAlignment.MiddleRight))
         ElseIf Not String.IsNullOrEmpty(BadgeText) Then
-            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, BadgeText, TextDisplayRectangle, Color.MidnightBlue, New Font(Font.FontFamily, 6.75F, FontStyle.Regular, GraphicsUnit.Point), ContentAlignment.MiddleRight))
+            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, BadgeText, ContentRectangle, Color.MidnightBlue, New Font(Font.FontFamily, 6.75F, FontStyle.Regular, GraphicsUnit.Point), ContentAlignment.MiddleRight))
         ElseIf ShowCritical Then
-            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, StringResources.GetString(910715684), TextDisplayRectangle, Color.Red, New Font(Font.FontFamily, 6.75F, FontStyle.Regular, GraphicsUnit.Point), ContentAlignment.MiddleRight))
+            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, StringResources.GetString(910715684), ContentRectangle, Color.Red, New Font(Font.FontFamily, 6.75F, FontStyle.Regular, GraphicsUnit.Point), ContentAlignment.MiddleRight))
         ElseIf ShowError Then
-            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, StringResources.GetString(910716112), TextDisplayRectangle, Color.MidnightBlue, New Font(Font.FontFamily, 6.75F, FontStyle.Regular, GraphicsUnit.Point), ContentAlignment.MiddleRight))
+            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, StringResources.GetString(910716112), ContentRectangle, Color.MidnightBlue, New Font(Font.FontFamily, 6.75F, FontStyle.Regular, GraphicsUnit.Point), ContentAlignment.MiddleRight))
         ElseIf ShowAsterisk AndAlso Owner IsNot Nothing Then
-            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, String.Empty.PadRight(StarCount, "*"c) & StringResources.GetString(910718578), TextDisplayRectangle, Color.MidnightBlue, New Font(Font.FontFamily, 7, FontStyle.Bold, GraphicsUnit.Point), ContentAlignment.MiddleRight))
+            Owner.Renderer.DrawItemText(New ToolStripItemTextRenderEventArgs(e.Graphics, Me, String.Empty.PadRight(StarCount, "*"c) & StringResources.GetString(910718578), ContentRectangle, Color.MidnightBlue, New Font(Font.FontFamily, 7, FontStyle.Bold, GraphicsUnit.Point), ContentAlignment.MiddleRight))
         End If
     End Sub
 

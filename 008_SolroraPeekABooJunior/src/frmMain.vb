@@ -212,7 +212,7 @@ Partial Public Class frmMain
 
         With mnuSub
             .Tag = strKey.ToLower
-            .ShowItemCount(True)
+            .ShowItemCount = True
             .Image = imgImage
             .Name = strKey.ToLower
             If blnSortOrder Then .ForeColor = Color.DarkBlue
@@ -257,12 +257,24 @@ Partial Public Class frmMain
         Return mnuSub.DropDownItems
     End Function
 
+    ''' <summary>
+    ''' Find(key, True) as Windows Forms does it: the items named key at every nested level, each level's
+    ''' own first. Mono's Find looks only below the items that match.
+    ''' </summary>
+    Private Shared Function FindItems(ByVal mnuItems As ToolStripItemCollection, ByVal strKey As String) As ToolStripItem()
+        Dim lstFound As New List(Of ToolStripItem)(mnuItems.Find(strKey, False))
+        For Each tmpItem As ToolStripItem In mnuItems
+            If TypeOf tmpItem Is ToolStripDropDownItem Then lstFound.AddRange(FindItems(DirectCast(tmpItem, ToolStripDropDownItem).DropDownItems, strKey))
+        Next
+        Return lstFound.ToArray
+    End Function
+
     Private Function AddBookmarkToMenu(ByVal mnuParentDirs As ToolStripItemCollection, ByVal strMenuName As String, _
                                        ByVal blnSortOrder As Boolean) As ToolStripItemCollection
         ' Find searches every nested level for an item whose Name equals the lowercased key. This
         ' matches because folder items store their lowercased key in Name. The item found must be
         ' a ToolStripMenuItem, or the DirectCast throws.
-        Dim thisMenu As ToolStripItem() = mnuParentDirs.Find(strMenuName.ToLower, True)
+        Dim thisMenu As ToolStripItem() = FindItems(mnuParentDirs, strMenuName.ToLower)
 
         If thisMenu.Length <> 0 Then
             Return DirectCast(thisMenu(0), ToolStripMenuItem).DropDownItems
@@ -344,7 +356,7 @@ Partial Public Class frmMain
         ' Find the sorted position of the bookmark
         If blnSortOrder Then
             For Each tmpMenu As ToolStripItem In mnuParentDirs
-                If GetStringItemFromObject(tmpMenu.Tag).StartsWith("bookmark_") AndAlso String.Compare(tmpMenu.Text, mnuItem.Text, True) > 0 Then
+                If GetStringItemFromObject(tmpMenu.Tag).StartsWith("bookmarkid:") AndAlso String.Compare(tmpMenu.Text, mnuItem.Text, True) > 0 Then
                     blnFound = True
                     Exit For
                 End If
@@ -839,9 +851,10 @@ Partial Public Class frmMain
 
             For Each tmpItem As ToolStripItem In mnuItems
                 strKey = GetStringItemFromObject(tmpItem.Tag)
-                If strKey.StartsWith("bookmark_") Then
+                If strKey.StartsWith("bookmarkid:") Then
                     drBookmark = BLL.BookmarkDB.GetBookmarkByKey(strKey)
                 Else
+                    drBookmark = Nothing
                     drFolder = BLL.BookmarkDB.GetFolderByKey(strKey)
                 End If
 
@@ -850,13 +863,13 @@ Partial Public Class frmMain
                     If drBookmark.url IsNot Nothing Then
                         If Not mForm_ViewMenu.mnuViewArchived.Checked Then
                             If IsWebAddress(drBookmark.url) OrElse drBookmark.url.StartsWith("file:///") Then
-                                Process.Start(drBookmark.url)
+                                ShellOpen(drBookmark.url)
                                 ' Sleep blocks the UI thread for one second after each live page.
                                 ' Archived pages open without a pause.
                                 System.Threading.Thread.Sleep(1000)
                             End If
                         Else
-                            Process.Start(drBookmark.MHTLMFilename(False))
+                            ShellOpen(drBookmark.MHTLMFilename(False))
                         End If
 
                         ' Stop when the maximum number of windows is open
@@ -886,8 +899,8 @@ Partial Public Class frmMain
 
         If Not String.IsNullOrEmpty(strKey) Then
             ' Entering a folder item fades the thumbnail out. Any other non-empty tag goes to
-            ' ShowBookmarkThumbnail, which ignores keys that do not start with "bookmark_".
-            If strKey.StartsWith("folder_") Then
+            ' ShowBookmarkThumbnail, which ignores keys that do not start with "bookmarkid:".
+            If strKey.StartsWith("folderid:") Then
                 Me.m_tmrToolTipFadeOut.Start()
             Else
                 tmrToolTipWait.Interval = 10
@@ -922,7 +935,7 @@ Partial Public Class frmMain
                 If tmpMenuView.DropDownItems.Count > 0 Then AddRecentlyVisitedToMenu(tmpMenuView.DropDownItems, True)
 
                 ' drBookmark ends up as the last bookmark item at this level.
-                If GetStringItemFromObject(tmpMenuView.Tag).StartsWith("bookmark_") Then
+                If GetStringItemFromObject(tmpMenuView.Tag).StartsWith("bookmarkid:") Then
                     drBookmark = BLL.BookmarkDB.GetBookmarkByKey(GetStringItemFromObject(tmpMenuView.Tag))
                 End If
             End If
@@ -1242,6 +1255,18 @@ Partial Public Class frmMain
         Return strReturn
     End Function
 
+    ''' <summary>
+    ''' Opens a page or file with the desktop's handler. Mono's shell execute finds xdg-open but does
+    ''' not start it; on its Win32Exception the target goes to xdg-open directly.
+    ''' </summary>
+    Private Shared Sub ShellOpen(ByVal strTarget As String)
+        Try
+            Process.Start(strTarget)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", String.Format("""{0}""", strTarget))
+        End Try
+    End Sub
+
     Private Function IsWebAddress(ByVal strUrl As String) As Boolean
         Dim uriAddress As Uri = Nothing
         Return Uri.TryCreate(strUrl, UriKind.Absolute, uriAddress) AndAlso Not uriAddress.IsFile AndAlso Not uriAddress.IsUnc
@@ -1412,7 +1437,7 @@ Partial Public Class frmMain
 
                     ' The caption is "Computer: " plus the folder name. Tag keeps the full path,
                     ' which PopulateMenu compares with Directory.GetDirectories output.
-                    mnufavoritedirs = New KryptonContextMenuItem(String.Format(CultureInfo.InvariantCulture, "Computer: {0}", strPKSDir.Substring(strPKSDir.LastIndexOf("\") + 1)))
+                    mnufavoritedirs = New KryptonContextMenuItem(String.Format(CultureInfo.InvariantCulture, "Computer: {0}", Path.GetFileName(strPKSDir)))
                     With mnufavoritedirs
                         .AutoClose = False
                         .CheckOnClick = True
@@ -1452,8 +1477,9 @@ Partial Public Class frmMain
         ' With no collection an error is shown, but startup continues with the local item.
         If lngFavoriteDirs = 0 Then KryptonMessageBox.Show(LocalizedStrings.GetStringResource128(), LocalizedStrings.GetStringResource55(), MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-        ' Watch the drive the application runs from
-        frmDriveToWatch = My.Application.Info.DirectoryPath.Substring(0, 3)
+        ' Watch the drive the application runs from: the drive (C:\, or a mount point under Mono) whose
+        ' name is the longest start of the program folder.
+        frmDriveToWatch = (From d In DriveInfo.GetDrives() Where My.Application.Info.DirectoryPath.StartsWith(d.Name) Order By d.Name.Length Descending Select d.Name).First
 
         ' Initialize the menu fade timers
         m_tmrMenuPopupFadeIn = New System.Windows.Forms.Timer()
@@ -1489,7 +1515,7 @@ Partial Public Class frmMain
             ' In live mode a folder key expands to all bookmarks of that folder. In archived mode
             ' every key is looked up as a single bookmark.
             If Not mForm_ViewMenu.mnuViewArchived.Checked Then
-                If strKey.StartsWith("folder_") Then
+                If strKey.StartsWith("folderid:") Then
                     drFolder = BLL.BookmarkDB.GetFolderByKey(strKey)
                     drsBookmarks = drFolder.Getpeek_bookmarksRows()
                     For Each drBookmark In drsBookmarks
@@ -1509,13 +1535,13 @@ Partial Public Class frmMain
                     If drBookmark.url.StartsWith("file:///") Then
                         strFileName = drBookmark.url.Replace("file:///", String.Empty).Replace("/", "\")
                         If File.Exists(strFileName) Then
-                            Process.Start(strFileName)
+                            ShellOpen(strFileName)
                         Else
                             KryptonMessageBox.Show(String.Format(CultureInfo.InvariantCulture, LocalizedStrings.GetStringResource125(), Environment.NewLine, strFileName), _
                                                    LocalizedStrings.GetStringResource56(), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     ElseIf IsWebAddress(drBookmark.url) Then
-                        Process.Start(drBookmark.url)
+                        ShellOpen(drBookmark.url)
                     End If
 
                     ' Wait a second before opening the next page
@@ -1533,7 +1559,7 @@ Partial Public Class frmMain
                     ' The first three characters of the stored path are dropped before the archive
                     ' entries of the selected collection are matched.
                     strArchiveFile = ExtractArchiveFile(drBookmark.MHTLMFilename(False).Substring(3), SelectedFavoriteDir)
-                    Process.Start(strArchiveFile)
+                    ShellOpen(strArchiveFile)
                 Else
                     KryptonMessageBox.Show(LocalizedStrings.GetStringResource126(), LocalizedStrings.GetStringResource134(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
@@ -1579,7 +1605,7 @@ Partial Public Class frmMain
                         mForm_ViewMenu.mnuBookmarks.SuspendLayout()
                         ' mstrCacheName is the folder's name, and the rebuild methods use it as
                         ' the computer_name of the rows to show.
-                        mstrCacheName = strPKSDir.Substring(strPKSDir.LastIndexOf("\") + 1)
+                        mstrCacheName = Path.GetFileName(strPKSDir)
                         mForm_ViewMenu.mnuBookmarks.Items.Clear()
 
                         ' Load the bookmarks of the collection
@@ -1691,7 +1717,7 @@ Partial Public Class frmMain
         lngCount_UnvisitedUpdated = BLL.BookmarkDB.Count(strFilter & " AND is_updated", True)
         lngCount_UnvisitedDuplicate = BLL.BookmarkDB.CountDuplicates(strFilter)
 
-        lngCount_UpdatedUnvisited = BLL.BookmarkDB.Count(strFilter & " AND is_visited", True)
+        lngCount_UpdatedUnvisited = BLL.BookmarkDB.Count(strFilter & " AND (count_visited > 0)", True)
 
         lngCount_Favorites = BLL.BookmarkDB.Count("bookmark_type", 7)
         lngCount_RecentlyVisited = BLL.BookmarkDB.Count("bookmark_type", 6)
@@ -1956,7 +1982,7 @@ Partial Public Class frmMain
         ' ========================================================================================================
         Dim drBookmark As peek_bookmarksRow
 
-        If strKey.StartsWith("bookmark_") Then
+        If strKey.StartsWith("bookmarkid:") Then
             drBookmark = BLL.BookmarkDB.GetBookmarkByKey(strKey)
 
             ' Thumbnails are prepared only for an archive collection, never for local bookmarks.
