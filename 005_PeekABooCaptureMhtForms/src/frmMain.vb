@@ -27,8 +27,12 @@ Partial Public Class frmMain
 
         ' The first call sets the mode to flag 2 and returns the previous mode. The second call
         ' puts the earlier flags back with flag 2 added, so no existing flag is lost.
-        Dim previousMode As Integer = SetErrorMode(2)
-        SetErrorMode(previousMode Or 2)
+        Try
+            Dim previousMode As Integer = SetErrorMode(2)
+            SetErrorMode(previousMode Or 2)
+        Catch ex As Exception When TypeOf ex Is DllNotFoundException OrElse TypeOf ex Is EntryPointNotFoundException
+            ' No kernel32 outside Windows (Mono): there are no system error boxes to turn off.
+        End Try
         Dim mainForm As frmMain = New frmMain
         Application.Run(mainForm)
     End Sub
