@@ -9,6 +9,10 @@ Namespace Global.SolroRa.PeekABoo.Resources
         Friend Const strNoPrintToolInst As String = "strNoPrintToolInst"
     End Module
 
+    Friend Module Compatibility
+        Friend Const Main_Compatability_Initialize As String = "Main_Compatability_Initialize"
+    End Module
+
     Friend NotInheritable Class Resources
         Friend Const EmailAddressRegEx As String = "^[^@\s]+@[^@\s]+\.[^@\s]+$"
     End Class

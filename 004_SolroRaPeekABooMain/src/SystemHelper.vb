@@ -91,3 +91,25 @@ Friend Module SystemHelper
     End Function
 
 End Module
+
+Friend Module Browser
+
+    ''' <summary>
+    ''' Returns the file name, without extension, of the program that opens http links, or an empty
+    ''' string when the key is missing or cannot be read.
+    ''' </summary>
+    Function GetSystemDefaultBrowser() As String
+        Try
+            Dim RK As RegistryKey = Registry.ClassesRoot.OpenSubKey("http\shell\open\command")
+            If RK IsNot Nothing Then
+                Dim command As String = CStr(RK.GetValue(String.Empty)).Trim
+                RK.Close()
+                Dim exe As String = If(command.StartsWith(""""), command.Split(""""c)(1), command.Split(" "c)(0))
+                Return IO.Path.GetFileNameWithoutExtension(exe)
+            End If
+        Catch ex As Exception
+        End Try
+        Return String.Empty
+    End Function
+
+End Module

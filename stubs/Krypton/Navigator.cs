@@ -178,6 +178,13 @@ namespace ComponentFactory.Krypton.Docking
 
     public enum DockingEdge { Top, Bottom, Left, Right }
 
+    /// <summary>Names the page a docking request is about; setting Cancel refuses the request.</summary>
+    public class CancelUniqueNameEventArgs : CancelEventArgs
+    {
+        public CancelUniqueNameEventArgs(string uniqueName, bool cancel) : base(cancel) { UniqueName = uniqueName; }
+        public string UniqueName { get; private set; }
+    }
+
     public class KryptonDockableWorkspace : Panel, ISupportInitialize
     {
         public PaletteMode PaletteMode { get; set; }
