@@ -1,0 +1,53 @@
+Imports System.IO
+Imports System.Reflection
+Imports Devart.Data.SQLite
+Imports Ionic.Zip
+Imports Solrora.PeekABoo.Junior
+Imports SolroRa.PeekABoo.Data
+Imports Xunit
+
+Public Class JuniorTests
+    ' The tray program's start-up as it runs: frmMain finds the collection (a folder holding Bookmarks_3.pkv, a zip
+    ' with Bookmarks.db) in its data folder, loads it and builds the panel's bookmark menu by folders.
+    <Fact>
+    Public Sub PanelListsTheCollectionsBookmarksUnderTheirFolders()
+        Dim temp = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(temp)
+        Environment.SetEnvironmentVariable("TEMP", temp)
+        Using form As New frmMain
+            Dim collection = Path.Combine(form.GetDataDirectory(), "junior-pc")
+            Try
+                MakeCollection(Path.Combine(temp, "made.db"), collection)
+                form.Show()
+                Dim panel = DirectCast(GetType(frmMain).GetField("mForm_ViewMenu", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), SearchPanel)
+                Dim local = DirectCast(panel.mnuBookmarks.Items("root_local"), ToolStripMenuItem)
+                Dim folders = local.DropDownItems.OfType(Of ToolStripMenuItem).ToDictionary(Function(i) i.Text.Trim, Function(i) i.DropDownItems.OfType(Of BookmarkMenuItem).Select(Function(b) b.Text.Trim).ToArray)
+                Assert.Equal({"News", "Tools"}, folders.Keys.OrderBy(Function(k) k))
+                Assert.Equal({"Daily Paper", "Weekly Review"}, folders("News").Take(2))
+                Assert.Equal("Calculator", folders("Tools").First)
+            Finally
+                form.ExitApplication()
+                Directory.Delete(collection, True)
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Sub MakeCollection(ByVal db As String, ByVal collection As String)
+        DAL.BookMarkDB.DBFileName = db
+        DAL.BookMarkDB.DatabaseVerify()
+        Using conn As New SQLiteConnection("Data Source=" & db)
+            conn.Open()
+            For Each strSql In {"INSERT INTO peek_folders (folder_id, computer_name, folder_name, folder_type, parent_id) VALUES (1, 'junior-pc', '', 0, 0), (2, 'junior-pc', 'News', 0, 1), (3, 'junior-pc', 'Tools', 0, 1)",
+                             "INSERT INTO peek_bookmarks (bookmark_name, bookmark_type, computer_name, file_name, folder_id, url) VALUES ('Weekly Review', 0, 'junior-pc', 'w.url', 2, 'http://news.example/weekly'), ('Daily Paper', 0, 'junior-pc', 'd.url', 2, 'http://news.example/daily'), ('Calculator', 0, 'junior-pc', 'c.url', 3, 'http://tools.example/calc')"}
+                Using cmd As New SQLiteCommand(strSql, conn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Directory.CreateDirectory(collection)
+        Using zip As New ZipFile
+            zip.AddFile(db, "").FileName = "Bookmarks.db"
+            zip.Save(Path.Combine(collection, "Bookmarks_3.pkv"))
+        End Using
+    End Sub
+End Class
