@@ -244,6 +244,10 @@ namespace ComponentFactory.Krypton.Docking
             cell.Pages.AddRange(pages);
         }
 
+        /// <summary>Raised before a page's cell is docked again or auto-hidden; Cancel refuses it.</summary>
+        public event EventHandler<CancelUniqueNameEventArgs> PageDockedRequest, PageAutoHiddenRequest;
+        bool Refused(EventHandler<CancelUniqueNameEventArgs> request, string uniqueName) { var e = new CancelUniqueNameEventArgs(uniqueName, false); if (request != null) request(this, e); return e.Cancel; }
+
         KryptonPage Find(string uniqueName) { return cells.SelectMany(c => c.Pages).FirstOrDefault(p => p.UniqueName == uniqueName); }
         KryptonWorkspaceCell CellOf(KryptonPage page) { return cells.FirstOrDefault(c => c.Pages.Contains(page)); }
 
@@ -291,6 +295,7 @@ namespace ComponentFactory.Krypton.Docking
         /// <summary>Shows the page's cell again on its edge.</summary>
         public void MakeDockedRequest(string uniqueName)
         {
+            if (Refused(PageDockedRequest, uniqueName)) return;
             var cell = CellOf(Find(uniqueName));
             if (cell == null) return;
             ShowCell(cell, true);
@@ -304,6 +309,7 @@ namespace ComponentFactory.Krypton.Docking
         /// <summary>Hides the page's cell, leaving a button on its edge that brings it back.</summary>
         public void MakeAutoHiddenRequest(string uniqueName)
         {
+            if (Refused(PageAutoHiddenRequest, uniqueName)) return;
             var page = Find(uniqueName);
             var cell = CellOf(page);
             DockingEdge edge;

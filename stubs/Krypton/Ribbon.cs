@@ -104,6 +104,7 @@ namespace ComponentFactory.Krypton.Ribbon
             RibbonStrings = new RibbonStrings();
             RibbonTabs = new RibbonCollection<KryptonRibbonTab>(Changed);
             QATButtons = new RibbonCollection<Component>(Changed);
+            appButton.DropDownOpening += (s, e) => { if (AppButtonMenuOpening != null) AppButtonMenuOpening(this, new CancelEventArgs()); };
             RibbonAppButton = new RibbonAppButton(appButton, RibbonStrings);
             top.Items.Add(appButton);
             Controls.Add(tabs); Controls.Add(top);
@@ -121,7 +122,10 @@ namespace ComponentFactory.Krypton.Ribbon
             set { if (value != null && tabs.TabPages.Contains(value.Page)) tabs.SelectedTab = value.Page; }
         }
         /// <summary>Minimized, only the tab headers show.</summary>
-        public bool MinimizedMode { get { return minimized; } set { minimized = value; FitHeight(); } }
+        public bool MinimizedMode { get { return minimized; } set { minimized = value; FitHeight(); if (MinimizedModeChanged != null) MinimizedModeChanged(this, EventArgs.Empty); } }
+        public event EventHandler MinimizedModeChanged;
+        /// <summary>Raised as the app button's menu opens, before its items are listed.</summary>
+        public event CancelEventHandler AppButtonMenuOpening;
 
         /// <summary>Lays the ribbon out again once the current changes are done.</summary>
         internal void Changed()
