@@ -356,6 +356,16 @@ namespace SolroRa.EntrySet.Lists
 		#endregion
 
 		#region Mouse and keys
+
+		/// <summary>Raised after the user checks or clears a node's check box.</summary>
+		public event Action<Node> AfterCheck;
+
+		void ToggleCheck(Node n)
+		{
+			n.Checked = !n.Checked;
+			AfterCheck?.Invoke(n);
+		}
+
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
@@ -364,7 +374,7 @@ namespace SolroRa.EntrySet.Lists
 			if (n == null || e.Button != MouseButtons.Left) return;
 			int x = 2 + n.IndentLevel * Indent;
 			if (e.X >= x && e.X < x + Indent && n.Nodes.Count > 0) Toggle(n);
-			else if (CheckBoxes && e.X >= x + Indent && e.X < x + 2 * Indent) n.Checked = !n.Checked;
+			else if (CheckBoxes && e.X >= x + Indent && e.X < x + 2 * Indent) ToggleCheck(n);
 			else if (SelectionMode != SelectionMode.Single && (ModifierKeys & Keys.Control) != 0) n.IsSelected = !n.IsSelected;
 			else SelectedNode = n;
 		}
@@ -413,7 +423,7 @@ namespace SolroRa.EntrySet.Lists
 				case Keys.Down: go = i + 1 < m_rows.Count ? m_rows[i + 1] : null; break;
 				case Keys.Left: if (n != null && n.IsExpanded) n.Collapse(); else if (n != null) go = n.Parent; break;
 				case Keys.Right: if (n != null && !n.IsExpanded && n.Nodes.Count > 0) n.Expand(); else if (i >= 0 && i + 1 < m_rows.Count && m_rows[i + 1].Parent == n) go = m_rows[i + 1]; break;
-				case Keys.Space: if (n != null && CheckBoxes) n.Checked = !n.Checked; break;
+				case Keys.Space: if (n != null && CheckBoxes) ToggleCheck(n); break;
 			}
 			if (go == null) return;
 			SelectedNode = go;

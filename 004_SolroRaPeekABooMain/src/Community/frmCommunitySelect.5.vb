@@ -243,7 +243,7 @@ Partial Public Class frmCommunitySelect
 
 #Region " ** UpdateNodeCheckedState() ** "
 
-    Private Sub UpdateNodeCheckedState(ByVal node As Node)
+    Private Sub UpdateNodeCheckedState(ByVal node As Node) Handles CategoryTree.AfterCheck
       CountBookmarkNodes(node)
     End Sub
 
