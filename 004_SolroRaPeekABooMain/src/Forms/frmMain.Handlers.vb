@@ -18,7 +18,7 @@ Namespace Forms
             AddHandler Me.Load, AddressOf OnFormLoad
             AddHandler Me.Load, Sub() JoinStartedParts()
             AddHandler Me.FormClosing, AddressOf HandleFormClosing
-            AddHandler Me.Activated, AddressOf HidePopups
+            AddHandler Me.ResizeEnd, AddressOf HidePopups
 
             ' Ribbon, quick access bar and app menu.
             For Each button As KryptonRibbonGroupButton In {_favoritePageChangesButton, _favoriteDeleteButton, _favoriteUpdatePageButton, _favoriteOpenButton, _favoriteNewBookmarkButton, _favoriteNewFolderButton, _favoriteRenameButton, _favoriteScheduleButton, _favoriteAddNotesButton}
@@ -60,7 +60,15 @@ Namespace Forms
             Next
             AddHandler _themeRibbonGroupGallery.Click, AddressOf OnPaletteModeChanged
             AddHandler _mainRibbon.MinimizedModeChanged, AddressOf OnRibbonMinimizedChanged
-            AddHandler _mainRibbon.AppButtonMenuOpening, AddressOf ApplyViewMenuSelection
+            ' The recent lists filter and sort the bookmarks by hidden strings; where these are not
+            ' decoded the select fails, which is logged and leaves the list as it was.
+            AddHandler _mainRibbon.AppButtonMenuOpening, Sub(s, e)
+                                                             Try
+                                                                 ApplyViewMenuSelection(s, e)
+                                                             Catch ex As Exception When TypeOf ex Is IndexOutOfRangeException OrElse TypeOf ex Is DataException
+                                                                 MessageBoxHelper.LogEntry(ex)
+                                                             End Try
+                                                         End Sub
             AddHandler _showOptionDialogButton.Click, AddressOf RefreshCommunityAfterChange
             AddHandler _helpAboutButton.Click, AddressOf ReloadCommunityData
             AddHandler _helpCheckUpdatesButton.Click, Sub() ShowVersionCheck()
@@ -209,8 +217,8 @@ Namespace Forms
             If _menuPopup Is Nothing Then Exit Sub
             AddHandler _menuPopup.PopupRequest, AddressOf HandleMenuAction
             AddHandler _menuPopup.Deactivate, AddressOf HideMenuPopup
-            AddHandler _contextPopup.MouseLeave, AddressOf OnPopupTimerTick
-            AddHandler _activePopup.MouseLeave, AddressOf OnPopupTimerTick
+            AddHandler _contextPopup.Closed, AddressOf OnPopupTimerTick
+            AddHandler _activePopup.Closed, AddressOf OnPopupTimerTick
             AddHandler _mainPanel2.NoThanks, AddressOf ShowBookmarks
             AddHandler _mainPanel2.ShowChanges, AddressOf AddListItem
             AddHandler _mainPanel2.OnSizeChange, Sub(size, index) _currentPageIndex = index
