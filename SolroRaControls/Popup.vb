@@ -14,12 +14,14 @@ Namespace SolroRa.Controls.PopupControl
         Private _dragFrom As Point?
 
         Public Sub New(ByVal content As Control)
-            _host = New ToolStripControlHost(content) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
             Padding = Padding.Empty
             Margin = Padding.Empty
             AutoSize = False
             DropShadowEnabled = False
+            _host = New ToolStripControlHost(content) With {.AutoSize = False, .ControlAlign = ContentAlignment.TopLeft, .Margin = Padding.Empty, .Padding = Padding.Empty}
             Items.Add(_host)
+            ' Mono's host disposes its control from the finalizer too, which fails once the display is gone at exit.
+            GC.SuppressFinalize(_host)
             Size = content.Size
             AddHandler content.MouseDown, AddressOf OnContentMouseDown
             AddHandler content.MouseMove, AddressOf OnContentMouseMove
@@ -30,6 +32,16 @@ Namespace SolroRa.Controls.PopupControl
         Public Property FocusOnOpen As Boolean = True
         Public Property UseFadeEffect As Boolean
         Public Property Resizable As Boolean
+
+        ''' <summary>Kept between 0 and 1 as on Windows, so that a fade that steps past 0 ends at 0 (Mono's drop-down keeps any value).</summary>
+        Public Shadows Property Opacity As Double
+            Get
+                Return MyBase.Opacity
+            End Get
+            Set(ByVal value As Double)
+                MyBase.Opacity = Math.Max(0, Math.Min(1, value))
+            End Set
+        End Property
 
         Protected Overrides Sub OnSizeChanged(ByVal e As EventArgs)
             MyBase.OnSizeChanged(e)

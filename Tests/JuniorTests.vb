@@ -7,6 +7,7 @@ Imports SolroRa.PeekABoo.Data
 Imports Xunit
 
 Public Class JuniorTests
+    Inherits DataTestBase
     ' The tray program's start-up as it runs: frmMain finds the collection (a folder holding Bookmarks_3.pkv, a zip
     ' with Bookmarks.db) in its data folder, loads it and builds the panel's bookmark menu by folders.
     <Fact>
