@@ -343,11 +343,13 @@ namespace ComponentFactory.Krypton.Toolkit
         {
             StateCommon = PaletteStateValues.For(this, true); StateNormal = PaletteStateValues.For(this, true);
             StateActive = new PaletteStateValues(); StateTracking = new PaletteStateValues();
+            ButtonSpecs = new ButtonSpecCollection<ButtonSpecAny>(this);
         }
         public PaletteStateValues StateCommon { get; private set; }
         public PaletteStateValues StateNormal { get; private set; }
         public PaletteStateValues StateActive { get; private set; }
         public PaletteStateValues StateTracking { get; private set; }
+        public ButtonSpecCollection<ButtonSpecAny> ButtonSpecs { get; private set; }
         public PaletteMode PaletteMode { get; set; }
         public InputControlStyle InputControlStyle { get; set; }
         public ButtonStyle ItemStyle { get; set; }

@@ -263,8 +263,8 @@ namespace ComponentFactory.Krypton.Ribbon
         internal override IEnumerable<ToolStripItem> Views() { yield return View; }
         protected string Line1 { get { return line1; } set { line1 = value ?? ""; Sync(); } }
         protected string Line2 { get { return line2; } set { line2 = value ?? ""; Sync(); } }
-        protected Image Small { get { return small; } set { small = value; Sync(); } }
-        protected Image Large { get { return large; } set { large = value; Sync(); } }
+        protected Image Small { get { return small; } set { small = value; Sync(); Changed(); } }
+        protected Image Large { get { return large; } set { large = value; Sync(); Changed(); } }
         public bool Enabled { get { return enabled; } set { enabled = value; Sync(); } }
         public string ToolTipTitle { get { return tipTitle; } set { tipTitle = value ?? ""; Sync(); } }
         public string ToolTipBody { get { return tipBody; } set { tipBody = value ?? ""; Sync(); } }

@@ -506,6 +506,7 @@ Namespace Forms
             _communityProxy = New WSCommunityProxy(_accountFilter)
             AddHandler _communityProxy.AccountSummaryListCompleted, AddressOf OnAccountSummaryListCompleted
 
+            Data.DAL.BookMarkDB.DatabaseVerify()
             BookmarkDB.LoadBookmarks(True)
             SetRibbonImages()
             OptionsUpdate(Me, EventArgs.Empty)

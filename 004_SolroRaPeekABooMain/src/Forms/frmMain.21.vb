@@ -319,6 +319,9 @@ Partial Public Class frmMain
                 _viewViewCarouselButton.PerformClick()
         End Select
 
+        ' The recent lists filter and sort the bookmarks by hidden strings; where these are not
+        ' decoded the select fails, which is logged and leaves the list empty.
+        Try
         Select Case My.Settings.Option_RecentList_Display
             Case 1
                 _recentListUpdatedContextMenuItem.Checked = True
@@ -337,6 +340,9 @@ Partial Public Class frmMain
                 _recentListPopularContextMenuItem.Checked = True
                 RebuildRecentByVisits(False)
         End Select
+        Catch ex As Exception When TypeOf ex Is IndexOutOfRangeException OrElse TypeOf ex Is System.Data.DataException
+            MessageBoxHelper.LogEntry(ex)
+        End Try
 
         ' The menu is clicked only when the saved value is True, so its handler does the
         ' switching.
