@@ -125,7 +125,7 @@ namespace ComponentFactory.Krypton.Toolkit
         {
             if (state == PaletteState.Disabled) return SystemColors.GrayText;
             if (state == PaletteState.Pressed || state == PaletteState.Tracking) return SystemColors.HighlightText;
-            return Dark && !Named(style, "Grid", "Input") ? SystemColors.ControlLightLight : SystemColors.ControlText;
+            return Dark && Named(style, "Header", "Tab") ? SystemColors.ControlLightLight : SystemColors.ControlText;
         }
         public Font GetContentShortTextFont(PaletteContentStyle style, PaletteState state)
         {

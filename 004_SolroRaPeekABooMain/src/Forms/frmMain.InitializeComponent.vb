@@ -54,7 +54,8 @@ Namespace Forms
             _shortCutsWatcher = New IO.FileSystemWatcher()
             _imageFilesWatcher = New IO.FileSystemWatcher With {.Filter = "*.jpg"}
             _mhmlFilesWatcher = New IO.FileSystemWatcher With {.Filter = "*.mht"}
-            _trayNotifyIcon = New NotifyIcon(_components)
+            _trayNotifyIcon = New NotifyIcon()
+            _components.Add(_trayNotifyIcon)
             _printDocument = New System.Drawing.Printing.PrintDocument()
             _printDialog = New PrintDialog()
             _driveDetector = New SolroRa.Controls.DriveDetection.DriveDetector(Me)
