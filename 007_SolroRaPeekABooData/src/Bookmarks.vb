@@ -157,7 +157,9 @@ Partial Public Class Bookmarks
             If (Me.Table.ChildRelations("FK_peek_bookmarks_peek_update_history") Is Nothing) Then
                 Return New peek_update_historyRow(-1) {}
             Else
-                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_peek_bookmarks_peek_update_history")),peek_update_historyRow())
+                ' Newest first, as the callers read it: the relation gives the rows in the order they
+                ' were loaded or added (oldest first), so that order is reversed before sorting by date.
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_peek_bookmarks_peek_update_history")),peek_update_historyRow()).Reverse().OrderByDescending(Function(h) h.update_date).ToArray()
             End If
         End Function
 

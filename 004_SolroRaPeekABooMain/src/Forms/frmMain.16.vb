@@ -601,11 +601,12 @@ Time_To_Update_Display:
 
 
         ''' <summary>
-        ''' The view the main window shows: the start page while its browser is in front, the
-        ''' search page while that is selected, otherwise the bookmarks.
+        ''' The view the main window shows: the start page while its browser is in front outside
+        ''' the bookmarks (beside them, in the Sponsors panel, it is no start page), the search
+        ''' page while that is selected, otherwise the bookmarks.
         ''' </summary>
         Private Function GetCurrentSelectedStartView() As Defaults.CommunitySelectMode
-            If _mainWebBrowser IsNot Nothing AndAlso _mainWebBrowser.Visible Then Return Defaults.CommunitySelectMode.icWelcome
+            If _mainWebBrowser IsNot Nothing AndAlso _mainWebBrowser.Visible AndAlso Not _managePage.Contains(_mainWebBrowser) Then Return Defaults.CommunitySelectMode.icWelcome
             If _mainNavigator IsNot Nothing AndAlso _mainNavigator.SelectedPage Is _searchPage Then Return Defaults.CommunitySelectMode.icSearch
             Return Defaults.CommunitySelectMode.icDownload
         End Function

@@ -1,0 +1,79 @@
+Imports System.ComponentModel
+Imports System.IO
+Imports System.Reflection
+Imports ComponentFactory.Krypton.Toolkit
+Imports SolroRa.PeekABoo.Data
+Imports SolroRa.PeekABoo.Data.BLL
+Imports SolroRa.PeekABoo.Main.Forms
+Imports Xunit
+
+''' <summary>
+''' The page checks of the main window (its update workers) over a bookmark to a page file, reached
+''' as the schedule reaches them (LoadThumbnails, OnScheduleTick): the key prefixes that the
+''' commands test are hidden strings.
+''' </summary>
+Public Class PageCheckTests
+    Inherits DataTestBase
+
+    Private Function Member(ByVal name As String) As MemberInfo
+        Return GetType(frmMain).GetMember(name, BindingFlags.NonPublic Or BindingFlags.Instance)(0)
+    End Function
+
+    ''' <summary>Starts the main window over one bookmark to a page file, runs the test, closes it.</summary>
+    Private Sub WithBookmark(ByVal test As Action(Of frmMain, Bookmarks.peek_bookmarksRow, String))
+        Dim page As String = Path.Combine(Home, "page.html")
+        File.WriteAllText(page, "<p>one</p><p>two</p>")
+        File.WriteAllText(Path.Combine(Home, "Favorites", "Page.url"), "[InternetShortcut]" & vbCrLf & "URL=" & New Uri(page).AbsoluteUri & vbCrLf)
+        KryptonMessageBox.Answer = DialogResult.OK
+        Try
+            Using form As New frmMain()
+                form.Show()
+                test(form, BookmarkDB.ds.peek_bookmarks.Single(), page)
+                form.Close()
+            End Using
+        Finally
+            KryptonMessageBox.Answer = Nothing
+        End Try
+    End Sub
+
+    ''' <summary>Waits until the scan worker has finished and its reports have been handled.</summary>
+    Private Sub WaitForChecks(ByVal form As frmMain)
+        Dim worker As BackgroundWorker = CType(CType(Member("_updateAllBookmarksWorker"), PropertyInfo).GetValue(form), BackgroundWorker)
+        Dim until As Date = Now.AddSeconds(30)
+        While worker.IsBusy AndAlso Now < until
+            Application.DoEvents()
+        End While
+        Application.DoEvents()
+    End Sub
+
+    Private Sub Check(ByVal form As frmMain, ByVal bookmark As Bookmarks.peek_bookmarksRow)
+        CType(Member("LoadThumbnails"), MethodInfo).Invoke(form, New Object() {False, New List(Of Bookmarks.peek_bookmarksRow) From {bookmark}})
+        WaitForChecks(form)
+    End Sub
+
+    <Fact>
+    Public Sub ChecksKeepTheChangedPageNewestFirstAndAnUnchangedOneOnce()
+        WithBookmark(Sub(form, bookmark, page)
+                         Check(form, bookmark)
+                         File.WriteAllText(page, "<p>one</p><p>three</p>")
+                         Check(form, bookmark)
+                         Dim history = bookmark.Getpeek_update_historyRows()
+                         Assert.Equal({"<p>one</p><p>three</p>", "<p>one</p><p>two</p>"}, history.Select(Function(h) h.bookmark_text))
+                         Assert.True(bookmark.html_changed_percent > 0)
+                         Check(form, bookmark)
+                         Assert.Equal(2, bookmark.Getpeek_update_historyRows().Length)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TickChecksABookmarkWhoseScheduleIsDue()
+        WithBookmark(Sub(form, bookmark, page)
+                         Dim schedule As New ScheduleItem With {.ScheduleOption = 0, .ScheduleDailyOption = 0, .ScheduleDailyMinutes = 1, .ScheduleDateStart = Now.AddHours(-1)}
+                         bookmark.schedule = schedule.GetData()
+                         bookmark.date_last_updated = Now.AddMinutes(-5)
+                         CType(Member("OnScheduleTick"), MethodInfo).Invoke(form, New Object() {Nothing, EventArgs.Empty})
+                         WaitForChecks(form)
+                         Assert.Single(bookmark.Getpeek_update_historyRows())
+                     End Sub)
+    End Sub
+End Class
