@@ -8,7 +8,8 @@ Namespace SolroRa.WebBrowserEx.Controls
     ''' Stand-in for the maker's extended web browser control: no page renderer runs under Mono, so this
     ''' plain stand-in loads the page over HTTP (or from a file, web archives (.mht) included) and shows
     ''' its text. It raises Navigating (which may cancel), Navigated and DocumentCompleted as a browser does,
-    ''' and DrawToBitmap draws the shown text for page images. Document (the HTML DOM) stays empty.
+    ''' and DrawToBitmap draws the shown text for page images. Its Document shows what is written to it;
+    ''' there is no HTML DOM.
     ''' </summary>
     Public Class ExtendedWebBrowser
         Inherits WebBrowser
@@ -47,6 +48,12 @@ Namespace SolroRa.WebBrowserEx.Controls
             End Set
         End Property
 
+        Public Shadows ReadOnly Property Document As PageDocument
+            Get
+                Return New PageDocument(Me)
+            End Get
+        End Property
+
         Public Shadows Sub Navigate(ByVal urlString As String)
             Dim target As Uri = Nothing
             If Not Uri.TryCreate(urlString, UriKind.Absolute, target) Then target = New Uri(IO.Path.GetFullPath(urlString))
@@ -78,13 +85,43 @@ Namespace SolroRa.WebBrowserEx.Controls
 
         Private Sub Display(ByVal url As Uri, ByVal html As String)
             _url = url
+            ShowHtml(html)
+            OnNavigated(New WebBrowserNavigatedEventArgs(url))
+            OnDocumentCompleted(New WebBrowserDocumentCompletedEventArgs(url))
+        End Sub
+
+        Private Sub ShowHtml(ByVal html As String)
             _html = html
             Dim title As Match = Regex.Match(html, "<title[^>]*>(.*?)</title>", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             _title = If(title.Success, WebUtility.HtmlDecode(title.Groups(1).Value).Trim(), String.Empty)
             _view.Text = ToText(html)
-            OnNavigated(New WebBrowserNavigatedEventArgs(url))
-            OnDocumentCompleted(New WebBrowserDocumentCompletedEventArgs(url))
         End Sub
+
+        ''' <summary>The document of the page shown, with the members the program calls: Write adds HTML to
+        ''' the page, as a browser's document does while it is open; DomDocument and Body (the DOM) are Nothing.</summary>
+        Public Class PageDocument
+            Private ReadOnly _browser As ExtendedWebBrowser
+
+            Friend Sub New(ByVal browser As ExtendedWebBrowser)
+                _browser = browser
+            End Sub
+
+            Public Sub Write(ByVal text As String)
+                _browser.ShowHtml(_browser._html & text)
+            End Sub
+
+            Public ReadOnly Property DomDocument As Object
+                Get
+                    Return Nothing
+                End Get
+            End Property
+
+            Public ReadOnly Property Body As HtmlElement
+                Get
+                    Return Nothing
+                End Get
+            End Property
+        End Class
 
         ''' <summary>The HTML of a page: a web archive's first text/html part, or the bytes as they are.</summary>
         Private Shared Function Decode(ByVal data As Byte()) As String

@@ -60,6 +60,10 @@ Public Class PageCheckTests
                          Dim history = bookmark.Getpeek_update_historyRows()
                          Assert.Equal({"<p>one</p><p>three</p>", "<p>one</p><p>two</p>"}, history.Select(Function(h) h.bookmark_text))
                          Assert.True(bookmark.html_changed_percent > 0)
+                         ' The page is kept as a web archive (the one before beside it) and as an image.
+                         Assert.Contains("three", System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(File.ReadAllText(bookmark.MHTLMFilename(False)).Split({vbCrLf & vbCrLf}, StringSplitOptions.None)(3))))
+                         Assert.True(File.Exists(bookmark.MHTLMFilename(True)) AndAlso File.Exists(bookmark.HTMLImagePage(False)) AndAlso bookmark.mhtlm_capture_started)
+                         Assert.NotEmpty(history(0).image_thumbnail_file)
                          Check(form, bookmark)
                          Assert.Equal(2, bookmark.Getpeek_update_historyRows().Length)
                      End Sub)

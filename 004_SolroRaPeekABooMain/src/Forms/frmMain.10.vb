@@ -416,17 +416,19 @@ Partial Public Class frmMain
 					ShowBookmarkDiff(bookmark.Key)
 					Application.DoEvents()
 
-					' The Tag holds the key of the page already loaded, which stops the same
-					' archive from being loaded again.
-					If Not MessageBoxHelper.ToText(_currentWebBrowser.Tag) = bookmark.Key AndAlso _
-					   IO.File.Exists(bookmark.MHTLMFilename(False)) Then
-						_currentWebBrowser.Navigate(bookmark.MHTLMFilename(False))
+					' The Tag holds the key of the page already shown, which stops the same
+					' archive from being loaded again; the changes filter buttons redraw that
+					' page's changes.
+					If Not MessageBoxHelper.ToText(_currentWebBrowser.Tag) = bookmark.Key Then
 						_currentWebBrowser.Tag = bookmark.Key
+						If IO.File.Exists(bookmark.MHTLMFilename(False)) Then
+							_currentWebBrowser.Navigate(bookmark.MHTLMFilename(False))
 
-						_browserStopTimer.Start()
-					Else
-						_currentWebBrowser.DocumentText = String.Empty
-						_currentWebBrowser.Document.Write(LocalizedResources.GetText659())
+							_browserStopTimer.Start()
+						Else
+							_currentWebBrowser.DocumentText = String.Empty
+							_currentWebBrowser.Document.Write(LocalizedResources.GetText659())
+						End If
 					End If
 
 					If IO.File.Exists(bookmark.MHTLMFilename(True)) AndAlso IO.File.Exists(bookmark.MHTLMFilename(True)) Then

@@ -134,7 +134,7 @@ Namespace Forms
         Private Sub OnDocumentNavigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs)
             ' Reassigning the WithEvents field moves the Click handler from the old document to
             ' the new one.
-            _currentDocument = _mainWebBrowser.Document
+            _currentDocument = CType(_mainWebBrowser, WebBrowser).Document
         End Sub
 
         Private Sub OnDocumentClick(ByVal sender As Object, ByVal e As HtmlElementEventArgs) Handles _currentDocument.Click

@@ -340,12 +340,45 @@ Namespace Forms
                     entry.bookmark_id = bookmark.bookmark_id
                     entry.update_date = Now
                     entry.bookmark_text = text
+                    KeepPage(bookmark, entry, text)
                     BookmarkDB.ds.peek_update_history.Rows.InsertAt(entry, 0)
                 End If
             End If
             bookmark.date_last_updated = Now
             UpdateBookmarkEntry(bookmark)
             ShowGridInfo(bookmark.Key)
+        End Sub
+
+        ''' <summary>
+        ''' Keeps a new page text as the page browsers, the thumbnails and offline reading use it: the
+        ''' web archive at MHTLMFilename (the one it replaces at MHTLMFilename(True)), written as 005
+        ''' writes one, and the page's image at HTMLImagePage, drawn by the browser; the history entry
+        ''' holds both and the image's thumbnail.
+        ''' </summary>
+        Private Sub KeepPage(ByVal bookmark As peek_bookmarksRow, ByVal entry As peek_update_historyRow, ByVal text As String)
+            Const boundary As String = "----=_NextPart_000_0000_PeekABoo"
+            Dim archive As String = bookmark.MHTLMFilename(False)
+            Dim picture As String = bookmark.HTMLImagePage(False)
+            bookmark.mhtlm_capture_started = True
+            Directory.CreateDirectory(Path.GetDirectoryName(archive))
+            If File.Exists(archive) Then File.Copy(archive, bookmark.MHTLMFilename(True), True)
+            File.WriteAllText(archive, String.Format("From: <Saved by Peek-A-Boo>{0}Subject: {1}{0}Date: {2:r}{0}MIME-Version: 1.0{0}Content-Type: multipart/related;{0}{3}type=""text/html"";{0}{3}boundary=""{4}""{0}{0}This is a multi-part message in MIME format.{0}{0}--{4}{0}Content-Type: text/html; charset=""utf-8""{0}Content-Transfer-Encoding: base64{0}Content-Location: {1}{0}{0}{5}{0}{0}--{4}--{0}",
+                                                     vbCrLf, bookmark.url, DateTime.UtcNow, vbTab, boundary, Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(text), Base64FormattingOptions.InsertLineBreaks)), System.Text.Encoding.ASCII)
+            ' A page browser that shows this bookmark loads the new archive when it is shown again.
+            If MessageBoxHelper.ToText(_currentWebBrowser.Tag) = bookmark.Key Then _currentWebBrowser.Tag = Nothing
+            ' Written through memory: the file functions map the path's backslashes under Mono, GDI+ does not.
+            Using browser As New SolroRa.WebBrowserEx.Controls.ExtendedWebBrowser With {.Size = New Size(1024, 768)}, page As New Bitmap(1024, 768), kept As New MemoryStream()
+                browser.DocumentText = text
+                browser.DrawToBitmap(page, New Rectangle(Point.Empty, page.Size))
+                page.Save(kept, Drawing.Imaging.ImageFormat.Jpeg)
+                entry.image_file = kept.ToArray()
+            End Using
+            File.WriteAllBytes(picture, entry.image_file)
+            Using thumbnail As Image = bookmark.GetHTMLImage(240, 180, Nothing, True), kept As New MemoryStream()
+                thumbnail.Save(kept, Drawing.Imaging.ImageFormat.Jpeg)
+                entry.image_thumbnail_file = kept.ToArray()
+            End Using
+            entry.mht_file = File.ReadAllBytes(archive)
         End Sub
 
         ''' <summary>
