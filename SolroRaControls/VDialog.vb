@@ -90,7 +90,7 @@ Namespace SolroRa.ControlsV.VDialog
                     body.Controls.SetChildIndex(toggle, body.Controls.IndexOf(details))
                     apply(ExpandedByDefault)
                 End If
-                Dim row As New FlowLayoutPanel With {.AutoSize = True, .FlowDirection = FlowDirection.RightToLeft, .Anchor = AnchorStyles.Right}
+                Dim row As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False, .FlowDirection = FlowDirection.RightToLeft, .Anchor = AnchorStyles.Right}
                 Dim i As Integer
                 For Each b As VDialogButton In If(Buttons, New VDialogButton() {})
                     Dim vb As VDialogButton = b

@@ -77,7 +77,7 @@ namespace ComponentFactory.Krypton.Navigator
         public bool AllowPageReorder { get; set; }
         public event EventHandler SelectedPageChanged;
         protected override void OnSelectedIndexChanged(EventArgs e) { base.OnSelectedIndexChanged(e); if (SelectedPageChanged != null) SelectedPageChanged(this, e); }
-        /// <summary>Panel mode shows only the selected page, without tabs.</summary>
+        /// <summary>Panel mode shows only the selected page, without tabs; other modes show tabs (Mono draws none once ItemSize is set empty).</summary>
         public NavigatorMode NavigatorMode
         {
             get { return mode; }
@@ -85,8 +85,9 @@ namespace ComponentFactory.Krypton.Navigator
             {
                 mode = value;
                 bool tabs = value != NavigatorMode.Panel && value != NavigatorMode.Group;
+                if (tabs == (SizeMode != TabSizeMode.Fixed)) return;
                 SizeMode = tabs ? TabSizeMode.Normal : TabSizeMode.Fixed;
-                ItemSize = tabs ? Size.Empty : new Size(0, 1);
+                ItemSize = tabs ? new Size(0, Font.Height + 6) : new Size(0, 1);
                 Appearance = tabs ? TabAppearance.Normal : TabAppearance.FlatButtons;
             }
         }
@@ -264,6 +265,17 @@ namespace ComponentFactory.Krypton.Docking
                 foreach (var s in cell.Parent.Controls.OfType<Splitter>().Where(s => s.Tag == cell).ToList()) s.Dispose();
                 cell.Parent.Controls.Remove(cell);
                 cells.Remove(cell); edges.Remove(cell);
+                DropHiddenButtons(cell);
+            }
+        }
+
+        /// <summary>Takes the cell's buttons off the auto-hidden edges.</summary>
+        void DropHiddenButtons(KryptonWorkspaceCell cell)
+        {
+            foreach (var strip in hiddenStrips.Values)
+            {
+                foreach (var b in strip.Items.Cast<ToolStripItem>().Where(b => b.Tag == cell).ToList()) strip.Items.Remove(b);
+                strip.Visible = strip.Items.Count > 0;
             }
         }
 
@@ -299,11 +311,7 @@ namespace ComponentFactory.Krypton.Docking
             var cell = CellOf(Find(uniqueName));
             if (cell == null) return;
             ShowCell(cell, true);
-            foreach (var strip in hiddenStrips.Values)
-            {
-                foreach (var b in strip.Items.Cast<ToolStripItem>().Where(b => b.Tag == cell).ToList()) strip.Items.Remove(b);
-                strip.Visible = strip.Items.Count > 0;
-            }
+            DropHiddenButtons(cell);
         }
 
         /// <summary>Hides the page's cell, leaving a button on its edge that brings it back.</summary>

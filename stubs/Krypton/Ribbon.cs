@@ -97,9 +97,14 @@ namespace ComponentFactory.Krypton.Ribbon
         readonly ToolStrip top = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden };
         readonly TabControl tabs = new TabControl { Dock = DockStyle.Fill };
         readonly ToolStripDropDownButton appButton = new ToolStripDropDownButton("File");
-        bool minimized, pending;
+        bool minimized, pending, shown, switched;
         public KryptonRibbon()
         {
+            // Minimized, a click on a tab shows that tab's groups until a command runs, the tab is clicked
+            // again or the focus leaves the tabs.
+            tabs.Selected += (s, e) => switched = true;
+            tabs.MouseUp += (s, e) => { if (minimized && e.Button == MouseButtons.Left) { shown = switched || !shown; FitHeight(); } switched = false; };
+            tabs.Leave += (s, e) => Fold();
             Dock = DockStyle.Top;
             RibbonStrings = new RibbonStrings();
             RibbonTabs = new RibbonCollection<KryptonRibbonTab>(Changed);
@@ -122,7 +127,7 @@ namespace ComponentFactory.Krypton.Ribbon
             set { if (value != null && tabs.TabPages.Contains(value.Page)) tabs.SelectedTab = value.Page; }
         }
         /// <summary>Minimized, only the tab headers show.</summary>
-        public bool MinimizedMode { get { return minimized; } set { minimized = value; FitHeight(); if (MinimizedModeChanged != null) MinimizedModeChanged(this, EventArgs.Empty); } }
+        public bool MinimizedMode { get { return minimized; } set { minimized = value; shown = false; FitHeight(); if (MinimizedModeChanged != null) MinimizedModeChanged(this, EventArgs.Empty); } }
         public event EventHandler MinimizedModeChanged;
         /// <summary>Raised as the app button's menu opens, before its items are listed.</summary>
         public event CancelEventHandler AppButtonMenuOpening;
@@ -155,7 +160,17 @@ namespace ComponentFactory.Krypton.Ribbon
         {
             int strip = tabs.TabPages.Cast<TabPage>().Select(p => p.Controls[0].PreferredSize.Height).DefaultIfEmpty(0).Max();
             int chrome = tabs.IsHandleCreated && tabs.TabCount > 0 ? tabs.Height - tabs.DisplayRectangle.Height : 28;
-            Height = top.PreferredSize.Height + chrome + (minimized ? 0 : strip);
+            Height = top.PreferredSize.Height + chrome + (minimized && !shown ? 0 : strip);
+        }
+        void Fold() { if (!shown) return; shown = false; FitHeight(); }
+        /// <summary>A command of a tab shown from the minimized ribbon folds it again (a drop-down once its menu closes).</summary>
+        internal void ItemClicked(ToolStripItem item)
+        {
+            var d = item as ToolStripDropDownItem;
+            if (d == null) { Fold(); return; }
+            EventHandler closed = null;
+            closed = (s, e) => { d.DropDownClosed -= closed; Fold(); };
+            d.DropDownClosed += closed;
         }
         protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); Rebuild(); }
         public void BeginInit() { }
@@ -169,7 +184,11 @@ namespace ComponentFactory.Krypton.Ribbon
         internal KryptonRibbon Ribbon;
         string text = "Tab";
         bool visible = true;
-        public KryptonRibbonTab() { Groups = new RibbonCollection<KryptonRibbonGroup>(Changed); Page.Controls.Add(strip); }
+        public KryptonRibbonTab()
+        {
+            Groups = new RibbonCollection<KryptonRibbonGroup>(Changed); Page.Controls.Add(strip);
+            strip.ItemClicked += (s, e) => { if (Ribbon != null) Ribbon.ItemClicked(e.ClickedItem); };
+        }
         public RibbonCollection<KryptonRibbonGroup> Groups { get; private set; }
         public string Text { get { return text; } set { text = value; Page.Text = value; } }
         public bool Visible { get { return visible; } set { visible = value; Changed(); } }

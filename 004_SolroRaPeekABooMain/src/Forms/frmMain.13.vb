@@ -473,9 +473,9 @@ Namespace Forms
             ApplyTheme()
         End Sub
         ''' <summary>
-        ''' The start of the main window: error logging, the program folders, the popups, the
-        ''' licence state that ValidateLicense gives for the registration kept in the registry, the
-        ''' database with the browsers' bookmarks synced in, the saved options and the chosen view,
+        ''' The start of the main window: error logging, the program folders, the docking layout
+        ''' (the saved one if any), the popups, the licence state that ValidateLicense gives for the
+        ''' registration kept in the registry, the database with the browsers' bookmarks synced in, the saved options and the chosen view,
         ''' the online state, the file watchers and the update timer.
         ''' </summary>
         Private Sub InitializeMainWindow()
@@ -484,6 +484,7 @@ Namespace Forms
                 AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf OnUnhandledException
             End If
             EnsureAppDataFolders()
+            BuildDockingLayout()
             _pendingItems = New Collection
             _pendingPaths = New List(Of String)
             _bookmarkMenu = New ContextMenuStrip

@@ -37,7 +37,7 @@ Namespace Forms
     Private Sub LoadOrSaveConfig(ByVal load As Boolean)
         Dim configFile As String
         Dim AppDataFolder As String = _
-            String.Format("{0}{1}", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), AppServices.GetApplication().Info.ProductName)
+            String.Format("{0}\{1}", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), AppServices.GetApplication().Info.ProductName)
         configFile = String.Format("{0}" & gWorkspaceConfigFilename, AppDataFolder)
 
         ' Any failure while loading or saving is swallowed, so a bad or locked file leaves the
@@ -68,17 +68,17 @@ Namespace Forms
         _dockingManager.ManageControl(_mainPanel, dwMain)
         _dockingManager.ManageFloating(Me)
 
-        ' Create a page that contains the main grid
+        ' Create a page that contains the main navigator (the list, duplicates, dead links and search)
         _deferredPage1 = New KryptonPage("frmMain_pageList_Name")
 
         With _deferredPage1
-            .Controls.Add(_linksDataGridView)
+            .Controls.Add(_mainNavigator)
             .Name = "pageList"
             ' The docking manager matches pages by UniqueName, including when it loads a saved
             ' layout, so these names must stay stable.
             .UniqueName = _deferredPage1.Name
         End With
-        _linksDataGridView.Dock = DockStyle.Fill
+        _mainNavigator.Dock = DockStyle.Fill
 
         _dockingManager.AddToWorkspace("Workspace", New KryptonPage() {_deferredPage1})
 
@@ -90,39 +90,38 @@ Namespace Forms
             .NavigatorMode = NavigatorMode.Panel
         End With
 
-        ' Create a page that shows the current server session(s)
-        _deferredPage2 = New KryptonPage(LocalizedResources.GetText088())
+        ' Create a page that shows the folder tree; "Categories" is the name the Folders Pane button asks for
+        _deferredPage2 = New KryptonPage("Folders")
 
         With _deferredPage2
-            .Name = "pageServer"
-            .TextTitle = LocalizedResources.GetText088()
+            .Name = "Categories"
+            .TextTitle = "Folders"
             .UniqueName = .Name
 
-            ' Remove Features from the page flags so default context is not presented
-            .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.AllowConfigSave Or KryptonPageFlags.DockingAllowWorkspace)
-            .Controls.Add(_searchPanel)
+            ' Remove Features from the page flags so default context is not presented; the
+            ' layout of the folders and details pages is kept in the saved configuration
+            .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.DockingAllowWorkspace)
+            .Controls.Add(_bookmarkTreePanel)
         End With
-        _searchPanel.Dock = DockStyle.Fill
-        _dockingManager.AddDockspace("Control", DockingEdge.Right, New KryptonPage() {_deferredPage2})
+        _dockingManager.AddDockspace("Control", DockingEdge.Left, New KryptonPage() {_deferredPage2})
 
-        ' Create a page that shows the tips
-        _deferredPage3 = New KryptonPage("frmMain_pageTips_Name")
+        ' Create a page that shows the bookmark's details; "Favorites" is the name the Details Pane button asks for
+        _deferredPage3 = New KryptonPage("Details")
 
         With _deferredPage3
-            .Name = "pageTips"
-            .TextTitle = "frmMain_pageTips_Name"
+            .Name = "Favorites"
+            .TextTitle = "Details"
             .UniqueName = .Name
 
             ' Remove Features from the page flags so default context is not presented
-            .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.AllowConfigSave Or KryptonPageFlags.DockingAllowWorkspace)
-            .Controls.Add(_mainWebBrowser)
+            .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.DockingAllowWorkspace)
+            .Controls.Add(_bookmarkDetailsPanel)
         End With
-        _mainWebBrowser.Dock = DockStyle.Fill
-        _dockingManager.AddDockspace("Control", DockingEdge.Top, New KryptonPage() {_deferredPage3})
+        _dockingManager.AddDockspace("Control", DockingEdge.Bottom, New KryptonPage() {_deferredPage3})
 
-        ' Cells(2) is the tips cell only because it is the third cell created, after the workspace
-        ' and the right dockspace; reordering those calls changes the index.
-        _dockingManager.Cells(2).StarSize = "60"
+        ' Cells(2) is the details cell only because it is the third cell created, after the workspace
+        ' and the left dockspace; reordering those calls changes the index.
+        _dockingManager.Cells(2).StarSize = "170"
 
         ' Only the docked cells get header groups; the workspace cell stays in Panel mode.
         For Each cell As KryptonWorkspaceCell In _dockingManager.CellsDocked
@@ -156,12 +155,11 @@ Namespace Forms
         _dockingManager.Cells(0).NavigatorMode = NavigatorMode.Panel
         _dockingManager.Cells(0).Enabled = True
 
-        ' Add server session and tips back into spaces
-        _dockingManager.AddDockspace("Control", DockingEdge.Right, New KryptonPage() {_deferredPage2})
-        _dockingManager.AddDockspace("Control", DockingEdge.Top, New KryptonPage() {_deferredPage3})
+        ' Add the folders and details back into spaces
+        _dockingManager.AddDockspace("Control", DockingEdge.Left, New KryptonPage() {_deferredPage2})
+        _dockingManager.AddDockspace("Control", DockingEdge.Bottom, New KryptonPage() {_deferredPage3})
 
-        ' The reset uses 75 where the first build uses 60.
-        _dockingManager.Cells(2).StarSize = "75"
+        _dockingManager.Cells(2).StarSize = "170"
 
         _dockingManager.Cells(1).Enabled = True
         _dockingManager.Cells(2).Enabled = True

@@ -730,25 +730,12 @@ Namespace Forms
             _mainNavigator = New KryptonNavigator With {.Dock = DockStyle.Fill}
             _mainNavigator.Pages.AddRange(New KryptonPage() {_managePage, _duplicatesPage, _deadPage, _searchPage})
 
-            ' The docked windows: the folders on the left, the details at the bottom, the
-            ' navigator in the workspace
+            ' The docked windows (the folders on the left, the details at the bottom, the
+            ' navigator in the workspace) are laid out at the start by BuildDockingLayout
             _mainPanel = New KryptonPanel With {.Dock = DockStyle.Fill}
             _dockableWorkspace = New KryptonDockableWorkspace With {.Dock = DockStyle.Fill}
             _dockingManager = New KryptonDockingManager()
             _components.Add(_dockingManager)
-            Dim workspace As KryptonDockingWorkspace = _dockingManager.ManageWorkspace(_dockableWorkspace)
-            _dockingManager.ManageControl(_mainPanel, workspace)
-            Dim mainPage As New KryptonPage("Bookmarks") With {.UniqueName = "Bookmarks"}
-            mainPage.Controls.Add(_mainNavigator)
-            _dockingManager.AddToWorkspace("Workspace", New KryptonPage() {mainPage})
-            _dockingManager.Cells(0).NavigatorMode = NavigatorMode.Panel
-            Dim categoriesPage As New KryptonPage("Folders") With {.UniqueName = "Categories"}
-            categoriesPage.Controls.Add(_bookmarkTreePanel)
-            _dockingManager.AddDockspace("Control", DockingEdge.Left, New KryptonPage() {categoriesPage})
-            Dim favoritesPage As New KryptonPage("Details") With {.UniqueName = "Favorites"}
-            favoritesPage.Controls.Add(_bookmarkDetailsPanel)
-            _dockingManager.AddDockspace("Control", DockingEdge.Bottom, New KryptonPage() {favoritesPage})
-            _dockingManager.Cells(2).StarSize = "170"
         End Sub
     End Class
 End Namespace
