@@ -33,6 +33,30 @@ Public Class JuniorTests
         End Using
     End Sub
 
+    ' Sort By > A to Z for a collection of another computer: the bookmark goes under its letter's menu.
+    <Fact>
+    Public Sub AtoZPutsAnotherComputersBookmarkUnderItsLetter()
+        Dim temp = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(temp)
+        Environment.SetEnvironmentVariable("TEMP", temp)
+        Using form As New frmMain
+            Dim collection = Path.Combine(form.GetDataDirectory(), "junior-pc")
+            Dim panel As SearchPanel = Nothing
+            Try
+                MakeCollection(Path.Combine(temp, "made.db"), collection)
+                form.Show()
+                panel = DirectCast(GetType(frmMain).GetField("mForm_ViewMenu", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), SearchPanel)
+                panel.mrbSortByAtoZListing.PerformClick()
+                Dim letter = panel.mnuBookmarks.Items.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text.Trim = "W")
+                Assert.Contains("Weekly Review", letter.DropDownItems.OfType(Of BookmarkMenuItem).Select(Function(b) b.Text.Trim))
+            Finally
+                If panel IsNot Nothing Then panel.mrbSortByFolder.PerformClick()
+                form.ExitApplication()
+                Directory.Delete(collection, True)
+            End Try
+        End Using
+    End Sub
+
     Private Shared Sub MakeCollection(ByVal db As String, ByVal collection As String)
         DAL.BookMarkDB.DBFileName = db
         DAL.BookMarkDB.DatabaseVerify()

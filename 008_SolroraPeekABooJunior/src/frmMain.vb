@@ -561,7 +561,7 @@ Partial Public Class frmMain
 
             ' Create the letter menus
             For counter = 65 To 90
-                strKey = String.Format("{0}_letter_{1}", My.Computer.Name, Chr(counter).ToString).ToLower
+                strKey = String.Format("{0}_letter_{1}", strComputerName, Chr(counter).ToString).ToLower
                 mnuSub = AddBookmarkToMenu(mForm_ViewMenu.mnuBookmarks.Items, strKey, True)
                 AddBookmarkToMenu(mnuSub, Chr(counter).ToString.PadRight(BreakLength, " "c), LocalizedStrings.GetBitmapResource6(), strKey, False)
             Next
@@ -576,10 +576,8 @@ Partial Public Class frmMain
                     i += 1
                 End While
 
-                ' Letter menus were keyed with My.Computer.Name. A row whose computer_name differs
-                ' finds no letter menu, so the lookup returns the root collection and the bookmark
-                ' is added at the top level.
-                strKey = String.Format("{0}_letter_{1}", drow.computer_name, strLetter).ToLower
+                ' Letter menus are keyed with the collection's computer name, as the rows are chosen.
+                strKey = String.Format("{0}_letter_{1}", strComputerName, strLetter).ToLower
                 mnuSub = AddBookmarkToMenu(mForm_ViewMenu.mnuBookmarks.Items, strKey, True)
                 ' Archive collections get the full tooltip. The local collection ("recent") shows
                 ' only the bookmark name.
@@ -1644,6 +1642,7 @@ Partial Public Class frmMain
             BLL.BookmarkDB.PeekABooDBClose()
             ' Local bookmarks come from Bookmarks.db in a subfolder of the user's application data
             ' folder named after the product.
+            Directory.CreateDirectory(String.Format("{0}\{1}", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), My.Application.Info.ProductName))
             DAL.BookMarkDB.DBFileName = String.Format("{0}\{1}\Bookmarks.db", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), My.Application.Info.ProductName)
             DAL.BookMarkDB.DatabaseVerify()
 
