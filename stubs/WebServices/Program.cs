@@ -1,5 +1,6 @@
 // Stand-in for the vendor's web service host: answers the SOAP 1.1 (document/literal) calls that the program's
-// proxies send to http://localhost:2887/<Service>.asmx, by calling the method of the same name in Services.cs.
+// proxies send to http://localhost:2887/<Service>.asmx, by calling the method of the same name in Services.cs,
+// and serves the files of its Download folder (the update that Updater offers) at /Download/<name>.
 // Start: mono WebServices.exe [port]
 using System;
 using System.Data;
@@ -22,8 +23,11 @@ public static class WebServicesHost
         System.Threading.Thread.Sleep(System.Threading.Timeout.Infinite);
     }
 
+    public static int Port;
+
     public static HttpListener Start(int port)
     {
+        Port = port;
         var listener = new HttpListener();
         listener.Prefixes.Add("http://127.0.0.1:" + port + "/");
         listener.Prefixes.Add("http://localhost:" + port + "/");
@@ -38,6 +42,7 @@ public static class WebServicesHost
         HttpListenerContext ctx;
         try { ctx = listener.EndGetContext(ar); } catch (Exception) { return; }
         listener.BeginGetContext(OnRequest, listener);
+        if (ctx.Request.HttpMethod == "GET") { ServeFile(ctx); return; }
         string reply;
         try { reply = Answer(Path.GetFileNameWithoutExtension(ctx.Request.Url.AbsolutePath), XDocument.Load(ctx.Request.InputStream)); }
         catch (Exception ex)
@@ -49,6 +54,21 @@ public static class WebServicesHost
         ctx.Response.ContentType = "text/xml; charset=utf-8";
         ctx.Response.ContentLength64 = bytes.Length;
         ctx.Response.OutputStream.Write(bytes, 0, bytes.Length);
+        ctx.Response.Close();
+    }
+
+    static void ServeFile(HttpListenerContext ctx)
+    {
+        var folder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Download");
+        var file = Path.Combine(folder, Path.GetFileName(ctx.Request.Url.AbsolutePath));
+        if (!ctx.Request.Url.AbsolutePath.StartsWith("/Download/") || !File.Exists(file)) ctx.Response.StatusCode = 404;
+        else
+        {
+            var bytes = File.ReadAllBytes(file);
+            ctx.Response.ContentType = "application/octet-stream";
+            ctx.Response.ContentLength64 = bytes.Length;
+            ctx.Response.OutputStream.Write(bytes, 0, bytes.Length);
+        }
         ctx.Response.Close();
     }
 

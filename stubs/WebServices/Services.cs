@@ -1,7 +1,8 @@
 // Stand-in for the vendor's web services that the program calls (Community, Updater, Register): the methods
 // that Program.cs answers over SOAP.
 // Community keeps what it is sent (users, account bookmarks and summaries, community favourites) in memory
-// for as long as the server runs, and answers from it. Updater offers the version named in the setting OfferedVersion (App.config).
+// for as long as the server runs, and answers from it. Updater offers the version named in the setting OfferedVersion (App.config),
+// to be downloaded from the file named in the setting UpdateFile, which Program.cs serves from the Download folder.
 // Register is a registration server stand-in: it always refuses.
 using System;
 using System.Collections.Generic;
@@ -152,6 +153,7 @@ public class Updater
 {
     public string GetVersion(ref string downloadUrl, ref string installerPath)
     {
+        downloadUrl = "http://localhost:" + WebServicesHost.Port + "/Download/" + ConfigurationManager.AppSettings["UpdateFile"];
         return ConfigurationManager.AppSettings["OfferedVersion"] ?? "";
     }
 }

@@ -153,7 +153,7 @@ Public Class frmCommunityJoin
         Me.LinksGrid.Rows.Clear()
 
         ' Rows are read from the shared bookmark dataset, which the proxy and BookmarkDB also use.
-        Dim drBookmarks() As PeekABoo.Data.Bookmarks.peek_bookmarksRow = PeekABoo.Data.BLL.BookmarkDB.ds.peek_bookmarks.Select(String.Format("bookmark_type = {0}", 5))
+        Dim drBookmarks() As PeekABoo.Data.Bookmarks.peek_bookmarksRow = PeekABoo.Data.BLL.BookmarkDB.ds.peek_bookmarks.Select(String.Format("bookmark_type = {0}", 0))
 
         For Each drNext As PeekABoo.Data.Bookmarks.peek_bookmarksRow In drBookmarks
             If drNext.bookmark_type = 0 Then

@@ -138,7 +138,7 @@ Partial Public Class frmVersionCheck
                 If strNewVersion > My.Application.Info.Version.ToString Then
                     UpdateAvailableLabel.Visible = True
                     UpdateVersionLabel.Visible = True
-                    UpdateVersionLabel.Values.ExtraText = String.Format("Your current version: {0}", strNewVersion)
+                    UpdateVersionLabel.Values.ExtraText = String.Format("Your current version: {0}", My.Application.Info.Version.ToString)
                     InstallButton.Visible = True
                     If String.IsNullOrEmpty(InstallerPath) = False Then
                         InfoButton.Visible = True
@@ -227,7 +227,11 @@ Partial Public Class frmVersionCheck
             Stream.Close()
             Saver.Close()
 
-            System.Diagnostics.Process.Start(saveFileName)
+            Try
+                System.Diagnostics.Process.Start(saveFileName)
+            Catch ex As System.ComponentModel.Win32Exception
+                System.Diagnostics.Process.Start("xdg-open", String.Format("""{0}""", saveFileName.Replace("\"c, "/"c)))
+            End Try
             System.Windows.Forms.Application.Exit()
         Else
             VDialog.Show(String.Format(LocalizedResources.GetText1038(), System.Environment.NewLine), LocalizedResources.GetText344(), MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -509,7 +509,7 @@ Partial Public Class frmMain
     ''' Offers the online registration again; True when the user completed it.
     ''' </summary>
     Private Function RetryRegistration() As Boolean
-        Using dialog As New SolroRa.PeekABoo.Main.Dialogs.frmRegister
+        Using dialog As New SolroRa.PeekABoo.Main.Dialogs.frmRegister With {.NameParts = My.Settings.Location_City & "," & My.Settings.Location_Country}
             Return dialog.ShowDialog(Me) = DialogResult.OK
         End Using
     End Function

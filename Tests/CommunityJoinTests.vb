@@ -1,0 +1,24 @@
+Imports System.IO
+Imports SolroRa.PeekABoo.Data
+Imports SolroRa.PeekABoo.Data.BLL
+Imports SolroRa.PeekABoo.Main.Community
+Imports Xunit
+
+Public Class CommunityJoinTests
+    Inherits DataTestBase
+
+    ' Community > Library: the join wizard's load lists the user's own bookmarks, here three local favourites.
+    <Fact>
+    Public Sub JoinWizardListsTheLocalBookmarks()
+        For Each name In {"Daily", "Weekly", "Calculator"}
+            File.WriteAllText(Path.Combine(Home, "Favorites", name & ".url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/" & name & vbCrLf)
+        Next
+        DAL.BookMarkDB.DatabaseVerify()
+        BookmarkDB.LoadBookmarks(True)
+        Using form As New frmCommunityJoin()
+            form.Show()
+            Dim grid = CType(form.Controls.Find("dgvLinks", True).Single(), DataGridView)
+            Assert.Equal({"Calculator", "Daily", "Weekly"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Tag IsNot Nothing).Select(Function(r) CStr(r.Cells(1).Value)).OrderBy(Function(n) n))
+        End Using
+    End Sub
+End Class
