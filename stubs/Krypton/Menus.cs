@@ -79,7 +79,8 @@ namespace ComponentFactory.Krypton.Toolkit
             var strip = owner as ToolStrip ?? owner.Controls.OfType<ToolStrip>().FirstOrDefault();
             if (strip == null)
             {
-                strip = new ToolStrip { Dock = DockStyle.Right, GripStyle = ToolStripGripStyle.Hidden, AutoSize = true, CanOverflow = false };
+                // Laid out across: docked right, a strip would stack its buttons downwards and drop those below the box's height.
+                strip = new ToolStrip { Dock = DockStyle.Right, GripStyle = ToolStripGripStyle.Hidden, AutoSize = true, CanOverflow = false, LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow };
                 owner.Controls.Add(strip);
             }
             return strip;

@@ -145,6 +145,13 @@ Partial Public Class frmMain
         SetDeleteEnabled(False)
         SetToolbarEnabled(False)
         SetAllEditEnabled(False)
+        ' Only the chosen view's buttons show checked.
+        For Each button As KryptonRibbonGroupButton In {Me._favoriteSortByFolderButton, Me._favoriteSortByWebSiteButton, Me._favoriteSortByAtoZButton, Me._favoriteSortByTagsButton}
+            button.Checked = False
+        Next
+        For Each button As ToolStripButton In {Me._viewByFolderButton, Me._viewByWebSiteButton, Me._viewByAtoZButton, Me._viewByTagsButton}
+            button.Checked = False
+        Next
 
         Try
             Select Case viewchange
