@@ -23,7 +23,14 @@ namespace ComponentFactory.Krypton.Toolkit
     public class KryptonPanel : Panel, ISupportInitialize
     {
         PaletteBackStyle backStyle = PaletteBackStyle.PanelClient;
-        public KryptonPanel() { StateCommon = PaletteStateValues.For(this, true); StateNormal = PaletteStateValues.For(this, true); }
+        public KryptonPanel()
+        {
+            StateCommon = PaletteStateValues.For(this, true); StateNormal = PaletteStateValues.For(this, true);
+            // Painted from the global palette: a new theme gives the panel that theme's colour unless a state sets one.
+            EventHandler changed = (s, e) => { if (StateCommon.Back.Color1.IsEmpty && StateNormal.Back.Color1.IsEmpty) PanelBackStyle = backStyle; };
+            KryptonManager.GlobalPaletteChanged += changed;
+            Disposed += (s, e) => KryptonManager.GlobalPaletteChanged -= changed;
+        }
         public PaletteMode PaletteMode { get; set; }
         public PaletteStateValues StateCommon { get; private set; }
         public PaletteStateValues StateNormal { get; private set; }

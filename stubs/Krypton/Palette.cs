@@ -110,7 +110,8 @@ namespace ComponentFactory.Krypton.Toolkit
             if (state == PaletteState.Disabled) return SystemColors.Control;
             if (Named(style, "Grid", "Input", "ContextMenuInner")) return SystemColors.Window;
             if (Named(style, "Header", "Tab")) return Dark ? SystemColors.ControlDarkDark : SystemColors.ControlLight;
-            return Dark ? SystemColors.ControlDark : SystemColors.Control;
+            // Dark enough for the white text the dark themes give their trees and labels, light enough for black text.
+            return Dark ? SystemColors.ControlDarkDark : SystemColors.Control;
         }
         public Color GetBackColor2(PaletteBackStyle style, PaletteState state)
         {
@@ -231,7 +232,9 @@ namespace ComponentFactory.Krypton.Toolkit
         {
             var v = new PaletteStateValues();
             if (!applies) return v;
-            v.ShortText.Apply = t => { if (t.Font != null) c.Font = t.Font; if (!t.Color1.IsEmpty) c.ForeColor = t.Color1; };
+            // An empty colour gives the text back its default colour, as Krypton's inherit does.
+            bool colored = false;
+            v.ShortText.Apply = t => { if (t.Font != null) c.Font = t.Font; if (!t.Color1.IsEmpty) { c.ForeColor = t.Color1; colored = true; } else if (colored) { c.ResetForeColor(); colored = false; } };
             v.Back.Apply = b => { if (!b.Color1.IsEmpty) c.BackColor = b.Color1; };
             v.ApplyPadding = p => { if (p.All != -1 || p.Left >= 0) c.Padding = p; };
             v.ComboBox.ShortText.Apply = v.ShortText.Apply;
