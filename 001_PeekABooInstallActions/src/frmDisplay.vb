@@ -14,6 +14,9 @@ Public Class frmDisplay
         End Try
         Try
             Process.Start("http://www.vendor.example/uninstall.aspx")
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono finds xdg-open but does not start it: the page goes to xdg-open directly.
+            Process.Start("xdg-open", "http://www.vendor.example/uninstall.aspx")
         Catch ex As Exception
         End Try
         ' Exits as soon as Load finishes, so the window never waits for input.

@@ -6,6 +6,18 @@ Imports Microsoft.Win32
 Friend Module SystemHelper
 
     ''' <summary>
+    ''' Opens a page or file with the desktop's handler. Mono's shell execute finds xdg-open but does
+    ''' not start it; on its Win32Exception the target goes to xdg-open directly.
+    ''' </summary>
+    Sub ShellOpen(ByVal target As String)
+        Try
+            Process.Start(target)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", String.Format("""{0}""", target))
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Returns only the first digit of the Internet Explorer Version value, so "11.0.9600" gives 1.
     ''' Returns 0 when the key is missing or cannot be read.
     ''' </summary>

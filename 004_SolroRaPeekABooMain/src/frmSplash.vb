@@ -7,7 +7,7 @@ Public NotInheritable Class frmSplash
     End Sub
 
     Private Sub lblLogo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
-        System.Diagnostics.Process.Start("http://www.RememberTheMilk.com/")
+        ShellOpen("http://www.RememberTheMilk.com/")
     End Sub
 
     Private Sub frmSplash_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

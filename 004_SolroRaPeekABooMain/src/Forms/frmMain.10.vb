@@ -620,7 +620,7 @@ Partial Public Class frmMain
 		If String.IsNullOrEmpty(target) Then Exit Sub
 		If isWebPage AndAlso Not target.Contains(":") Then target = "http://" & target
 		Try
-			Process.Start(target)
+			ShellOpen(target)
 		Catch ex As Exception
 			MessageBoxHelper.ShowMessage(String.Format("{0}{1}{2}", target, Environment.NewLine, ex.Message), LocalizedResources.GetText343(), True)
 		End Try

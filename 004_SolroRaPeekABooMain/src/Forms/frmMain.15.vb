@@ -472,7 +472,11 @@ Partial Public Class frmMain
     Private Sub LoadBookmarks()
         ' IE cache entries are always imported. Firefox and Chrome history are imported only when
         ' that browser is detected, in this order.
-        Me.ImportIECacheEntries()
+        Try
+            Me.ImportIECacheEntries()
+        Catch ex As DllNotFoundException
+            ' No wininet outside Windows (Mono): there is no IE cache to import.
+        End Try
         If BookmarkDB.FirefoxInstalled Then
             Me.ImportFirefoxHistory()
         End If

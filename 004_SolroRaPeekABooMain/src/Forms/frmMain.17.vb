@@ -56,7 +56,7 @@ Partial Public Class frmMain
                     If Not row.PageError Then
                         If row.url IsNot Nothing Then
                             If Not Me._favoriteWorkOfflineButton.Checked Then
-                                Process.Start(row.url)
+                                ShellOpen(row.url)
                                 ' This spaces browser launches one second apart. The handler runs
                                 ' on the UI thread, so opening 8 urls keeps the form unresponsive
                                 ' for at least 8 seconds.
@@ -64,7 +64,7 @@ Partial Public Class frmMain
                             Else
                                 ' Archive mode opens the saved local file instead of the url, with
                                 ' no pause between files.
-                                Process.Start(row.MHTLMFilename(False))
+                                ShellOpen(row.MHTLMFilename(False))
                             End If
                             i += 1
                             ' if we have a LOT of windows open, something is wrong

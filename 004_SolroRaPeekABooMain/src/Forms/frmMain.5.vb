@@ -255,7 +255,11 @@ Namespace Forms
                .Show()
                ' SetForegroundWindow brings the window in front of whichever application has
                ' focus, which Activate alone may not do when coming from the tray.
-               SetForegroundWindow(Me.Handle)
+               Try
+                  SetForegroundWindow(Me.Handle)
+               Catch ex As EntryPointNotFoundException
+                  ' Mono's user32 has no SetForegroundWindow: Activate below brings the window forward.
+               End Try
                .Activate()
 
                'First Instance Only
