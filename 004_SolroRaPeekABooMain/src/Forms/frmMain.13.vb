@@ -554,6 +554,7 @@ Namespace Forms
                 _thumbnailFlowPanel.Controls.Add(viewer)
                 UpdateThumbViewer(bookmark.Key)
             Next
+            ApplyThumbnailZoom()
             _linksDataGridView.Tag = key
             _thumbnailFlowPanel.Tag = key
         End Sub
@@ -607,6 +608,17 @@ Namespace Forms
                 Else
                     viewer.Image = bookmark.GetHTMLImage(512, 512, Nothing, True)
                 End If
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' Sizes the thumbnails at the zoom slider's step (-3 to 3): each step makes them a quarter
+        ''' larger or smaller than a thumbnail's own 160 by 140.
+        ''' </summary>
+        Private Sub ApplyThumbnailZoom()
+            Dim scale As Double = Math.Pow(1.25, _thumbnailZoomSliderBar.Value)
+            For Each viewer As SolroRa.Controls.ThumbnailViewer.ImageViewer In _thumbnailFlowPanel.Controls
+                viewer.Size = New Size(CInt(160 * scale), CInt(140 * scale))
             Next
         End Sub
 

@@ -293,8 +293,8 @@ Partial Public Class frmMain
         ElseIf c = ResourceStrings.DecodeString(118737876) Then
             Dim fsfv As KryptonContextMenuCheckBox
             fsfv = DirectCast(dataitem.GetValue(), KryptonContextMenuCheckBox)
-            ' The browser is matched by the checkbox caption. The folder view is refreshed even
-            ' when no caption matches.
+            ' The browser is matched by the checkbox caption. The filter is handed the buttons'
+            ' state and the folder view is refreshed even when no caption matches.
             Select Case fsfv.Text
                 Case ResourceStrings.DecodeString(118705055)
                     Me._ieOptionsButton.Checked = fsfv.Checked
@@ -306,7 +306,7 @@ Partial Public Class frmMain
                     Me._viewChromeMenuItem.Checked = fsfv.Checked
                     Me._chromeOptionsButton.Checked = fsfv.Checked
             End Select
-            Me.RefreshFolderView(CType(SettingsAccessor.GetSettings().Option_Folder_View, Defaults.FolderGrouping), False)
+            Me.SyncBrowserFilterMenu(fsfv, EventArgs.Empty)
         ElseIf c = ResourceStrings.DecodeString(118737794) Then
             ' The value is trimmed and compared with localized captions, giving folder views 0 to
             ' 3. An unmatched value changes nothing.

@@ -229,6 +229,7 @@ Partial Public Class frmMain
 
         row = Nothing
         row_folder = Nothing
+        ShowDetailsValues(key)
 
         ' get main folder/bookmark information
         Dim bookmarks As peek_bookmarksRow()
@@ -437,6 +438,20 @@ Partial Public Class frmMain
                 Me._favoriteSyncWithButton.Enabled = False
                 Me._syncWithMenuItem.Enabled = False
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' The Details panel shows the name, address, web site, folder and location of the bookmark
+    ''' with this key, or the name and path of the folder with this key.
+    ''' </summary>
+    Private Sub ShowDetailsValues(ByVal key As String)
+        Dim row As peek_bookmarksRow = If(String.IsNullOrEmpty(key), Nothing, Data.BLL.BookmarkDB.GetBookmarkByKey(key))
+        Dim folder As peek_foldersRow = If(row IsNot Nothing, row.peek_foldersRow, If(String.IsNullOrEmpty(key), Nothing, Data.BLL.BookmarkDB.GetFolderByKey(key)))
+        Me._nameHeaderLabel.Text = If(row IsNot Nothing, row.bookmark_name, If(folder IsNot Nothing, folder.folder_name, String.Empty))
+        Me._urlHeaderLabel.Values.ExtraText = If(row Is Nothing, String.Empty, row.url)
+        Me._webSiteHeaderLabel.Values.ExtraText = If(row Is Nothing, String.Empty, row.web_site)
+        Me._folderHeaderLabel.Values.ExtraText = If(folder Is Nothing, String.Empty, If(row Is Nothing, folder.PathFull, folder.folder_name))
+        Me._siteLocationLabel.Values.ExtraText = If(row Is Nothing, String.Empty, row.web_site_location)
     End Sub
 
     Private Sub OnOptionItemClick(ByVal sender As Object, ByVal e As System.EventArgs)

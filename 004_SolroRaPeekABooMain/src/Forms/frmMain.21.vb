@@ -118,19 +118,7 @@ Partial Public Class frmMain
     Private Sub UpdateFolderViewDisplay(ByVal e As Defaults.FolderGrouping)
         My.Settings.Reload()
 
-        ' Everything is cleared and then one item is checked, so exactly one thumbnail size shows.
-        ' Values other than 0 and 1 select the third button, which Option_Closing saves as 2.
-        _viewThumbnailHalfButton.Checked = False
-        _viewThumbnailThirdButton.Checked = False
-        _viewThumbnailQuarterButton.Checked = False
-        Select Case My.Settings.Option_Thumbnail_View
-            Case 0
-                _viewThumbnailHalfButton.Checked = True
-            Case 1
-                _viewThumbnailThirdButton.Checked = True
-            Case Else
-                _viewThumbnailQuarterButton.Checked = True
-        End Select
+        ApplyThumbnailView()
 
         _viewByFolderButton.Checked = False
         _viewByAtoZButton.Checked = False
@@ -264,11 +252,6 @@ Partial Public Class frmMain
                 CType(_previewHeightButton, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
         End Select
 
-        'Set the Preview View
-        _gridListPanel.Visible = False
-        _thumbnailViewerPanel.Visible = False
-        _browserPanel.Visible = False
-        _previewPanel.Visible = False
         With _thumbnailZoomSliderBar.Tracker
             .Range = 7
             .Steps = 1
@@ -285,39 +268,7 @@ Partial Public Class frmMain
             .Margin = New Padding(0)
         End With
 
-        ' Values other than 1, 2 and 3 leave all four panels hidden. Case 3 relies on that
-        ' button's click handler.
-        Select Case My.Settings.Option_Display_ViewBy
-            Case 1
-                _thumbnailViewerPanel.Visible = True
-                _viewViewThumbnailButton.Checked = True
-                _favoriteViewThumbnailButton.Checked = True
-                _viewViewDetailsButton.Checked = False
-                _favoriteViewDetailsButton.Checked = False
-                _zoomLevelRibbonGroupCustomControl.Enabled = False
-                _thumbnailZoomSliderBar.Tracker.Visible = True
-                _thumbnailZoomBSlider.Enabled = True
-
-                ' The footer takes whatever width is left. For example, 1000 - (300 + 400) = 300.
-                _notesTableLayoutPanel.Width = _flowPanel.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width)
-                _previewPage.Visible = False
-
-            Case 2
-                _gridListPanel.Visible = True
-                _viewViewThumbnailButton.Checked = False
-                _favoriteViewThumbnailButton.Checked = False
-                _viewViewDetailsButton.Checked = True
-                _favoriteViewDetailsButton.Checked = True
-                _zoomLevelRibbonGroupCustomControl.Enabled = True
-                UpdateSliderLayout()
-
-                _notesTableLayoutPanel.Width = 0
-                _notesTableLayoutPanel.Width = _flowPanel.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width)
-                _previewPage.Visible = True
-
-            Case 3
-                _viewViewCarouselButton.PerformClick()
-        End Select
+        ApplyDisplayView()
 
         ' The recent lists filter and sort the bookmarks by hidden strings; where these are not
         ' decoded the select fails, which is logged and leaves the list empty.
@@ -378,6 +329,86 @@ Partial Public Class frmMain
     End Sub
 
 #End Region ' Options
+
+    ''' <summary>
+    ''' Checks the thumbnail size button that Option_Thumbnail_View names.
+    ''' </summary>
+    Private Sub ApplyThumbnailView()
+        ' Everything is cleared and then one item is checked, so exactly one thumbnail size shows.
+        ' Values other than 0 and 1 select the third button, which Option_Closing saves as 2.
+        _viewThumbnailHalfButton.Checked = False
+        _viewThumbnailThirdButton.Checked = False
+        _viewThumbnailQuarterButton.Checked = False
+        Select Case My.Settings.Option_Thumbnail_View
+            Case 0
+                _viewThumbnailHalfButton.Checked = True
+            Case 1
+                _viewThumbnailThirdButton.Checked = True
+            Case Else
+                _viewThumbnailQuarterButton.Checked = True
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Shows the bookmarks the way Option_Display_ViewBy names: 1 thumbnails, 2 the details list,
+    ''' 3 the carousel.
+    ''' </summary>
+    Private Sub ApplyDisplayView()
+        'Set the Preview View
+        _gridListPanel.Visible = False
+        _thumbnailViewerPanel.Visible = False
+        _browserPanel.Visible = False
+        _previewPanel.Visible = False
+        ' Values other than 1, 2 and 3 leave all four panels hidden. Case 3 relies on that
+        ' button's click handler.
+        Select Case My.Settings.Option_Display_ViewBy
+            Case 1
+                _thumbnailViewerPanel.Visible = True
+                _viewViewThumbnailButton.Checked = True
+                _favoriteViewThumbnailButton.Checked = True
+                _viewViewDetailsButton.Checked = False
+                _favoriteViewDetailsButton.Checked = False
+                _zoomLevelRibbonGroupCustomControl.Enabled = False
+                _thumbnailZoomSliderBar.Tracker.Visible = True
+                _thumbnailZoomBSlider.Enabled = True
+
+                ' The footer takes whatever width is left. For example, 1000 - (300 + 400) = 300.
+                _notesTableLayoutPanel.Width = _flowPanel.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width)
+                _previewPage.Visible = False
+
+            Case 2
+                _gridListPanel.Visible = True
+                _viewViewThumbnailButton.Checked = False
+                _favoriteViewThumbnailButton.Checked = False
+                _viewViewDetailsButton.Checked = True
+                _favoriteViewDetailsButton.Checked = True
+                _zoomLevelRibbonGroupCustomControl.Enabled = True
+                UpdateSliderLayout()
+
+                _notesTableLayoutPanel.Width = 0
+                _notesTableLayoutPanel.Width = _flowPanel.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width)
+                _previewPage.Visible = True
+
+            Case 3
+                _viewViewCarouselButton.PerformClick()
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' The carousel button's click: the carousel view (3) takes the place of the list and the
+    ''' thumbnails, and only the carousel buttons stay checked.
+    ''' </summary>
+    Private Sub ShowCarousel()
+        My.Settings.Option_Display_ViewBy = 3
+        _gridListPanel.Visible = False
+        _thumbnailViewerPanel.Visible = False
+        _viewViewThumbnailButton.Checked = False
+        _favoriteViewThumbnailButton.Checked = False
+        _viewViewDetailsButton.Checked = False
+        _favoriteViewDetailsButton.Checked = False
+        _viewViewCarouselButton.Checked = True
+        _favoriteViewCarouselButton.Checked = True
+    End Sub
 
     ''' <summary>
     ''' The details list has no thumbnails, so their zoom slider and tracker rest.

@@ -112,9 +112,8 @@ Namespace Forms
 
         Private Sub ToggleDropDown(ByVal sender As Object, ByVal e As EventArgs)
 
-            ' No toggling while the drop-down part of the button is selected.
-            If _browserFilterButton.DropDownButtonSelected Then Exit Sub
-
+            ' ButtonClick comes from the button's own part only, so no check of the drop-down
+            ' part (which Mono reports selected whenever the pointer is over the button).
             ' Tag remembers whether the drop-down is open, so each click flips between showing and
             ' hiding it.
             If _browserFilterButton.Tag = ResourceStrings.DecodeString(118697014) Then

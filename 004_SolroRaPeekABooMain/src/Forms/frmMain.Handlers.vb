@@ -55,6 +55,36 @@ Namespace Forms
                     AddHandler item.Click, sortClick
                 Next
             Next
+            ' A display or thumbnail size choice keeps its number (as Option_Closing saves it) and is
+            ' shown as the start shows it; the carousel is shown by its own click.
+            For Each button As KryptonRibbonGroupButton In {_viewViewThumbnailButton, _favoriteViewThumbnailButton, _viewViewDetailsButton, _favoriteViewDetailsButton}
+                Dim view As Integer = If(button Is _viewViewThumbnailButton OrElse button Is _favoriteViewThumbnailButton, 1, 2)
+                AddHandler button.Click, Sub()
+                                             SettingsAccessor.GetSettings().Option_Display_ViewBy = view
+                                             _viewViewCarouselButton.Checked = False
+                                             _favoriteViewCarouselButton.Checked = False
+                                             ApplyDisplayView()
+                                         End Sub
+            Next
+            AddHandler _viewViewCarouselButton.Click, Sub() ShowCarousel()
+            AddHandler _favoriteViewCarouselButton.Click, Sub() ShowCarousel()
+            Dim sizeButtons() As KryptonRibbonGroupButton = {_viewThumbnailHalfButton, _viewThumbnailThirdButton, _viewThumbnailQuarterButton}
+            For size As Integer = 0 To 2
+                Dim thumbnailView As Integer = size
+                AddHandler sizeButtons(size).Click, Sub()
+                                                        SettingsAccessor.GetSettings().Option_Thumbnail_View = thumbnailView
+                                                        ApplyThumbnailView()
+                                                    End Sub
+            Next
+            ' Either zoom slider keeps the thumbnails' zoom, moves the other and sizes the thumbnails.
+            For Each slider As SolroRa.ControlsV.KryptonSlider In {_thumbnailZoomSliderBar.Tracker, _thumbnailZoomBSlider}
+                AddHandler slider.ValueChanged, Sub(s, e)
+                                                    SettingsAccessor.GetSettings().Option_Display_Size = e.NewValue
+                                                    _thumbnailZoomSliderBar.Value = e.NewValue
+                                                    _thumbnailZoomBSlider.Value = e.NewValue
+                                                    ApplyThumbnailZoom()
+                                                End Sub
+            Next
             For Each button As ButtonSpecAppMenu In {_appMenuExitButton, _appMenuOptionsButton, _appMenuHideButton}
                 AddHandler button.Click, AddressOf OnAppMenuButtonClick
             Next
@@ -69,6 +99,15 @@ Namespace Forms
                                                                  MessageBoxHelper.LogEntry(ex)
                                                              End Try
                                                          End Sub
+            ' A recent-list choice is checked alone; the list is built by it as the menu opens.
+            Dim recentItems() As KryptonContextMenuItem = {_recentListUpdatedContextMenuItem, _recentListChangedContextMenuItem, _recentListPopularContextMenuItem, _recentListHistoryContextMenuItem}
+            For Each item As KryptonContextMenuItem In recentItems
+                AddHandler item.Click, Sub(s, e)
+                                           For Each other As KryptonContextMenuItem In recentItems
+                                               other.Checked = other Is s
+                                           Next
+                                       End Sub
+            Next
             AddHandler _showOptionDialogButton.Click, AddressOf RefreshCommunityAfterChange
             AddHandler _helpAboutButton.Click, AddressOf ReloadCommunityData
             AddHandler _helpCheckUpdatesButton.Click, Sub() ShowVersionCheck()

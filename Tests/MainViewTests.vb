@@ -1,0 +1,60 @@
+Imports System.IO
+Imports System.Reflection
+Imports ComponentFactory.Krypton.Ribbon
+Imports ComponentFactory.Krypton.Toolkit
+Imports SolroRa.PeekABoo.Data.BLL
+Imports SolroRa.PeekABoo.Main.Forms
+Imports Xunit
+
+''' <summary>
+''' The main window's view controls and its Details panel, on a started window over a Favorites
+''' folder with two bookmarks in one folder.
+''' </summary>
+Public Class MainViewTests
+    Inherits DataTestBase
+
+    Private Shared Function Member(ByVal form As frmMain, ByVal name As String) As Object
+        Return GetType(frmMain).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form, Nothing)
+    End Function
+
+    Private Sub WithStartedWindow(ByVal test As Action(Of frmMain))
+        Directory.CreateDirectory(Path.Combine(Home, "Favorites", "News"))
+        For Each name In {"Daily", "Weekly"}
+            File.WriteAllText(Path.Combine(Home, "Favorites", "News", name & ".url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/" & name & vbCrLf)
+        Next
+        KryptonMessageBox.Answer = DialogResult.OK
+        Try
+            Using form As New frmMain()
+                form.Show()
+                test(form)
+                form.Close()
+            End Using
+        Finally
+            KryptonMessageBox.Answer = Nothing
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DetailsButtonShowsTheListAndKeepsTheView()
+        WithStartedWindow(Sub(form)
+                              CType(Member(form, "_favoriteViewDetailsButton"), KryptonRibbonGroupButton).PerformClick()
+                              Assert.True(CType(Member(form, "_gridListPanel"), Control).Visible)
+                              Assert.False(CType(Member(form, "_thumbnailViewerPanel"), Control).Visible)
+                              Dim settings = GetType(frmMain).Assembly.GetType("SolroRa.PeekABoo.Main.My.MySettings").GetProperty("Default").GetValue(Nothing, Nothing)
+                              Assert.Equal(2, CInt(CType(settings, System.Configuration.ApplicationSettingsBase)("Option_Display_ViewBy")))
+                          End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SelectedBookmarkFillsTheDetails()
+        WithStartedWindow(Sub(form)
+                              Dim folder = BookmarkDB.ds.peek_folders.First(Function(f) f.folder_name = "News")
+                              GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {folder.Key})
+                              Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
+                              Dim weekly = list.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = "Weekly")
+                              list.CurrentCell = weekly.Cells(2)
+                              Assert.Equal("http://example.com/Weekly", CType(Member(form, "_urlHeaderLabel"), KryptonLabel).Values.ExtraText)
+                              Assert.Equal("News", CType(Member(form, "_folderHeaderLabel"), KryptonLabel).Values.ExtraText)
+                          End Sub)
+    End Sub
+End Class
