@@ -66,6 +66,11 @@ Namespace SolroRa.WebBrowserEx.Controls
             _client.DownloadDataAsync(url, url)
         End Sub
 
+        ''' <summary>Stops the page still loading (the base browser's Stop fails without its engine).</summary>
+        Public Shadows Sub [Stop]()
+            If _client.IsBusy Then _client.CancelAsync()
+        End Sub
+
         Public Shadows Sub Refresh()
             If _url IsNot Nothing AndAlso _url.Scheme <> "about" Then Navigate(_url)
         End Sub

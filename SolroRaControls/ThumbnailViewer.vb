@@ -86,7 +86,8 @@ Namespace SolroRa.Controls.ThumbnailViewer
 
         ''' <summary>Loads the image file as a thumbnail of at most width x height pixels.</summary>
         Public Sub LoadImage(ByVal fileName As String, ByVal width As Integer, ByVal height As Integer)
-            Using source As Image = System.Drawing.Image.FromFile(fileName)
+            ' Read through memory: the file functions map a path's backslashes under Mono, GDI+ does not.
+            Using stream As New IO.MemoryStream(IO.File.ReadAllBytes(fileName)), source As Image = System.Drawing.Image.FromStream(stream)
                 Dim scale As Double = Math.Min(1.0, Math.Min(width / CDbl(source.Width), height / CDbl(source.Height)))
                 Me.Image = New Bitmap(source, Math.Max(1, CInt(source.Width * scale)), Math.Max(1, CInt(source.Height * scale)))
             End Using

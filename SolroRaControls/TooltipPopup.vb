@@ -36,7 +36,8 @@ Namespace SolroRa.ControlsV
             _url.Text = row.url
             Dim image As String = row.HTMLImagePage(False)
             If Not String.IsNullOrEmpty(image) AndAlso IO.File.Exists(image) Then
-                Using source As Image = Drawing.Image.FromFile(image)
+                ' Read through memory: the file functions map a path's backslashes under Mono, GDI+ does not.
+                Using stream As New IO.MemoryStream(IO.File.ReadAllBytes(image)), source As Image = Drawing.Image.FromStream(stream)
                     _picture.Image = New Bitmap(source)
                 End Using
             End If

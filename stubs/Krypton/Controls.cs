@@ -59,6 +59,9 @@ namespace ComponentFactory.Krypton.Toolkit
             StateCommon = PaletteStateValues.For(Panel, true); StateNormal = PaletteStateValues.For(Panel, true);
         }
         public KryptonGroupPanel Panel { get; private set; }
+        // The panel takes the group's size at once, also while layout is suspended (as a designer's code builds the group),
+        // so that its anchored children keep their places when its layout resumes.
+        protected override void OnSizeChanged(EventArgs e) { base.OnSizeChanged(e); if (Panel != null) Panel.Bounds = DisplayRectangle; }
         public PaletteMode PaletteMode { get; set; }
         public PaletteStateValues StateCommon { get; private set; }
         public PaletteStateValues StateNormal { get; private set; }

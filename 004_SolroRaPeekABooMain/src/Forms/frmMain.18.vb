@@ -820,13 +820,15 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Shows the number of bookmarks, dead pages and duplicates in the status bar.
+    ''' Shows the number of bookmarks, dead pages and duplicates in the status bar, and lists
+    ''' the duplicates and dead pages on their pages.
     ''' </summary>
     Private Sub UpdateStatusBar()
         _bookmarksStatusLabel.Text = (_addedCount + _firefoxCount + _chromeCount).ToString()
         _deadLinksStatusLabel.Text = _deadCount.ToString()
         _duplicatesStatusLabel.Text = BookmarkDB.CountDuplicates(String.Empty).ToString()
         SetDeadVisibility()
+        ListCountedBookmarks()
     End Sub
 
 #End Region

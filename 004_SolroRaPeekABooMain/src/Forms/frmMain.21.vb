@@ -300,6 +300,7 @@ Partial Public Class frmMain
         If My.Settings.Option_FullScreen Then _viewFullScreenButton.PerformClick()
 
         _currentPageIndex = My.Settings.Option_NotifyWindow_SliderValue
+        _anchorPoint = My.Settings.Option_NotifyWindow_Location
 
         Select Case My.Settings.Option_Print_View
             Case 0

@@ -23,7 +23,7 @@ Partial Class frmMain
     Friend WithEvents _communityRibbonGroupLines As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLines
     Friend WithEvents _communityTotalLabel As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLabel
     Friend WithEvents _communityMembersLabel As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupLabel
-    Friend WithEvents _clearCacheWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents _notificationWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents _office2003Palette As ComponentFactory.Krypton.Toolkit.KryptonPalette
     Friend WithEvents _printToContextMenuItems As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
     Friend WithEvents _printToItemContextMenuItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem

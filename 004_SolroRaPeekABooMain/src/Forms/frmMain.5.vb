@@ -107,8 +107,8 @@ Namespace Forms
 
          ' CancelAsync only requests cancellation, so a worker may still be finishing when
          ' Application.Exit runs.
-         If _clearCacheWorker.IsBusy Then
-            _clearCacheWorker.CancelAsync()
+         If _notificationWorker.IsBusy Then
+            _notificationWorker.CancelAsync()
          End If
 
          If _searchWorker.IsBusy Then

@@ -179,6 +179,8 @@ Namespace Forms
                 AddHandler button.Click, AddressOf SyncBrowserChecks
             Next
             AddHandler _previewPanel.Resize, AddressOf ApplyCheckedButtons
+            AddHandler _selectAllButton.Click, Sub() ShownBookmarkList().SelectAll()
+            AddHandler _selectDuplicatesButton.Click, AddressOf SelectDuplicates
             For Each button As ToolStripButton In {_filterDeleteButton, _filterAddToButton, _filterReplacedButton, _filterNoChangeButton}
                 AddHandler button.Click, AddressOf OpenTaggedUrl
             Next
@@ -236,6 +238,8 @@ Namespace Forms
                 AddHandler worker.ProgressChanged, AddressOf OnUpdatePagesProgress
                 AddHandler worker.RunWorkerCompleted, AddressOf OnUpdatePagesCompleted
             Next
+            AddHandler _notificationWorker.DoWork, AddressOf OnNotificationDoWork
+            AddHandler _notificationWorker.ProgressChanged, AddressOf OnNotificationProgress
             AddHandler _backupWorker.DoWork, AddressOf OnBackupDoWork
             AddHandler _backupWorker.RunWorkerCompleted, AddressOf OnBackupCompleted
             AddHandler _syncServicesWorker.DoWork, AddressOf OnServicesDoWork
@@ -258,6 +262,7 @@ Namespace Forms
             AddHandler _menuPopup.Deactivate, AddressOf HideMenuPopup
             AddHandler _contextPopup.Closed, AddressOf OnPopupTimerTick
             AddHandler _activePopup.Closed, AddressOf OnPopupTimerTick
+            AddHandler _activePopup.Closed, Sub() _notificationClosed.Set()
             AddHandler _mainPanel2.NoThanks, AddressOf ShowBookmarks
             AddHandler _mainPanel2.ShowChanges, AddressOf AddListItem
             AddHandler _mainPanel2.OnSizeChange, Sub(size, index) _currentPageIndex = index
@@ -374,6 +379,7 @@ Namespace Forms
                         Dim lines() As String = text.Split(ControlChars.Lf)
                         bookmark.html_changed_percent = lines.Count(Function(line) Not before.Contains(line)) * 100.0 / lines.Length
                         bookmark.is_updated = True
+                        If Not bookmark.do_not_notify Then NotifyChange(bookmark)
                     End If
                     Dim entry As peek_update_historyRow = BookmarkDB.ds.peek_update_history.Newpeek_update_historyRow()
                     entry.bookmark_id = bookmark.bookmark_id
@@ -443,6 +449,103 @@ Namespace Forms
             _optionsToolsReindexButton.Enabled = Not _isLocked
             _updatesProgressBar.Visible = _updateAllBookmarksWorker.IsBusy OrElse _updateBookmarkWorker.IsBusy
             RefreshAfterChange()
+        End Sub
+
+#End Region
+
+#Region " Duplicates and dead links "
+
+        Private _duplicatesDataGridView, _deadDataGridView As KryptonDataGridView
+
+        ''' <summary>
+        ''' Lists on the Duplicates page the bookmarks whose address another one has (by address),
+        ''' and on the Dead Links page those whose page was found dead, as the status bar counts them.
+        ''' </summary>
+        Private Sub ListCountedBookmarks()
+            Dim bookmarks() As peek_bookmarksRow = CType(BookmarkDB.ds.peek_bookmarks.Select(), peek_bookmarksRow())
+            Dim duplicates = From b In bookmarks Where Not b.IsurlNull Group By address = b.url.ToLower Into copies = Group Where copies.Count > 1 Order By address From copy In copies Select copy
+            For Each pair As KeyValuePair(Of DataGridView, IEnumerable(Of peek_bookmarksRow)) In New Dictionary(Of DataGridView, IEnumerable(Of peek_bookmarksRow)) From {{_duplicatesDataGridView, duplicates}, {_deadDataGridView, bookmarks.Where(Function(b) b.page_is_dead)}}
+                pair.Key.Rows.Clear()
+                For Each bookmark As peek_bookmarksRow In pair.Value
+                    pair.Key.Rows(pair.Key.Rows.Add(bookmark.bookmark_name, bookmark.url)).Tag = bookmark.Key
+                Next
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' The list in front: the Duplicates or Dead Links page's, otherwise the bookmark list.
+        ''' </summary>
+        Private Function ShownBookmarkList() As DataGridView
+            If _mainNavigator.SelectedPage Is _duplicatesPage Then Return _duplicatesDataGridView
+            If _mainNavigator.SelectedPage Is _deadPage Then Return _deadDataGridView
+            Return _linksDataGridView
+        End Function
+
+        ''' <summary>
+        ''' Selects in the list in front the bookmarks that the Duplicates page lists.
+        ''' </summary>
+        Private Sub SelectDuplicates(ByVal sender As Object, ByVal e As EventArgs)
+            Dim duplicates As New HashSet(Of String)(_duplicatesDataGridView.Rows.Cast(Of DataGridViewRow)().Select(Function(row) MessageBoxHelper.ToSafeString(row.Tag)))
+            For Each row As DataGridViewRow In ShownBookmarkList().Rows
+                row.Selected = duplicates.Contains(MessageBoxHelper.ToSafeString(row.Tag))
+            Next
+        End Sub
+
+#End Region
+
+#Region " Change notification "
+
+        Private ReadOnly _changedPages As New Concurrent.ConcurrentQueue(Of String)
+        Private ReadOnly _notificationClosed As New Threading.AutoResetEvent(False)
+
+        ''' <summary>
+        ''' A change that a check found is shown in the notification popup when the update
+        ''' notification is chosen (Option_Update_Notification 1: the notify item of the update
+        ''' options, which holds that setting while the window runs).
+        ''' </summary>
+        Private Sub NotifyChange(ByVal bookmark As peek_bookmarksRow)
+            If Not _updateNotifyRadioButton.Checked Then Exit Sub
+            _changedPages.Enqueue(bookmark.Key)
+            If Not _notificationWorker.IsBusy Then _notificationWorker.RunWorkerAsync()
+        End Sub
+
+        ''' <summary>
+        ''' Hands the changed bookmarks one at a time to the popup: the next waits until the popup
+        ''' has closed (its Close button, its display time or a View button).
+        ''' </summary>
+        Private Sub OnNotificationDoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)
+            Dim worker As BackgroundWorker = CType(sender, BackgroundWorker)
+            Dim key As String = Nothing
+            While Not worker.CancellationPending AndAlso _changedPages.TryDequeue(key)
+                _notificationClosed.Reset()
+                worker.ReportProgress(0, key)
+                While Not worker.CancellationPending AndAlso Not _notificationClosed.WaitOne(250)
+                End While
+            End While
+            e.Cancel = worker.CancellationPending
+        End Sub
+
+        ''' <summary>
+        ''' Fades the popup in with the changed bookmark, at the size, slider value and place that
+        ''' Option_NotifyWindow_* keep (the lower right of the screen while it has no place).
+        ''' </summary>
+        Private Sub OnNotificationProgress(ByVal sender As Object, ByVal e As ProgressChangedEventArgs)
+            Dim bookmark As peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(CStr(e.UserState))
+            If bookmark Is Nothing Then
+                _notificationClosed.Set()
+                Exit Sub
+            End If
+            _activePopup.AutoClose = False
+            _activePopup.FocusOnOpen = False
+            _activePopup.Size = SettingsAccessor.GetSettings().Option_NotifyWindow_Size
+            _mainPanel2.SetPageSize(_activePopup.Size)
+            _mainPanel2.SetNotifyValue(_currentPageIndex)
+            _mainPanel2.LoadBookmark(bookmark.Key, bookmark.bookmark_name)
+            Dim area As Rectangle = Screen.PrimaryScreen.WorkingArea
+            Dim place As Point = If(_anchorPoint.IsEmpty, New Point(area.Right - _activePopup.Width - 50, area.Bottom - _activePopup.Height - 50), _anchorPoint)
+            _activePopup.Opacity = 0.0
+            _activePopup.Show(place)
+            _notifyFadeInTimer.Start()
         End Sub
 
 #End Region

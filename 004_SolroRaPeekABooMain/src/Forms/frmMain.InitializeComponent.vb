@@ -44,7 +44,7 @@ Namespace Forms
             _notifyFadeInTimer = New System.Windows.Forms.Timer(_components) With {.Interval = 30}
             _notifyFadeOutTimer = New System.Windows.Forms.Timer(_components) With {.Interval = 30}
             _searchWorker = New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
-            _clearCacheWorker = New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
+            _notificationWorker = New System.ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True, .WorkerSupportsCancellation = True}
             _updateAllBookmarksWorker = New System.ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True, .WorkerSupportsCancellation = True}
             _updateBookmarkWorker = New System.ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True, .WorkerSupportsCancellation = True}
             _usbSyncWorker = New System.ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True, .WorkerSupportsCancellation = True}
@@ -725,6 +725,18 @@ Namespace Forms
             _managePage.Controls.AddRange(New Control() {_bookmarkContentsGroup, _adsenseHeaderGroup})
             _duplicatesPage = New KryptonPage("Duplicates")
             _deadPage = New KryptonPage("Dead Links")
+            ' Each lists the bookmarks that the status bar counts, by name and address
+            _duplicatesDataGridView = New KryptonDataGridView
+            _deadDataGridView = New KryptonDataGridView
+            For Each list As KryptonDataGridView In {_duplicatesDataGridView, _deadDataGridView}
+                With list
+                    .Dock = DockStyle.Fill : .AllowUserToAddRows = False : .AllowUserToDeleteRows = False : .ReadOnly = True : .RowHeadersVisible = False : .SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                    .Columns.Add("nameColumn", "Name")
+                    .Columns(.Columns.Add("addressColumn", "Address")).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                End With
+            Next
+            _duplicatesPage.Controls.Add(_duplicatesDataGridView)
+            _deadPage.Controls.Add(_deadDataGridView)
             _searchPage = New KryptonPage("Search")
             _searchPage.Controls.AddRange(New Control() {_searchDataGridView, _searchPanel})
             _mainNavigator = New KryptonNavigator With {.Dock = DockStyle.Fill}
