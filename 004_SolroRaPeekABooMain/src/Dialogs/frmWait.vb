@@ -44,7 +44,8 @@ Public Class frmWait
             If Me.Opacity = 0 Then
                 T.Stop()
                 LcrWait.Active = False
-                Me.Close()
+                ' Dispose, not Close: Mono ignores Close while a message box has this form disabled.
+                Me.Dispose()
             End If
         End If
     End Sub

@@ -447,6 +447,18 @@ Namespace Forms
 
         End Function
 
+        ''' <summary>
+        ''' Asks for a bookmark file and adds what the database lacks: a file in the database style
+        ''' (with the [Bookmarks] section that ReadFile_DBStyle reads) or a browser's bookmark file.
+        ''' </summary>
+        Private Sub ImportBookmarks()
+            Using dialog As New OpenFileDialog With {.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)}
+                If dialog.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+                Menu_Compare(dialog.FileName, Not IO.File.ReadAllText(dialog.FileName).ToUpper().Contains("[BOOKMARKS]"))
+            End Using
+            RefreshFolderView(CType(SettingsAccessor.GetSettings().Option_Folder_View, Defaults.FolderGrouping), False)
+        End Sub
+
         Private Sub Menu_Compare(ByVal FileName As String, ByVal fIE As Boolean)
             '//FileName contains the Bookmark File Name in XML Extood Format.
 

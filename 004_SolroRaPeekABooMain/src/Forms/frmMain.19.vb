@@ -531,6 +531,29 @@ Partial Public Class frmMain
         If selection = PortSelectionPanel.PortSelection.PortPreviews OrElse selection = PortSelectionPanel.PortSelection.PortAll Then LoadThumbnails(False, Nothing)
     End Sub
 
+    ''' <summary>
+    ''' Restores the backup that the backup command wrote, as the options dialog's backup page does,
+    ''' after the user confirms it.
+    ''' </summary>
+    Private Sub RestoreBackup()
+        Dim backup As New FileInfo(String.Format(ResourceStrings.DecodeString(118729908), SettingsAccessor.GetSettings().BackUp_Location))
+        If Not backup.Exists Then
+            ControlsV.VDialog.VDialog.Show(LocalizedResources.GetText1021(), LocalizedResources.GetText878(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf ControlsV.VDialog.VDialog.Show(String.Format(LocalizedResources.GetText061(), Environment.NewLine, backup.LastWriteTime.ToShortDateString, backup.LastWriteTime.ToShortTimeString), LocalizedResources.GetText878(), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            FileRestoreDatabase(backup.FullName, PortSelectionPanel.PortSelection.NoThreads)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the log viewer on the program's data folder, where MessageBoxHelper.WriteLog keeps the
+    ''' Events logs.
+    ''' </summary>
+    Private Sub ShowLogViewer()
+        Dim viewer As New frmLogViewer
+        viewer.SetLogFolder(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), My.Application.Info.ProductName) & Path.DirectorySeparatorChar)
+        viewer.Show(Me)
+    End Sub
+
 #End Region
 
 End Class ' end of Form

@@ -142,6 +142,14 @@ Namespace Forms
             AddHandler _utilitySyncAccountItem.Click, Sub(s, e) OnCommunityButtonClick(_remoteSyncAccountButton, e)
             AddHandler _syncWithAccountItem.Click, Sub(s, e) OnCommunityButtonClick(_remoteSyncAccountButton, e)
             AddHandler _utilityBackupItem.Click, Sub() StartWorker(_backupWorker, Nothing, _utilityBackupItem, _utilityRestoreItem)
+            AddHandler _utilityRestoreItem.Click, Sub() RestoreBackup()
+            AddHandler _importMenuItem.Click, Sub() ImportBookmarks()
+            AddHandler _optionsViewLogButton.Click, Sub() ShowLogViewer()
+            AddHandler _utilityViewLogsItem.Click, Sub() ShowLogViewer()
+            ' Purchase and Upgrade open the purchase page, as the trial-expired dialog does.
+            For Each button As KryptonRibbonGroupButton In {_helpPurchaseButton, _helpUpgradeButton}
+                AddHandler button.Click, Sub() OpenDocument(ResourceStrings.DecodeString(118714566), False)
+            Next
             AddHandler _optionsSyncUsbButton.Click, Sub() StartWorker(_usbSyncWorker, _syncUsbItems.Items, _optionsSyncUsbButton, _utilitySyncUsbItem)
             AddHandler _utilitySyncUsbItem.Click, Sub() StartWorker(_usbSyncWorker, _syncUsbItems.Items, _optionsSyncUsbButton, _utilitySyncUsbItem)
 

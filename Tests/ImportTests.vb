@@ -1,0 +1,39 @@
+Imports System.IO
+Imports System.Reflection
+Imports ComponentFactory.Krypton.Toolkit
+Imports SolroRa.PeekABoo.Data.BLL
+Imports SolroRa.PeekABoo.Main.Forms
+Imports Xunit
+
+Public Class ImportTests
+    Inherits DataTestBase
+
+    ' File > Import's compare (Menu_Compare, as the command calls it for a browser's bookmark file) over
+    ' Favorites holding Alpha, with a file of Alpha, Gamma and Delta: its question is answered Yes (the
+    ' default button) as it shows, its summary OK.
+    <Fact>
+    Public Sub ImportAddsOnlyTheBookmarksTheDatabaseLacks()
+        File.WriteAllText(Path.Combine(Home, "Favorites", "Alpha.url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/Alpha" & vbCrLf)
+        Dim bookmarks As String = Path.Combine(Home, "bookmarks.htm")
+        File.WriteAllLines(bookmarks, {"<DL><p>", "<DT><A HREF=""http://example.com/Alpha"">Alpha</A>", "<DT><A HREF=""http://example.com/Gamma"">Gamma</A>", "<DT><A HREF=""http://example.com/Delta"">Delta</A>", "</DL><p>"})
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick, Sub()
+                                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.AcceptButton IsNot Nothing).ToList()
+                                        dialog.AcceptButton.PerformClick()
+                                    Next
+                                End Sub
+        KryptonMessageBox.Answer = DialogResult.OK
+        Try
+            Using form As New frmMain()
+                form.Show()
+                answer.Start()
+                GetType(frmMain).GetMethod("Menu_Compare", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {bookmarks, True})
+                answer.Stop()
+                form.Close()
+            End Using
+        Finally
+            KryptonMessageBox.Answer = Nothing
+        End Try
+        Assert.Equal({"Alpha", "Delta", "Gamma"}, BookmarkDB.ds.peek_bookmarks.Select(Function(b) b.bookmark_name).OrderBy(Function(n) n))
+    End Sub
+End Class
