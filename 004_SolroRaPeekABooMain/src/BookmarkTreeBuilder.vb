@@ -6,9 +6,10 @@ Friend Module BookmarkTreeBuilder
 
     Friend Sub PopulateBookmarkTree(ByVal TV As Lists.TreeView)
 
-        ' Selects only the current Windows user's folders, sorted by name. Apostrophes are doubled
-        ' so a user name containing one does not break the filter expression.
-        Dim foldRows() As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = CType(SolroRa.PeekABoo.Data.BLL.BookmarkDB.ds.peek_folders.Select(String.Format("user_name = '{0}'", Replace(My.User.Name, "'", "''")), "folder_name ASC"), SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow())
+        ' Selects only this computer's folders (BookmarkDB keeps them under the computer's name,
+        ' lowercased), sorted by name. Apostrophes are doubled so a name containing one does not
+        ' break the filter expression.
+        Dim foldRows() As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = CType(SolroRa.PeekABoo.Data.BLL.BookmarkDB.ds.peek_folders.Select(String.Format("computer_name = '{0}'", Replace(My.Computer.Name.ToLower, "'", "''")), "folder_name ASC"), SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow())
 
         Dim fold As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow
         Dim newNode, foundNode As Lists.Node

@@ -250,7 +250,8 @@ Partial Public Class frmAddNewBookmark
             ' throw.
             Return trvFolders.Nodes(0).Tag.ToString
         Else
-            Return trvFolders.SelectedNode.Tag.ToString
+            ' A folder node's Tag is its row, a root's its key: the node's Key is the key for both.
+            Return trvFolders.SelectedNode.Key
         End If
 
     End Function

@@ -134,10 +134,11 @@ Namespace Forms
                         Select Case m.ChangeType
                             Case WatcherChangeTypes.Created
                                 If folderRow Is Nothing Then
+                                    ' Folders are kept under the computer's name; the new row is
+                                    ' found by its id.
                                     Dim folderId As Integer = BookmarkDB.CreateNewFolder(m.FullPath, _
-                                        AppServices.GetCurrentUser().Name, 0, 0)
-                                    folderRow = BookmarkDB.GetFolderByKey(String.Format( _
-                                        "{0}{1}", AppServices.GetCurrentUser().Name, folderId).ToLower)
+                                        AppServices.GetComputer().Name, 0, 0)
+                                    folderRow = BookmarkDB.ds.peek_folders.FindByfolder_id(folderId)
                                     BookmarkDB.UpdateDS()
                                     If folderRow IsNot Nothing Then
                                         Select Case True
@@ -188,16 +189,15 @@ Namespace Forms
             If m.OldFullPath.ToLower.EndsWith(".url") Then
                 Dim info As New IO.FileInfo(m.FullPath)
                 Dim bookmarkRow As Bookmarks.peek_bookmarksRow = Nothing
-                ' The parent is looked up from the old path with the Favorites folder stripped,
-                ' lowercased. For example, Favorites "c:\fav" and old path "c:\fav\news\a.url"
-                ' give "\news\a.url".
+                ' The parent is looked up from the old path with the watched Favorites folder
+                ' stripped, lowercased. For example, Favorites "c:\fav" and old path
+                ' "c:\fav\news\a.url" give "\news\a.url".
                 Dim parentId As Integer = BookmarkDB.FindDirectoryParentID(m.OldFullPath.ToLower. _
-                    Replace(Environment.GetFolderPath(Environment.SpecialFolder.Favorites). _
-                    ToLower, String.Empty))
+                    Replace(BookmarkDB.FavoritesFolder.ToLower, String.Empty))
                 ' The old file name comes from OldName, because the row still holds the name from
-                ' before the rename.
-                Dim pathParts() As String = m.OldName.Split("\"c)
-                bookmarkRow = BookmarkDB.GetBookmark(".url", pathParts(pathParts.Length - 1), parentId, AppServices.GetCurrentUser().Name.ToLower)
+                ' before the rename. Mono parts its folders with "/".
+                Dim pathParts() As String = m.OldName.Split("\"c, "/"c)
+                bookmarkRow = BookmarkDB.GetBookmark(".url", pathParts(pathParts.Length - 1), parentId, AppServices.GetComputer().Name.ToLower)
                 If bookmarkRow IsNot Nothing Then
                     If bookmarkRow.file_name <> info.Name Then
                         ' The node and menu items are found by the key before Rename. The node's

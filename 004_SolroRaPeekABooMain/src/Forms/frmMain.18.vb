@@ -681,28 +681,40 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Deletes the bookmarks and folders of keys, each after the user agrees when confirm is set,
-    ''' and takes them out of the tree, the menu, the list and the thumbnails.
+    ''' and takes them out of the tree, the menu, the list and the thumbnails. A folder's bookmarks
+    ''' and folders go with it. The Favorites watcher rests meanwhile, as the files are deleted here.
     ''' </summary>
     Private Sub RemoveBookmarks(ByVal keys As List(Of String), ByVal confirm As Boolean)
-        For Each key As String In keys
-            If confirm Then
-                Using dialog As New SolroRa.PeekABoo.Main.Dialogs.frmBookmarkDelete(key)
-                    If dialog.ShowDialog(Me) <> DialogResult.Yes Then Continue For
-                End Using
-            End If
-            Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
-            Dim folder As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(key)
-            If bookmark Is Nothing AndAlso folder Is Nothing Then Continue For
-            Dim node As SolroRa.EntrySet.Lists.Node = _bookmarksTreeView.GetNodeByKey(key)
-            If node IsNot Nothing Then node.Remove()
-            RemoveMenuItem(_bookmarkMenu.Items, key)
-            RemoveImageViewer(key)
-            For i As Integer = _linksDataGridView.Rows.Count - 1 To 0 Step -1
-                If MessageBoxHelper.ToSafeString(_linksDataGridView.Rows(i).Tag) = key Then _linksDataGridView.Rows.RemoveAt(i)
+        Dim watching As Boolean = _shortCutsWatcher.EnableRaisingEvents
+        _shortCutsWatcher.EnableRaisingEvents = False
+        Try
+            For Each key As String In keys
+                If confirm Then
+                    Using dialog As New SolroRa.PeekABoo.Main.Dialogs.frmBookmarkDelete(key)
+                        If dialog.ShowDialog(Me) <> DialogResult.Yes Then Continue For
+                    End Using
+                End If
+                Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
+                Dim folder As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(key)
+                If bookmark Is Nothing AndAlso folder Is Nothing Then Continue For
+                Dim node As SolroRa.EntrySet.Lists.Node = _bookmarksTreeView.GetNodeByKey(key)
+                If node IsNot Nothing Then node.Remove()
+                RemoveMenuItem(_bookmarkMenu.Items, key)
+                RemoveImageViewer(key)
+                For i As Integer = _linksDataGridView.Rows.Count - 1 To 0 Step -1
+                    If MessageBoxHelper.ToSafeString(_linksDataGridView.Rows(i).Tag) = key Then _linksDataGridView.Rows.RemoveAt(i)
+                Next
+                If bookmark IsNot Nothing Then
+                    bookmark.Delete(True)
+                Else
+                    RemoveBookmarks(BookmarkDB.GetBookmarksByKey(key).Select(Function(b) b.Key).Concat(BookmarkDB.GetFoldersByKey(key).Select(Function(f) f.Key)).ToList(), False)
+                    folder.Delete(True)
+                End If
             Next
-            If bookmark IsNot Nothing Then bookmark.Delete(True) Else folder.Delete(True)
-        Next
-        BookmarkDB.UpdateDS(False)
+            BookmarkDB.UpdateDS(False)
+        Finally
+            _shortCutsWatcher.EnableRaisingEvents = watching
+        End Try
         RefreshAfterChange()
     End Sub
 

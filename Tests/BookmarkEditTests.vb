@@ -1,0 +1,111 @@
+Imports System.IO
+Imports System.Reflection
+Imports ComponentFactory.Krypton.Toolkit
+Imports SolroRa.PeekABoo.Data.BLL
+Imports SolroRa.PeekABoo.Main.Dialogs
+Imports SolroRa.PeekABoo.Main.Forms
+Imports Xunit
+
+''' <summary>
+''' The main window's bookmark commands, run as a click runs them, over a Favorites folder with the
+''' folders News (two bookmarks) and Tools (one).
+''' </summary>
+Public Class BookmarkEditTests
+    Inherits DataTestBase
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Private Shared Function Member(ByVal owner As Object, ByVal name As String) As Object
+        Dim prop As PropertyInfo = owner.GetType().GetProperty(name, Flags)
+        Return If(prop IsNot Nothing, prop.GetValue(owner), owner.GetType().GetField(name, Flags).GetValue(owner))
+    End Function
+
+    Private Sub MakeFavorites()
+        For Each item In {({"News", "Daily"}), ({"News", "Weekly"}), ({"Tools", "Calculator"})}
+            Directory.CreateDirectory(Path.Combine(Home, "Favorites", item(0)))
+            File.WriteAllText(Path.Combine(Home, "Favorites", item(0), item(1) & ".url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/" & item(1) & vbCrLf)
+        Next
+    End Sub
+
+    Private Shared Function Folder(ByVal name As String) As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow
+        Return BookmarkDB.ds.peek_folders.First(Function(f) f.RowState <> DataRowState.Deleted AndAlso f.folder_name = name)
+    End Function
+
+    ''' <summary>
+    ''' Starts the main window over the favourites, runs the job on it and closes it; message boxes
+    ''' are answered OK.
+    ''' </summary>
+    Private Sub WithMainWindow(ByVal job As Action(Of frmMain))
+        MakeFavorites()
+        ' Each Application.Exit of an earlier test leaves a quit that ends the next modal loop at once
+        ' (Cancel): empty loops take them, until one ends by its own timer.
+        Dim result As DialogResult
+        Do
+            Using sink As New Form With {.Opacity = 0, .ShowInTaskbar = False}, closer As New Timer With {.Interval = 1}
+                AddHandler closer.Tick, Sub() sink.DialogResult = DialogResult.OK
+                closer.Start()
+                result = sink.ShowDialog()
+            End Using
+        Loop Until result = DialogResult.OK
+        KryptonMessageBox.Answer = DialogResult.OK
+        Try
+            Using form As New frmMain()
+                form.Show()
+                job(form)
+                form.Close()
+            End Using
+        Finally
+            KryptonMessageBox.Answer = Nothing
+        End Try
+    End Sub
+
+    ' New Bookmark opens the dialog; a name, an address and the folder Tools chosen in its tree, then
+    ' OK, write the bookmark's .url file in that folder.
+    <Fact>
+    Public Sub NewBookmarkOkWritesItsFileUnderTheChosenFolder()
+        WithMainWindow(
+            Sub(form)
+                Dim answer As EventHandler = Nothing
+                answer = Sub()
+                             Dim dialog As frmAddNewBookmark = Application.OpenForms.OfType(Of frmAddNewBookmark)().FirstOrDefault()
+                             If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
+                             Dim tree As SolroRa.EntrySet.Lists.TreeView = CType(Member(dialog, "trvFolders"), SolroRa.EntrySet.Lists.TreeView)
+                             Dim tools As SolroRa.EntrySet.Lists.Node = tree.GetNodeByKey(Folder("Tools").Key)
+                             If tools Is Nothing Then Exit Sub
+                             RemoveHandler Application.Idle, answer
+                             CType(Member(dialog, "txtNewName"), Control).Text = "Weather"
+                             CType(Member(dialog, "cmbNewURL"), Control).Text = "http://weather.example.com/"
+                             tree.SelectedNode = tools
+                             CType(Member(dialog, "btnOK"), KryptonButton).PerformClick()
+                         End Sub
+                AddHandler Application.Idle, answer
+                CType(Member(form, "_favoriteNewBookmarkButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
+            End Sub)
+        Assert.True(File.Exists(Path.Combine(Home, "Favorites", "Tools", "Weather.url")))
+    End Sub
+
+    ' Deleting the folder News (answered Yes) takes its two bookmarks' rows out too, in the data set and
+    ' in the database.
+    <Fact>
+    Public Sub DeletingAFolderRemovesItsBookmarksRows()
+        WithMainWindow(
+            Sub(form)
+                Dim answer As EventHandler = Nothing
+                answer = Sub()
+                             Dim dialog As frmBookmarkDelete = Application.OpenForms.OfType(Of frmBookmarkDelete)().FirstOrDefault()
+                             If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
+                             RemoveHandler Application.Idle, answer
+                             CType(Member(dialog, "YesButton"), KryptonButton).PerformClick()
+                         End Sub
+                AddHandler Application.Idle, answer
+                Dim tree As SolroRa.EntrySet.Lists.TreeView = CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView)
+                tree.SelectedNode = tree.GetNodeByKey(Folder("News").Key)
+                CType(Member(form, "_favoriteDeleteButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
+                Application.DoEvents()
+            End Sub)
+        Assert.False(Directory.Exists(Path.Combine(Home, "Favorites", "News")))
+        Assert.Equal({"Calculator"}, BookmarkDB.ds.peek_bookmarks.Select(Function(b) b.bookmark_name))
+        BookmarkDB.PeekABooDBClose()
+        Assert.Equal({"Calculator"}, BookmarkDB.ds.peek_bookmarks.Select(Function(b) b.bookmark_name))
+    End Sub
+End Class
