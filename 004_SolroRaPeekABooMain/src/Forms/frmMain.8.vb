@@ -213,7 +213,12 @@ Partial Public Class frmMain
 
         End If
 
-        hEnum = WinInetNative.FindFirstUrlCacheGroup(0, 0, IntPtr.Zero, 0, lGroupId, IntPtr.Zero)
+        Try
+            hEnum = WinInetNative.FindFirstUrlCacheGroup(0, 0, IntPtr.Zero, 0, lGroupId, IntPtr.Zero)
+        Catch ex As DllNotFoundException
+            ' No wininet outside Windows (Mono): there is no IE cache, so the list stays empty.
+            Exit Sub
+        End Try
 
         If Not hEnum.Equals(IntPtr.Zero) And Marshal.GetLastWin32Error() = 259 Then
             Exit Sub
