@@ -551,6 +551,8 @@ Namespace Forms
             _mainPanel2.LoadBookmark(bookmark.Key, bookmark.bookmark_name)
             Dim area As Rectangle = Screen.PrimaryScreen.WorkingArea
             Dim place As Point = If(_anchorPoint.IsEmpty, New Point(area.Right - _activePopup.Width - 50, area.Bottom - _activePopup.Height - 50), _anchorPoint)
+            ' The fade out of the popup before must not take this one.
+            _notifyFadeOutTimer.Stop()
             _activePopup.Opacity = 0.0
             _activePopup.Show(place)
             _notifyFadeInTimer.Start()
