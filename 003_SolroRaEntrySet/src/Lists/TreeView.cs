@@ -21,7 +21,8 @@ namespace SolroRa.EntrySet.Lists
 		readonly ToolTip m_tip = new ToolTip { OwnerDraw = true };
 		TreeViewStyle m_style = new TreeViewStyle();
 		ImageList m_imageList;
-		Node m_hover;
+		Node m_hover, m_pressed;
+		Point m_pressPoint;
 		bool m_layoutDirty = true, m_initializing, m_checkBoxes, m_flags = true, m_focusRect = true, m_hideSelection;
 		int m_rowHeight = Indent;
 
@@ -153,6 +154,9 @@ namespace SolroRa.EntrySet.Lists
 					if (n.IsExpanded) AddRows(n.Nodes);
 				}
 		}
+
+		/// <summary>The node shown at the point (client coordinates), or null.</summary>
+		public Node GetNodeAt(Point pt) { return NodeAt(pt.Y); }
 
 		Node NodeAt(int y)
 		{
@@ -377,6 +381,14 @@ namespace SolroRa.EntrySet.Lists
 			else if (CheckBoxes && e.X >= x + Indent && e.X < x + 2 * Indent) ToggleCheck(n);
 			else if (SelectionMode != SelectionMode.Single && (ModifierKeys & Keys.Control) != 0) n.IsSelected = !n.IsSelected;
 			else SelectedNode = n;
+			m_pressed = n;
+			m_pressPoint = e.Location;
+		}
+
+		protected override void OnMouseUp(MouseEventArgs e)
+		{
+			base.OnMouseUp(e);
+			m_pressed = null;
 		}
 
 		protected override void OnMouseDoubleClick(MouseEventArgs e)
@@ -389,6 +401,14 @@ namespace SolroRa.EntrySet.Lists
 		protected override void OnMouseMove(MouseEventArgs e)
 		{
 			base.OnMouseMove(e);
+			// A node that allows it is dragged (as the Node) once the pressed mouse leaves the drag size.
+			Size drag = SystemInformation.DragSize;
+			if (m_pressed != null && e.Button == MouseButtons.Left && m_pressed.AllowDrag && (Math.Abs(e.X - m_pressPoint.X) > drag.Width || Math.Abs(e.Y - m_pressPoint.Y) > drag.Height))
+			{
+				Node dragged = m_pressed;
+				m_pressed = null;
+				DoDragDrop(dragged, DragDropEffects.Move);
+			}
 			Node n = NodeAt(e.Y);
 			if (n == m_hover) return;
 			m_hover = n;

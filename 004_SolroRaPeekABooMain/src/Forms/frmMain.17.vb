@@ -230,6 +230,7 @@ Partial Public Class frmMain
         row = Nothing
         row_folder = Nothing
         ShowDetailsValues(key)
+        ShowKeptDetails(Data.BLL.BookmarkDB.GetBookmarkByKey(key), True, True)
 
         ' get main folder/bookmark information
         Dim bookmarks As peek_bookmarksRow()

@@ -17,6 +17,7 @@ Namespace Forms
         Private Sub JoinHandlers()
             AddHandler Me.Load, AddressOf OnFormLoad
             AddHandler Me.Load, Sub() JoinStartedParts()
+            JoinEditCommands()
             AddHandler Me.FormClosing, AddressOf HandleFormClosing
             AddHandler Me.ResizeEnd, AddressOf HidePopups
 
