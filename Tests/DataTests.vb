@@ -31,6 +31,8 @@ Public MustInherit Class DataTestBase
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' The programs' exits end with Application.Exit, whose quit message would end the next test's modal dialog at once.
+        Application.DoEvents()
         BLL.BookmarkDB.PeekABooDBClose()
         For Each folder In {ConfigHome, DataHome}
             If Directory.Exists(folder) Then Directory.Delete(folder, True)

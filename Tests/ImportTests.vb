@@ -26,11 +26,6 @@ Public Class ImportTests
         Try
             Using form As New frmMain()
                 form.Show()
-                ' Each Application.Exit of an earlier test (the uninstall helper's) leaves a quit message that
-                ' would end the dialog at once; each DoEvents takes one.
-                For i As Integer = 1 To 4
-                    Application.DoEvents()
-                Next
                 answer.Start()
                 GetType(frmMain).GetMethod("Menu_Compare", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {bookmarks, True})
                 answer.Stop()

@@ -20,6 +20,8 @@ Public Class InstallActionsTests
             Using form As New frmDisplay
                 form.Show()
             End Using
+            ' frmDisplay's Application.Exit leaves a quit message that would end the next test's modal dialog at once.
+            Application.DoEvents()
         Finally
             KryptonMessageBox.Answer = Nothing
         End Try

@@ -18,8 +18,6 @@ Public Class RegistrationTests
                                        years = CType(dialog.Controls.Find("cmbBirthYear", True).Single(), ComboBox).Items.Count
                                        CType(dialog.Controls.Find("btnCancel", True).Single(), Button).PerformClick()
                                    End Sub
-            ' Drops a quit message that another test's Application.Exit (001's frmDisplay) may have left, which would end the dialog's loop.
-            Application.DoEvents()
             timer.Start()
             Using form As New frmMain()
                 Assert.False(CBool(GetType(frmMain).GetMethod("RetryRegistration", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, Nothing)))
