@@ -716,6 +716,8 @@ Partial Public Class frmMain
             _shortCutsWatcher.EnableRaisingEvents = watching
         End Try
         RefreshAfterChange()
+        ' The Details panel leaves the deleted items too.
+        UpdateCommandState(False, GetSelectedKeys().FirstOrDefault())
     End Sub
 
     ''' <summary>
