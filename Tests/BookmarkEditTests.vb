@@ -37,16 +37,6 @@ Public Class BookmarkEditTests
     ''' </summary>
     Private Sub WithMainWindow(ByVal job As Action(Of frmMain))
         MakeFavorites()
-        ' Each Application.Exit of an earlier test leaves a quit that ends the next modal loop at once
-        ' (Cancel): empty loops take them, until one ends by its own timer.
-        Dim result As DialogResult
-        Do
-            Using sink As New Form With {.Opacity = 0, .ShowInTaskbar = False}, closer As New Timer With {.Interval = 1}
-                AddHandler closer.Tick, Sub() sink.DialogResult = DialogResult.OK
-                closer.Start()
-                result = sink.ShowDialog()
-            End Using
-        Loop Until result = DialogResult.OK
         KryptonMessageBox.Answer = DialogResult.OK
         Try
             Using form As New frmMain()
