@@ -7,13 +7,14 @@ Friend Module SystemHelper
 
     ''' <summary>
     ''' Opens a page or file with the desktop's handler. Mono's shell execute finds xdg-open but does
-    ''' not start it; on its Win32Exception the target goes to xdg-open directly.
+    ''' not start it; on its Win32Exception the target goes to xdg-open directly, a path with its
+    ''' backslashes turned into slashes.
     ''' </summary>
     Sub ShellOpen(ByVal target As String)
         Try
             Process.Start(target)
         Catch ex As System.ComponentModel.Win32Exception
-            Process.Start("xdg-open", String.Format("""{0}""", target))
+            Process.Start("xdg-open", String.Format("""{0}""", target.Replace("\"c, "/"c)))
         End Try
     End Sub
 

@@ -227,11 +227,7 @@ Partial Public Class frmVersionCheck
             Stream.Close()
             Saver.Close()
 
-            Try
-                System.Diagnostics.Process.Start(saveFileName)
-            Catch ex As System.ComponentModel.Win32Exception
-                System.Diagnostics.Process.Start("xdg-open", String.Format("""{0}""", saveFileName.Replace("\"c, "/"c)))
-            End Try
+            ShellOpen(saveFileName)
             System.Windows.Forms.Application.Exit()
         Else
             VDialog.Show(String.Format(LocalizedResources.GetText1038(), System.Environment.NewLine), LocalizedResources.GetText344(), MessageBoxButtons.OK, MessageBoxIcon.Error)
