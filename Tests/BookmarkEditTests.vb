@@ -1,9 +1,7 @@
 Imports System.IO
-Imports System.Reflection
 Imports ComponentFactory.Krypton.Toolkit
 Imports SolroRa.PeekABoo.Data.BLL
 Imports SolroRa.PeekABoo.Main.Dialogs
-Imports SolroRa.PeekABoo.Main.Forms
 Imports Xunit
 
 ''' <summary>
@@ -13,41 +11,15 @@ Imports Xunit
 Public Class BookmarkEditTests
     Inherits DataTestBase
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    Private Shared Function Member(ByVal owner As Object, ByVal name As String) As Object
-        Dim prop As PropertyInfo = owner.GetType().GetProperty(name, Flags)
-        Return If(prop IsNot Nothing, prop.GetValue(owner), owner.GetType().GetField(name, Flags).GetValue(owner))
-    End Function
-
-    Private Sub MakeFavorites()
+    Public Sub New()
         For Each item In {({"News", "Daily"}), ({"News", "Weekly"}), ({"Tools", "Calculator"})}
-            Directory.CreateDirectory(Path.Combine(Home, "Favorites", item(0)))
-            File.WriteAllText(Path.Combine(Home, "Favorites", item(0), item(1) & ".url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/" & item(1) & vbCrLf)
+            AddFavorite(item(0), item(1), "http://example.com/" & item(1))
         Next
     End Sub
 
     Private Shared Function Folder(ByVal name As String) As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow
         Return BookmarkDB.ds.peek_folders.First(Function(f) f.RowState <> DataRowState.Deleted AndAlso f.folder_name = name)
     End Function
-
-    ''' <summary>
-    ''' Starts the main window over the favourites, runs the job on it and closes it; message boxes
-    ''' are answered OK.
-    ''' </summary>
-    Private Sub WithMainWindow(ByVal job As Action(Of frmMain))
-        MakeFavorites()
-        KryptonMessageBox.Answer = DialogResult.OK
-        Try
-            Using form As New frmMain()
-                form.Show()
-                job(form)
-                form.Close()
-            End Using
-        Finally
-            KryptonMessageBox.Answer = Nothing
-        End Try
-    End Sub
 
     ' New Bookmark opens the dialog; a name, an address and the folder Tools chosen in its tree, then
     ' OK, write the bookmark's .url file in that folder.

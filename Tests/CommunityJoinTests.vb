@@ -1,4 +1,3 @@
-Imports System.IO
 Imports SolroRa.PeekABoo.Data
 Imports SolroRa.PeekABoo.Data.BLL
 Imports SolroRa.PeekABoo.Main.Community
@@ -11,7 +10,7 @@ Public Class CommunityJoinTests
     <Fact>
     Public Sub JoinWizardListsTheLocalBookmarks()
         For Each name In {"Daily", "Weekly", "Calculator"}
-            File.WriteAllText(Path.Combine(Home, "Favorites", name & ".url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/" & name & vbCrLf)
+            AddFavorite("", name, "http://example.com/" & name)
         Next
         DAL.BookMarkDB.DatabaseVerify()
         BookmarkDB.LoadBookmarks(True)

@@ -1,6 +1,9 @@
 Imports System.IO
+Imports System.Reflection
+Imports ComponentFactory.Krypton.Toolkit
 Imports Devart.Data.SQLite
 Imports SolroRa.PeekABoo.Data
+Imports SolroRa.PeekABoo.Main.Forms
 Imports Xunit
 
 ' The data layer and other tests set the user folders through environment variables, which the whole
@@ -41,6 +44,42 @@ Public MustInherit Class DataTestBase
             Environment.SetEnvironmentVariable(pair.Key, pair.Value)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Writes a favourite (an Internet Explorer .url file) into a folder of the Favorites folder ("" for
+    ''' the Favorites folder itself).
+    ''' </summary>
+    Protected Sub AddFavorite(ByVal folder As String, ByVal name As String, ByVal url As String)
+        Directory.CreateDirectory(Path.Combine(Home, "Favorites", folder))
+        File.WriteAllText(Path.Combine(Home, "Favorites", folder, name & ".url"), "[InternetShortcut]" & vbCrLf & "URL=" & url & vbCrLf)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the main window as the program does (Show runs its Load), runs the job on it and
+    ''' closes it; its message boxes are answered OK.
+    ''' </summary>
+    Protected Shared Sub WithMainWindow(ByVal job As Action(Of frmMain))
+        KryptonMessageBox.Answer = DialogResult.OK
+        Try
+            Using form As New frmMain()
+                form.Show()
+                job?.Invoke(form)
+                form.Close()
+            End Using
+        Finally
+            KryptonMessageBox.Answer = Nothing
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A property or field of a form by its name, public or not (the forms keep their controls to
+    ''' themselves).
+    ''' </summary>
+    Protected Shared Function Member(ByVal owner As Object, ByVal name As String) As Object
+        Const flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+        Dim prop As PropertyInfo = owner.GetType().GetProperty(name, flags)
+        Return If(prop IsNot Nothing, prop.GetValue(owner), owner.GetType().GetField(name, flags).GetValue(owner))
+    End Function
 
     ''' <summary>
     ''' Gives every column a plain value (empty text, zero, False, now) so the row can be written.

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports ComponentFactory.Krypton.Toolkit
 Imports SolroRa.PeekABoo.Data.BLL
 Imports SolroRa.PeekABoo.Main.Forms
 Imports Xunit
@@ -13,7 +12,7 @@ Public Class ImportTests
     ' default button) as it shows, its summary OK.
     <Fact>
     Public Sub ImportAddsOnlyTheBookmarksTheDatabaseLacks()
-        File.WriteAllText(Path.Combine(Home, "Favorites", "Alpha.url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/Alpha" & vbCrLf)
+        AddFavorite("", "Alpha", "http://example.com/Alpha")
         Dim bookmarks As String = Path.Combine(Home, "bookmarks.htm")
         File.WriteAllLines(bookmarks, {"<DL><p>", "<DT><A HREF=""http://example.com/Alpha"">Alpha</A>", "<DT><A HREF=""http://example.com/Gamma"">Gamma</A>", "<DT><A HREF=""http://example.com/Delta"">Delta</A>", "</DL><p>"})
         Dim answer As New Timer With {.Interval = 100}
@@ -22,18 +21,11 @@ Public Class ImportTests
                                         dialog.AcceptButton.PerformClick()
                                     Next
                                 End Sub
-        KryptonMessageBox.Answer = DialogResult.OK
-        Try
-            Using form As New frmMain()
-                form.Show()
-                answer.Start()
-                GetType(frmMain).GetMethod("Menu_Compare", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {bookmarks, True})
-                answer.Stop()
-                form.Close()
-            End Using
-        Finally
-            KryptonMessageBox.Answer = Nothing
-        End Try
+        WithMainWindow(Sub(form)
+                           answer.Start()
+                           GetType(frmMain).GetMethod("Menu_Compare", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {bookmarks, True})
+                           answer.Stop()
+                       End Sub)
         Assert.Equal({"Alpha", "Delta", "Gamma"}, BookmarkDB.ds.peek_bookmarks.Select(Function(b) b.bookmark_name).OrderBy(Function(n) n))
     End Sub
 End Class

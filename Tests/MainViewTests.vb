@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Reflection
 Imports ComponentFactory.Krypton.Ribbon
 Imports ComponentFactory.Krypton.Toolkit
@@ -13,30 +12,15 @@ Imports Xunit
 Public Class MainViewTests
     Inherits DataTestBase
 
-    Private Shared Function Member(ByVal form As frmMain, ByVal name As String) As Object
-        Return GetType(frmMain).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form, Nothing)
-    End Function
-
-    Private Sub WithStartedWindow(ByVal test As Action(Of frmMain))
-        Directory.CreateDirectory(Path.Combine(Home, "Favorites", "News"))
+    Public Sub New()
         For Each name In {"Daily", "Weekly"}
-            File.WriteAllText(Path.Combine(Home, "Favorites", "News", name & ".url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/" & name & vbCrLf)
+            AddFavorite("News", name, "http://example.com/" & name)
         Next
-        KryptonMessageBox.Answer = DialogResult.OK
-        Try
-            Using form As New frmMain()
-                form.Show()
-                test(form)
-                form.Close()
-            End Using
-        Finally
-            KryptonMessageBox.Answer = Nothing
-        End Try
     End Sub
 
     <Fact>
     Public Sub DetailsButtonShowsTheListAndKeepsTheView()
-        WithStartedWindow(Sub(form)
+        WithMainWindow(Sub(form)
                               CType(Member(form, "_favoriteViewDetailsButton"), KryptonRibbonGroupButton).PerformClick()
                               Assert.True(CType(Member(form, "_gridListPanel"), Control).Visible)
                               Assert.False(CType(Member(form, "_thumbnailViewerPanel"), Control).Visible)
@@ -47,7 +31,7 @@ Public Class MainViewTests
 
     <Fact>
     Public Sub SelectedBookmarkFillsTheDetails()
-        WithStartedWindow(Sub(form)
+        WithMainWindow(Sub(form)
                               Dim folder = BookmarkDB.ds.peek_folders.First(Function(f) f.folder_name = "News")
                               GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {folder.Key})
                               Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)

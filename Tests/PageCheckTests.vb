@@ -1,7 +1,6 @@
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Reflection
-Imports ComponentFactory.Krypton.Toolkit
 Imports SolroRa.PeekABoo.Data
 Imports SolroRa.PeekABoo.Data.BLL
 Imports SolroRa.PeekABoo.Main.Forms
@@ -15,30 +14,21 @@ Imports Xunit
 Public Class PageCheckTests
     Inherits DataTestBase
 
-    Private Function Member(ByVal name As String) As MemberInfo
-        Return GetType(frmMain).GetMember(name, BindingFlags.NonPublic Or BindingFlags.Instance)(0)
+    Private Shared Function Method(ByVal name As String) As MethodInfo
+        Return GetType(frmMain).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance)
     End Function
 
     ''' <summary>Starts the main window over one bookmark to a page file, runs the test, closes it.</summary>
     Private Sub WithBookmark(ByVal test As Action(Of frmMain, Bookmarks.peek_bookmarksRow, String))
         Dim page As String = Path.Combine(Home, "page.html")
         File.WriteAllText(page, "<p>one</p><p>two</p>")
-        File.WriteAllText(Path.Combine(Home, "Favorites", "Page.url"), "[InternetShortcut]" & vbCrLf & "URL=" & New Uri(page).AbsoluteUri & vbCrLf)
-        KryptonMessageBox.Answer = DialogResult.OK
-        Try
-            Using form As New frmMain()
-                form.Show()
-                test(form, BookmarkDB.ds.peek_bookmarks.Single(), page)
-                form.Close()
-            End Using
-        Finally
-            KryptonMessageBox.Answer = Nothing
-        End Try
+        AddFavorite("", "Page", New Uri(page).AbsoluteUri)
+        WithMainWindow(Sub(form) test(form, BookmarkDB.ds.peek_bookmarks.Single(), page))
     End Sub
 
     ''' <summary>Waits until the scan worker has finished and its reports have been handled.</summary>
     Private Sub WaitForChecks(ByVal form As frmMain)
-        Dim worker As BackgroundWorker = CType(CType(Member("_updateAllBookmarksWorker"), PropertyInfo).GetValue(form), BackgroundWorker)
+        Dim worker As BackgroundWorker = CType(Member(form, "_updateAllBookmarksWorker"), BackgroundWorker)
         Dim until As Date = Now.AddSeconds(30)
         While worker.IsBusy AndAlso Now < until
             Application.DoEvents()
@@ -47,7 +37,7 @@ Public Class PageCheckTests
     End Sub
 
     Private Sub Check(ByVal form As frmMain, ByVal bookmark As Bookmarks.peek_bookmarksRow)
-        CType(Member("LoadThumbnails"), MethodInfo).Invoke(form, New Object() {False, New List(Of Bookmarks.peek_bookmarksRow) From {bookmark}})
+        Method("LoadThumbnails").Invoke(form, New Object() {False, New List(Of Bookmarks.peek_bookmarksRow) From {bookmark}})
         WaitForChecks(form)
     End Sub
 
@@ -75,7 +65,7 @@ Public Class PageCheckTests
                          Dim schedule As New ScheduleItem With {.ScheduleOption = 0, .ScheduleDailyOption = 0, .ScheduleDailyMinutes = 1, .ScheduleDateStart = Now.AddHours(-1)}
                          bookmark.schedule = schedule.GetData()
                          bookmark.date_last_updated = Now.AddMinutes(-5)
-                         CType(Member("OnScheduleTick"), MethodInfo).Invoke(form, New Object() {Nothing, EventArgs.Empty})
+                         Method("OnScheduleTick").Invoke(form, New Object() {Nothing, EventArgs.Empty})
                          WaitForChecks(form)
                          Assert.Single(bookmark.Getpeek_update_historyRows())
                      End Sub)

@@ -1,6 +1,4 @@
-Imports System.IO
 Imports System.Reflection
-Imports ComponentFactory.Krypton.Toolkit
 Imports SolroRa.PeekABoo.Data.BLL
 Imports SolroRa.PeekABoo.Main.Forms
 Imports Xunit
@@ -12,17 +10,8 @@ Public Class ScheduleTests
     ' calls wininet.dll: under Mono it returns, and the Favorites loaded at start are still there.
     <Fact>
     Public Sub ScheduleReloadReturnsUnderMonoWithTheFavorites()
-        File.WriteAllText(Path.Combine(Home, "Favorites", "Daily.url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/Daily" & vbCrLf)
-        KryptonMessageBox.Answer = DialogResult.OK
-        Try
-            Using form As New frmMain()
-                form.Show()
-                GetType(frmMain).GetMethod("LoadBookmarks", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, Nothing)
-                form.Close()
-            End Using
-        Finally
-            KryptonMessageBox.Answer = Nothing
-        End Try
+        AddFavorite("", "Daily", "http://example.com/Daily")
+        WithMainWindow(Sub(form) GetType(frmMain).GetMethod("LoadBookmarks", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, Nothing))
         Assert.Equal({"http://example.com/Daily"}, BookmarkDB.ds.peek_bookmarks.Select(Function(b) b.url))
     End Sub
 End Class

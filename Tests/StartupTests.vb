@@ -1,7 +1,4 @@
-Imports System.IO
-Imports ComponentFactory.Krypton.Toolkit
 Imports SolroRa.PeekABoo.Data.BLL
-Imports SolroRa.PeekABoo.Main.Forms
 Imports Xunit
 
 Public Class StartupTests
@@ -12,18 +9,9 @@ Public Class StartupTests
     <Fact>
     Public Sub StartUpLoadsTheFavoritesFolders()
         For Each item In {({"News", "Daily"}), ({"News", "Weekly"}), ({"Tools", "Calculator"})}
-            Directory.CreateDirectory(Path.Combine(Home, "Favorites", item(0)))
-            File.WriteAllText(Path.Combine(Home, "Favorites", item(0), item(1) & ".url"), "[InternetShortcut]" & vbCrLf & "URL=http://example.com/" & item(1) & vbCrLf)
+            AddFavorite(item(0), item(1), "http://example.com/" & item(1))
         Next
-        KryptonMessageBox.Answer = DialogResult.OK
-        Try
-            Using form As New frmMain()
-                form.Show()
-                form.Close()
-            End Using
-        Finally
-            KryptonMessageBox.Answer = Nothing
-        End Try
+        WithMainWindow(Nothing)
         Assert.Equal({"News", "Tools"}, BookmarkDB.ds.peek_folders.Select(Function(f) f.folder_name).Where(Function(n) n <> "").OrderBy(Function(n) n))
         Assert.Equal({"Calculator", "Daily", "Weekly"}, BookmarkDB.ds.peek_bookmarks.Select(Function(b) b.bookmark_name).OrderBy(Function(n) n))
     End Sub
