@@ -1255,13 +1255,14 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Opens a page or file with the desktop's handler. Mono's shell execute finds xdg-open but does
-    ''' not start it; on its Win32Exception the target goes to xdg-open directly.
+    ''' not start it; on its Win32Exception the target goes to xdg-open directly, a path with its
+    ''' backslashes turned into slashes.
     ''' </summary>
     Private Shared Sub ShellOpen(ByVal strTarget As String)
         Try
             Process.Start(strTarget)
         Catch ex As System.ComponentModel.Win32Exception
-            Process.Start("xdg-open", String.Format("""{0}""", strTarget))
+            Process.Start("xdg-open", String.Format("""{0}""", strTarget.Replace("\"c, "/"c)))
         End Try
     End Sub
 
