@@ -57,6 +57,26 @@ Public Class JuniorTests
         End Using
     End Sub
 
+    ' With no collection beside it, the start shows its box and goes on with the local item: the menu lists the
+    ' bookmarks of the Favorites folder under their folders.
+    <Fact>
+    Public Sub StartWithoutCollectionListsTheLocalBookmarks()
+        AddFavorite("News", "Daily Paper", "http://news.example/daily")
+        AddFavorite("Tools", "Calculator", "http://tools.example/calc")
+        ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Answer = DialogResult.OK
+        Using form As New frmMain
+            Try
+                form.Show()
+                Dim local = DirectCast(DirectCast(Member(form, "mForm_ViewMenu"), SearchPanel).mnuBookmarks.Items("root_local"), ToolStripMenuItem)
+                Dim folders = local.DropDownItems.OfType(Of ToolStripMenuItem).ToDictionary(Function(i) i.Text.Trim, Function(i) i.DropDownItems.OfType(Of BookmarkMenuItem).First.Text.Trim)
+                Assert.Equal({"Daily Paper", "Calculator"}, {folders("News"), folders("Tools")})
+            Finally
+                ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Answer = Nothing
+                form.ExitApplication()
+            End Try
+        End Using
+    End Sub
+
     Private Shared Sub MakeCollection(ByVal db As String, ByVal collection As String)
         DAL.BookMarkDB.DBFileName = db
         DAL.BookMarkDB.DatabaseVerify()

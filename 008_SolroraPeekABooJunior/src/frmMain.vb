@@ -1470,6 +1470,8 @@ Partial Public Class frmMain
             .AutoClose = True
             .CheckOnClick = True
             .Tag = "local"
+            ' With no collection the local item starts out checked, so PopulateMenu loads the local bookmarks.
+            .Checked = (lngFavoriteDirs = 0)
         End With
         mForm_ViewMenu.mnuViewThumbnailFavoriteDirs.Items.Add(m_mnuLocalFavorites)
 
