@@ -41,4 +41,20 @@ Public Class MainViewTests
                               Assert.Equal("News", CType(Member(form, "_folderHeaderLabel"), KryptonLabel).Values.ExtraText)
                           End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TagButtonListsExactlyTheBookmarksWithThatTag()
+        AddFavorite("", "Sports", "http://example.com/Sports")
+        WithMainWindow(Sub(form)
+                              For Each pair In {"Daily news", "Weekly news", "Weekly world", "Sports world"}
+                                  BookmarkDB.ds.peek_tags.Addpeek_tagsRow(BookmarkDB.ds.peek_bookmarks.First(Function(b) b.bookmark_name = pair.Split(" "c)(0)), pair.Split(" "c)(1))
+                              Next
+                              BookmarkDB.UpdateDS(False)
+                              CType(Member(form, "_viewByTagsButton"), ToolStripButton).PerformClick()
+                              Dim world = CType(Member(Member(form, "_cloudTags"), "flpMain"), Control).Controls.Cast(Of Control)().First(Function(b) b.Text = "world")
+                              GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(world, {EventArgs.Empty})
+                              Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
+                              Assert.Equal({"Sports", "Weekly"}, list.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n))
+                          End Sub)
+    End Sub
 End Class

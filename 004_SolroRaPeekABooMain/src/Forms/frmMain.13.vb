@@ -532,15 +532,15 @@ Namespace Forms
         End Sub
 
         ''' <summary>
-        ''' Shows the bookmarks of the folder of key in the list and as thumbnails, unless that
-        ''' folder is shown already.
+        ''' Shows the bookmarks of the folder of key (or of the tag of a "tag:" key) in the list and
+        ''' as thumbnails, unless that folder is shown already.
         ''' </summary>
         Private Sub LoadFolder(ByVal key As String)
             If MessageBoxHelper.ToSafeString(_linksDataGridView.Tag) = key AndAlso MessageBoxHelper.ToSafeString(_thumbnailFlowPanel.Tag) = key Then Exit Sub
             delList()
             Dim folder As Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(key)
-            If folder Is Nothing Then Exit Sub
-            For Each bookmark As Bookmarks.peek_bookmarksRow In folder.Getpeek_bookmarksRows()
+            If folder Is Nothing AndAlso Not key.StartsWith("tag:") Then Exit Sub
+            For Each bookmark As Bookmarks.peek_bookmarksRow In If(folder Is Nothing, (From t In BookmarkDB.ds.peek_tags Where Not t.IstagNull() AndAlso "tag:" & t.tag.ToLower() = key Select t.peek_bookmarksRow), folder.Getpeek_bookmarksRows())
                 If Not IsTypeShown(bookmark.bookmark_type) Then Continue For
                 FillGridRow(_linksDataGridView.Rows(_linksDataGridView.Rows.Add()), bookmark)
                 Dim viewer As New SolroRa.Controls.ThumbnailViewer.ImageViewer
@@ -557,6 +557,13 @@ Namespace Forms
             ApplyThumbnailZoom()
             _linksDataGridView.Tag = key
             _thumbnailFlowPanel.Tag = key
+        End Sub
+
+        ''' <summary>
+        ''' A tag's button in the Tags view lists the bookmarks with that tag, as a folder's node does.
+        ''' </summary>
+        Private Sub OnTagSelected(ByVal sender As Object, ByVal e As EventArgs) Handles _cloudTags.PageSelected
+            LoadFolder("tag:" & _cloudTags.GetSelectedPage())
         End Sub
 
         ''' <summary>
