@@ -57,4 +57,16 @@ Public Class MainViewTests
                               Assert.Equal({"Sports", "Weekly"}, list.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n))
                           End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AtoZGroupsComeInAlphabeticalOrder()
+        For Each name In {"Zeta", "Mango", "Alpha"}
+            AddFavorite("", name, "http://example.com/" & name)
+        Next
+        WithMainWindow(Sub(form)
+                              CType(Member(form, "_viewByAtoZButton"), ToolStripButton).PerformClick()
+                              Dim tree = CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView)
+                              Assert.Equal({"A", "D", "M", "W", "Z"}, tree.Nodes.Cast(Of SolroRa.EntrySet.Lists.Node)().Select(Function(n) n.Text))
+                          End Sub)
+    End Sub
 End Class

@@ -311,10 +311,11 @@ Namespace Forms
         End Sub
 
         ''' <summary>
-        ''' Groups the shown bookmarks under a folder named by the group each belongs to.
+        ''' Groups the shown bookmarks under a folder named by the group each belongs to; the groups
+        ''' come in alphabetical order.
         ''' </summary>
         Private Sub ResetGrouped(ByVal groupOf As Func(Of Bookmarks.peek_bookmarksRow, String), ByVal image As Image, ByVal key As String)
-            For Each bookmark As Bookmarks.peek_bookmarksRow In BLL.BookmarkDB.ds.peek_bookmarks.Select("bookmark_type <= 2")
+            For Each bookmark As Bookmarks.peek_bookmarksRow In BLL.BookmarkDB.ds.peek_bookmarks.Select("bookmark_type <= 2").Cast(Of Bookmarks.peek_bookmarksRow)().OrderBy(groupOf)
                 If Not IsTypeShown(bookmark.bookmark_type) Then Continue For
                 Dim group As String = groupOf(bookmark)
                 Dim groupKey As String = String.Format("folderid:{0}:{1}", bookmark.computer_name, group).ToLower()
