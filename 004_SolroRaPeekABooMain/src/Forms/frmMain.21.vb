@@ -373,8 +373,8 @@ Partial Public Class frmMain
                 _thumbnailZoomSliderBar.Tracker.Visible = True
                 _thumbnailZoomBSlider.Enabled = True
 
-                ' The footer takes whatever width is left. For example, 1000 - (300 + 400) = 300.
-                _notesTableLayoutPanel.Width = _flowPanel.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width)
+                ' The footer takes whatever width is left beside the two columns and the three margins.
+                _notesTableLayoutPanel.Width = _flowPanel.ClientSize.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width + 3 * _notesTableLayoutPanel.Margin.Horizontal)
                 _previewPage.Visible = False
 
             Case 2
@@ -387,7 +387,7 @@ Partial Public Class frmMain
                 UpdateSliderLayout()
 
                 _notesTableLayoutPanel.Width = 0
-                _notesTableLayoutPanel.Width = _flowPanel.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width)
+                _notesTableLayoutPanel.Width = _flowPanel.ClientSize.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width + 3 * _notesTableLayoutPanel.Margin.Horizontal)
                 _previewPage.Visible = True
 
             Case 3

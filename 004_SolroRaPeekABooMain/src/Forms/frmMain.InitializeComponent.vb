@@ -505,7 +505,9 @@ Namespace Forms
         ''' <summary>A table of one column holding the controls one below the other.</summary>
         Private Shared Function Table(ByVal panel As TableLayoutPanel, ByVal ParamArray controls() As Control) As TableLayoutPanel
             panel.ColumnCount = 1
-            panel.AutoSize = True
+            ' Mono's table layout gives an AutoSize table all the width it is offered (the flow
+            ' panel's, growing at each layout), so the table takes its content's size itself.
+            AddHandler panel.Layout, Sub() panel.Size = panel.GetPreferredSize(Size.Empty)
             panel.Controls.AddRange(controls)
             Return panel
         End Function
