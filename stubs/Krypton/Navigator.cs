@@ -321,7 +321,8 @@ namespace ComponentFactory.Krypton.Docking
             var page = Find(uniqueName);
             var cell = CellOf(page);
             DockingEdge edge;
-            if (cell == null || !edges.TryGetValue(cell, out edge) || !cell.Visible) return;
+            // A cell is auto-hidden already when an edge holds its button (its Visible reads false while the form is hidden).
+            if (cell == null || !edges.TryGetValue(cell, out edge) || hiddenStrips.Values.Any(s => s.Items.Cast<ToolStripItem>().Any(b => b.Tag == cell))) return;
             ShowCell(cell, false);
             ToolStrip strip;
             if (!hiddenStrips.TryGetValue(edge, out strip))
