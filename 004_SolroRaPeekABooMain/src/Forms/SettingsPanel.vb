@@ -125,6 +125,15 @@ Namespace Forms
             CheckRadio(_themeItems, index)
         End Sub
 
+        ''' <summary>
+        ''' Ticks the browser boxes whose bit (Internet Explorer 1, Firefox 2, Chrome 4) the filter holds.
+        ''' </summary>
+        Friend Sub SetBrowserFilter(ByVal filter As Integer)
+            For Each browser As KryptonContextMenuCheckBox In _browserItems.Items
+                browser.Checked = (filter And (1 << _browserItems.Items.IndexOf(browser))) <> 0
+            Next
+        End Sub
+
         Friend Sub SetThumbnailSizeIndex(ByVal index As Integer)
             CheckRadio(_thumbnailItems, index)
         End Sub
