@@ -21,10 +21,10 @@ Public Class BookmarkEditTests
         Return BookmarkDB.ds.peek_folders.First(Function(f) f.RowState <> DataRowState.Deleted AndAlso f.folder_name = name)
     End Function
 
-    ' New Bookmark opens the dialog; a name, an address and the folder Tools chosen in its tree, then
-    ' OK, write the bookmark's .url file in that folder.
+    ' New Bookmark opens the dialog; a name, an address, notes, tags and the folder Tools chosen in its
+    ' tree, then OK, write the bookmark's .url file in that folder and keep its notes and tags.
     <Fact>
-    Public Sub NewBookmarkOkWritesItsFileUnderTheChosenFolder()
+    Public Sub NewBookmarkOkWritesItsFileUnderTheChosenFolderWithItsNotesAndTags()
         WithMainWindow(
             Sub(form)
                 Dim answer As EventHandler = Nothing
@@ -37,6 +37,8 @@ Public Class BookmarkEditTests
                              RemoveHandler Application.Idle, answer
                              CType(Member(dialog, "txtNewName"), Control).Text = "Weather"
                              CType(Member(dialog, "cmbNewURL"), Control).Text = "http://weather.example.com/"
+                             CType(Member(dialog, "txtNotes"), Control).Text = "news notes"
+                             CType(Member(dialog, "txtTags"), Control).Text = "newstag"
                              tree.SelectedNode = tools
                              CType(Member(dialog, "btnOK"), KryptonButton).PerformClick()
                          End Sub
@@ -44,6 +46,9 @@ Public Class BookmarkEditTests
                 CType(Member(form, "_favoriteNewBookmarkButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
             End Sub)
         Assert.True(File.Exists(Path.Combine(Home, "Favorites", "Tools", "Weather.url")))
+        BookmarkDB.PeekABooDBClose()
+        Dim weather = BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.bookmark_name = "Weather")
+        Assert.Equal({"news notes", "newstag"}, {weather.notes, weather.GetTags()})
     End Sub
 
     ' Deleting the folder News (answered Yes) takes its two bookmarks' rows out too, in the data set and

@@ -9,7 +9,7 @@ Public Class ImportTests
 
     ' File > Import's compare (Menu_Compare, as the command calls it for a browser's bookmark file) over
     ' Favorites holding Alpha, with a file of Alpha, Gamma and Delta: its question is answered Yes (the
-    ' default button) as it shows, its summary OK.
+    ' default button) as it shows, its summary OK; the status bar then counts what the database holds.
     <Fact>
     Public Sub ImportAddsOnlyTheBookmarksTheDatabaseLacks()
         AddFavorite("", "Alpha", "http://example.com/Alpha")
@@ -25,6 +25,7 @@ Public Class ImportTests
                            answer.Start()
                            GetType(frmMain).GetMethod("Menu_Compare", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {bookmarks, True})
                            answer.Stop()
+                           Assert.Equal(BookmarkDB.ds.peek_bookmarks.Count.ToString(), CType(Member(form, "_bookmarksStatusLabel"), ToolStripItem).Text)
                        End Sub)
         Assert.Equal({"Alpha", "Delta", "Gamma"}, BookmarkDB.ds.peek_bookmarks.Select(Function(b) b.bookmark_name).OrderBy(Function(n) n))
     End Sub

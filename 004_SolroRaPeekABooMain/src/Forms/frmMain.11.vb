@@ -520,6 +520,7 @@ Namespace Forms
                 ' The folder view is rebuilt with the grouping saved in settings.
                 RefreshFolderView(CType(My.Settings.Option_Folder_View, Defaults.FolderGrouping), True)
                 LoadBookmarks()
+                RefreshAfterChange()
                 _optionsToolsReindexButton.Enabled = True
                 _optionsStartButton.Enabled = True
                 _favoriteStartButton.Enabled = True

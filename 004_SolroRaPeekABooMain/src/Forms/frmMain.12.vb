@@ -524,6 +524,7 @@ Namespace Forms
                 Catch ex As Exception
                 End Try
             End If
+            RefreshAfterChange()
 
         End Sub
         Private Sub frmMain_ShowPreview(ByVal Printer As Boolean, ByVal Landscape As Boolean, ByVal bookmarkKey As String)

@@ -692,6 +692,8 @@ Namespace Forms
             While _searchComboBox.Items.Count > Math.Max(1, SettingsAccessor.GetSettings().Search_History_Max)
                 _searchComboBox.Items.RemoveAt(_searchComboBox.Items.Count - 1)
             End While
+            ' Removing the term from the history emptied the box when it was the chosen item.
+            _searchComboBox.Text = text
         End Sub
 
         ''' <summary>

@@ -740,24 +740,28 @@ Partial Public Class frmMain
             Dim folder As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(dialog.GetSelectedFolderKey())
             Dim folderPath As String = BookmarkDB.FavoritesFolder
             If folder IsNot Nothing AndAlso folder.folder_type = TypeOfBookmark.IE Then folderPath = folder.PathFull
-            SaveFavorite(folderPath, dialog.txtNewName.Text, dialog.cmbNewURL.Text)
+            Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow = SaveFavorite(folderPath, dialog.txtNewName.Text, dialog.cmbNewURL.Text)
+            bookmark.notes = dialog.txtNotes.Text
+            BookmarkDB.UpdateDS(False)
+            KeepTags(bookmark, dialog.txtTags.Text)
         End Using
     End Sub
 
     ''' <summary>
     ''' Writes an Internet Explorer favourite (.url file) and adds it as a bookmark.
     ''' </summary>
-    Private Sub SaveFavorite(ByVal folderPath As String, ByVal name As String, ByVal url As String)
+    Private Function SaveFavorite(ByVal folderPath As String, ByVal name As String, ByVal url As String) As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow
         Dim fileName As String = IO.Path.Combine(folderPath, SafeFileName(name) & ".url")
         _shortCutsWatcher.EnableRaisingEvents = False
         Try
             IO.File.WriteAllText(fileName, String.Format("[InternetShortcut]{0}URL={1}{0}", Environment.NewLine, url))
             Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow = If(BookmarkDB.GetBookmarkByFileName(fileName), BookmarkDB.BookmarkAddIE(fileName))
             ShowFolderPrimary(bookmark.Key)
+            Return bookmark
         Finally
             _shortCutsWatcher.EnableRaisingEvents = True
         End Try
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Asks for a name and makes a new folder in the folder of the first key (the folder of the

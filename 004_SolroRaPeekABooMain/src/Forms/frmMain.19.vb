@@ -528,6 +528,7 @@ Partial Public Class frmMain
             ClosingLongForm()
         End Try
         RefreshFolderView(CType(My.Settings.Option_Folder_View, Defaults.FolderGrouping), True)
+        RefreshAfterChange()
         If selection = PortSelectionPanel.PortSelection.PortPreviews OrElse selection = PortSelectionPanel.PortSelection.PortAll Then LoadThumbnails(False, Nothing)
     End Sub
 

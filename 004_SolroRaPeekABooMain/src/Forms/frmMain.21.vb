@@ -360,6 +360,8 @@ Partial Public Class frmMain
         _thumbnailViewerPanel.Visible = False
         _browserPanel.Visible = False
         _previewPanel.Visible = False
+        ' The page changes hide the list's header; the list and thumbnails show it again.
+        _bookmarkContentsGroup.HeaderVisiblePrimary = True
         ' Values other than 1, 2 and 3 leave all four panels hidden. Case 3 relies on that
         ' button's click handler.
         Select Case My.Settings.Option_Display_ViewBy

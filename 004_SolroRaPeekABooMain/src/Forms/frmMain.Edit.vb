@@ -153,12 +153,18 @@ Namespace Forms
         ''' properties dialog does.
         ''' </summary>
         Private Sub SaveTags()
-            Dim bookmark As Bookmarks.peek_bookmarksRow = SelectedBookmark()
-            If bookmark Is Nothing OrElse _tagsTextBox.Text = bookmark.GetTags() Then Exit Sub
+            KeepTags(SelectedBookmark(), _tagsTextBox.Text)
+        End Sub
+
+        ''' <summary>
+        ''' Keeps the comma separated tags as the bookmark's tags.
+        ''' </summary>
+        Private Sub KeepTags(ByVal bookmark As Bookmarks.peek_bookmarksRow, ByVal tags As String)
+            If bookmark Is Nothing OrElse tags = bookmark.GetTags() Then Exit Sub
             For Each tag As Bookmarks.peek_tagsRow In bookmark.Getpeek_tagsRows()
                 tag.Delete()
             Next
-            For Each tag As String In _tagsTextBox.Text.Split(","c)
+            For Each tag As String In tags.Split(","c)
                 If tag.Trim().Length > 0 Then BookmarkDB.ds.peek_tags.Addpeek_tagsRow(bookmark, tag.Trim())
             Next
             BookmarkDB.UpdateDS(False)

@@ -279,7 +279,10 @@ Namespace Forms
             AddHandler _activePopup.Closed, Sub() _notificationClosed.Set()
             AddHandler _mainPanel2.NoThanks, AddressOf ShowBookmarks
             AddHandler _mainPanel2.ShowChanges, AddressOf AddListItem
-            AddHandler _mainPanel2.OnSizeChange, Sub(size, index) _currentPageIndex = index
+            AddHandler _mainPanel2.OnSizeChange, Sub(size, index)
+                                                     _currentPageIndex = index
+                                                     SettingsAccessor.GetSettings().Option_NotifyWindow_Size = size
+                                                 End Sub
             AddHandler _mainPanel2.Relocate, AddressOf SetAnchorPoint
             AddHandler _mainPanel2.OnChange, AddressOf HandleButtonClick
             AddHandler _mainPanel2.NotificationShowEnds, AddressOf OnSubPopupClosed
