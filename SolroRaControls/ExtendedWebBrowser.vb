@@ -71,8 +71,10 @@ Namespace SolroRa.WebBrowserEx.Controls
             If _client.IsBusy Then _client.CancelAsync()
         End Sub
 
-        Public Shadows Sub Refresh()
-            If _url IsNot Nothing AndAlso _url.Scheme <> "about" Then Navigate(_url)
+        ''' <summary>Loads the shown page again as a browser's refresh does (no Navigating), not while a load is under way.
+        ''' It overrides the base browser's (no engine), which Mono calls when a window is enabled again after a dialog.</summary>
+        Public Overrides Sub Refresh()
+            If _url IsNot Nothing AndAlso _url.Scheme <> "about" AndAlso Not _client.IsBusy Then _client.DownloadDataAsync(_url, _url)
         End Sub
 
         Private Function Starting(ByVal url As Uri) As Boolean

@@ -90,6 +90,12 @@ Namespace Forms
       Private Sub ShowVersionCheck()
          Dim ver As New frmVersionCheck With {.RegistrationCode = _accountFilter}
          ver.ShowDialog(Me)
+         ' Install's Application.Exit closed every window, but under Mono the main loop took the dialog
+         ' for its main window and waits for a quit message that went to it: the loop gets its own.
+         If IsDisposed Then
+            My.Application.ApplicationContext.MainForm = Nothing
+            Application.Exit()
+         End If
       End Sub
 
       ''' <summary>

@@ -228,7 +228,16 @@ Namespace Forms
             AddHandler _shortCutsWatcher.Changed, AddressOf HandleFileSystemChange
             AddHandler _shortCutsWatcher.Deleted, AddressOf HandleFileSystemChange
             AddHandler _shortCutsWatcher.Renamed, AddressOf HandleFileRenamed
-            AddHandler _scheduleUpdateTimer.Tick, AddressOf OnScheduleTick
+            ' Mono does not hand a timer's exception to Application.ThreadException, as Windows does, and
+            ' ends the program: the tick's goes there, and the commands LoadThumbnails held come back.
+            AddHandler _scheduleUpdateTimer.Tick, Sub(s, e)
+                                                      Try
+                                                          OnScheduleTick(s, e)
+                                                      Catch ex As Exception
+                                                          Application.OnThreadException(ex)
+                                                          If Not _updateAllBookmarksWorker.IsBusy Then OnUpdatePagesCompleted(_updateAllBookmarksWorker, New RunWorkerCompletedEventArgs(Nothing, Nothing, False))
+                                                      End Try
+                                                  End Sub
             AddHandler _toolTipTimer.Tick, AddressOf PositionAndShowTooltip
             AddHandler _toolTipNotifyTimer.Tick, AddressOf ShowStatusBalloon
             JoinFade(_notifyFadeInTimer, _notifyFadeOutTimer, Function() _activePopup)
