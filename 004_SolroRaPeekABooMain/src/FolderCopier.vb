@@ -24,6 +24,7 @@ Friend NotInheritable Class FolderCopier
 
         ' A source folder that does not exist copies nothing and raises no error.
         If System.IO.Directory.Exists(SourceFolder) Then
+            System.IO.Directory.CreateDirectory(DestFolder)
             Dim arr() As String = System.IO.Directory.GetFileSystemEntries(SourceFolder)
             Dim tmp As String
             For Each tmp In arr

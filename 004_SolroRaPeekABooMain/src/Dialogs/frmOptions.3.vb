@@ -44,6 +44,27 @@ Partial Public Class frmOptions
 
     End Sub
 
+    ''' <summary>
+    ''' Copies the program's page folder under the data location into the chosen folder on
+    ''' _workerThread; ShowSuccessMessage then shows the chosen folder as the location.
+    ''' </summary>
+    Private Sub OnMoveFilesClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        If (FolderBrowserDialog2.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
+            Me.Enabled = False
+            Button2.Enabled = False
+            Button3.Enabled = False
+            Button4.Enabled = False
+            Cursor = Cursors.WaitCursor
+            If _waitForm.IsDisposed Then _waitForm = New frmWait
+            _waitForm.Show(Me)
+            ' FolderCopier.Run copies its target path into its source path.
+            _copyFiles.SetTargetPath(String.Format("{0}\{1}", TextBox1.Text, My.Application.Info.ProductName))
+            _copyFiles.SetSourcePath(String.Format("{0}\{1}", FolderBrowserDialog2.SelectedPath, My.Application.Info.ProductName))
+            _workerThread = New System.Threading.Thread(AddressOf _copyFiles.Run)
+            _workerThread.Start()
+        End If
+    End Sub
+
     Private Sub OnViewFileClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button42.Click
 
         Dim checkPath As String = String.Format(ResourceStrings.DecodeString(118729908), TextBox40.Text)
@@ -293,6 +314,7 @@ Partial Public Class frmOptions
         _waitForm.StartFadeOut()
         Cursor = Cursors.Default
         Me.Enabled = True
+        TextBox1.Text = FolderBrowserDialog2.SelectedPath
         ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(Me, LocalizedResources.GetText1073(), LocalizedResources.GetText610(), MessageBoxButtons.OK, MessageBoxIcon.Information)
         Button2.Enabled = True
         Button4.Enabled = True

@@ -166,7 +166,7 @@ Partial Public Class frmOptions
     ''' Invoke runs ShowErrorMessage on the thread that owns the form and blocks the caller until it
     ''' returns. It throws if the form's handle has not been created.
     ''' </summary>
-    Private Sub PostMessageToUi(ByVal _file As String)
+    Private Sub PostMessageToUi(ByVal _file As String) Handles _copyFiles.UpdateStatus
         Dim d As New StatusCallback(AddressOf Me.ShowErrorMessage)
         Me.Invoke(d, New Object() {_file})
     End Sub
@@ -174,7 +174,7 @@ Partial Public Class frmOptions
     ''' <summary>
     ''' Same marshalling as above, for the success message, with no argument.
     ''' </summary>
-    Private Sub PostUiUpdate()
+    Private Sub PostUiUpdate() Handles _copyFiles.Finished
         Me.Invoke(New RefreshHandler(AddressOf ShowSuccessMessage))
     End Sub
 

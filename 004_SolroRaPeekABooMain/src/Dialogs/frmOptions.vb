@@ -28,8 +28,8 @@ Partial Public Class frmOptions
         ' attached, before any control in this form is built.
         _copyFiles = New FolderCopier
 
-        ' The wait form is built together with this dialog and kept in _waitForm for reuse rather
-        ' than being created on each use.
+        ' The wait form is built together with this dialog and kept in _waitForm; it disposes
+        ' itself when it fades out, so the next copy makes it again.
         _waitForm = New frmWait
 
         'This call is required by the Windows Form Designer.
