@@ -473,7 +473,7 @@ Partial Public Class Bookmarks
         
         Private tablepeek_bookmarks As peek_bookmarksDataTable
         
-        Private m_baseFileDirectory As String = Global.System.Environment.GetFolderPath(Global.System.Environment.SpecialFolder.ApplicationData)
+        Private m_baseFileDirectory As String = Global.SolroRa.PeekABoo.Data.BLL.BookmarkDB.BaseFileDirectory
         Private m_bookmarkApplicationPath As String
         Private m_bookmarkIEPath As String
         Private m_htmlImagePage As String

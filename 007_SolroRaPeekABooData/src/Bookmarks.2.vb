@@ -6,7 +6,7 @@ Imports SolroRa.PeekABoo.Data.BLL
 
 Partial Public Class Bookmarks
     Partial Public Class peek_foldersRow
-        Private m_baseFileDirectory As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+        Private m_baseFileDirectory As String = BookmarkDB.BaseFileDirectory
         Private m_previewWidth As Integer = 60
         Private m_folderApplicationPath As String
 

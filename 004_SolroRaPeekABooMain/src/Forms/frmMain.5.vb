@@ -169,6 +169,7 @@ Namespace Forms
             If Not Directory.Exists(My.Settings.Option_Base_File_Location) Then
                Directory.CreateDirectory(My.Settings.Option_Base_File_Location)
             End If
+            Data.BLL.BookmarkDB.BaseFileDirectory = My.Settings.Option_Base_File_Location
 
             'Peek-A-Boo Base File Location
             _appDataFolder = String.Format("{0}\{1}\", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), My.Application.Info.ProductName)

@@ -20,6 +20,12 @@ Namespace BLL
         Public Shared Property ChromeRunning As Boolean
 
         ''' <summary>
+        ''' The data location (the program's saved one) that a bookmark or folder row builds its
+        ''' page files under; a row takes it when it is made.
+        ''' </summary>
+        Public Shared Property BaseFileDirectory As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+
+        ''' <summary>
         ''' The program's bookmarks; read from the database on first use when LoadBookmarks has not run.
         ''' </summary>
         Public Shared ReadOnly Property ds As Bookmarks
