@@ -70,4 +70,14 @@ Public Class PageCheckTests
                          Assert.Single(bookmark.Getpeek_update_historyRows())
                      End Sub)
     End Sub
+    <Fact>
+    Public Sub ViewChangesBeforeAnyPageIsSavedShowsBothNotices()
+        WithBookmark(Sub(form, bookmark, page)
+                         ' As Page Changes and the change popup call it; with no saved page the browsers take their notices at once.
+                         Method("ShowBookmarks").Invoke(form, New Object() {New List(Of String) From {bookmark.Key}, True})
+                         For Each name In {"_currentWebBrowser", "_previousWebBrowser"}
+                             Assert.NotEmpty(CType(Member(form, name), SolroRa.WebBrowserEx.Controls.ExtendedWebBrowser).DocumentText)
+                         Next
+                     End Sub)
+    End Sub
 End Class

@@ -387,7 +387,7 @@ Partial Public Class frmMain
         ' Runs before the page check below, so it fires on every completed load.
         HighlightSearchResults(True, True)
         Dim sKey As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow
-        sKey = BookmarkDB.GetBookmarkByKey(MessageBoxHelper.ToInteger(_currentWebBrowser.Tag))
+        sKey = BookmarkDB.GetBookmarkByKey(MessageBoxHelper.ToText(_currentWebBrowser.Tag))
         ' Terms are highlighted only when that page is selected and the loaded address equals the
         ' stored bookmark's url.
         If (Me._mainNavigator.SelectedPage Is Me._searchPage) AndAlso (CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Url.AbsoluteUri = sKey.url) Then
