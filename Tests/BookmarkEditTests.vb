@@ -1,7 +1,9 @@
 Imports System.IO
+Imports System.Reflection
 Imports ComponentFactory.Krypton.Toolkit
 Imports SolroRa.PeekABoo.Data.BLL
 Imports SolroRa.PeekABoo.Main.Dialogs
+Imports SolroRa.PeekABoo.Main.Forms
 Imports Xunit
 
 ''' <summary>
@@ -49,6 +51,30 @@ Public Class BookmarkEditTests
         BookmarkDB.PeekABooDBClose()
         Dim weather = BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.bookmark_name = "Weather")
         Assert.Equal({"news notes", "newstag"}, {weather.notes, weather.GetTags()})
+    End Sub
+
+    ' A .url file written into News while News is listed, handed on as the Favorites watcher hands it (its
+    ' new-bookmark dialog answered Store It), gives its row in the list and its node in the tree, and no error box.
+    <Fact>
+    Public Sub UrlWrittenIntoFavoritesGivesItsRowAndNode()
+        WithMainWindow(
+            Sub(form)
+                Dim answer As EventHandler = Nothing
+                answer = Sub()
+                             Dim dialog As frmNewBookmark = Application.OpenForms.OfType(Of frmNewBookmark)().FirstOrDefault()
+                             If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
+                             RemoveHandler Application.Idle, answer
+                             CType(Member(dialog, "OkButton"), KryptonButton).PerformClick()
+                         End Sub
+                AddHandler Application.Idle, answer
+                CType(Member(form, "_shortCutsWatcher"), FileSystemWatcher).EnableRaisingEvents = False
+                GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Folder("News").Key})
+                AddFavorite("News", "Monthly", "http://example.com/Monthly")
+                GetType(frmMain).GetMethod("HandleFileSystemChange", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, New FileSystemEventArgs(WatcherChangeTypes.Created, Path.Combine(Home, "Favorites", "News"), "Monthly.url")})
+                Assert.Contains("Monthly", CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()))
+                Assert.NotNull(CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView).GetNodeByKey(BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.bookmark_name = "Monthly").Key))
+            End Sub)
+        Assert.DoesNotContain("external database", String.Concat(Directory.GetFiles(ConfigHome, "*.log", SearchOption.AllDirectories).Select(AddressOf File.ReadAllText)))
     End Sub
 
     ' Deleting the folder News (answered Yes) takes its two bookmarks' rows out too, in the data set and

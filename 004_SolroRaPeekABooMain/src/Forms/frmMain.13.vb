@@ -61,6 +61,8 @@ Namespace Forms
                                     _ignoreEvents = False
                                 ElseIf bookmarkRow Is Nothing Then
                                     bookmarkRow = BookmarkDB.BookmarkAddIE(m.FullPath)
+                                    ' Read before the view's rebuild below empties the panel and its Tag.
+                                    Dim shownFolder As Object = _thumbnailFlowPanel.Tag
                                     Select Case True
                                         ' Select Case True adds the item only to the first checked
                                         ' view button, in this order.
@@ -72,7 +74,7 @@ Namespace Forms
 
                                     ' When the affected folder is the one loaded in the thumbnail
                                     ' panel, both Tags are cleared and the folder is loaded again.
-                                    If _thumbnailFlowPanel.Tag = bookmarkRow.KeyFolder Then
+                                    If shownFolder = bookmarkRow.KeyFolder Then
                                         _linksDataGridView.Tag = String.Empty
                                         _thumbnailFlowPanel.Tag = String.Empty
                                         LoadFolder(bookmarkRow.KeyFolder)
