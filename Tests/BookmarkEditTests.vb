@@ -23,6 +23,18 @@ Public Class BookmarkEditTests
         Return BookmarkDB.ds.peek_folders.First(Function(f) f.RowState <> DataRowState.Deleted AndAlso f.folder_name = name)
     End Function
 
+    ''' <summary>Clicks the dialog's button once the dialog of that type shows.</summary>
+    Private Shared Sub ClickWhenShown(Of T As Form)(ByVal button As String)
+        Dim answer As EventHandler = Nothing
+        answer = Sub()
+                     Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                     If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
+                     RemoveHandler Application.Idle, answer
+                     CType(Member(dialog, button), KryptonButton).PerformClick()
+                 End Sub
+        AddHandler Application.Idle, answer
+    End Sub
+
     ' New Bookmark opens the dialog; a name, an address, notes, tags and the folder Tools chosen in its
     ' tree, then OK, write the bookmark's .url file in that folder and keep its notes and tags.
     <Fact>
@@ -59,14 +71,7 @@ Public Class BookmarkEditTests
     Public Sub UrlWrittenIntoFavoritesGivesItsRowAndNode()
         WithMainWindow(
             Sub(form)
-                Dim answer As EventHandler = Nothing
-                answer = Sub()
-                             Dim dialog As frmNewBookmark = Application.OpenForms.OfType(Of frmNewBookmark)().FirstOrDefault()
-                             If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
-                             RemoveHandler Application.Idle, answer
-                             CType(Member(dialog, "OkButton"), KryptonButton).PerformClick()
-                         End Sub
-                AddHandler Application.Idle, answer
+                ClickWhenShown(Of frmNewBookmark)("OkButton")
                 CType(Member(form, "_shortCutsWatcher"), FileSystemWatcher).EnableRaisingEvents = False
                 GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Folder("News").Key})
                 AddFavorite("News", "Monthly", "http://example.com/Monthly")
@@ -83,14 +88,7 @@ Public Class BookmarkEditTests
     Public Sub DeletingAFolderRemovesItsBookmarksRows()
         WithMainWindow(
             Sub(form)
-                Dim answer As EventHandler = Nothing
-                answer = Sub()
-                             Dim dialog As frmBookmarkDelete = Application.OpenForms.OfType(Of frmBookmarkDelete)().FirstOrDefault()
-                             If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
-                             RemoveHandler Application.Idle, answer
-                             CType(Member(dialog, "YesButton"), KryptonButton).PerformClick()
-                         End Sub
-                AddHandler Application.Idle, answer
+                ClickWhenShown(Of frmBookmarkDelete)("YesButton")
                 Dim tree As SolroRa.EntrySet.Lists.TreeView = CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView)
                 tree.SelectedNode = tree.GetNodeByKey(Folder("News").Key)
                 CType(Member(form, "_favoriteDeleteButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
