@@ -79,10 +79,6 @@ Friend NotInheritable Class MessageBoxHelper
         Return ToSafeString(value)
     End Function
 
-    Friend Shared Function ToInteger(ByVal value As Object) As Integer
-        Return CInt(value)
-    End Function
-
     Friend Shared Function IsValidEmail(ByVal address As String) As Boolean
         Return address IsNot Nothing AndAlso Regex.IsMatch(address, SolroRa.PeekABoo.Resources.Resources.EmailAddressRegEx)
     End Function
