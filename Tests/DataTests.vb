@@ -72,6 +72,21 @@ Public MustInherit Class DataTestBase
     End Sub
 
     ''' <summary>
+    ''' Runs the job while each modal dialog that shows is answered with its accept button.
+    ''' </summary>
+    Protected Shared Sub AcceptingDialogs(ByVal job As Action)
+        Using answer As New Timer With {.Interval = 100}
+            AddHandler answer.Tick, Sub()
+                                        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing).ToList()
+                                            dialog.AcceptButton.PerformClick()
+                                        Next
+                                    End Sub
+            answer.Start()
+            job()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A property or field of a form by its name, public or not (the forms keep their controls to
     ''' themselves).
     ''' </summary>

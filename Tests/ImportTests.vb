@@ -15,16 +15,8 @@ Public Class ImportTests
         AddFavorite("", "Alpha", "http://example.com/Alpha")
         Dim bookmarks As String = Path.Combine(Home, "bookmarks.htm")
         File.WriteAllLines(bookmarks, {"<DL><p>", "<DT><A HREF=""http://example.com/Alpha"">Alpha</A>", "<DT><A HREF=""http://example.com/Gamma"">Gamma</A>", "<DT><A HREF=""http://example.com/Delta"">Delta</A>", "</DL><p>"})
-        Dim answer As New Timer With {.Interval = 100}
-        AddHandler answer.Tick, Sub()
-                                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.AcceptButton IsNot Nothing).ToList()
-                                        dialog.AcceptButton.PerformClick()
-                                    Next
-                                End Sub
         WithMainWindow(Sub(form)
-                           answer.Start()
-                           GetType(frmMain).GetMethod("Menu_Compare", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {bookmarks, True})
-                           answer.Stop()
+                           AcceptingDialogs(Sub() GetType(frmMain).GetMethod("Menu_Compare", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {bookmarks, True}))
                            Assert.Equal(BookmarkDB.ds.peek_bookmarks.Count.ToString(), CType(Member(form, "_bookmarksStatusLabel"), ToolStripItem).Text)
                        End Sub)
         Assert.Equal({"Alpha", "Delta", "Gamma"}, BookmarkDB.ds.peek_bookmarks.Select(Function(b) b.bookmark_name).OrderBy(Function(n) n))

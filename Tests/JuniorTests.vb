@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Devart.Data.SQLite
 Imports Ionic.Zip
 Imports Solrora.PeekABoo.Junior
@@ -20,7 +19,7 @@ Public Class JuniorTests
             Try
                 MakeCollection(Path.Combine(temp, "made.db"), collection)
                 form.Show()
-                Dim panel = DirectCast(GetType(frmMain).GetField("mForm_ViewMenu", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), SearchPanel)
+                Dim panel = DirectCast(Member(form, "mForm_ViewMenu"), SearchPanel)
                 Dim local = DirectCast(panel.mnuBookmarks.Items("root_local"), ToolStripMenuItem)
                 Dim folders = local.DropDownItems.OfType(Of ToolStripMenuItem).ToDictionary(Function(i) i.Text.Trim, Function(i) i.DropDownItems.OfType(Of BookmarkMenuItem).Select(Function(b) b.Text.Trim).ToArray)
                 Assert.Equal({"News", "Tools"}, folders.Keys.OrderBy(Function(k) k))
@@ -45,7 +44,7 @@ Public Class JuniorTests
             Try
                 MakeCollection(Path.Combine(temp, "made.db"), collection)
                 form.Show()
-                panel = DirectCast(GetType(frmMain).GetField("mForm_ViewMenu", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), SearchPanel)
+                panel = DirectCast(Member(form, "mForm_ViewMenu"), SearchPanel)
                 panel.mrbSortByAtoZListing.PerformClick()
                 Dim letter = panel.mnuBookmarks.Items.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text.Trim = "W")
                 Assert.Contains("Weekly Review", letter.DropDownItems.OfType(Of BookmarkMenuItem).Select(Function(b) b.Text.Trim))

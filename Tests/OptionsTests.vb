@@ -22,15 +22,7 @@ Public Class OptionsTests
                                File.WriteAllText(Path.Combine(location.Text, page), "archive")
                                File.WriteAllText(Path.Combine(location.Text, "Other.txt"), "")
                                CType(Member(form, "FolderBrowserDialog2"), FolderBrowserDialog).SelectedPath = chosen
-                               Dim answer As New Timer With {.Interval = 100}
-                               AddHandler answer.Tick, Sub()
-                                                           For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing).ToList()
-                                                               dialog.AcceptButton.PerformClick()
-                                                           Next
-                                                       End Sub
-                               answer.Start()
-                               CType(Member(form, "Button4"), KryptonButton).PerformClick()
-                               answer.Stop()
+                               AcceptingDialogs(Sub() CType(Member(form, "Button4"), KryptonButton).PerformClick())
                                Dim until As Date = Now.AddSeconds(30)
                                While Not form.Enabled AndAlso Now < until
                                    Application.DoEvents()
