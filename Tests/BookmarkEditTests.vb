@@ -65,6 +65,24 @@ Public Class BookmarkEditTests
         Assert.Equal({"news notes", "newstag"}, {weather.notes, weather.GetTags()})
     End Sub
 
+    ' A bookmark's tags, changed in the Details pane and saved twice in one session, keep the second set.
+    <Fact>
+    Public Sub TagsSavedTwiceInOneSessionKeepTheSecondSet()
+        WithMainWindow(
+            Sub(form)
+                GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Folder("News").Key})
+                CType(Member(form, "_favoriteViewDetailsButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
+                Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
+                list.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = "Daily").Selected = True
+                For Each tags In {"news, world", "travel"}
+                    CType(Member(form, "_tagsTextBox"), Control).Text = tags
+                    CType(Member(form, "_tagsSaveButton"), ButtonSpecAny).PerformClick()
+                Next
+            End Sub)
+        BookmarkDB.PeekABooDBClose()
+        Assert.Equal("travel", BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.bookmark_name = "Daily").GetTags())
+    End Sub
+
     ' A .url file written into News while News is listed, handed on as the Favorites watcher hands it (its
     ' new-bookmark dialog answered Store It), gives its row in the list and its node in the tree, and no error box.
     <Fact>

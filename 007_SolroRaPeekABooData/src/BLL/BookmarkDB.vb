@@ -105,8 +105,8 @@ Namespace BLL
         End Sub
 
         ''' <summary>
-        ''' Saves every pending change of ds. New folders and bookmarks are written one by one, so that
-        ''' they and the rows under them take the ids the database gives; with Reload, ds is then read
+        ''' Saves every pending change of ds. New folders, bookmarks and tags are written one by one, so
+        ''' that they and the rows under them take the ids the database gives; with Reload, ds is then read
         ''' again from the database.
         ''' </summary>
         Public Shared Sub UpdateDS(Optional ByVal Reload As Boolean = False)
@@ -131,6 +131,10 @@ Namespace BLL
                     h.bookmark_id = b.bookmark_id
                 Next
                 b.AcceptChanges()
+            Next
+            For Each t As peek_tagsRow In ds.peek_tags.Select("", "", DataViewRowState.Added)
+                UpdateTags(t)
+                t.AcceptChanges()
             Next
             Update(ds)
             ds.AcceptChanges()

@@ -642,7 +642,12 @@ Namespace DAL
 
             Select Case row.RowState
                 Case DataRowState.Added
-                    da.Insert(row.bookmark_id, row.tag)
+                    ' The new key is read back as for folders and bookmarks.
+                    If da.Insert(row.bookmark_id, row.tag) = 1 Then
+                        Dim cmd As SQLiteCommand = m_SQLConnPeekABoo.CreateCommand
+                        cmd.CommandText = "SELECT MAX(tags_id) FROM peek_tags"
+                        row.tags_id = CLng(cmd.ExecuteScalar)
+                    End If
                 Case DataRowState.Deleted
                     da.Delete(row("tags_id", DataRowVersion.Original))
                 Case DataRowState.Modified
