@@ -39,6 +39,7 @@ Public Class MainViewTests
                               list.CurrentCell = weekly.Cells(2)
                               Assert.Equal("http://example.com/Weekly", CType(Member(form, "_urlHeaderLabel"), KryptonLabel).Values.ExtraText)
                               Assert.Equal("News", CType(Member(form, "_folderHeaderLabel"), KryptonLabel).Values.ExtraText)
+                              Assert.InRange(CType(Member(form, "_notesTableLayoutPanel"), Control).Right, 0, CType(Member(form, "_flowPanel"), Control).ClientSize.Width)
                           End Sub)
     End Sub
 

@@ -453,6 +453,8 @@ Partial Public Class frmMain
         Me._webSiteHeaderLabel.Values.ExtraText = If(row Is Nothing, String.Empty, row.web_site)
         Me._folderHeaderLabel.Values.ExtraText = If(folder Is Nothing, String.Empty, If(row Is Nothing, folder.PathFull, folder.folder_name))
         Me._siteLocationLabel.Values.ExtraText = If(row Is Nothing, String.Empty, row.web_site_location)
+        ' The name column takes these values' width, so the notes take the width left beside the columns again.
+        Me._notesTableLayoutPanel.Width = Me._flowPanel.ClientSize.Width - (Me._nameTableLayoutPanel.Width + Me._detailsTableLayoutPanel.Width + 3 * Me._notesTableLayoutPanel.Margin.Horizontal)
     End Sub
 
     Private Sub OnOptionItemClick(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -757,6 +757,7 @@ Partial Public Class frmMain
             IO.File.WriteAllText(fileName, String.Format("[InternetShortcut]{0}URL={1}{0}", Environment.NewLine, url))
             Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow = If(BookmarkDB.GetBookmarkByFileName(fileName), BookmarkDB.BookmarkAddIE(fileName))
             ShowFolderPrimary(bookmark.Key)
+            RefreshAfterChange()
             Return bookmark
         Finally
             _shortCutsWatcher.EnableRaisingEvents = True
