@@ -85,18 +85,23 @@ Public Class BookmarkEditTests
         Assert.Equal("travel", BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.bookmark_name = "Daily").GetTags())
     End Sub
 
-    ' A .url file written into News while News is listed, handed on as the Favorites watcher hands it (its
-    ' new-bookmark dialog answered Store It), gives its row in the list and its node in the tree, and no error box.
+    ' Two .url files written into News while News is listed, some seconds apart, handed on as the Favorites
+    ' watcher hands them (each new-bookmark dialog answered Store It), give both their rows in the list beside
+    ' News's others, the first its node in the tree, and no error box.
     <Fact>
     Public Sub UrlWrittenIntoFavoritesGivesItsRowAndNode()
         WithMainWindow(
             Sub(form)
-                ClickWhenShown(Of frmNewBookmark)("OkButton")
                 CType(Member(form, "_shortCutsWatcher"), FileSystemWatcher).EnableRaisingEvents = False
                 GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Folder("News").Key})
-                AddFavorite("News", "Monthly", "http://example.com/Monthly")
-                GetType(frmMain).GetMethod("HandleFileSystemChange", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, New FileSystemEventArgs(WatcherChangeTypes.Created, Path.Combine(Home, "Favorites", "News"), "Monthly.url")})
-                Assert.Contains("Monthly", CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()))
+                For Each name As String In {"Monthly", "Yearly"}
+                    ' The watcher asks for a new bookmark only two seconds after the event before.
+                    If name = "Yearly" Then Threading.Thread.Sleep(2100)
+                    ClickWhenShown(Of frmNewBookmark)("OkButton")
+                    AddFavorite("News", name, "http://example.com/" & name)
+                    GetType(frmMain).GetMethod("HandleFileSystemChange", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, New FileSystemEventArgs(WatcherChangeTypes.Created, Path.Combine(Home, "Favorites", "News"), name & ".url")})
+                Next
+                Assert.Equal({"Daily", "Monthly", "Weekly", "Yearly"}, CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n))
                 Assert.NotNull(CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView).GetNodeByKey(BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.bookmark_name = "Monthly").Key))
             End Sub)
         Assert.DoesNotContain("external database", String.Concat(Directory.GetFiles(ConfigHome, "*.log", SearchOption.AllDirectories).Select(AddressOf File.ReadAllText)))

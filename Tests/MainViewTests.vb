@@ -70,4 +70,21 @@ Public Class MainViewTests
                               Assert.Equal({"A", "D", "M", "W", "Z"}, tree.Nodes.Cast(Of SolroRa.EntrySet.Lists.Node)().Select(Function(n) n.Text))
                           End Sub)
     End Sub
+
+    ' In the A to Z view a group's node, clicked, lists the bookmarks under it; a bookmark's node the bookmarks
+    ' of its folder.
+    <Fact>
+    Public Sub ClickedGroupOrBookmarkNodeListsItsBookmarks()
+        WithMainWindow(Sub(form)
+                              CType(Member(form, "_viewByAtoZButton"), ToolStripButton).PerformClick()
+                              Dim tree = CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView)
+                              Dim listed = Function(node As SolroRa.EntrySet.Lists.Node)
+                                               tree.SelectedNode = node
+                                               GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tree, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+                                               Return CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n).ToArray()
+                                           End Function
+                              Assert.Equal({"Weekly"}, listed(tree.Nodes.Cast(Of SolroRa.EntrySet.Lists.Node)().First(Function(n) n.Text = "W")))
+                              Assert.Equal({"Daily", "Weekly"}, listed(tree.GetNodeByKey(BookmarkDB.ds.peek_bookmarks.First(Function(b) b.bookmark_name = "Daily").Key)))
+                          End Sub)
+    End Sub
 End Class

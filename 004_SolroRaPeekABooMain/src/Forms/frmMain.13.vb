@@ -61,8 +61,6 @@ Namespace Forms
                                     _ignoreEvents = False
                                 ElseIf bookmarkRow Is Nothing Then
                                     bookmarkRow = BookmarkDB.BookmarkAddIE(m.FullPath)
-                                    ' Read before the view's rebuild below empties the panel and its Tag.
-                                    Dim shownFolder As Object = _thumbnailFlowPanel.Tag
                                     Select Case True
                                         ' Select Case True adds the item only to the first checked
                                         ' view button, in this order.
@@ -72,13 +70,12 @@ Namespace Forms
                                         Case _viewByTagsButton.Checked : ShowFolderPrimary(bookmarkRow.Key)
                                     End Select
 
-                                    ' When the affected folder is the one loaded in the thumbnail
-                                    ' panel, both Tags are cleared and the folder is loaded again.
-                                    If shownFolder = bookmarkRow.KeyFolder Then
-                                        _linksDataGridView.Tag = String.Empty
-                                        _thumbnailFlowPanel.Tag = String.Empty
-                                        LoadFolder(bookmarkRow.KeyFolder)
-                                    End If
+                                    ' The rebuild above empties the list and selects the new
+                                    ' bookmark's node: both Tags are cleared and the list shows its
+                                    ' folder's bookmarks, as a selected bookmark's node does.
+                                    _linksDataGridView.Tag = String.Empty
+                                    _thumbnailFlowPanel.Tag = String.Empty
+                                    LoadFolder(bookmarkRow.KeyFolder)
 
                                     ' DateDiff counts whole second boundaries crossed, not elapsed
                                     ' time. Events at 0.9 s and 1.5 s past a minute give 1, so the
@@ -534,15 +531,19 @@ Namespace Forms
         End Sub
 
         ''' <summary>
-        ''' Shows the bookmarks of the folder of key (or of the tag of a "tag:" key) in the list and
-        ''' as thumbnails, unless that folder is shown already.
+        ''' Shows the bookmarks of the folder of key (of a bookmark's key: its folder; of a "tag:" key:
+        ''' its tag; of a group's node in the A to Z and Sites views: the bookmarks under it in the
+        ''' tree) in the list and as thumbnails, unless that folder is shown already.
         ''' </summary>
         Private Sub LoadFolder(ByVal key As String)
+            Dim selected As Bookmarks.peek_bookmarksRow = BookmarkDB.GetBookmarkByKey(key)
+            If selected IsNot Nothing Then key = selected.KeyFolder
             If MessageBoxHelper.ToSafeString(_linksDataGridView.Tag) = key AndAlso MessageBoxHelper.ToSafeString(_thumbnailFlowPanel.Tag) = key Then Exit Sub
             delList()
             Dim folder As Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(key)
-            If folder Is Nothing AndAlso Not key.StartsWith("tag:") Then Exit Sub
-            For Each bookmark As Bookmarks.peek_bookmarksRow In If(folder Is Nothing, (From t In BookmarkDB.ds.peek_tags Where Not t.IstagNull() AndAlso "tag:" & t.tag.ToLower() = key Select t.peek_bookmarksRow), folder.Getpeek_bookmarksRows())
+            Dim group As Node = If(folder Is Nothing, _bookmarksTreeView.GetNodeByKey(key), Nothing)
+            If folder Is Nothing AndAlso Not key.StartsWith("tag:") AndAlso group Is Nothing Then Exit Sub
+            For Each bookmark As Bookmarks.peek_bookmarksRow In If(group IsNot Nothing, (From n As Node In group.Nodes Select b = BookmarkDB.GetBookmarkByKey(n.Key) Where b IsNot Nothing), If(folder Is Nothing, (From t In BookmarkDB.ds.peek_tags Where Not t.IstagNull() AndAlso "tag:" & t.tag.ToLower() = key Select t.peek_bookmarksRow), folder.Getpeek_bookmarksRows()))
                 If Not IsTypeShown(bookmark.bookmark_type) Then Continue For
                 FillGridRow(_linksDataGridView.Rows(_linksDataGridView.Rows.Add()), bookmark)
                 Dim viewer As New SolroRa.Controls.ThumbnailViewer.ImageViewer
