@@ -36,8 +36,8 @@ Public Class BookmarkEditTests
     End Sub
 
     ' New Bookmark opens the dialog; a name, an address, notes, tags and the folder Tools chosen in its
-    ' tree, then OK, write the bookmark's .url file in that folder, count it in the status bar at once and
-    ' keep its notes and tags.
+    ' tree, then OK, write the bookmark's .url file in that folder, count it in the status bar at once, list
+    ' that folder's bookmarks and keep its notes and tags.
     <Fact>
     Public Sub NewBookmarkOkWritesItsFileUnderTheChosenFolderWithItsNotesAndTags()
         WithMainWindow(
@@ -60,6 +60,7 @@ Public Class BookmarkEditTests
                 AddHandler Application.Idle, answer
                 CType(Member(form, "_favoriteNewBookmarkButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
                 Assert.Equal("4", CType(Member(form, "_bookmarksStatusLabel"), ToolStripItem).Text)
+                Assert.Equal({"Calculator", "Weather"}, CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n))
             End Sub)
         Assert.True(File.Exists(Path.Combine(Home, "Favorites", "Tools", "Weather.url")))
         BookmarkDB.PeekABooDBClose()

@@ -31,13 +31,16 @@ Public Class MainViewTests
 
     <Fact>
     Public Sub SelectedBookmarkFillsTheDetails()
+        ' An address wider than the pane still leaves the notes (and their buttons) within it.
+        Dim address As String = "http://example.com/Weekly/" & New String("w"c, 400)
+        AddFavorite("News", "Weekly", address)
         WithMainWindow(Sub(form)
                               Dim folder = BookmarkDB.ds.peek_folders.First(Function(f) f.folder_name = "News")
                               GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {folder.Key})
                               Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
                               Dim weekly = list.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = "Weekly")
                               list.CurrentCell = weekly.Cells(2)
-                              Assert.Equal("http://example.com/Weekly", CType(Member(form, "_urlHeaderLabel"), KryptonLabel).Values.ExtraText)
+                              Assert.Equal(address, CType(Member(form, "_urlHeaderLabel"), KryptonLabel).Values.ExtraText)
                               Assert.Equal("News", CType(Member(form, "_folderHeaderLabel"), KryptonLabel).Values.ExtraText)
                               Assert.InRange(CType(Member(form, "_notesTableLayoutPanel"), Control).Right, 0, CType(Member(form, "_flowPanel"), Control).ClientSize.Width)
                           End Sub)

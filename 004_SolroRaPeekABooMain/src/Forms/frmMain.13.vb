@@ -70,13 +70,6 @@ Namespace Forms
                                         Case _viewByTagsButton.Checked : ShowFolderPrimary(bookmarkRow.Key)
                                     End Select
 
-                                    ' The rebuild above empties the list and selects the new
-                                    ' bookmark's node: both Tags are cleared and the list shows its
-                                    ' folder's bookmarks, as a selected bookmark's node does.
-                                    _linksDataGridView.Tag = String.Empty
-                                    _thumbnailFlowPanel.Tag = String.Empty
-                                    LoadFolder(bookmarkRow.KeyFolder)
-
                                     ' DateDiff counts whole second boundaries crossed, not elapsed
                                     ' time. Events at 0.9 s and 1.5 s past a minute give 1, so the
                                     ' dialog stays closed. Only a gap that crosses two or more

@@ -453,7 +453,9 @@ Partial Public Class frmMain
         Me._webSiteHeaderLabel.Values.ExtraText = If(row Is Nothing, String.Empty, row.web_site)
         Me._folderHeaderLabel.Values.ExtraText = If(folder Is Nothing, String.Empty, If(row Is Nothing, folder.PathFull, folder.folder_name))
         Me._siteLocationLabel.Values.ExtraText = If(row Is Nothing, String.Empty, row.web_site_location)
-        ' The name column takes these values' width, so the notes take the width left beside the columns again.
+        ' The name column takes these values' width, cut where a long address would leave the notes narrower
+        ' than at the start (240), so the notes take the width left beside the columns again.
+        Me._nameTableLayoutPanel.MaximumSize = New Size(Math.Max(1, Me._flowPanel.ClientSize.Width - Me._detailsTableLayoutPanel.Width - 240 - 3 * Me._notesTableLayoutPanel.Margin.Horizontal), 0)
         Me._notesTableLayoutPanel.Width = Me._flowPanel.ClientSize.Width - (Me._nameTableLayoutPanel.Width + Me._detailsTableLayoutPanel.Width + 3 * Me._notesTableLayoutPanel.Margin.Horizontal)
     End Sub
 
