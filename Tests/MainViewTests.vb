@@ -90,4 +90,19 @@ Public Class MainViewTests
                               Assert.Equal({"Daily", "Weekly"}, listed(tree.GetNodeByKey(BookmarkDB.ds.peek_bookmarks.First(Function(b) b.bookmark_name = "Daily").Key)))
                           End Sub)
     End Sub
+
+    ' The tray popup's settings menu shows the saved sort and thumbnail size when it opens.
+    <Fact>
+    Public Sub TrayPopupSettingsShowTheSavedSortAndThumbnailSize()
+        WithMainWindow(Sub(form)
+                              CType(Member(form, "_viewByAtoZButton"), ToolStripButton).PerformClick()
+                              CType(Member(form, "_viewThumbnailQuarterButton"), KryptonRibbonGroupButton).PerformClick()
+                              Dim panel = CType(Member(Member(form, "_menuPopup"), "MenuControl"), SettingsPanel)
+                              GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(panel.Controls.Cast(Of Control)().First(Function(c) c.Text = "Settings"), {EventArgs.Empty})
+                              CType(Member(panel, "_settingsMenu"), KryptonContextMenu).Close()
+                              For Each name In {"_sortItems", "_thumbnailItems"}
+                                  Assert.Equal(2, CType(Member(panel, name), KryptonContextMenuItem).Items.Cast(Of KryptonContextMenuRadioButton)().ToList().FindIndex(Function(r) r.Checked))
+                              Next
+                          End Sub)
+    End Sub
 End Class

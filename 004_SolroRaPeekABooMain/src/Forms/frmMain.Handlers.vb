@@ -278,10 +278,12 @@ Namespace Forms
             If _menuPopup Is Nothing Then Exit Sub
             AddHandler _menuPopup.PopupRequest, AddressOf HandleMenuAction
             AddHandler _menuPopup.Deactivate, AddressOf HideMenuPopup
-            ' The popup's settings show the current browser filter and theme each time they open.
+            ' The popup's settings show the current browser filter, theme, thumbnail size and sort each time they open.
             AddHandler _menuPopup.MenuControl.SettingsMenu().Opening, Sub()
                                                                           _menuPopup.MenuControl.SetBrowserFilter(SettingsAccessor.GetSettings().Option_Browser_Filter)
                                                                           _menuPopup.MenuControl.SetThemeIndex(_themeRibbonGroupGallery.SelectedIndex)
+                                                                          _menuPopup.MenuControl.SetThumbnailSizeIndex(SettingsAccessor.GetSettings().Option_Thumbnail_View)
+                                                                          _menuPopup.MenuControl.SetSortByIndex(SettingsAccessor.GetSettings().Option_Folder_View)
                                                                       End Sub
             AddHandler _contextPopup.Closed, AddressOf OnPopupTimerTick
             AddHandler _activePopup.Closed, AddressOf OnPopupTimerTick
