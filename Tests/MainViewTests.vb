@@ -75,7 +75,7 @@ Public Class MainViewTests
     End Sub
 
     ' In the A to Z view a group's node, clicked, lists the bookmarks under it; a bookmark's node the bookmarks
-    ' of its folder.
+    ' of its folder, with that bookmark's row selected.
     <Fact>
     Public Sub ClickedGroupOrBookmarkNodeListsItsBookmarks()
         WithMainWindow(Sub(form)
@@ -87,7 +87,8 @@ Public Class MainViewTests
                                                Return CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n).ToArray()
                                            End Function
                               Assert.Equal({"Weekly"}, listed(tree.Nodes.Cast(Of SolroRa.EntrySet.Lists.Node)().First(Function(n) n.Text = "W")))
-                              Assert.Equal({"Daily", "Weekly"}, listed(tree.GetNodeByKey(BookmarkDB.ds.peek_bookmarks.First(Function(b) b.bookmark_name = "Daily").Key)))
+                              Assert.Equal({"Daily", "Weekly"}, listed(tree.GetNodeByKey(BookmarkDB.ds.peek_bookmarks.First(Function(b) b.bookmark_name = "Weekly").Key)))
+                              Assert.Equal("Weekly", CType(Member(form, "_linksDataGridView"), DataGridView).SelectedRows.Cast(Of DataGridViewRow)().Single().Cells(2).Value)
                           End Sub)
     End Sub
 

@@ -313,13 +313,16 @@ Namespace Forms
         End Sub
 
         ''' <summary>
-        ''' The selected folder's bookmarks go to the list and the thumbnails, and the commands
-        ''' follow the selection.
+        ''' The selected folder's bookmarks go to the list and the thumbnails (a selected bookmark's
+        ''' row becomes the list's current row), and the commands follow the selection.
         ''' </summary>
         Private Sub OnTreeSelection(ByVal sender As Object, ByVal e As EventArgs)
             If _bookmarksTreeView.SelectedNode Is Nothing Then Exit Sub
             Dim key As String = _bookmarksTreeView.SelectedNode.Key
             LoadFolder(key)
+            For Each row As DataGridViewRow In _linksDataGridView.Rows
+                If MessageBoxHelper.ToSafeString(row.Tag) = key Then _linksDataGridView.CurrentCell = row.Cells(_selectedColumn.Index)
+            Next
             UpdateCommandState(False, key)
         End Sub
 
