@@ -370,13 +370,12 @@ Namespace Forms
 
         ''' <summary>
         ''' Rebuilds the current view after a change and shows the item of key in it; the list, which
-        ''' the rebuild empties, shows the selected node's bookmarks again, as a click on it does.
+        ''' the rebuild empties (with its Tags), shows the selected node's bookmarks again, as a click
+        ''' on it does.
         ''' </summary>
         Private Sub ShowFolderPrimary(ByVal key As String, Optional ByVal expand As Boolean = False)
             RefreshFolderView(CType(SettingsAccessor.GetSettings().Option_Folder_View, Defaults.FolderGrouping), False)
             ShowFolderNode(key, expand)
-            _linksDataGridView.Tag = String.Empty
-            _thumbnailFlowPanel.Tag = String.Empty
             OnTreeSelection(Nothing, EventArgs.Empty)
         End Sub
 
