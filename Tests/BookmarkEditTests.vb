@@ -60,7 +60,7 @@ Public Class BookmarkEditTests
                 AddHandler Application.Idle, answer
                 CType(Member(form, "_favoriteNewBookmarkButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
                 Assert.Equal("4", CType(Member(form, "_bookmarksStatusLabel"), ToolStripItem).Text)
-                Assert.Equal({"Calculator", "Weather"}, CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n))
+                Assert.Equal({"Calculator", "Weather"}, ListedNames(form))
             End Sub)
         Assert.True(File.Exists(Path.Combine(Home, "Favorites", "Tools", "Weather.url")))
         BookmarkDB.PeekABooDBClose()
@@ -102,7 +102,7 @@ Public Class BookmarkEditTests
                     AddFavorite("News", name, "http://example.com/" & name)
                     GetType(frmMain).GetMethod("HandleFileSystemChange", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, New FileSystemEventArgs(WatcherChangeTypes.Created, Path.Combine(Home, "Favorites", "News"), name & ".url")})
                 Next
-                Assert.Equal({"Daily", "Monthly", "Weekly", "Yearly"}, CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n))
+                Assert.Equal({"Daily", "Monthly", "Weekly", "Yearly"}, ListedNames(form))
                 Assert.NotNull(CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView).GetNodeByKey(BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.bookmark_name = "Monthly").Key))
             End Sub)
         Assert.DoesNotContain("external database", String.Concat(Directory.GetFiles(ConfigHome, "*.log", SearchOption.AllDirectories).Select(AddressOf File.ReadAllText)))

@@ -86,6 +86,11 @@ Public MustInherit Class DataTestBase
         End Using
     End Sub
 
+    ''' <summary>The names of the bookmarks in the main window's list, in alphabetical order.</summary>
+    Protected Shared Function ListedNames(ByVal form As frmMain) As String()
+        Return CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n).ToArray()
+    End Function
+
     ''' <summary>
     ''' A property or field of a form by its name, public or not (the forms keep their controls to
     ''' themselves).

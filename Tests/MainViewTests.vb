@@ -57,8 +57,7 @@ Public Class MainViewTests
                               CType(Member(form, "_viewByTagsButton"), ToolStripButton).PerformClick()
                               Dim world = CType(Member(Member(form, "_cloudTags"), "flpMain"), Control).Controls.Cast(Of Control)().First(Function(b) b.Text = "world")
                               GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(world, {EventArgs.Empty})
-                              Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
-                              Assert.Equal({"Sports", "Weekly"}, list.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n))
+                              Assert.Equal({"Sports", "Weekly"}, ListedNames(form))
                           End Sub)
     End Sub
 
@@ -84,7 +83,7 @@ Public Class MainViewTests
                               Dim listed = Function(node As SolroRa.EntrySet.Lists.Node)
                                                tree.SelectedNode = node
                                                GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tree, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
-                                               Return CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n).ToArray()
+                                               Return ListedNames(form)
                                            End Function
                               Assert.Equal({"Weekly"}, listed(tree.Nodes.Cast(Of SolroRa.EntrySet.Lists.Node)().First(Function(n) n.Text = "W")))
                               Assert.Equal({"Daily", "Weekly"}, listed(tree.GetNodeByKey(BookmarkDB.ds.peek_bookmarks.First(Function(b) b.bookmark_name = "Weekly").Key)))
