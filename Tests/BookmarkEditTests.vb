@@ -61,6 +61,7 @@ Public Class BookmarkEditTests
                 CType(Member(form, "_favoriteNewBookmarkButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
                 Assert.Equal("4", CType(Member(form, "_bookmarksStatusLabel"), ToolStripItem).Text)
                 Assert.Equal({"Calculator", "Weather"}, ListedNames(form))
+                Assert.Equal({"news notes", "newstag"}, {CType(Member(form, "_notesTextBox"), Control).Text, CType(Member(form, "_tagsTextBox"), Control).Text})
             End Sub)
         Assert.True(File.Exists(Path.Combine(Home, "Favorites", "Tools", "Weather.url")))
         BookmarkDB.PeekABooDBClose()
@@ -106,6 +107,24 @@ Public Class BookmarkEditTests
                 Assert.NotNull(CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView).GetNodeByKey(BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.bookmark_name = "Monthly").Key))
             End Sub)
         Assert.DoesNotContain("external database", String.Concat(Directory.GetFiles(ConfigHome, "*.log", SearchOption.AllDirectories).Select(AddressOf File.ReadAllText)))
+    End Sub
+
+    ' A folder renamed on disk inside another (Work/Disk Made to Work/Disk Renamed), as the Favorites
+    ' watcher hands it, takes its own name in the data set and the tree, and keeps its row after a restart.
+    <Fact>
+    Public Sub FolderRenamedOnDiskInsideAnotherKeepsItsOwnName()
+        AddFavorite(Path.Combine("Work", "Disk Made"), "Manual", "http://example.com/manual")
+        Dim id As Integer
+        WithMainWindow(
+            Sub(form)
+                CType(Member(form, "_shortCutsWatcher"), FileSystemWatcher).EnableRaisingEvents = False
+                Directory.Move(Path.Combine(Home, "Favorites", "Work", "Disk Made"), Path.Combine(Home, "Favorites", "Work", "Disk Renamed"))
+                GetType(frmMain).GetMethod("HandleFileRenamed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, New RenamedEventArgs(WatcherChangeTypes.Renamed, Path.Combine(Home, "Favorites"), Path.Combine("Work", "Disk Renamed"), Path.Combine("Work", "Disk Made"))})
+                id = Folder("Disk Renamed").folder_id
+                Assert.Equal("Disk Renamed", CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView).GetNodeByKey(Folder("Disk Renamed").Key).Text)
+            End Sub)
+        WithMainWindow(Nothing)
+        Assert.Equal(id, Folder("Disk Renamed").folder_id)
     End Sub
 
     ' Deleting the folder News (answered Yes) takes its two bookmarks' rows out too, in the data set and

@@ -90,6 +90,8 @@ Namespace Forms
                                         helper = Nothing
                                     End If
                                     BookmarkDB.UpdateDS()
+                                    ' The Details pane was filled before the dialog; it shows the stored notes.
+                                    ShowKeptDetails(SelectedBookmark(), True, True)
                                 End If
                                 ' This stamp is taken on every Created event, including skipped
                                 ' ones. In a burst of creations, each new event is measured
@@ -243,10 +245,12 @@ Namespace Forms
                 Dim folderRow As Bookmarks.peek_foldersRow = _
                     BookmarkDB.GetFolderByFolderName(m.OldFullPath)
                 If folderRow IsNot Nothing Then
-                    If folderRow.folder_name <> m.Name Then
+                    ' The watcher's Name is the path below Favorites; the row takes the folder's own name.
+                    Dim newName As String = IO.Path.GetFileName(m.FullPath)
+                    If folderRow.folder_name <> newName Then
                         Dim entryNode As Node = _bookmarksTreeView.GetNodeByKey(folderRow.Key)
                         Dim menuItems() As ToolStripItem = _bookmarkMenu.Items.Find(folderRow.Key, True)
-                        folderRow.Rename(m.Name)
+                        folderRow.Rename(newName)
                         If entryNode IsNot Nothing Then
                             entryNode.Text = folderRow.folder_name
                             entryNode.Key = folderRow.Key

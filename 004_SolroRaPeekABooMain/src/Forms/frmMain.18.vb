@@ -744,6 +744,8 @@ Partial Public Class frmMain
             bookmark.notes = dialog.txtNotes.Text
             BookmarkDB.UpdateDS(False)
             KeepTags(bookmark, dialog.txtTags.Text)
+            ' The Details pane was filled by SaveFavorite; it shows the stored notes and tags.
+            ShowKeptDetails(SelectedBookmark(), True, True)
         End Using
     End Sub
 
