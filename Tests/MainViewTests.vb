@@ -29,6 +29,30 @@ Public Class MainViewTests
                           End Sub)
     End Sub
 
+    ' Print after a print preview in the Details display: the preview, painted (which prints into it) and closed,
+    ' leaves the list's print document the controller it found, not its own, which would take the next Print.
+    <Fact>
+    Public Sub ClosedPreviewLeavesThePrintDocumentItsController()
+        WithMainWindow(Sub(form)
+                              CType(Member(form, "_favoriteViewDetailsButton"), KryptonRibbonGroupButton).PerformClick()
+                              GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {BookmarkDB.ds.peek_folders.First(Function(f) f.folder_name = "News").Key})
+                              Dim document = CType(Member(form, "_printDocument"), Printing.PrintDocument)
+                              Dim before = document.PrintController
+                              Dim answer As EventHandler = Nothing
+                              answer = Sub()
+                                           Dim preview = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault()
+                                           If preview Is Nothing OrElse Not preview.Visible Then Exit Sub
+                                           RemoveHandler Application.Idle, answer
+                                           preview.PrintPreviewControl.Refresh()
+                                           preview.Close()
+                                       End Sub
+                              AddHandler Application.Idle, answer
+                              ' Without a printer the preview's error message is answered OK.
+                              AcceptingDialogs(Sub() CType(Member(form, "_favoritePreviewButton"), KryptonRibbonGroupButton).PerformClick())
+                              Assert.Same(before, document.PrintController)
+                          End Sub)
+    End Sub
+
     <Fact>
     Public Sub SelectedBookmarkFillsTheDetails()
         ' An address wider than the pane still leaves the notes (and their buttons) within it.
