@@ -1,5 +1,8 @@
+Imports System.Reflection
 Imports ComponentFactory.Krypton.Docking
 Imports ComponentFactory.Krypton.Ribbon
+Imports SolroRa.PeekABoo.Data.BLL
+Imports SolroRa.PeekABoo.Main.Forms
 Imports Xunit
 
 Public Class DockingLayoutTests
@@ -15,6 +18,22 @@ Public Class DockingLayoutTests
                            Assert.False(manager.Cells(2).Visible)
                            CType(Member(form, "_viewResetLayoutButton"), KryptonRibbonGroupButton).PerformClick()
                            Assert.Equal({"Categories Left", "Favorites Bottom"}, manager.CellsDocked.Where(Function(c) c.Visible).Select(Function(c) c.Pages(0).UniqueName & " " & c.Dock.ToString()))
+                       End Sub)
+    End Sub
+
+    ' Reset Layout takes out the page that holds the focused list (Mono then moved the focus into the
+    ' emptied cell and threw); the list comes back shown in the workspace cell.
+    <Fact>
+    Public Sub ResetLayoutWithTheListFocusedBringsTheListBack()
+        AddFavorite("News", "Daily", "http://example.com/Daily")
+        WithMainWindow(Sub(form)
+                           Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
+                           CType(Member(form, "_favoriteViewDetailsButton"), KryptonRibbonGroupButton).PerformClick()
+                           GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {BookmarkDB.ds.peek_folders.First(Function(f) f.folder_name = "News").Key})
+                           Assert.True(list.Rows.Count = 1 AndAlso list.Focus())
+                           CType(Member(form, "_viewResetLayoutButton"), KryptonRibbonGroupButton).PerformClick()
+                           Assert.Same(Member(form, "_deferredPage1"), CType(Member(form, "_dockingManager"), KryptonDockingManager).Cells(0).SelectedPage)
+                           Assert.True(list.Visible)
                        End Sub)
     End Sub
 End Class
