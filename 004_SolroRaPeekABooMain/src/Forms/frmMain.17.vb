@@ -456,6 +456,13 @@ Partial Public Class frmMain
         ' The name column takes these values' width, cut where a long address would leave the notes narrower
         ' than at the start (240), so the notes take the width left beside the columns again.
         Me._nameTableLayoutPanel.MaximumSize = New Size(Math.Max(1, Me._flowPanel.ClientSize.Width - Me._detailsTableLayoutPanel.Width - 240 - 3 * Me._notesTableLayoutPanel.Margin.Horizontal), 0)
+        FitNotesWidth()
+    End Sub
+
+    ''' <summary>
+    ''' The notes take the width left beside the name and details columns and the three margins.
+    ''' </summary>
+    Private Sub FitNotesWidth()
         Me._notesTableLayoutPanel.Width = Me._flowPanel.ClientSize.Width - (Me._nameTableLayoutPanel.Width + Me._detailsTableLayoutPanel.Width + 3 * Me._notesTableLayoutPanel.Margin.Horizontal)
     End Sub
 

@@ -376,7 +376,7 @@ Partial Public Class frmMain
                 _thumbnailZoomBSlider.Enabled = True
 
                 ' The footer takes whatever width is left beside the two columns and the three margins.
-                _notesTableLayoutPanel.Width = _flowPanel.ClientSize.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width + 3 * _notesTableLayoutPanel.Margin.Horizontal)
+                FitNotesWidth()
                 _previewPage.Visible = False
 
             Case 2
@@ -389,7 +389,7 @@ Partial Public Class frmMain
                 UpdateSliderLayout()
 
                 _notesTableLayoutPanel.Width = 0
-                _notesTableLayoutPanel.Width = _flowPanel.ClientSize.Width - (_nameTableLayoutPanel.Width + _detailsTableLayoutPanel.Width + 3 * _notesTableLayoutPanel.Margin.Horizontal)
+                FitNotesWidth()
                 _previewPage.Visible = True
 
             Case 3
