@@ -539,8 +539,17 @@ Namespace Forms
             delList()
             Dim folder As Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(key)
             Dim group As Node = If(folder Is Nothing, _bookmarksTreeView.GetNodeByKey(key), Nothing)
-            If folder Is Nothing AndAlso Not key.StartsWith("tag:") AndAlso group Is Nothing Then Exit Sub
-            For Each bookmark As Bookmarks.peek_bookmarksRow In If(group IsNot Nothing, (From n As Node In group.Nodes Select b = BookmarkDB.GetBookmarkByKey(n.Key) Where b IsNot Nothing), If(folder Is Nothing, (From t In BookmarkDB.ds.peek_tags Where Not t.IstagNull() AndAlso "tag:" & t.tag.ToLower() = key Select t.peek_bookmarksRow), folder.Getpeek_bookmarksRows()))
+            Dim rows As IEnumerable(Of Bookmarks.peek_bookmarksRow)
+            If folder IsNot Nothing Then
+                rows = folder.Getpeek_bookmarksRows()
+            ElseIf group IsNot Nothing Then
+                rows = From n As Node In group.Nodes Select b = BookmarkDB.GetBookmarkByKey(n.Key) Where b IsNot Nothing
+            ElseIf key.StartsWith("tag:") Then
+                rows = From t In BookmarkDB.ds.peek_tags Where Not t.IstagNull() AndAlso "tag:" & t.tag.ToLower() = key Select t.peek_bookmarksRow
+            Else
+                Exit Sub
+            End If
+            For Each bookmark As Bookmarks.peek_bookmarksRow In rows
                 If Not IsTypeShown(bookmark.bookmark_type) Then Continue For
                 FillGridRow(_linksDataGridView.Rows(_linksDataGridView.Rows.Add()), bookmark)
                 Dim viewer As New SolroRa.Controls.ThumbnailViewer.ImageViewer
