@@ -74,7 +74,7 @@ Public Class BookmarkEditTests
     Public Sub TagsSavedTwiceInOneSessionKeepTheSecondSet()
         WithMainWindow(
             Sub(form)
-                GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Folder("News").Key})
+                ListFolder(form, "News")
                 CType(Member(form, "_favoriteViewDetailsButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
                 Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
                 list.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = "Daily").Selected = True
@@ -95,7 +95,7 @@ Public Class BookmarkEditTests
         WithMainWindow(
             Sub(form)
                 CType(Member(form, "_shortCutsWatcher"), FileSystemWatcher).EnableRaisingEvents = False
-                GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Folder("News").Key})
+                ListFolder(form, "News")
                 For Each name As String In {"Monthly", "Yearly"}
                     ' The watcher asks for a new bookmark only two seconds after the event before.
                     If name = "Yearly" Then Threading.Thread.Sleep(2100)

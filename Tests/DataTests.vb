@@ -86,6 +86,11 @@ Public MustInherit Class DataTestBase
         End Using
     End Sub
 
+    ''' <summary>Lists the bookmarks of the folder of that name in the main window (its LoadFolder).</summary>
+    Protected Shared Sub ListFolder(ByVal form As frmMain, ByVal name As String)
+        GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {BLL.BookmarkDB.ds.peek_folders.First(Function(f) f.RowState <> DataRowState.Deleted AndAlso f.folder_name = name).Key})
+    End Sub
+
     ''' <summary>The names of the bookmarks in the main window's list, in alphabetical order.</summary>
     Protected Shared Function ListedNames(ByVal form As frmMain) As String()
         Return CType(Member(form, "_linksDataGridView"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(2).Value.ToString()).OrderBy(Function(n) n).ToArray()

@@ -1,8 +1,5 @@
-Imports System.Reflection
 Imports ComponentFactory.Krypton.Docking
 Imports ComponentFactory.Krypton.Ribbon
-Imports SolroRa.PeekABoo.Data.BLL
-Imports SolroRa.PeekABoo.Main.Forms
 Imports Xunit
 
 Public Class DockingLayoutTests
@@ -29,7 +26,7 @@ Public Class DockingLayoutTests
         WithMainWindow(Sub(form)
                            Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
                            CType(Member(form, "_favoriteViewDetailsButton"), KryptonRibbonGroupButton).PerformClick()
-                           GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {BookmarkDB.ds.peek_folders.First(Function(f) f.folder_name = "News").Key})
+                           ListFolder(form, "News")
                            Assert.True(list.Rows.Count = 1 AndAlso list.Focus())
                            CType(Member(form, "_viewResetLayoutButton"), KryptonRibbonGroupButton).PerformClick()
                            Assert.Same(Member(form, "_deferredPage1"), CType(Member(form, "_dockingManager"), KryptonDockingManager).Cells(0).SelectedPage)

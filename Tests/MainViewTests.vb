@@ -35,7 +35,7 @@ Public Class MainViewTests
     Public Sub ClosedPreviewLeavesThePrintDocumentItsController()
         WithMainWindow(Sub(form)
                               CType(Member(form, "_favoriteViewDetailsButton"), KryptonRibbonGroupButton).PerformClick()
-                              GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {BookmarkDB.ds.peek_folders.First(Function(f) f.folder_name = "News").Key})
+                              ListFolder(form, "News")
                               Dim document = CType(Member(form, "_printDocument"), Printing.PrintDocument)
                               Dim before = document.PrintController
                               Dim answer As EventHandler = Nothing
@@ -59,8 +59,7 @@ Public Class MainViewTests
         Dim address As String = "http://example.com/Weekly/" & New String("w"c, 400)
         AddFavorite("News", "Weekly", address)
         WithMainWindow(Sub(form)
-                              Dim folder = BookmarkDB.ds.peek_folders.First(Function(f) f.folder_name = "News")
-                              GetType(frmMain).GetMethod("LoadFolder", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {folder.Key})
+                              ListFolder(form, "News")
                               Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
                               Dim weekly = list.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = "Weekly")
                               list.CurrentCell = weekly.Cells(2)
