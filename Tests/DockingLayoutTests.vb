@@ -18,8 +18,9 @@ Public Class DockingLayoutTests
                        End Sub)
     End Sub
 
-    ' Reset Layout takes out the page that holds the focused list (Mono then moved the focus into the
-    ' emptied cell and threw); the list comes back shown in the workspace cell.
+    ' Reset Layout takes out the page that holds the focused list, or the thumbnail that is the form's
+    ' active control (Mono then moved the focus into the emptied cell and threw); the list comes back
+    ' shown in the workspace cell.
     <Fact>
     Public Sub ResetLayoutWithTheListFocusedBringsTheListBack()
         AddFavorite("News", "Daily", "http://example.com/Daily")
@@ -31,6 +32,20 @@ Public Class DockingLayoutTests
                            CType(Member(form, "_viewResetLayoutButton"), KryptonRibbonGroupButton).PerformClick()
                            Assert.Same(Member(form, "_deferredPage1"), CType(Member(form, "_dockingManager"), KryptonDockingManager).Cells(0).SelectedPage)
                            Assert.True(list.Visible)
+                           ' A clicked thumbnail stays the form's active control while its hover preview has the focus.
+                           Dim panel = CType(Member(form, "_thumbnailFlowPanel"), Control)
+                           CType(Member(form, "_favoriteViewThumbnailButton"), KryptonRibbonGroupButton).PerformClick()
+                           ListFolder(form, "News")
+                           form.ActiveControl = panel.Controls(0)
+                           Using other As New Form()
+                               other.Show()
+                               other.Activate()
+                               Application.DoEvents()
+                               Assert.False(form.ContainsFocus)
+                               CType(Member(form, "_viewResetLayoutButton"), KryptonRibbonGroupButton).PerformClick()
+                           End Using
+                           Assert.Same(Member(form, "_deferredPage1"), CType(Member(form, "_dockingManager"), KryptonDockingManager).Cells(0).SelectedPage)
+                           Assert.True(panel.Visible)
                        End Sub)
     End Sub
 End Class
