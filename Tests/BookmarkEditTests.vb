@@ -25,14 +25,7 @@ Public Class BookmarkEditTests
 
     ''' <summary>Clicks the dialog's button once the dialog of that type shows.</summary>
     Private Shared Sub ClickWhenShown(Of T As Form)(ByVal button As String)
-        Dim answer As EventHandler = Nothing
-        answer = Sub()
-                     Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                     If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
-                     RemoveHandler Application.Idle, answer
-                     CType(Member(dialog, button), KryptonButton).PerformClick()
-                 End Sub
-        AddHandler Application.Idle, answer
+        WhenShown(Of T)(Sub(dialog) CType(Member(dialog, button), KryptonButton).PerformClick())
     End Sub
 
     ' New Bookmark opens the dialog; a name, an address, notes, tags and the folder Tools chosen in its

@@ -71,6 +71,18 @@ Public MustInherit Class DataTestBase
         End Try
     End Sub
 
+    ''' <summary>Answers the dialog of that type once it shows.</summary>
+    Protected Shared Sub WhenShown(Of T As Form)(ByVal answerDialog As Action(Of T))
+        Dim answer As EventHandler = Nothing
+        answer = Sub()
+                     Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                     If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
+                     RemoveHandler Application.Idle, answer
+                     answerDialog(dialog)
+                 End Sub
+        AddHandler Application.Idle, answer
+    End Sub
+
     ''' <summary>
     ''' Runs the job while each modal dialog that shows is answered with its accept button.
     ''' </summary>

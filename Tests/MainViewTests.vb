@@ -38,15 +38,10 @@ Public Class MainViewTests
                               ListFolder(form, "News")
                               Dim document = CType(Member(form, "_printDocument"), Printing.PrintDocument)
                               Dim before = document.PrintController
-                              Dim answer As EventHandler = Nothing
-                              answer = Sub()
-                                           Dim preview = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault()
-                                           If preview Is Nothing OrElse Not preview.Visible Then Exit Sub
-                                           RemoveHandler Application.Idle, answer
-                                           preview.PrintPreviewControl.Refresh()
-                                           preview.Close()
-                                       End Sub
-                              AddHandler Application.Idle, answer
+                              WhenShown(Of PrintPreviewDialog)(Sub(preview)
+                                                                   preview.PrintPreviewControl.Refresh()
+                                                                   preview.Close()
+                                                               End Sub)
                               ' Without a printer the preview's error message is answered OK.
                               AcceptingDialogs(Sub() CType(Member(form, "_favoritePreviewButton"), KryptonRibbonGroupButton).PerformClick())
                               Assert.Same(before, document.PrintController)
