@@ -55,8 +55,8 @@ namespace ComponentFactory.Krypton.Navigator
         internal KryptonPageCollection(KryptonNavigator owner) { this.owner = owner; }
         public void AddRange(KryptonPage[] pages) { foreach (var p in pages) Add(p); }
         protected override void InsertItem(int index, KryptonPage item) { base.InsertItem(index, item); item.Navigator = owner; owner.ShowTab(item); }
-        /// <summary>The focus (or the form's active control, which Mono goes by) leaves the page for the navigator first: Mono would move it into the emptied navigator, whose stale selected index throws.</summary>
-        protected override void RemoveItem(int index) { var p = this[index]; if (p.ContainsFocus || p.Contains(owner.GetContainerControl()?.ActiveControl)) owner.Focus(); owner.TabPages.Remove(p); p.Navigator = null; base.RemoveItem(index); }
+        /// <summary>The container's active control (which Mono goes by, focused or not) leaves the page for the navigator first: Mono would move it into the emptied navigator, whose stale selected index throws.</summary>
+        protected override void RemoveItem(int index) { var p = this[index]; if (p.Contains(owner.GetContainerControl()?.ActiveControl)) owner.Focus(); owner.TabPages.Remove(p); p.Navigator = null; base.RemoveItem(index); }
         protected override void ClearItems() { while (Count > 0) RemoveItem(Count - 1); }
     }
 
