@@ -191,7 +191,7 @@ namespace SolroRa.EntrySet.Common.Design
 		private void OnEditItems(object sender, EventArgs e) {
 			// The verb only opens a non-null value whose editor is a CollectionEditor; anything
 			// else does nothing.
-			object value = _targetProperty.GetValue(_designer.Component);
+			object value = _targetProperty != null ? _targetProperty.GetValue(_designer.Component) : null;
 			if(value != null) {
 				CollectionEditor editor = TypeDescriptor.GetEditor(value, typeof(UITypeEditor)) as CollectionEditor;
 				if(editor != null) {
