@@ -538,8 +538,8 @@ namespace SolroRa.EntrySet.Common
         }
 
         /// <summary>
-        /// Accepts solid and two-colour gradient descriptors only; any other descriptor throws
-        /// ArgumentException.
+        /// Accepts solid, two-colour and multicolour gradient descriptors; any other descriptor
+        /// throws ArgumentException.
         /// </summary>
         public BrushDescriptor AlterBrush(BrushDescriptor bd, double hue, double sat)
         {
@@ -552,6 +552,16 @@ namespace SolroRa.EntrySet.Common
                 GradientBrushDescriptor d = (GradientBrushDescriptor) bd;
                 return new GradientBrushDescriptor(AlterColor(d.First, hue, sat), AlterColor(d.Second, hue, sat),
                                                       d.Mode);
+            }
+            if (bd is MulticolorGradientBrushDescriptor)
+            {
+                MulticolorGradientBrushDescriptor d = (MulticolorGradientBrushDescriptor) bd;
+                Color[] cs = (Color[]) d.Colors.Clone();
+                for (int i = 0; i < cs.Length; i++)
+                {
+                    cs[i] = AlterColor(cs[i], hue, sat);
+                }
+                return new MulticolorGradientBrushDescriptor(cs, d.Positions, d.Mode);
             }
             throw new ArgumentException("Unsupported BrushDescriptor type.");
         }
@@ -589,7 +599,7 @@ namespace SolroRa.EntrySet.Common
         {
             if (frm is IAlterable)
             {
-                return (Frame) ((IAlterable) frm).Alter(AlterColor);
+                return (Frame) ((IAlterable) frm).Alter(c => AlterColor(c, hue, sat));
             }
             if (frm is ImageFrame)
             {
@@ -693,6 +703,10 @@ namespace SolroRa.EntrySet.Common
             if (ao == null)
             {
                 return null;
+            }
+            if (ao is IAlterable)
+            {
+                return ((IAlterable) ao).Alter(c => AlterColor(c, hue, sat));
             }
             if (ao is Image)
             {
@@ -848,6 +862,7 @@ namespace SolroRa.EntrySet.Common
                     return;
                 }
                 m_skin = value;
+                m_cacheDisabled.Clear();
                 OnVisualChange();
             }
         }
