@@ -31,8 +31,9 @@ namespace SolroRa.EntrySet.Common
 		{
 			try
 			{
-                if (m_Target.IsAlive)	// this prevents InvalidOperationException if the object is dead
-				    m_Method.Invoke(m_Target.Target, new object[] { });
+                object target = m_Target.Target;
+                if (target != null)	// this prevents InvalidOperationException if the object is dead
+				    m_Method.Invoke(target, new object[] { });
 			}
 			catch(InvalidOperationException)
 			{
