@@ -68,7 +68,7 @@ namespace SolroRa.EntrySet.Design
 
       set 
       {
-        trackBar.Value = (int)(value * 100.0);
+        trackBar.Value = (int)((decimal)value * 100m);
         // Remembers the starting value so Cancel can put it back. Setting trackBar.Value above
         // also raises ValueChanged if the value differs, so the consumer is told about the
         // starting value as well.
