@@ -21,12 +21,15 @@ namespace SolroRa.EntrySet.Lists
 
 		public void Sleep(int ms)
 		{
-			if (m_wakeUpsRemaining > 0)
+			lock (this)
 			{
-				m_wakeUpsRemaining--;
-				return;
+				if (m_wakeUpsRemaining > 0)
+				{
+					m_wakeUpsRemaining--;
+					return;
+				}
+				m_awake = false;
 			}
-			m_awake = false;
 			m_waitingEvent.WaitOne(ms, false);
 			m_awake = true;
 			m_waitingEvent.Reset();
@@ -35,15 +38,15 @@ namespace SolroRa.EntrySet.Lists
 
 		public void WakeUp()
 		{
-			if (m_awake)
-			{
-				// The worker is awake, so the request is counted instead of signalled; each count
-				// makes one later Sleep return at once.
-				m_wakeUpsRemaining++;
-				return;
-			}
  			lock (this)
 			{
+				if (m_awake)
+				{
+					// The worker is awake, so the request is counted instead of signalled; each count
+					// makes one later Sleep return at once.
+					m_wakeUpsRemaining++;
+					return;
+				}
  				m_waitingEvent.Set();
  				// Blocks until the sleeper has reset the waiting event, so a stale signal cannot
  				// end a later Sleep early.
