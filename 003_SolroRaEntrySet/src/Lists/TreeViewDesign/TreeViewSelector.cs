@@ -23,7 +23,7 @@ namespace SolroRa.EntrySet.Lists.TreeViewDesign
 
 			if (stream != null)
 			{
-				image = Image.FromStream(stream);
+				using (Image loaded = Image.FromStream(stream)) image = new Bitmap(loaded);
 				stream.Close();
 			}
 
@@ -168,7 +168,8 @@ namespace SolroRa.EntrySet.Lists.TreeViewDesign
 			p.ExStyle = 0x00000080 +	// WS_EX_TOOLWINDOW
 				0x00000008;				// WS_EX_TOPMOST
 
-			if (Handle == System.IntPtr.Zero) CreateHandle(p);
+			if (Handle != System.IntPtr.Zero) DestroyHandle();
+			CreateHandle(p);
 
 			m_oCurrentSize = size;
 			m_oCurrentPoint = point;
@@ -207,6 +208,7 @@ namespace SolroRa.EntrySet.Lists.TreeViewDesign
 							{
 								User32.TranslateMessage(ref msg);
 								User32.DispatchMessage(ref msg);
+								continue;
 							}
 						}
 						
