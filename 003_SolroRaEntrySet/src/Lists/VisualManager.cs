@@ -568,6 +568,7 @@ namespace SolroRa.EntrySet.Lists
       // HueShift and Saturation. Listeners are notified after the clear, so what they read is
       // already up to date.
       m_cache.Clear();
+      m_cacheDisabled.Clear();
       if (VisualChange != null)
         VisualChange();
       // Raised after every VisualChange handler has returned.
