@@ -46,7 +46,9 @@ Friend Module Utilities
                             Dim bitmap As New Drawing.Bitmap(memStream)
                             img = bitmap
                         Case "image/gif", "image/jpeg"
-                            img = System.Drawing.Image.FromStream(memStream, True)
+                            Using loaded As Drawing.Image = System.Drawing.Image.FromStream(memStream, True)
+                                img = New Drawing.Bitmap(loaded)
+                            End Using
                     End Select
                 Catch ex As Exception
 
