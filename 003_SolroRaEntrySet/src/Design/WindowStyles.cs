@@ -21,7 +21,7 @@ namespace SolroRa.EntrySet.Design
         /// <summary>
         /// The window is a child window
         /// </summary>
-        WS_cHILD             = 0x40000000,
+        WS_CHILD             = 0x40000000,
 
         /// <summary>
         /// The window is initially minimized
@@ -36,17 +36,17 @@ namespace SolroRa.EntrySet.Design
         /// <summary>
         /// The window is initially disabled
         /// </summary>
-        WS_dISABLED          = 0x08000000,
+        WS_DISABLED          = 0x08000000,
 
         /// <summary>
         /// Clips child windows relative to each other
         /// </summary>
-        WS_cLIPSIBLINGS      = 0x04000000,
+        WS_CLIPSIBLINGS      = 0x04000000,
         
         /// <summary>
         /// Excludes the area occupied by child windows when drawing occurs within the parent window
         /// </summary>
-        WS_cLIPCHILDREN      = 0x02000000,
+        WS_CLIPCHILDREN      = 0x02000000,
 
         /// <summary>
         /// The window is initially maximized
@@ -56,14 +56,14 @@ namespace SolroRa.EntrySet.Design
         /// Caption is the sum of the border and dialog frame bits, 0x00800000 | 0x00400000 =
         /// 0x00C00000, so testing for it needs both bits set.
         /// </summary>
-        WS_cAPTION           = 0x00C00000,
-        WS_bORDER            = 0x00800000,
-        WS_dLGFRAME          = 0x00400000,
+        WS_CAPTION           = 0x00C00000,
+        WS_BORDER            = 0x00800000,
+        WS_DLGFRAME          = 0x00400000,
         WS_VSCROLL           = 0x00200000,
-        WS_hSCROLL           = 0x00100000,
+        WS_HSCROLL           = 0x00100000,
         WS_SYSMENU           = 0x00080000,
         WS_THICKFRAME        = 0x00040000,
-        WS_gROUP             = 0x00020000,
+        WS_GROUP             = 0x00020000,
         /// <summary>
         /// Group and tab stop share their values with the minimize and maximize boxes; the meaning
         /// depends on the kind of window the style is applied to.
@@ -85,20 +85,20 @@ namespace SolroRa.EntrySet.Design
         /// either name.
         /// </summary>
         WS_TILED             = WS_OVERLAPPED,
-        WS_iCONIC            = WS_MINIMIZE,
+        WS_ICONIC            = WS_MINIMIZE,
         WS_SIZEBOX           = WS_THICKFRAME,
         /// <summary>
         /// Popup window combines popup, border and system menu: 0x80000000 | 0x00800000 |
         /// 0x00080000 = 0x80880000.
         /// </summary>
-        WS_POPUPWINDOW       = WS_POPUP | WS_bORDER | WS_SYSMENU,
+        WS_POPUPWINDOW       = WS_POPUP | WS_BORDER | WS_SYSMENU,
         /// <summary>
         /// Overlapped window adds caption, system menu, thick frame and both boxes to a zero base,
         /// giving 0x00CF0000.
         /// </summary>
-        WS_OVERLAPPEDWINDOW  = WS_OVERLAPPED | WS_cAPTION | WS_SYSMENU | WS_THICKFRAME | WS_MINIMIZEBOX | WS_MAXIMIZEBOX,
+        WS_OVERLAPPEDWINDOW  = WS_OVERLAPPED | WS_CAPTION | WS_SYSMENU | WS_THICKFRAME | WS_MINIMIZEBOX | WS_MAXIMIZEBOX,
         WS_TILEDWINDOW       = WS_OVERLAPPEDWINDOW,
-        WS_cHILDWINDOW       = WS_cHILD
+        WS_CHILDWINDOW       = WS_CHILD
 
     }
 }
