@@ -14,11 +14,11 @@ namespace SolroRa.EntrySet.Design
         /// of BLENDFUNCTION.
         /// </summary>
         AC_SRC_OVER,
-        AC_SRC_aLPHA
+        AC_SRC_ALPHA
     }
 
 
-// cURSORS
+// CURSORS
     [SecuritySafeCritical]
     enum Cursors : uint
     {
@@ -26,22 +26,22 @@ namespace SolroRa.EntrySet.Design
         /// Native cursor resource ids, as taken by LoadCursor with a null instance. 32647 has no
         /// member.
         /// </summary>
-        IDC_aRROW = 32512,
-        IDC_iBEAM = 32513,
+        IDC_ARROW = 32512,
+        IDC_IBEAM = 32513,
         IDC_WAIT = 32514,
-        IDC_cROSS = 32515,
+        IDC_CROSS = 32515,
         IDC_UPARROW = 32516,
         IDC_SIZE = 32640,
-        IDC_iCON = 32641,
+        IDC_ICON = 32641,
         IDC_SIZENWSE = 32642,
         IDC_SIZENESW = 32643,
         IDC_SIZEWE = 32644,
         IDC_SIZENS = 32645,
         IDC_SIZEALL = 32646,
         IDC_NO = 32648,
-        IDC_hAND = 32649,
-        IDC_aPPSTARTING = 32650,
-        IDC_hELP = 32651
+        IDC_HAND = 32649,
+        IDC_APPSTARTING = 32650,
+        IDC_HELP = 32651
     }
 
 // The valid mode values for the MouseActivate event.
@@ -52,8 +52,8 @@ namespace SolroRa.EntrySet.Design
         /// Return values for WM_MOUSEACTIVATE. The EAT forms discard the mouse message that caused
         /// the activation.
         /// </summary>
-        MA_aCTIVATE = 1,
-        MA_aCTIVATEANDEAT = 2,
+        MA_ACTIVATE = 1,
+        MA_ACTIVATEANDEAT = 2,
         MA_NOACTIVATE = 3,
         MA_NOACTIVATEANDEAT = 4
     }
@@ -79,9 +79,9 @@ namespace SolroRa.EntrySet.Design
         SWP_NOZORDER = 0x0004,
         SWP_NOREDRAW = 0x0008,
         SWP_NOACTIVATE = 0x0010,
-        SWP_fRAMECHANGED = 0x0020,
+        SWP_FRAMECHANGED = 0x0020,
         SWP_SHOWWINDOW = 0x0040,
-        SWP_hIDEWINDOW = 0x0080,
+        SWP_HIDEWINDOW = 0x0080,
         SWP_NOCOPYBITS = 0x0100,
         SWP_NOOWNERZORDER = 0x0200,
         SWP_NOSENDCHANGING = 0x0400,
@@ -89,10 +89,10 @@ namespace SolroRa.EntrySet.Design
         /// These aliases share values with earlier members, so turning a value back into a name may
         /// give either one.
         /// </summary>
-        SWP_dRAWFRAME = SWP_fRAMECHANGED,
+        SWP_DRAWFRAME = SWP_FRAMECHANGED,
         SWP_NOREPOSITION = SWP_NOOWNERZORDER,
-        SWP_dEFERERASE = 0x2000,
-        SWP_aSYNCWINDOWPOS = 0x4000
+        SWP_DEFERERASE = 0x2000,
+        SWP_ASYNCWINDOWPOS = 0x4000
     }
 
 
@@ -105,7 +105,7 @@ namespace SolroRa.EntrySet.Design
         /// pointer.
         /// </summary>
         HWND_TOP = 0,
-        HWND_bOTTOM = 1,
+        HWND_BOTTOM = 1,
         HWND_TOPMOST = -1,
         HWND_NOTOPMOST = -2
     }
@@ -113,8 +113,8 @@ namespace SolroRa.EntrySet.Design
     [SecuritySafeCritical]
     enum UpdateLayeredWindowsFlags
     {
-        ULW_cOLORKEY = 0x1,
-        ULW_aLPHA = 0x2,
+        ULW_COLORKEY = 0x1,
+        ULW_ALPHA = 0x2,
         ULW_OPAQUE = 0x4
     }
 
