@@ -16,7 +16,7 @@ namespace SolroRa.EntrySet.Design
 		/// <summary>Hue, lightness and saturation, each from 0 to 1.</summary>
 		public struct HLS { public double H, L, S; }
 
-		public static HLS RGB_to_hLS(Color c)
+		public static HLS RGB_to_HLS(Color c)
 		{
 			HLS r;
 			DrawUtils.RGB2HSL(c.R / 255.0, c.G / 255.0, c.B / 255.0, out r.H, out r.S, out r.L);
@@ -26,7 +26,7 @@ namespace SolroRa.EntrySet.Design
 		/// <summary>The colour with its lightness multiplied by factor (kept within 0 to 1); alpha stays.</summary>
 		public static Color ModifyBrightness(Color c, double factor)
 		{
-			HLS h = RGB_to_hLS(c);
+			HLS h = RGB_to_HLS(c);
 			double r, g, b;
 			DrawUtils.HSL2RGB(h.H, h.S, Math.Min(1.0, Math.Max(0.0, h.L * factor)), out r, out g, out b);
 			return Color.FromArgb(c.A, (int)(r * 255), (int)(g * 255), (int)(b * 255));

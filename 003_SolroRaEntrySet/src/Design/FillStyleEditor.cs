@@ -73,12 +73,12 @@ namespace SolroRa.EntrySet.Design
 				// The lightness of c3 picks c4's alpha: 196 above 0.7, 210 above 0.5, and 235
 				// otherwise. Color.Gray is 128,128,128, with lightness just over 0.5, so it takes
 				// 210. c2 stays white in every branch.
-				if (ColorManager.RGB_to_hLS(c3).L > 0.7)
+				if (ColorManager.RGB_to_HLS(c3).L > 0.7)
 				{
 					c2 = c1;
 					c4 = Color.FromArgb(196, c3);
 				}
-				else if ((ColorManager.RGB_to_hLS(c3).L > 0.5) && (ColorManager.RGB_to_hLS(c3).L <= 0.7))
+				else if ((ColorManager.RGB_to_HLS(c3).L > 0.5) && (ColorManager.RGB_to_HLS(c3).L <= 0.7))
 				{
 					c2 = c1;
 					c4 = Color.FromArgb(210, c3);
