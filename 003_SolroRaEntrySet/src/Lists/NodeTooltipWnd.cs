@@ -135,12 +135,12 @@ namespace SolroRa.EntrySet.Lists
 			createParams.Height = size.Height;
 			createParams.Width = size.Width;
 			createParams.Parent = IntPtr.Zero;
-			createParams.Style = unchecked((int)0x80000000);
-			createParams.ExStyle = (int)(0x00000008 | 0x00000080);
+			createParams.Style = unchecked((int)WindowStyles.WS_POPUP);
+			createParams.ExStyle = (int)(WindowExStyles.WS_EX_TOPMOST | WindowExStyles.WS_EX_TOOLWINDOW);
 
 			if (m_bLayered)
 			{
-				createParams.ExStyle = createParams.ExStyle | 0x00080000; // WS_EX_LAYERED
+				createParams.ExStyle = createParams.ExStyle | (int)WindowExStyles.WS_EX_LAYERED;
 			}
 
 			// An existing handle is reused, so createParams only take effect on first creation.
