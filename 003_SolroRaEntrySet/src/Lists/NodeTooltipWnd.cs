@@ -558,9 +558,9 @@ namespace SolroRa.EntrySet.Lists
 			float backg = backColor.G;
 			float backb = backColor.B;
 
-			var resultr = (float)(frontr*alpha/255f + backr*((255 - alpha)/255f));
-			var resultg = (float)(frontg*alpha/255f + backg*((255 - alpha)/255f));
-			var resultb = (float)(frontb*alpha/255f + backb*((255 - alpha)/255f));
+			var resultr = frontr*alpha/255f + backr*((255 - alpha)/255f);
+			var resultg = frontg*alpha/255f + backg*((255 - alpha)/255f);
+			var resultb = frontb*alpha/255f + backb*((255 - alpha)/255f);
 
 			var byteresultr = (byte)resultr;
 			var byteresultg = (byte)resultg;
