@@ -164,9 +164,9 @@ namespace SolroRa.EntrySet.Lists.TreeViewDesign
 			p.Parent = System.IntPtr.Zero;
 
 			// Initial window styles.
-			p.Style = unchecked((int)(0x80000000L));
-			p.ExStyle = 0x00000080 +	// WS_EX_TOOLWINDOW
-				0x00000008;				// WS_EX_TOPMOST
+			p.Style = unchecked((int)WindowStyles.WS_POPUP);
+			p.ExStyle = (int)WindowExStyles.WS_EX_TOOLWINDOW +
+				(int)WindowExStyles.WS_EX_TOPMOST;
 
 			if (Handle != System.IntPtr.Zero) DestroyHandle();
 			CreateHandle(p);
@@ -187,7 +187,7 @@ namespace SolroRa.EntrySet.Lists.TreeViewDesign
 				{
 					// Peeks without removing so the message can be inspected first. Below it is
 					// then either pulled and discarded or pulled and dispatched.
-					while (!m_exitLoop && User32.PeekMessage(ref msg, 0, 0, 0, 0x0))
+					while (!m_exitLoop && User32.PeekMessage(ref msg, 0, 0, 0, (uint)PeekMessageFlags.PM_NOREMOVE))
 					{
 						int nWidth = (int)m_oCurrentSize.Width;
 						int nHeight = (int)m_oCurrentSize.Height;
@@ -250,8 +250,7 @@ namespace SolroRa.EntrySet.Lists.TreeViewDesign
 		{
 			m_exitLoop = true;
 			Visible = false;
-			// SW_HIDE
-			User32.ShowWindow(Handle, 0);
+			User32.ShowWindow(Handle, (int)ShowWindowCommands.SW_HIDE);
 		}
 
 		protected override void WndProc(ref Message m)
