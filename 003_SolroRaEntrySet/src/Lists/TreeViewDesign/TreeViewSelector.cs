@@ -189,8 +189,8 @@ namespace SolroRa.EntrySet.Lists.TreeViewDesign
 					// then either pulled and discarded or pulled and dispatched.
 					while (!m_exitLoop && User32.PeekMessage(ref msg, 0, 0, 0, (uint)PeekMessageFlags.PM_NOREMOVE))
 					{
-						int nWidth = (int)m_oCurrentSize.Width;
-						int nHeight = (int)m_oCurrentSize.Height;
+						int nWidth = m_oCurrentSize.Width;
+						int nHeight = m_oCurrentSize.Height;
 						bool bRemoveMessage = false;
 
 						// WM_MOUSEMOVE
