@@ -1,6 +1,7 @@
 using System;
 using System.Security;
 using System.Windows.Forms;
+using WindowMessage = SolroRa.EntrySet.Common.Win32.WindowMessage;
 
 namespace SolroRa.EntrySet.Lists {
 
@@ -51,7 +52,7 @@ namespace SolroRa.EntrySet.Lists {
             public bool PreFilterMessage(ref Message m)
             {
                 // m.Msg is not a native int -- it is a value that maps to the Win32 type UINT.
-                if (m.Msg == 0x0201 || m.Msg == 0x0204 || m.Msg == 0xa1 || m.Msg == 0xa4)
+                if (m.Msg == (int)WindowMessage.WM_LBUTTONDOWN || m.Msg == (int)WindowMessage.WM_RBUTTONDOWN || m.Msg == (int)WindowMessage.WM_NCLBUTTONDOWN || m.Msg == (int)WindowMessage.WM_NCRBUTTONDOWN)
                 {
                     we.OnMouseButtonMessage(m);
                 }
@@ -72,7 +73,7 @@ namespace SolroRa.EntrySet.Lists {
             }
             protected override void WndProc(ref Message m)
             {
-                if (m.Msg == 0x1c)
+                if (m.Msg == (int)WindowMessage.WM_ACTIVATEAPP)
                 {
                     // Only a zero WParam raises AppDeactivated; any other value passes through
                     // unreported.
