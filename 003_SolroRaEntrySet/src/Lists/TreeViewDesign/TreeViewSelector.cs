@@ -3,6 +3,7 @@ using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.Windows.Forms;
 using SolroRa.EntrySet.Design;
+using WindowMessage = SolroRa.EntrySet.Common.Win32.WindowMessage;
 
 namespace SolroRa.EntrySet.Lists.TreeViewDesign
 {
@@ -193,8 +194,7 @@ namespace SolroRa.EntrySet.Lists.TreeViewDesign
 						int nHeight = m_oCurrentSize.Height;
 						bool bRemoveMessage = false;
 
-						// WM_MOUSEMOVE
-						if(msg.message == 0x0200)
+						if(msg.message == (int)WindowMessage.WM_MOUSEMOVE)
 						{
 							POINT screenPoint = MousePositionToScreen(msg);
 							// Both edges are inclusive, so the hit area spans 14 pixels each way.
@@ -257,8 +257,7 @@ namespace SolroRa.EntrySet.Lists.TreeViewDesign
 		{
 			int message = m.Msg;
 
-			// WM_KILLFOCUS
-			if (message == 0x001C)
+			if (message == (int)WindowMessage.WM_ACTIVATEAPP)
 			{
 				// Hide sets the exit flag, so a running Show loop returns after the current
 				// message.
