@@ -383,10 +383,10 @@ namespace SolroRa.EntrySet.Common
                             byte blue = *(sp);
                             byte or, og, ob;
                             AlterColor(red, green, blue, out or, out og, out ob);
-                            *(byte*) (dp + 3) = alpha;
-                            *(byte*) (dp + 2) = or;
-                            *(byte*) (dp + 1) = og;
-                            *(byte*) dp = ob;
+                            *(dp + 3) = alpha;
+                            *(dp + 2) = or;
+                            *(dp + 1) = og;
+                            *dp = ob;
                             // The input and output are stored only after all four output bytes are
                             // written.
                             lsv = *(int*) sp;
@@ -451,10 +451,10 @@ namespace SolroRa.EntrySet.Common
                                 byte blue = *(sp);
                                 byte or, og, ob;
                                 AlterColor(red, green, blue, hue, sat, out or, out og, out ob);
-                                *(byte*) (dp + 3) = alpha;
-                                *(byte*) (dp + 2) = or;
-                                *(byte*) (dp + 1) = og;
-                                *(byte*) dp = ob;
+                                *(dp + 3) = alpha;
+                                *(dp + 2) = or;
+                                *(dp + 1) = og;
+                                *dp = ob;
                                 lsv = *(int*) sp;
                                 ldv = *(int*) dp;
                             }
