@@ -184,16 +184,16 @@ namespace SolroRa.EntrySet.Common
 
 		private void DelayHandler(TimingData sender, TimingEventArgs e)
 		{
-			DelayData ddd = (DelayData)e.TimedObject;
+			DelayData delayData = (DelayData)e.TimedObject;
 
 			try
 			{
-				if(IsControlThatCanInvoke(ddd.Delegate.Target))
+				if(IsControlThatCanInvoke(delayData.Delegate.Target))
 				{
-					Control c = (Control)ddd.Delegate.Target;
-					c.Invoke(ddd.Delegate, ddd.Params);
+					Control c = (Control)delayData.Delegate.Target;
+					c.Invoke(delayData.Delegate, delayData.Params);
 				}
-				else ddd.Delegate.Method.Invoke(ddd.Delegate.Target, ddd.Params);
+				else delayData.Delegate.Method.Invoke(delayData.Delegate.Target, delayData.Params);
 			}
 			catch(TargetInvocationException exc)
 			{
