@@ -42,21 +42,21 @@ namespace SolroRa.EntrySet.Lists
                 // without holding the collection lock and may add tasks.
                 lock (Data)
                     allData = Data.ToArray();
-                foreach (TimingData i in allData)
+                foreach (TimingData td in allData)
                 {
-                    lock (i)
+                    lock (td)
                     {
-                        if (!i.Active)
+                        if (!td.Active)
                             continue;
 
-                        if (i.NextEstimatedTick <= currentTick)
-                            i.DoEvent(currentTick);
+                        if (td.NextEstimatedTick <= currentTick)
+                            td.DoEvent(currentTick);
                         // DoEvent may have just ended this task, so Active is checked again before
                         // its next tick counts toward the sleep time.
-                        if (!i.Active)
+                        if (!td.Active)
                             continue;
 
-                        int nextTime = i.NextEstimatedTick - currentTick;
+                        int nextTime = td.NextEstimatedTick - currentTick;
                         Debug.Assert(nextTime >= 0);
                         if (nextTime < time)
                             time = nextTime;
