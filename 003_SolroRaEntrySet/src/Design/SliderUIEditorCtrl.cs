@@ -63,7 +63,7 @@ namespace SolroRa.EntrySet.Design
         if (trackBar.Value == 0)
           return 0.0;
         else
-          return (double) ((float)trackBar.Value / 100.0);
+          return trackBar.Value / 100.0;
       }
 
       set 
@@ -97,10 +97,10 @@ namespace SolroRa.EntrySet.Design
       // change while dragging, before OK or Cancel is pressed.
       if (m_context is ISliderUIEditorConsumer)
       {
-        double val = 0.0f;
+        double val = 0.0;
 
         if (trackBar.Value != 0)
-          val = (double) ((float)trackBar.Value / 100.0);
+          val = trackBar.Value / 100.0;
 
         ((ISliderUIEditorConsumer)m_context).ReturnSliderValue (val, m_propertyName);
       }
