@@ -187,8 +187,7 @@ namespace SolroRa.EntrySet.Common
 			if (!m_appearanceLoaded)
 				OnReloadAppearance();
 
-			Rectangle clientRectangle = ClientRectangle;
-			DrawUtils.DrawFillObject(pevent.Graphics, m_background, clientRectangle);
+			DrawUtils.DrawFillObject(pevent.Graphics, m_background, ClientRectangle);
 		}
 
 		protected override void OnPaint(PaintEventArgs e)
@@ -197,8 +196,7 @@ namespace SolroRa.EntrySet.Common
 				OnReloadAppearance();
 			base.OnPaint(e);
 
-			Rectangle clientRectangle = ClientRectangle;
-			m_frame.Draw(e.Graphics, clientRectangle);
+			m_frame.Draw(e.Graphics, ClientRectangle);
 		}
 	}
 }
