@@ -14,8 +14,7 @@ namespace SolroRa.EntrySet.Lists.Common
 		public static Stream GetResourceStream(string resourceName)
 		{
 			Assembly thisAssembly = Assembly.GetAssembly(typeof(Design.HelpMeButtonCtrl));
-			Stream stream = thisAssembly.GetManifestResourceStream("SolroRa.EntrySet.Lists." + resourceName);
-			return stream;
+			return thisAssembly.GetManifestResourceStream("SolroRa.EntrySet.Lists." + resourceName);
 		}
 	}
 }

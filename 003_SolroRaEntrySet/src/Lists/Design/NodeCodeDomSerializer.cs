@@ -40,8 +40,7 @@ namespace SolroRa.EntrySet.Lists.Design
 				typeof(CodeDomSerializer)));
 			// All emitted code comes from the base type's serializer, so Node adds nothing of its
 			// own to the generated output.
-			Object codedomObject = baseClassSerializer.Serialize(manager, value);
-			return (codedomObject);
+			return (baseClassSerializer.Serialize(manager, value));
 		}
 	}
 }

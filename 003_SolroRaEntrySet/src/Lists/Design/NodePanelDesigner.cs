@@ -21,8 +21,7 @@ namespace SolroRa.EntrySet.Lists.Design {
 			get {
 				// Only the bottom edge has a sizing handle and there is no move handle, so only
 				// the height can change.
-				System.Windows.Forms.Design.SelectionRules rules = System.Windows.Forms.Design.SelectionRules.Visible | System.Windows.Forms.Design.SelectionRules.BottomSizeable;
-				return rules;
+				return System.Windows.Forms.Design.SelectionRules.Visible | System.Windows.Forms.Design.SelectionRules.BottomSizeable;
 			}
 		}
 
