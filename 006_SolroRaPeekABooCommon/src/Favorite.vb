@@ -436,11 +436,11 @@ End Sub
 Public Sub RenameFavorite(ByVal NewName As String)
     Dim OldFileName As String
     Dim NewFileName As String
-    Dim sExtention As String
+    Dim sExtension As String
 
-    For Each sExtention In New String() {"jpg", "mhtml"}
-        OldFileName = String.Format(EnglishData.FormatID, Me.FavoriteApplicationPath, Me.Name, sExtention)
-        NewFileName = String.Format(EnglishData.FormatID, Me.FavoriteApplicationPath, NewName, sExtention)
+    For Each sExtension In New String() {"jpg", "mhtml"}
+        OldFileName = String.Format(EnglishData.FormatID, Me.FavoriteApplicationPath, Me.Name, sExtension)
+        NewFileName = String.Format(EnglishData.FormatID, Me.FavoriteApplicationPath, NewName, sExtension)
         If File.Exists(OldFileName) Then
             Try
                 File.Copy(OldFileName, NewFileName, True)
