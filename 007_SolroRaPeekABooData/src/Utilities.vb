@@ -43,8 +43,7 @@ Friend Module Utilities
                     ' decode error, leaves the result Nothing.
                     Select Case contentType.ToLower
                         Case "image/x-icon"
-                            Dim bitmap As New Drawing.Bitmap(memStream)
-                            img = bitmap
+                            img = New Drawing.Bitmap(memStream)
                         Case "image/gif", "image/jpeg"
                             Using loaded As Drawing.Image = System.Drawing.Image.FromStream(memStream, True)
                                 img = New Drawing.Bitmap(loaded)
@@ -90,10 +89,9 @@ Friend Module Utilities
         ' The buffer capacity is passed as its size. If the short path is longer, the API
         ' returns the needed length and does not fill the buffer.
         Dim lpszShortPath As StringBuilder = New System.Text.StringBuilder(255)
-        Dim lRtnValue As Integer = 0
 
         ' Call the GetshortPathName function.
-        lRtnValue = GetShortPathName(sLongFileName, lpszShortPath, lpszShortPath.Capacity)
+        GetShortPathName(sLongFileName, lpszShortPath, lpszShortPath.Capacity)
 
         'Return the short path
         Return lpszShortPath.ToString()
