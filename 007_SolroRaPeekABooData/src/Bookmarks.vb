@@ -657,8 +657,8 @@ Partial Public Class Bookmarks
         ''' following getter calls rebuild them from the new name.
         ''' </summary>
         Public Function Rename(ByVal NewName As String) As Boolean
-            Dim BookmarkAppPath As String = Me.HTMLImagePage()
-            Dim OldMhlmFile As String = Me.MHTLMFilename()
+            Dim OldImagePage As String = Me.HTMLImagePage()
+            Dim OldMhtmlFile As String = Me.MHTLMFilename()
 
             Me.bookmark_name = NewName 'Changes key
             m_htmlImagePageCached = Nothing
@@ -666,21 +666,21 @@ Partial Public Class Bookmarks
             m_bookmarkIEPath = Nothing ' Clears cache
             Try
                 'Change name on Application Path,
-                If (File.Exists(BookmarkAppPath) AndAlso Not (BookmarkAppPath.ToLower = Me.HTMLImagePage.ToLower)) Then
+                If (File.Exists(OldImagePage) AndAlso Not (OldImagePage.ToLower = Me.HTMLImagePage.ToLower)) Then
                     If (File.Exists(Me.HTMLImagePage)) Then
                         File.Delete((Me.HTMLImagePage))
                     End If
-                    File.Move(BookmarkAppPath, Me.HTMLImagePage)
+                    File.Move(OldImagePage, Me.HTMLImagePage)
                 End If
             Catch
             End Try
             Try
                 'Change name on Temp Path,
-                If (File.Exists(OldMhlmFile) AndAlso Not (OldMhlmFile.ToLower = Me.MHTLMFilename().ToLower)) Then
+                If (File.Exists(OldMhtmlFile) AndAlso Not (OldMhtmlFile.ToLower = Me.MHTLMFilename().ToLower)) Then
                     If (File.Exists(Me.MHTLMFilename())) Then
                         File.Delete((Me.MHTLMFilename()))
                     End If
-                    File.Move(OldMhlmFile, Me.MHTLMFilename())
+                    File.Move(OldMhtmlFile, Me.MHTLMFilename())
                 End If
             Catch
             End Try
