@@ -222,9 +222,9 @@ Partial Public Class Bookmarks
                 Loop
             End If
             Select Case Me.bookmark_type
-                Case 0 'Bookmark, Webpage, IE
-                Case 1 'Bookmark, Webpage, Firefox
-                Case 2 'Bookmark, Webpage, Chrome
+                Case TypeOfBookmark.IE 'Bookmark, Webpage, IE
+                Case TypeOfBookmark.FireFox 'Bookmark, Webpage, Firefox
+                Case TypeOfBookmark.Chrome 'Bookmark, Webpage, Chrome
 
                 Case Else 'Unknown
 
@@ -255,20 +255,20 @@ Partial Public Class Bookmarks
             If (BrowserType = -1) Then BrowserType = Me.bookmark_type
 
             Select Case BrowserType
-                Case 6 ' ("Library")
+                Case TypeOfBookmark.Library ' ("Library")
                     'Meaning this item is a member of a library and resides on a remote computer
                     Return "Library"
-                Case 5 ' ("TopWebSite")
+                Case TypeOfBookmark.TopWebSite ' ("TopWebSite")
                     Return "TopWebSite"
-                Case 7 ' ("Remote")
+                Case TypeOfBookmark.RemoteComputer ' ("Remote")
                     'Meaning this item is in the top 50 most visted and resides on a remote computer
                     Return "Remote"
-                Case 0 ' ("IE") This is a bookmark, from Internet Explorer and is located on the local computer
+                Case TypeOfBookmark.IE ' ("IE") This is a bookmark, from Internet Explorer and is located on the local computer
                     Return "IE"
-                Case 1 ' ("FireFox")
+                Case TypeOfBookmark.FireFox ' ("FireFox")
                     'This is a bookmark, from Firefox and is located on the local computer
                     Return "Firefox"
-                Case 2 ' ("Chrome")
+                Case TypeOfBookmark.Chrome ' ("Chrome")
                     'This is a bookmark, from Chrome and is located on the local computer
                     Return "Chrome"
             End Select
@@ -395,13 +395,13 @@ Partial Public Class Bookmarks
                 ' Keys are lower-cased, and types 0, 1, 2 and any unknown type all share "local".
                 ' For example, computer "PC1", id 42, type 1 gives "bookmarkid:pc1:local:42".
                 Select Case Me.bookmark_type
-                    Case 6 ' ("Library") Meaning this item is a member of a library and resides on a remote computer
+                    Case TypeOfBookmark.Library ' ("Library") Meaning this item is a member of a library and resides on a remote computer
                         Return String.Format("BOOKMARKID:{0}:LIBRARY:{1}",
                             Me.computer_name, Me.bookmark_id).ToLower
-                    Case 5 ' ("TopWebSite") Meaning this item is in the top 50 most visted and resides on a remote computer
+                    Case TypeOfBookmark.TopWebSite ' ("TopWebSite") Meaning this item is in the top 50 most visted and resides on a remote computer
                         Return String.Format("BOOKMARKID:{0}:TOPWEBSITE:{1}",
                             Me.computer_name, Me.bookmark_id).ToLower
-                    Case 7 ' ("Remote") Meaning this item resides on a remote computer
+                    Case TypeOfBookmark.RemoteComputer ' ("Remote") Meaning this item resides on a remote computer
                         Return String.Format("BOOKMARKID:{0}:REMOTE:{1}",
                             Me.computer_name, Me.bookmark_id).ToLower
                     Case Else 'Don't know where you can from besides the ("IE"), ("FireFox") or ("Chrome") bookmarks or (LocalFolders)
@@ -414,13 +414,13 @@ Partial Public Class Bookmarks
         Public ReadOnly Property KeyFolder() As String
             Get
                 Select Case Me.bookmark_type
-                    Case 6 ' ("Library") Meaning this item is a member of a library and resides on a remote computer
+                    Case TypeOfBookmark.Library ' ("Library") Meaning this item is a member of a library and resides on a remote computer
                         Return String.Format("FOLDERID:{0}:LIBRARY:{1}",
                             Me.computer_name, Me.folder_id).ToLower
-                    Case 5 ' ("TopWebSite") Meaning this item is in the top 50 most visted and resides on a remote computer
+                    Case TypeOfBookmark.TopWebSite ' ("TopWebSite") Meaning this item is in the top 50 most visted and resides on a remote computer
                         Return String.Format("FOLDERID:{0}:TOPWEBSITE:{1}",
                             Me.computer_name, Me.folder_id).ToLower
-                    Case 7 ' ("Remote") Meaning this item resides on a remote computer
+                    Case TypeOfBookmark.RemoteComputer ' ("Remote") Meaning this item resides on a remote computer
                         Return String.Format("FOLDERID:{0}:REMOTE:{1}",
                             Me.computer_name, Me.folder_id).ToLower
                     Case Else 'Don't know where you can from besides the ("IE"), ("FireFox") or ("Chrome") bookmarks or (LocalFolders)
@@ -687,7 +687,7 @@ Partial Public Class Bookmarks
             'Change filename location to reflect new name
             'Where you go with this depends on the type bookmark that you are dealing with
             Select Case Me.bookmark_type
-                Case 0 'Bookmark, Webpage, IE Need to alert, rename the local file so we can pick it back up? Then copy the contents to a new web page 
+                Case TypeOfBookmark.IE 'Bookmark, Webpage, IE Need to alert, rename the local file so we can pick it back up? Then copy the contents to a new web page 
                     ' UrlPathFileName is read while file_name still holds the old value, and its
                     ' cache was just cleared, so this is the old shortcut path. Setting
                     ' m_bookmarkIEPath to String.Empty makes the next call rebuild the path with
@@ -699,9 +699,9 @@ Partial Public Class Bookmarks
                         File.Move(BookmarkOldURlPath, UrlPathFileName())
                     End If
 
-                Case 1 'Bookmark, Webpage, Firefox
+                Case TypeOfBookmark.FireFox 'Bookmark, Webpage, Firefox
                     BookmarkDB.FirefoxBookmarkUpdate(Me)
-                Case 2 'Bookmark, Webpage, Chrome
+                Case TypeOfBookmark.Chrome 'Bookmark, Webpage, Chrome
                     BookmarkDB.ChromeBookmarkUpdate(Me)
             End Select
             ' Always returns True, including when a file move above failed and was swallowed.
@@ -721,7 +721,7 @@ Partial Public Class Bookmarks
 
         Public Sub Add(Optional ByVal UrlFileName As String = "")
             Select Case Me.bookmark_type
-                Case 0 'Bookmark, Webpage, IE Need to alert, rename the local file so we can pick it back up? Then copy the contents to a new web page 
+                Case TypeOfBookmark.IE 'Bookmark, Webpage, IE Need to alert, rename the local file so we can pick it back up? Then copy the contents to a new web page 
                     ' The shortcut goes under Favorites plus PathShort, so a folder under "\Other
                     ' Bookmarks" is written beneath "\other". Any UrlFileName passed in is
                     ' replaced here, and it is not used for the other types.
@@ -730,9 +730,9 @@ Partial Public Class Bookmarks
                     If UrlFileName.Length > 0 Then
                         Me.UrlWriteFile(UrlFileName)
                     End If
-                Case 1 'Bookmark, Webpage, Firefox
+                Case TypeOfBookmark.FireFox 'Bookmark, Webpage, Firefox
                     BookmarkDB.FirefoxBookmarkAdd(Me)
-                Case 2 'Bookmark, Webpage, Chrome
+                Case TypeOfBookmark.Chrome 'Bookmark, Webpage, Chrome
                     BookmarkDB.ChromeBookmarkAdd(Me)
             End Select
         End Sub
@@ -760,7 +760,7 @@ Partial Public Class Bookmarks
             If (DeleteOrginalBookmark) Then
                 'Change filename location to reflect new name, where you go with this depends on the type bookmark that you are dealing with
                 Select Case Me.bookmark_type
-                    Case 0 'Bookmark, Webpage, IE Need to alert, rename the local file so we can pick it back up? Then copy the contents to a new web page 
+                    Case TypeOfBookmark.IE 'Bookmark, Webpage, IE Need to alert, rename the local file so we can pick it back up? Then copy the contents to a new web page 
                         Try
                             If (File.Exists(Me.UrlPathFileName())) Then
                                 File.Delete((Me.UrlPathFileName()))
@@ -769,9 +769,9 @@ Partial Public Class Bookmarks
 
                         End Try
 
-                    Case 1 'Bookmark, Webpage, Firefox
+                    Case TypeOfBookmark.FireFox 'Bookmark, Webpage, Firefox
                         BookmarkDB.FirefoxBookmarkDelete(Me)
-                    Case 2 'Bookmark, Webpage, Chrome
+                    Case TypeOfBookmark.Chrome 'Bookmark, Webpage, Chrome
                         BookmarkDB.ChromeBookmarkDelete(Me)
                 End Select
             End If
@@ -788,11 +788,11 @@ Partial Public Class Bookmarks
             'Change file on file system
             Select Case Me.bookmark_type
                 ' An empty NewUrlPathFile writes to the bookmark's own shortcut path.
-                Case 0 'Bookmark, Webpage, IE Need to alert, rename the local file so we can pick it back up? Then copy the contents to a new web page 
+                Case TypeOfBookmark.IE 'Bookmark, Webpage, IE Need to alert, rename the local file so we can pick it back up? Then copy the contents to a new web page 
                     Me.UrlWriteFile(NewUrlPathFile)
-                Case 1 'Bookmark, Webpage, Firefox
+                Case TypeOfBookmark.FireFox 'Bookmark, Webpage, Firefox
                     BookmarkDB.FirefoxBookmarkUpdate(Me)
-                Case 2 'Bookmark, Webpage, Chrome
+                Case TypeOfBookmark.Chrome 'Bookmark, Webpage, Chrome
                     BookmarkDB.ChromeBookmarkUpdate(Me)
             End Select
 
@@ -811,7 +811,7 @@ Partial Public Class Bookmarks
             Select Case Me.bookmark_type
 
                 'ReSharper disable once ArrangeMethodOrOperatorBody
-                Case 0 'Bookmark, Webpage, IE Need to 
+                Case TypeOfBookmark.IE 'Bookmark, Webpage, IE Need to 
                     output = New System.Text.StringBuilder
                     ' Writes the Internet Shortcut INI layout, with the URL under both [DEFAULT]
                     ' BASEURL and [InternetShortcut] URL.
@@ -834,8 +834,8 @@ Partial Public Class Bookmarks
                         System.IO.Directory.CreateDirectory(path)
                     End If
                     My.Computer.FileSystem.WriteAllText(URLPath, output.ToString, False)
-                Case 1 'Bookmark, Webpage, Firefox
-                Case 2 'Bookmark, Webpage, Chrome
+                Case TypeOfBookmark.FireFox 'Bookmark, Webpage, Firefox
+                Case TypeOfBookmark.Chrome 'Bookmark, Webpage, Chrome
             End Select
 
         End Sub
