@@ -26,11 +26,11 @@ Partial Public Class Bookmarks
 
         Private Function GetBrowserDir() As String
             Select Case Me.folder_type
-                Case 0
+                Case TypeOfBookmark.IE
                     Return "IE"
-                Case 1
+                Case TypeOfBookmark.FireFox
                     Return "Firefox"
-                Case 2
+                Case TypeOfBookmark.Chrome
                     Return "Chrome"
             End Select
             Return "IE"
@@ -115,7 +115,7 @@ Partial Public Class Bookmarks
                 ' Only type 0 folders are resolved under the user's Favorites directory. For
                 ' example, "B\C" becomes "<Favorites>\B\C". Other types return the bare relative
                 ' path.
-                If Me.folder_type = 0 Then
+                If Me.folder_type = TypeOfBookmark.IE Then
                     Return String.Format("{0}\{1}", BookmarkDB.FavoritesFolder, CurrentPath).Replace("\\", "\")
                 Else
                     Return CurrentPath.Replace("\\", "\")
@@ -131,11 +131,11 @@ Partial Public Class Bookmarks
         Public ReadOnly Property Key As String
             Get
                 Select Case folder_type
-                    Case 5
+                    Case TypeOfBookmark.TopWebSite
                         Return String.Format("FOLDERID:{0}:TOPWEBSITE:{1}", Me.computer_name, Me.folder_id).ToLower
-                    Case 6
+                    Case TypeOfBookmark.Library
                         Return String.Format("FOLDERID:{0}:LIBRARY:{1}", Me.computer_name, Me.folder_id).ToLower
-                    Case 7
+                    Case TypeOfBookmark.RemoteComputer
                         Return String.Format("FOLDERID:{0}:REMOTE:{1}", Me.computer_name, Me.folder_id).ToLower
                     Case Else
                         Return String.Format("FOLDERID:{0}:LOCAL:{1}", Me.computer_name, Me.folder_id).ToLower
@@ -150,11 +150,11 @@ Partial Public Class Bookmarks
         Public ReadOnly Property KeyParent As String
             Get
                 Select Case folder_type
-                    Case 5
+                    Case TypeOfBookmark.TopWebSite
                         Return String.Format("FOLDERID:{0}:TOPWEBSITE:{1}", Me.computer_name, Me.parent_id).ToLower
-                    Case 6
+                    Case TypeOfBookmark.Library
                         Return String.Format("FOLDERID:{0}:LIBRARY:{1}", Me.computer_name, Me.parent_id).ToLower
-                    Case 7
+                    Case TypeOfBookmark.RemoteComputer
                         Return String.Format("FOLDERID:{0}:REMOTE:{1}", Me.computer_name, Me.parent_id).ToLower
                     Case Else
                         Return String.Format("FOLDERID:{0}:LOCAL:{1}", Me.computer_name, Me.parent_id).ToLower
@@ -200,16 +200,16 @@ Partial Public Class Bookmarks
             End If
 
             Select Case Me.folder_type
-                Case 0
+                Case TypeOfBookmark.IE
                     Try
                         If Not Directory.Exists(FolderName) Then
                             Directory.CreateDirectory(FolderName)
                         End If
                     Catch ex As Exception
                     End Try
-                Case 1
+                Case TypeOfBookmark.FireFox
                     BookmarkDB.FirefoxFolderAdd(Me)
-                Case 2
+                Case TypeOfBookmark.Chrome
                     BookmarkDB.ChromeFolderAdd(Me)
             End Select
         End Sub
@@ -217,7 +217,7 @@ Partial Public Class Bookmarks
         Public Sub Delete(Optional ByVal DeleteOrginalBookmark As Boolean = True)
             If DeleteOrginalBookmark = True Then
                 Select Case Me.folder_type
-                    Case 0
+                    Case TypeOfBookmark.IE
                         Try
                             ' The Favorites root itself is never deleted. PathFull gives Favorites
                             ' plus a trailing backslash when the resolved path is empty.
@@ -226,9 +226,9 @@ Partial Public Class Bookmarks
                             End If
                         Catch ex As Exception
                         End Try
-                    Case 1
+                    Case TypeOfBookmark.FireFox
                         BookmarkDB.FirefoxFolderDelete(Me)
-                    Case 2
+                    Case TypeOfBookmark.Chrome
                         BookmarkDB.ChromeFolderDelete(Me, Nothing)
                 End Select
             End If
@@ -280,7 +280,7 @@ Partial Public Class Bookmarks
 
             ' Rename the sync directory
             Select Case Me.folder_type
-                Case 0
+                Case TypeOfBookmark.IE
                     Try
                         If MoveFiles Then
                             Dim strNewPath As String = Me.PathFull
@@ -296,9 +296,9 @@ Partial Public Class Bookmarks
                     Catch ex As Exception
 
                     End Try
-                Case 1
+                Case TypeOfBookmark.FireFox
                     BookmarkDB.FirefoxFolderUpdate(Me)
-                Case 2
+                Case TypeOfBookmark.Chrome
                     BookmarkDB.ChromeFolderUpdate(Me)
             End Select
 
