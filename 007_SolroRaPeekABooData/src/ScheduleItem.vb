@@ -11,7 +11,7 @@ Imports System.Text
 	''' the day the object is created.
 	''' </summary>
 	Private m_ScheduleDailyHours As Int32 = 1
-	Private m_ScheduleDailyOption As Int32 = 2
+	Private m_ScheduleDailyOption As Int32 = SCHEDULE_DAILY.EVERYDAY
 	Private m_ScheduleInterval As Int32
 	Private m_ScheduleMonthlyDay As String
 	Private m_ScheduleMonthlyDayNo As Int32
@@ -40,35 +40,35 @@ Imports System.Text
 		Dim data As String = String.Empty
 		Dim stBuilder As New StringBuilder
 		Select Case m_ScheduleOption
-			Case 0
+			Case SCHEDULE_OPTIONS.DAILY
 				Select Case m_ScheduleDailyOption
-					Case 0
+					Case SCHEDULE_DAILY.EVERYMINUTE
 						data = "Minutes:" & m_ScheduleDailyMinutes
-					Case 1
+					Case SCHEDULE_DAILY.EVERYHOUR
 						data = "Hours:" & m_ScheduleDailyHours
-					Case 2
+					Case SCHEDULE_DAILY.EVERYDAY
 						data = "Day"
-					Case 3
+					Case SCHEDULE_DAILY.EVERYWEEKDAY
 						data = "WeekDay"
-					Case 4
+					Case SCHEDULE_DAILY.EVERYDAYS
 						data = "Days:" & m_ScheduleDailyDays
 				End Select
 				' The start date is written in the current culture's format and read back with
 				' Convert.ToDateTime, so the text only parses the same way under the same culture.
 				stBuilder.AppendFormat("Daily;Start:{0};On:{1}", m_ScheduleDateStart, data)
-			Case 1
+			Case SCHEDULE_OPTIONS.WEEKLY
 				Dim strDay As String
 				For Each strDay In m_ScheduleWeeklyDays
 					data &= strDay & ":"
 				Next
 				stBuilder.AppendFormat("Weekly;Start:{0};On:{1};EveryWeek:{2}", m_ScheduleDateStart, data, m_ScheduleWeeklyWeeks)
-			Case 2
+			Case SCHEDULE_OPTIONS.MONTHLY
 				Dim str As String
 				For Each str In m_ScheduleMonthlyMonths
 					data &= str & ":"
 				Next
 				stBuilder.AppendFormat("Monthly;Start:{0};Option:{1};Days:{2};The:{3}:{4};Months:{5}", m_ScheduleDateStart, m_ScheduleMonthlyOption, m_ScheduleMonthlyDayNo, m_ScheduleMonthlyPosition, m_ScheduleMonthlyDay, data)
-			Case 3
+			Case SCHEDULE_OPTIONS.ONETIME
 				stBuilder.AppendFormat("OneTime;Start:{0}", m_ScheduleDateStart)
 		End Select
 		Return stBuilder.ToString
@@ -81,33 +81,33 @@ Imports System.Text
 		Dim data As String = String.Empty
 		Dim stBuilder As New StringBuilder
 		Select Case m_ScheduleOption
-			Case 0
+			Case SCHEDULE_OPTIONS.DAILY
 				Select Case m_ScheduleDailyOption
-					Case 0
+					Case SCHEDULE_DAILY.EVERYMINUTE
 						data = "Minutes:" & m_ScheduleDailyMinutes
-					Case 1
+					Case SCHEDULE_DAILY.EVERYHOUR
 						data = "Hours:" & m_ScheduleDailyHours
-					Case 2
+					Case SCHEDULE_DAILY.EVERYDAY
 						data = "Day"
-					Case 3
+					Case SCHEDULE_DAILY.EVERYWEEKDAY
 						data = "WeekDay"
-					Case 4
+					Case SCHEDULE_DAILY.EVERYDAYS
 						data = "Days:" & m_ScheduleDailyDays
 				End Select
 				stBuilder.AppendFormat("Interval: Daily{2}Start Date: {0}{2}Start Time: {3}{2}On Each: {1}", m_ScheduleDateStart.ToLongDateString, data, Environment.NewLine, m_ScheduleDateStart.ToLongTimeString)
-			Case 1
+			Case SCHEDULE_OPTIONS.WEEKLY
 				Dim strDay As String
 				For Each strDay In m_ScheduleWeeklyDays
 					data &= StrConv(strDay, vbProperCase) & ":"
 				Next
 				stBuilder.AppendFormat("Interval: Weekly{3}Start Date: {0}{3}Start Time: {4}{3}On: {1}{3}Every WeekDay On: {2}", m_ScheduleDateStart.ToLongDateString, data, m_ScheduleWeeklyWeeks, Environment.NewLine, m_ScheduleDateStart.ToLongTimeString)
-			Case 2
+			Case SCHEDULE_OPTIONS.MONTHLY
 				Dim str As String
 				For Each str In m_ScheduleMonthlyMonths
 					data &= str & ":"
 				Next
 				stBuilder.AppendFormat("Interval: Monthly{6}Start Date: {0}{6}Start Time: {7}{6}Option: {1}{6}Days: {2}{6}The:{3}:{4}{6}Months:{5}", m_ScheduleDateStart.ToLongDateString, m_ScheduleMonthlyOption, m_ScheduleMonthlyDayNo, m_ScheduleMonthlyPosition, m_ScheduleMonthlyDay, data, Environment.NewLine, m_ScheduleDateStart.ToLongTimeString)
-			Case 3
+			Case SCHEDULE_OPTIONS.ONETIME
 				stBuilder.AppendFormat("Interval: OneTime{1}Start Date: {0}{1}Start Time: {2}", m_ScheduleDateStart.ToLongDateString, Environment.NewLine, m_ScheduleDateStart.ToLongTimeString)
 		End Select
 		Return stBuilder.ToString
@@ -131,9 +131,9 @@ Imports System.Text
 		End If
 
 		Select Case m_ScheduleOption
-			Case 0
+			Case SCHEDULE_OPTIONS.DAILY
 				Select Case m_ScheduleDailyOption
-					Case 0
+					Case SCHEDULE_DAILY.EVERYMINUTE
 						If m_ScheduleDateStart < Now() Then
 							' The minute and hour intervals have no 30-minute window. Elapsed time
 							' is measured up to StartedProcessingDate, while only the start check
@@ -143,13 +143,13 @@ Imports System.Text
 							End If
 						End If
 
-					Case 1
+					Case SCHEDULE_DAILY.EVERYHOUR
 						If m_ScheduleDateStart < Now() Then
 							If DateDiff(DateInterval.Hour, dtCheck, m_StartedProcessingDate) >= m_ScheduleDailyHours Then
 								Return True
 							End If
 						End If
-					Case 2
+					Case SCHEDULE_DAILY.EVERYDAY
 						' A check on an earlier day always passes the inner test. A check on the
 						' same day passes only if it happened before the start time.
 						If DateDiff(DateInterval.Day, dtCheck.Date, m_StartedProcessingDate.Date) >= 0 Then
@@ -165,7 +165,7 @@ Imports System.Text
 							End If
 
 						End If
-					Case 4
+					Case SCHEDULE_DAILY.EVERYDAYS
 						If DateDiff(DateInterval.Day, dtCheck.Date, m_StartedProcessingDate.Date) >= m_ScheduleDailyDays Then
 							If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay Then
 								Dim TimeNow As TimeSpan = Now.TimeOfDay
@@ -176,7 +176,7 @@ Imports System.Text
 								End If
 							End If
 						End If
-					Case 3
+					Case SCHEDULE_DAILY.EVERYWEEKDAY
 						If DateDiff(DateInterval.Day, dtCheck.Date, m_StartedProcessingDate.Date) >= 1 Then
 							' DayOfWeek values 1 to 5 are Monday to Friday.
 							If m_StartedProcessingDate.DayOfWeek > 0 AndAlso m_StartedProcessingDate.DayOfWeek < 6 Then
@@ -191,7 +191,7 @@ Imports System.Text
 							End If
 						End If
 				End Select
-			Case 1
+			Case SCHEDULE_OPTIONS.WEEKLY
 				' DateDiff counts week boundaries crossed, not 7-day spans, so a Saturday check
 				' and a Sunday run already differ by 1.
 				If DateDiff(DateInterval.WeekOfYear, dtCheck, m_StartedProcessingDate) >= m_ScheduleWeeklyWeeks Then
@@ -225,7 +225,7 @@ Imports System.Text
 						End If
 					End If
 				End If
-			Case 2
+			Case SCHEDULE_OPTIONS.MONTHLY
 				'dtCheck is the DateTime of the last job run, we need to compare this with
 				'the DateTime of when processing of tasks last started
 
@@ -288,7 +288,7 @@ Imports System.Text
 						End If
 					End If
 				End If
-			Case 3
+			Case SCHEDULE_OPTIONS.ONETIME
 				If m_ScheduleDateStart.Date = Now.Date Then
 					If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay Then
 						Dim TimeNow As TimeSpan = Now.TimeOfDay
@@ -314,7 +314,7 @@ Imports System.Text
 				' When the start date does not parse, only ScheduleOption changes and the other
 				' fields keep their earlier values.
 				Case "daily" 'Daily;Start:2;On:1
-					m_ScheduleOption = 0
+					m_ScheduleOption = SCHEDULE_OPTIONS.DAILY
 					strDate = strParts(1).Replace("start:", "")
 					If IsDate(strDate) Then
 						m_ScheduleDateStart = Convert.ToDateTime(strDate)
@@ -323,24 +323,24 @@ Imports System.Text
 						strOption = strParts(2).Split(":")
 						Select Case strOption(1)
 							Case "minutes"
-								m_ScheduleDailyOption = 0
+								m_ScheduleDailyOption = SCHEDULE_DAILY.EVERYMINUTE
 								If IsNumeric(strOption(2)) Then
 									m_ScheduleDailyMinutes = strOption(2)
 								End If
 
 							Case "hours"
-								m_ScheduleDailyOption = 1
+								m_ScheduleDailyOption = SCHEDULE_DAILY.EVERYHOUR
 								If IsNumeric(strOption(2)) Then
 									m_ScheduleDailyHours = strOption(2)
 								End If
 							Case "day"
-								m_ScheduleDailyOption = 2
+								m_ScheduleDailyOption = SCHEDULE_DAILY.EVERYDAY
 							Case "weekday"
-								m_ScheduleDailyOption = 3
+								m_ScheduleDailyOption = SCHEDULE_DAILY.EVERYWEEKDAY
 							' Any kind that is not recognised is treated as a count of days
 							' (option 4).
 							Case Else
-								m_ScheduleDailyOption = 4
+								m_ScheduleDailyOption = SCHEDULE_DAILY.EVERYDAYS
 								If IsNumeric(strOption(2)) Then
 									m_ScheduleDailyDays = strOption(2)
 								End If
@@ -348,7 +348,7 @@ Imports System.Text
 					End If
 				Case "weekly" 'Weekly;Start:1/1/2014 5:00:00 pm;On:Monday:Tuesday;EveryWeek:1
 					m_ScheduleWeeklyDays = New Collection
-					m_ScheduleOption = 1
+					m_ScheduleOption = SCHEDULE_OPTIONS.WEEKLY
 					strDate = strParts(1).Replace("start:", "")
 					Dim strDay As String
 					If IsDate(strDate) Then
@@ -376,7 +376,7 @@ Imports System.Text
 				Case "monthly"
 					'Monthly;Start:1/1/2014 5:00:00 pm;Option:0;Days:1;The:monday:first;Months:JAN:DEC
 					'Monthly;Start:01/01/2013 5:00:00 pm;Option:1;Days:1;The:0:MONDAY;Months:JAN:DEC
-					m_ScheduleOption = 2
+					m_ScheduleOption = SCHEDULE_OPTIONS.MONTHLY
 					strDate = strParts(1).Replace("start:", "")
 					If IsDate(strDate) Then
 						m_ScheduleDateStart = Convert.ToDateTime(strDate)
@@ -414,7 +414,7 @@ Imports System.Text
 					End If
 
 				Case "onetime"
-					m_ScheduleOption = 3
+					m_ScheduleOption = SCHEDULE_OPTIONS.ONETIME
 					strDate = strParts(1).Replace("start:", "")
 					If IsDate(strDate) Then
 						m_ScheduleDateStart = Convert.ToDateTime(strDate)
