@@ -28,15 +28,15 @@ Partial Public Class frmMain
     Dim WithEvents m_DriveDetector As DriveDetector
     Dim lngFavoriteDirs As Integer
 
-    Private Property frmDriveToWatch() As String
+    Private Property DriveToWatch() As String
         Get
-            Return m_frmDriveToWatch
+            Return m_DriveToWatch
         End Get
         Set(ByVal value As String)
-            m_frmDriveToWatch = value
+            m_DriveToWatch = value
         End Set
     End Property
-    Private m_frmDriveToWatch As String
+    Private m_DriveToWatch As String
 #End Region
 
 #Region " Windows Message Hook "
@@ -44,7 +44,7 @@ Partial Public Class frmMain
     Dim WithEvents m_HookMouse As New MouseHook
 
     Dim leftClickPoint As Point
-    Dim msgBox As Popup
+    Dim mnuPopup As Popup
 
 #End Region
 
@@ -92,12 +92,12 @@ Partial Public Class frmMain
 
     Private Sub m_tmrMenuPopupFadeIn_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_tmrMenuPopupFadeIn.Tick
         ' A tick with no popup stops its own timer instead of failing.
-        If msgBox Is Nothing Then
+        If mnuPopup Is Nothing Then
             Me.m_tmrMenuPopupFadeIn.Stop()
             Exit Sub
         End If
 
-        With msgBox
+        With mnuPopup
             ' Each tick adds 0.06, so from 0 the 17th tick passes 0.99, since 16 ticks give 0.96.
             ' The timer then stops and the popup is repainted once.
             .Opacity += 0.06
@@ -109,12 +109,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub m_tmrMenuPopupFadeOut_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_tmrMenuPopupFadeOut.Tick
-        If msgBox Is Nothing Then
+        If mnuPopup Is Nothing Then
             Me.m_tmrMenuPopupFadeOut.Stop()
             Exit Sub
         End If
 
-        With msgBox
+        With mnuPopup
             .Opacity -= 0.08
             .Refresh()
             ' The popup closes and the timer stops only when Opacity reads exactly 0. Until then
@@ -700,7 +700,7 @@ Partial Public Class frmMain
         Dim rows() As peek_bookmarksRow
         Dim strSqlKey As String
         Dim strSearchWebSite As String
-        Dim mnuSubDummy As ToolStripMenuItem = Nothing
+        Dim mnuWebSite As ToolStripMenuItem = Nothing
         Dim mnuSubSub As ToolStripItemCollection = Nothing
         Dim strFilter As String
 
@@ -724,19 +724,19 @@ Partial Public Class frmMain
                 strKey = String.Format("bookmark_{0}", drow.bookmark_id)
 
                 ' Find the web site menu item
-                If strSearchWebSite <> drow.web_site OrElse mnuSubDummy Is Nothing Then
+                If strSearchWebSite <> drow.web_site OrElse mnuWebSite Is Nothing Then
                     strSearchWebSite = drow.web_site
                     ' The string indexer searches only top-level items and returns Nothing for a
                     ' missing key. Site items are always added at the top level.
-                    mnuSubDummy = DirectCast(mForm_ViewMenu.mnuBookmarks.Items(strSqlKey), ToolStripMenuItem)
+                    mnuWebSite = DirectCast(mForm_ViewMenu.mnuBookmarks.Items(strSqlKey), ToolStripMenuItem)
                 End If
 
-                If mnuSubDummy Is Nothing Then
+                If mnuWebSite Is Nothing Then
                     mnuSubSub = AddBookmarkToMenu(mForm_ViewMenu.mnuBookmarks.Items, drow.web_site.PadRight(BreakLength, " "c), LocalizedStrings.GetBitmapResource15(), _
                                                   strSqlKey, False)
                     AddBookmarkToMenu(mnuSubSub, drow, True, mstrCacheName <> "recent")
                 Else
-                    AddBookmarkToMenu(mnuSubDummy.DropDownItems, drow, True, mstrCacheName <> "recent")
+                    AddBookmarkToMenu(mnuWebSite.DropDownItems, drow, True, mstrCacheName <> "recent")
                 End If
             Next drow
             AddRecentlyVisitedToMenu(mForm_ViewMenu.mnuBookmarks.Items, False)
@@ -1006,10 +1006,10 @@ Partial Public Class frmMain
             .Tag = "display"
 
             ' Fade the menu in
-            msgBox.Opacity = 0.0
+            mnuPopup.Opacity = 0.0
             ' The panel goes in the bottom-right corner of the primary screen's working area,
             ' sized by its own width and height. Opacity starts at 0 for the fade-in.
-            msgBox.Show(New Point(Screen.PrimaryScreen.WorkingArea.Width - .Width, Screen.PrimaryScreen.WorkingArea.Height - .Height))
+            mnuPopup.Show(New Point(Screen.PrimaryScreen.WorkingArea.Width - .Width, Screen.PrimaryScreen.WorkingArea.Height - .Height))
             Me.m_tmrMenuPopupFadeIn.Start()
         End With
     End Sub
@@ -1029,15 +1029,15 @@ Partial Public Class frmMain
                     .Tag = "display"
 
                     ' Fade the menu in
-                    msgBox.Opacity = 0
-                    msgBox.Show(New Point(Screen.PrimaryScreen.WorkingArea.Width - .Width, Screen.PrimaryScreen.WorkingArea.Height - .Height))
+                    mnuPopup.Opacity = 0
+                    mnuPopup.Show(New Point(Screen.PrimaryScreen.WorkingArea.Width - .Width, Screen.PrimaryScreen.WorkingArea.Height - .Height))
                     Me.m_tmrMenuPopupFadeIn.Start()
                 End With
 
             Case MouseButtons.Left
                 ' Above 0.9 the panel counts as shown, so a left click fades it out. Otherwise it
                 ' opens with Tag "control", where right click and the balloon use "display".
-                If msgBox.Opacity > 0.9 Then
+                If mnuPopup.Opacity > 0.9 Then
                     Me.m_tmrMenuPopupFadeOut.Start()
                 Else
                     With mForm_ViewMenu
@@ -1049,8 +1049,8 @@ Partial Public Class frmMain
                         .Tag = "control"
 
                         ' Fade the menu in
-                        msgBox.Opacity = 0
-                        msgBox.Show(New Point(Screen.PrimaryScreen.WorkingArea.Width - .Width, Screen.PrimaryScreen.WorkingArea.Height - .Height))
+                        mnuPopup.Opacity = 0
+                        mnuPopup.Show(New Point(Screen.PrimaryScreen.WorkingArea.Width - .Width, Screen.PrimaryScreen.WorkingArea.Height - .Height))
                         Me.m_tmrMenuPopupFadeIn.Start()
                     End With
                 End If
@@ -1066,7 +1066,7 @@ Partial Public Class frmMain
         ' = Display help if hanging over the icon
         ' ========================================================================================================
 
-        If msgBox.Visible = False And e.Button = MouseButtons.None Then
+        If mnuPopup.Visible = False And e.Button = MouseButtons.None Then
             ' Start on a running timer does not restart it, so the hover delay counts from the
             ' first move while the panel is hidden.
             If Me.tmrHideMenuMouseHover IsNot Nothing Then Me.tmrHideMenuMouseHover.Start()
@@ -1089,7 +1089,7 @@ Partial Public Class frmMain
                     mForm_ViewMenu.mnuBookmarks.Close()
                     mForm_ViewMenu.mnuFound.Close()
                     mForm_ViewMenu.mnuMessages.Close()
-                    msgBox.Close()
+                    mnuPopup.Close()
                 End If
         End Select
     End Sub
@@ -1136,11 +1136,11 @@ Partial Public Class frmMain
         ' ========================================================================================================
         ' = Opens the bookmark of the menu item or shows its thumbnail
         ' ========================================================================================================
-        Dim strSearchControl As String = GetStringItemFromObject(sender.Tag)
+        Dim strKey As String = GetStringItemFromObject(sender.Tag)
         ' A one-item list, because OpenBookmarks takes a list of keys.
-        Dim tmpStack As New List(Of String)(New String() {GetStringItemFromObject(strSearchControl)})
+        Dim lstKeys As New List(Of String)(New String() {GetStringItemFromObject(strKey)})
 
-        If Not String.IsNullOrEmpty(strSearchControl) Then
+        If Not String.IsNullOrEmpty(strKey) Then
             ' The button flags come from the mouse hook's last MouseDown. Left, or any other
             ' button, closes the menus and opens the bookmark. Right shows the thumbnail unless
             ' the local collection ("recent") is loaded.
@@ -1148,14 +1148,14 @@ Partial Public Class frmMain
                 mForm_ViewMenu.mnuBookmarks.Close()
                 Me.m_tmrMenuPopupFadeOut.Start()
                 Me.m_tmrToolTipFadeOut.Start()
-                OpenBookmarks(tmpStack)
+                OpenBookmarks(lstKeys)
             ElseIf mblnIcon_ButtonRight Then
-                If mstrCacheName <> "recent" Then ShowBookmarkThumbnail(strSearchControl)
+                If mstrCacheName <> "recent" Then ShowBookmarkThumbnail(strKey)
             Else
                 mForm_ViewMenu.mnuBookmarks.Close()
                 Me.m_tmrMenuPopupFadeOut.Start()
                 Me.m_tmrToolTipFadeOut.Start()
-                OpenBookmarks(tmpStack)
+                OpenBookmarks(lstKeys)
             End If
         End If
     End Sub
@@ -1302,7 +1302,7 @@ Partial Public Class frmMain
         Dim zipItem As ZipEntry
 
         mnuToolTip.Close()
-        msgBox.Close()
+        mnuPopup.Close()
         Me.Hide()
         My.Settings.Save()
         ' The database is closed before the temp files are deleted, and the extracted Bookmarks.db
@@ -1357,8 +1357,8 @@ Partial Public Class frmMain
         Dim i As Integer
 
         mForm_ViewMenu = New SearchPanel
-        msgBox = New Popup(mForm_ViewMenu)
-        With msgBox
+        mnuPopup = New Popup(mForm_ViewMenu)
+        With mnuPopup
             .Opacity = 0
             ' The panel stays open until a fade timer, Escape or a command closes it.
             .AutoClose = False
@@ -1397,7 +1397,7 @@ Partial Public Class frmMain
         m_tmrToolTipFadeIn.Interval = 10
         m_tmrToolTipFadeOut.Interval = 5
 
-        With msgBox
+        With mnuPopup
             .Location = New Point(Screen.PrimaryScreen.WorkingArea.Width - .Width, Screen.PrimaryScreen.WorkingArea.Height - .Height)
         End With
 
@@ -1480,7 +1480,7 @@ Partial Public Class frmMain
 
         ' Watch the drive the application runs from: the drive (C:\, or a mount point under Mono) whose
         ' name is the longest start of the program folder.
-        frmDriveToWatch = (From d In DriveInfo.GetDrives() Where My.Application.Info.DirectoryPath.StartsWith(d.Name) Order By d.Name.Length Descending Select d.Name).First
+        DriveToWatch = (From d In DriveInfo.GetDrives() Where My.Application.Info.DirectoryPath.StartsWith(d.Name) Order By d.Name.Length Descending Select d.Name).First
 
         ' Initialize the menu fade timers
         m_tmrMenuPopupFadeIn = New System.Windows.Forms.Timer()
@@ -1573,7 +1573,7 @@ Partial Public Class frmMain
         ' = Routine to populate the menu display
         ' ========================================================================================================
         Dim strItem As String = String.Empty
-        Dim tmiNotUsed As KryptonContextMenuItemBase
+        Dim tmiItem As KryptonContextMenuItemBase
         Dim strTitle As String
         Dim strMessage As String
 
@@ -1593,9 +1593,9 @@ Partial Public Class frmMain
         ' is compared with each subfolder of the data folder.
         If Not m_mnuLocalFavorites.Checked Then
             ' Find the selected bookmark collection
-            For Each tmiNotUsed In mForm_ViewMenu.mnuViewThumbnailFavoriteDirs.Items
-                If TypeOf tmiNotUsed Is KryptonContextMenuItem AndAlso DirectCast(tmiNotUsed, KryptonContextMenuItem).Checked Then
-                    strItem = tmiNotUsed.Tag.ToString
+            For Each tmiItem In mForm_ViewMenu.mnuViewThumbnailFavoriteDirs.Items
+                If TypeOf tmiItem Is KryptonContextMenuItem AndAlso DirectCast(tmiItem, KryptonContextMenuItem).Checked Then
+                    strItem = tmiItem.Tag.ToString
                     Exit For
                 End If
             Next
@@ -2023,14 +2023,14 @@ Partial Public Class frmMain
 
     Private Sub m_DriveDetector_DeviceRemoved(ByVal sender As Object, ByVal e As DriveDetectorEventArgs) Handles m_DriveDetector.DeviceRemoved
         ' Close the application when its drive is removed
-        If frmDriveToWatch = e.Drive Then
+        If DriveToWatch = e.Drive Then
             ExitApplication()
         End If
     End Sub
 
     Private Sub m_DriveDetector_QueryRemove(ByVal sender As Object, ByVal e As DriveDetectorEventArgs) Handles m_DriveDetector.QueryRemove
         ' Close the application before its drive is removed
-        If frmDriveToWatch = e.Drive Then
+        If DriveToWatch = e.Drive Then
             ExitApplication()
         End If
     End Sub
