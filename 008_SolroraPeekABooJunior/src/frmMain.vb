@@ -487,10 +487,8 @@ Partial Public Class frmMain
                         End If
                     End If
 
-                    Dim blnSortRecordsBy As Boolean = True
-
                     ' Add the sorting
-                    If blnSortRecordsBy = mForm_ViewMenu.mnuViewThumbnailNoSort.Checked Then
+                    If mForm_ViewMenu.mnuViewThumbnailNoSort.Checked Then
                         i = 0
                         strLetter = "\"
                         ' strLetter starts as a backslash, which lies outside A to Z, so at least
@@ -507,7 +505,7 @@ Partial Public Class frmMain
                         mnuSub = AddBookmarkToMenu(mnuSubComputer, String.Format("{0}_{1}", drow.computer_name, strLetter), True)
 
                         AddBookmarkToMenu(mnuSub, drow, True, True)
-                    ElseIf blnSortRecordsBy = mForm_ViewMenu.mnuViewThumbnailAddress.Checked Then
+                    ElseIf mForm_ViewMenu.mnuViewThumbnailAddress.Checked Then
                         ' Add the computer name and the web site name
                         mnuSub = AddBookmarkToMenu(mnuSubComputer, String.Format("{0}_{1}", drow.computer_name, drow.web_site), True)
 
@@ -518,7 +516,7 @@ Partial Public Class frmMain
                         End If
 
                         AddBookmarkToMenu(mnuSub, drow, True, True)
-                    ElseIf blnSortRecordsBy = mForm_ViewMenu.mnuViewThumbnailComputer.Checked Then
+                    ElseIf mForm_ViewMenu.mnuViewThumbnailComputer.Checked Then
                         ' Bookmarks whose folder item is not found under mnuSubType are skipped.
                         mnuSub = AddBookmarkToMenu(mnuSubType, drow.KeyFolder, False)
                         If mnuSub IsNot Nothing Then
@@ -1138,7 +1136,7 @@ Partial Public Class frmMain
         ' ========================================================================================================
         Dim strKey As String = GetStringItemFromObject(sender.Tag)
         ' A one-item list, because OpenBookmarks takes a list of keys.
-        Dim lstKeys As New List(Of String)(New String() {GetStringItemFromObject(strKey)})
+        Dim lstKeys As New List(Of String)(New String() {strKey})
 
         If Not String.IsNullOrEmpty(strKey) Then
             ' The button flags come from the mouse hook's last MouseDown. Left, or any other
