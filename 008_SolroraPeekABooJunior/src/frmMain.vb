@@ -312,9 +312,9 @@ Partial Public Class frmMain
             ' Use the web site icon when there is one
             If drBookmark.WebSiteIcon Is Nothing Then
                 Select Case drBookmark.bookmark_type
-                    Case 1
+                    Case BLL.TypeOfBookmark.FireFox
                         .Image = LocalizedStrings.GetBitmapResource21()
-                    Case 2
+                    Case BLL.TypeOfBookmark.Chrome
                         .Image = LocalizedStrings.GetBitmapResource20()
                     Case Else
                         .Image = LocalizedStrings.GetBitmapResource22()
@@ -635,14 +635,14 @@ Partial Public Class frmMain
                 If drFolder.folder_name.Length > 0 Then
                     mnuSub = Nothing
                     Select Case drFolder.folder_type
-                        Case 1
+                        Case BLL.TypeOfBookmark.FireFox
                             ' A folder's parent must already be in the menu. Otherwise the lookup
                             ' returns the group itself and the folder is placed directly under the
                             ' group, so the order of drsFolders matters.
                             mnuSub = AddBookmarkToMenu(mnuFavorites, drFolder.KeyParent, True)
-                        Case 0
+                        Case BLL.TypeOfBookmark.IE
                             mnuSub = AddBookmarkToMenu(mnuLocal, drFolder.KeyParent, True)
-                        Case 2
+                        Case BLL.TypeOfBookmark.Chrome
                             mnuSub = AddBookmarkToMenu(mnuNetwork, drFolder.KeyParent, True)
                     End Select
 
@@ -662,11 +662,11 @@ Partial Public Class frmMain
                         strKeyFolder = drow.KeyFolder
                         mnuSub = Nothing
                         Select Case drow.bookmark_type
-                            Case 1
+                            Case BLL.TypeOfBookmark.FireFox
                                 mnuSub = AddBookmarkToMenu(mnuFavorites, drow.KeyFolder, True)
-                            Case 0
+                            Case BLL.TypeOfBookmark.IE
                                 mnuSub = AddBookmarkToMenu(mnuLocal, drow.KeyFolder, True)
-                            Case 2
+                            Case BLL.TypeOfBookmark.Chrome
                                 mnuSub = AddBookmarkToMenu(mnuNetwork, drow.KeyFolder, True)
                         End Select
                     End If
@@ -777,11 +777,11 @@ Partial Public Class frmMain
                     blnValidate = True
                     ' Types other than 0, 1 and 2 stay visible whatever view options are checked.
                     Select Case drow.peek_bookmarksRow.bookmark_type
-                        Case 0
+                        Case BLL.TypeOfBookmark.IE
                             blnValidate = mForm_ViewMenu.mnuViewLocal.Checked
-                        Case 1
+                        Case BLL.TypeOfBookmark.FireFox
                             blnValidate = mForm_ViewMenu.mnuViewFavorites.Checked
-                        Case 2
+                        Case BLL.TypeOfBookmark.Chrome
                             blnValidate = mForm_ViewMenu.mnuViewNetwork.Checked
                     End Select
 
