@@ -1795,16 +1795,16 @@ Partial Public Class frmMain
             Case "Display"
                 Select Case e.Description
                     Case "Folders"
-                        My.Settings.Option_Display_View = 0
+                        My.Settings.Option_Display_View = DisplayView.Folders
                         PopulateMenu(DisplayView.Folders, False)
                     Case "Alphabetical"
-                        My.Settings.Option_Display_View = 2
+                        My.Settings.Option_Display_View = DisplayView.Alphabetical
                         PopulateMenu(DisplayView.Alphabetical, False)
                     Case "WebSites"
-                        My.Settings.Option_Display_View = 1
+                        My.Settings.Option_Display_View = DisplayView.WebSites
                         PopulateMenu(DisplayView.WebSites, False)
                     Case "Tags"
-                        My.Settings.Option_Display_View = 3
+                        My.Settings.Option_Display_View = DisplayView.Tags
                         PopulateMenu(DisplayView.Tags, False)
                 End Select
 
