@@ -696,7 +696,7 @@ Partial Public Class frmMain
         ' ========================================================================================================
         Dim strKey As String
         Dim rows() As peek_bookmarksRow
-        Dim strSqlKey As String
+        Dim strMenuKey As String
         Dim strSearchWebSite As String
         Dim mnuWebSite As ToolStripMenuItem = Nothing
         Dim mnuSubSub As ToolStripItemCollection = Nothing
@@ -718,7 +718,7 @@ Partial Public Class frmMain
 
             mForm_ViewMenu.mnuBookmarks.SuspendLayout()
             For Each drow As peek_bookmarksRow In rows
-                strSqlKey = String.Format("{0}@{1}", drow.web_site, drow.computer_name).ToLower
+                strMenuKey = String.Format("{0}@{1}", drow.web_site, drow.computer_name).ToLower
                 strKey = String.Format("bookmark_{0}", drow.bookmark_id)
 
                 ' Find the web site menu item
@@ -726,12 +726,12 @@ Partial Public Class frmMain
                     strSearchWebSite = drow.web_site
                     ' The string indexer searches only top-level items and returns Nothing for a
                     ' missing key. Site items are always added at the top level.
-                    mnuWebSite = DirectCast(mForm_ViewMenu.mnuBookmarks.Items(strSqlKey), ToolStripMenuItem)
+                    mnuWebSite = DirectCast(mForm_ViewMenu.mnuBookmarks.Items(strMenuKey), ToolStripMenuItem)
                 End If
 
                 If mnuWebSite Is Nothing Then
                     mnuSubSub = AddBookmarkToMenu(mForm_ViewMenu.mnuBookmarks.Items, drow.web_site.PadRight(BreakLength, " "c), LocalizedStrings.GetBitmapResource15(), _
-                                                  strSqlKey, False)
+                                                  strMenuKey, False)
                     AddBookmarkToMenu(mnuSubSub, drow, True, mstrCacheName <> "recent")
                 Else
                     AddBookmarkToMenu(mnuWebSite.DropDownItems, drow, True, mstrCacheName <> "recent")
@@ -752,7 +752,7 @@ Partial Public Class frmMain
         ' = Load bookmarks by favorite tags
         ' ========================================================================================================
         Dim strKey As String
-        Dim strSqlKey As String
+        Dim strMenuKey As String
         Dim strTagSearch As String
         Dim mnuSub As ToolStripMenuItem = Nothing
         Dim mnuSubSub As ToolStripItemCollection = Nothing
@@ -786,19 +786,19 @@ Partial Public Class frmMain
                     End Select
 
                     If blnValidate Then
-                        strSqlKey = String.Format("{0}@{1}", drow.tag, drow.peek_bookmarksRow.computer_name).ToLower
+                        strMenuKey = String.Format("{0}@{1}", drow.tag, drow.peek_bookmarksRow.computer_name).ToLower
                         ' A bookmark with several tags appears once under each tag.
                         strKey = String.Format("bookmark_{0}_{1}", drow.peek_bookmarksRow.bookmark_id, drow.tag)
 
                         ' Find the tag menu item
                         If strTagSearch <> drow.tag OrElse mnuSub Is Nothing Then
                             strTagSearch = drow.tag
-                            mnuSub = DirectCast(mForm_ViewMenu.mnuBookmarks.Items(strSqlKey), ToolStripMenuItem)
+                            mnuSub = DirectCast(mForm_ViewMenu.mnuBookmarks.Items(strMenuKey), ToolStripMenuItem)
                         End If
 
                         If mnuSub Is Nothing Then
                             mnuSubSub = AddBookmarkToMenu(mForm_ViewMenu.mnuBookmarks.Items, drow.tag.PadRight(BreakLength, " "c), LocalizedStrings.GetBitmapResource15(), _
-                                                          strSqlKey, False)
+                                                          strMenuKey, False)
                             AddBookmarkToMenu(mnuSubSub, drow.peek_bookmarksRow, True, mstrCacheName <> "recent")
                         Else
                             AddBookmarkToMenu(mnuSub.DropDownItems, drow.peek_bookmarksRow, True, mstrCacheName <> "recent")
