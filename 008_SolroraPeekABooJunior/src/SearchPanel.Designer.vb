@@ -56,8 +56,8 @@ Partial Public NotInheritable Class SearchPanel
         Me.chkBrowserFilterChrome = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuCheckBox("Chrome") With {.Checked = True}
         Me.kcmSettingsThumbnailSize = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem("Thumbnail Size")
         Me.mrbThumbnailSizeHalfSize = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("Half Size") With {.Tag = "Large"}
-        Me.mrbThumbnailSizeThridSize = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("Third Size") With {.Tag = "Medium"}
-        Me.mrbThumbnailSizeQuaterSize = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("Quarter Size") With {.Tag = "Small"}
+        Me.mrbThumbnailSizeThirdSize = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("Third Size") With {.Tag = "Medium"}
+        Me.mrbThumbnailSizeQuarterSize = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("Quarter Size") With {.Tag = "Small"}
         Me.kcmSettingsTheme = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem("Theme")
         Me.mrbThemeSystem = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("System") With {.Tag = "System"}
         Me.mrbThemeOffice2003 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("Office 2003") With {.Tag = "Office2003"}
@@ -74,7 +74,7 @@ Partial Public NotInheritable Class SearchPanel
         Me.kcmSettingsWorkOffLine = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem("Work Offline") With {.CheckOnClick = True}
         Me.kcsLanguage = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator()
         Me.kcmLanguage = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem("Language")
-        Me.mrbLangaugeEnglish = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("English") With {.Tag = "en"}
+        Me.mrbLanguageEnglish = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("English") With {.Tag = "en"}
         Me.mrbLanguageGerman = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("German") With {.Tag = "de"}
         Me.mrbLanguageFrench = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("French") With {.Tag = "fr"}
         Me.mrbLanguageSpanish = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton("Spanish") With {.Tag = "es"}
@@ -94,9 +94,9 @@ Partial Public NotInheritable Class SearchPanel
         'ctxSettings
         '
         Me.kcmSettingsSortBy.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.mrbSortByFolder, Me.mrbSortByAtoZListing, Me.mrbSortByWebSite, Me.mrbSortByTags, Me.KryptonContextMenuSeparator1, Me.chkBrowserFilterIE, Me.chkBrowserFilterFirefox, Me.chkBrowserFilterChrome})
-        Me.kcmSettingsThumbnailSize.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.mrbThumbnailSizeHalfSize, Me.mrbThumbnailSizeThridSize, Me.mrbThumbnailSizeQuaterSize})
+        Me.kcmSettingsThumbnailSize.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.mrbThumbnailSizeHalfSize, Me.mrbThumbnailSizeThirdSize, Me.mrbThumbnailSizeQuarterSize})
         Me.kcmSettingsTheme.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.mrbThemeSystem, Me.mrbThemeOffice2003, Me.mrbThemeOffice2007Blue, Me.mrbThemeOffice2007Silver, Me.mrbThemeOffice2007Black, Me.mrbThemeOffice2010Blue, Me.mrbThemeOffice2010Silver, Me.mrbThemeOffice2010Black, Me.mrbThemeVistaBlue, Me.mrbThemeVistaOrange, Me.mrbThemeVistaPurple})
-        Me.kcmLanguage.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.mrbLangaugeEnglish, Me.mrbLanguageGerman, Me.mrbLanguageFrench, Me.mrbLanguageSpanish, Me.mrbLanguageRussian})
+        Me.kcmLanguage.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.mrbLanguageEnglish, Me.mrbLanguageGerman, Me.mrbLanguageFrench, Me.mrbLanguageSpanish, Me.mrbLanguageRussian})
         Me.kcmSettings.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.kcmSettingsSortBy, Me.kcmSettingsThumbnailSize, Me.kcmSettingsTheme, Me.kcmSettingsSep1, Me.kcmSettingsWorkOffLine, Me.kcsLanguage, Me.kcmLanguage, Me.kcmSettingsSep3, Me.KryptonContextMenuItem1, Me.KryptonContextMenuItem2, Me.kcmSettingsAbout})
         Me.ctxSettings.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.kchSettings, Me.kcmSettings})
         '
@@ -172,8 +172,8 @@ Partial Public NotInheritable Class SearchPanel
     Friend WithEvents mrbSortByTags As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
 
     Friend WithEvents mrbThumbnailSizeHalfSize As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
-    Friend WithEvents mrbThumbnailSizeThridSize As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
-    Friend WithEvents mrbThumbnailSizeQuaterSize As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents mrbThumbnailSizeThirdSize As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents mrbThumbnailSizeQuarterSize As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
 
     Friend WithEvents mrbThemeOffice2010Blue As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
     Friend WithEvents mrbThemeOffice2010Silver As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
@@ -189,7 +189,7 @@ Partial Public NotInheritable Class SearchPanel
 
     Friend WithEvents kcmLanguage As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
 
-    Friend WithEvents mrbLangaugeEnglish As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents mrbLanguageEnglish As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
     Friend WithEvents mrbLanguageGerman As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
     Friend WithEvents mrbLanguageFrench As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
     Friend WithEvents mrbLanguageSpanish As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton

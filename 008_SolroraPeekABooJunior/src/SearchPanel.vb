@@ -113,7 +113,7 @@ Public Partial Class SearchPanel
     ''' <summary>Option_Thumbnail_View: 0 large, 1 medium, 2 small.</summary>
     Friend WriteOnly Property ThumbnailView As Integer
         Set(value As Integer)
-            CheckOne(value, mrbThumbnailSizeHalfSize, mrbThumbnailSizeThridSize, mrbThumbnailSizeQuaterSize)
+            CheckOne(value, mrbThumbnailSizeHalfSize, mrbThumbnailSizeThirdSize, mrbThumbnailSizeQuarterSize)
         End Set
     End Property
 
@@ -167,7 +167,7 @@ Public Partial Class SearchPanel
         OnItemSelected("Theme", CStr(sender.Tag))
     End Sub
 
-    Private Sub mrbThumbnailSize_Click(sender As Object, e As EventArgs) Handles mrbThumbnailSizeHalfSize.Click, mrbThumbnailSizeThridSize.Click, mrbThumbnailSizeQuaterSize.Click
+    Private Sub mrbThumbnailSize_Click(sender As Object, e As EventArgs) Handles mrbThumbnailSizeHalfSize.Click, mrbThumbnailSizeThirdSize.Click, mrbThumbnailSizeQuarterSize.Click
         OnItemSelected("Thumbnail", CStr(sender.Tag))
     End Sub
 
@@ -175,7 +175,7 @@ Public Partial Class SearchPanel
         OnItemSelected("Display", CStr(sender.Tag))
     End Sub
 
-    Private Sub mrbLanguage_Click(sender As Object, e As EventArgs) Handles mrbLangaugeEnglish.Click, mrbLanguageGerman.Click, mrbLanguageFrench.Click, mrbLanguageSpanish.Click, mrbLanguageRussian.Click
+    Private Sub mrbLanguage_Click(sender As Object, e As EventArgs) Handles mrbLanguageEnglish.Click, mrbLanguageGerman.Click, mrbLanguageFrench.Click, mrbLanguageSpanish.Click, mrbLanguageRussian.Click
         OnItemSelected("Language", CStr(sender.Tag))
     End Sub
 
