@@ -25,7 +25,7 @@ Partial Class frmMain
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Me.tmrEndApplication = New System.Windows.Forms.Timer(Me.components)
-        Me.tmrMointor = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrMonitor = New System.Windows.Forms.Timer(Me.components)
         Me.perCounter = New System.Diagnostics.PerformanceCounter
         CType(Me.perCounter, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -34,9 +34,9 @@ Partial Class frmMain
         '
         Me.tmrEndApplication.Interval = 60000
         '
-        'tmrMointor
+        'tmrMonitor
         '
-        Me.tmrMointor.Enabled = True
+        Me.tmrMonitor.Enabled = True
         '
         'perCounter
         '
@@ -62,7 +62,7 @@ Partial Class frmMain
     End Sub
 
     Friend WithEvents tmrEndApplication As System.Windows.Forms.Timer
-    Friend WithEvents tmrMointor As System.Windows.Forms.Timer
+    Friend WithEvents tmrMonitor As System.Windows.Forms.Timer
     Friend WithEvents perCounter As System.Diagnostics.PerformanceCounter
 
 End Class

@@ -232,7 +232,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub tmrMointor_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMointor.Tick
+    Private Sub tmrMonitor_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMonitor.Tick
         ' The first NextValue call on a counter returns 0. The timer uses the default 100 ms
         ' interval, and this Sleep blocks the UI thread.
         Dim CurrentUsage As Single = perCounter.NextValue()
