@@ -5,7 +5,7 @@ Partial Public Class frmMain
 
 #Region "Public Methods"
 
-    Private Declare Function SetErrorMode Lib "kernel32" (ByVal p0 As Integer) As Integer
+    Private Declare Function SetErrorMode Lib "kernel32" (ByVal uMode As Integer) As Integer
 
     Sub New()
         ' This call is required by the Windows Form Designer.
