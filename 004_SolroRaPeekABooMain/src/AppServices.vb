@@ -38,9 +38,6 @@ Friend NotInheritable Class AppServices
     Friend Shared Function GetComputer() As My.MyComputer
         Return My.Computer
     End Function
-    Friend Shared Function dl() As My.MyComputer
-        Return My.Computer
-    End Function
     Friend Shared Function GetCurrentUser() As Microsoft.VisualBasic.ApplicationServices.User
         Return My.User
     End Function

@@ -62,12 +62,12 @@ Namespace Community
                         Dim str As String = String.Format(ResourceStrings.DecodeString(118735993), groupText.Replace(ResourceStrings.DecodeString(118736286), String.Concat(ResourceStrings.DecodeString(118736265), countryText)), drv(ResourceStrings.DecodeString(118736307)).ToString.PadLeft(2), drv(ResourceStrings.DecodeString(118736297)))
                         bookmarks = CType(BLL.BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118735937), str)), SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow())
 
-                        Dim intFolderID As Integer = DAL.BookMarkDB.GetRecordId(ResourceStrings.DecodeString(118736346), New String() {ResourceStrings.DecodeString(118736375), ResourceStrings.DecodeString(118736160)}, New String() {AppServices.dl().Name.ToLower, CStr(Data.Folders.eFolderType.tCommunityTopSearchResults)}, String.Empty)
+                        Dim intFolderID As Integer = DAL.BookMarkDB.GetRecordId(ResourceStrings.DecodeString(118736346), New String() {ResourceStrings.DecodeString(118736375), ResourceStrings.DecodeString(118736160)}, New String() {AppServices.GetComputer().Name.ToLower, CStr(Data.Folders.eFolderType.tCommunityTopSearchResults)}, String.Empty)
                         If intFolderID = -1 Then
                             Dim newFolder As Data.Bookmarks.peek_foldersRow = BLL.BookmarkDB.ds.peek_folders.Newpeek_foldersRow
                             With newFolder
                                 .browser_id = -1
-                                .computer_name = AppServices.dl().Name.ToLower
+                                .computer_name = AppServices.GetComputer().Name.ToLower
                                 .do_not_update_previews = False
                                 .folder_name = LocalizedResources.GetText1164
                                 .folder_type = Data.Folders.eFolderType.tCommunityTopSearchResults
@@ -102,7 +102,7 @@ Namespace Community
                                 .bookmark_name = String.Format(ResourceStrings.DecodeString(118736842), drv(ResourceStrings.DecodeString(118736307)).ToString, drv(ResourceStrings.DecodeString(118736297)))
                                 .bookmark_type = Data.Folders.eFolderType.tCommunityTopSearchResults
                                 .browser_id = eBrowserType.eNone
-                                .computer_name = AppServices.dl().Name.ToLower
+                                .computer_name = AppServices.GetComputer().Name.ToLower
                                 .count_visited = 0
                                 .country_id = countryId
                                 .date_created = Now
@@ -118,7 +118,7 @@ Namespace Community
                                 ' file_name and title read type_name, so type_name must be set
                                 ' before them in this block.
                                 .file_name = String.Format(ResourceStrings.DecodeString(118736202), .type_name, .bookmark_name)
-                                .folder_id = BLL.BookmarkDB.CreateNewFolder(String.Format(ResourceStrings.DecodeString(118736251), .type_name), AppServices.dl().Name, Data.Folders.eFolderType.tCommunityTopSearchResults, intFolderID)
+                                .folder_id = BLL.BookmarkDB.CreateNewFolder(String.Format(ResourceStrings.DecodeString(118736251), .type_name), AppServices.GetComputer().Name, Data.Folders.eFolderType.tCommunityTopSearchResults, intFolderID)
                                 .html_changed_percent = 0
                                 .is_updated = False
                                 .mhtlm_capture_started = False
@@ -153,7 +153,7 @@ Namespace Community
                                 ' disk. A failed download only increments the counter and never
                                 ' stops the sync.
                                 If Not IO.File.Exists(DataRow.HTMLImagePage(False)) AndAlso failedDownloads < 5 Then
-                                    AppServices.dl().Network.DownloadFile(String.Format(ResourceStrings.DecodeString(118735494), DataRow.type_name, DataRow.SafeFileName), DataRow.HTMLImagePage(False), Nothing, Nothing)
+                                    AppServices.GetComputer().Network.DownloadFile(String.Format(ResourceStrings.DecodeString(118735494), DataRow.type_name, DataRow.SafeFileName), DataRow.HTMLImagePage(False), Nothing, Nothing)
                                     Application.DoEvents()
                                 End If
                             Catch ex As Exception
@@ -230,13 +230,13 @@ Namespace Community
                 Dim results As DataSet = _communityProxy.LibrarySearch(searchKey, searchName, searchComment)
                 Dim found As Boolean = False
 
-                intParentFolderID = DAL.BookMarkDB.GetRecordId(ResourceStrings.DecodeString(118736346), New String() {ResourceStrings.DecodeString(118735556), ResourceStrings.DecodeString(118735611), ResourceStrings.DecodeString(118735369)}, New String() {LocalizedResources.GetText171, AppServices.dl().Name.ToLower, CStr(Data.Folders.eFolderType.tCommunitySearchResults)}, String.Empty)
+                intParentFolderID = DAL.BookMarkDB.GetRecordId(ResourceStrings.DecodeString(118736346), New String() {ResourceStrings.DecodeString(118735556), ResourceStrings.DecodeString(118735611), ResourceStrings.DecodeString(118735369)}, New String() {LocalizedResources.GetText171, AppServices.GetComputer().Name.ToLower, CStr(Data.Folders.eFolderType.tCommunitySearchResults)}, String.Empty)
 
                 If intParentFolderID = -1 Then
                     currFolder = BLL.BookmarkDB.ds.peek_folders.Newpeek_foldersRow
                     With currFolder
                         .browser_id = eBrowserType.eNone
-                        .computer_name = AppServices.dl().Name.ToLower
+                        .computer_name = AppServices.GetComputer().Name.ToLower
                         .do_not_update_previews = False
                         .folder_name = LocalizedResources.GetText171
                         .folder_type = Data.Folders.eFolderType.tCommunitySearchResults
@@ -276,7 +276,7 @@ Namespace Community
                             .bookmark_name = String.Format(ResourceStrings.DecodeString(118736842), resultCount.ToString.PadLeft(3, "0"c), resultRow(ResourceStrings.DecodeString(118735766)))
                             .bookmark_type = Data.Folders.eFolderType.tCommunitySearchResults
                             .browser_id = eBrowserType.eNone
-                            .computer_name = AppServices.dl().Name.ToLower
+                            .computer_name = AppServices.GetComputer().Name.ToLower
                             .count_visited = 0
                             .country_id = countryId
                             .date_created = Now
@@ -291,7 +291,7 @@ Namespace Community
                             .type_name = typeName
                             .file_name = String.Format(ResourceStrings.DecodeString(118736202), typeName, .bookmark_name)
                             .type_name = typeName
-                            .folder_id = BLL.BookmarkDB.CreateNewFolder(String.Format(ResourceStrings.DecodeString(118736251), .type_name), AppServices.dl().Name, Data.Folders.eFolderType.tCommunitySearchResults, intParentFolderID)
+                            .folder_id = BLL.BookmarkDB.CreateNewFolder(String.Format(ResourceStrings.DecodeString(118736251), .type_name), AppServices.GetComputer().Name, Data.Folders.eFolderType.tCommunitySearchResults, intParentFolderID)
                             .html_changed_percent = 0
                             .is_updated = False
                             .mhtlm_capture_started = False
