@@ -44,10 +44,6 @@ Friend NotInheritable Class MessageBoxHelper
         ShowMessage(ex.Message, title, True)
     End Sub
 
-    Friend Shared Sub wm(ByVal ex As Exception, ByVal title As String)
-        ShowError(ex, title)
-    End Sub
-
     Friend Shared Sub LogEntry(ByVal ex As Exception)
         WriteLog("ERROR", ex.ToString())
     End Sub

@@ -159,7 +159,7 @@ Partial Public Class frmVersionCheck
 
         Catch ex As System.Exception
             Me.Visible = False
-            MessageBoxHelper.wm(ex, ResourceStrings.DecodeString(118723201))
+            MessageBoxHelper.ShowError(ex, ResourceStrings.DecodeString(118723201))
             Me.Close()
         Finally
             VS = Nothing
