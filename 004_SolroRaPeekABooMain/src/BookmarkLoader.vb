@@ -6,7 +6,7 @@ Imports System.Threading
 ''' </summary>
 Public NotInheritable Class BookmarkLoader
 
-    Private m_IsRefreshing As Boolean
+    Private m_CancelRequested As Boolean
     ''' <summary>
     ''' Shared, so every loader instance locks on the same object, even though each instance has its
     ''' own flag.
@@ -77,18 +77,18 @@ Public NotInheritable Class BookmarkLoader
     End Sub
 
     ''' <summary>
-    ''' Reads m_IsRefreshing under the lock. After SetCancelRequested(True), later loads return
+    ''' Reads m_CancelRequested under the lock. After SetCancelRequested(True), later loads return
     ''' without raising.
     ''' </summary>
     Public Function IsCancelRequested() As Boolean
         SyncLock SyncObject
-            Return m_IsRefreshing
+            Return m_CancelRequested
         End SyncLock
     End Function
 
     Public Sub SetCancelRequested(ByVal value As Boolean)
         SyncLock SyncObject
-            m_IsRefreshing = value
+            m_CancelRequested = value
         End SyncLock
     End Sub
 
