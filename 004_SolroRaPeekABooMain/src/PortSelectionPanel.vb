@@ -6,7 +6,7 @@ Public NotInheritable Class PortSelectionPanel
     ''' Keeps the enum default until a link is clicked or SetPortSelection runs.
     ''' </summary>
     Private _Result As PortSelection
-    Private _WebConnection As Boolean
+    Private _UseAltLabels As Boolean
 
     Public Function GetPortSelection() As PortSelection
         Return _Result
@@ -16,15 +16,15 @@ Public NotInheritable Class PortSelectionPanel
     End Sub
 
     Public Function GetUseAltLabels() As Boolean
-        Return _WebConnection
+        Return _UseAltLabels
     End Function
     ''' <summary>
     ''' Switches all three captions between two text sets. The flag is only stored and returned by
     ''' GetUseAltLabels.
     ''' </summary>
     Public Sub SetUseAltLabels(ByVal value As Boolean)
-        _WebConnection = value
-        If (_WebConnection) Then
+        _UseAltLabels = value
+        If (_UseAltLabels) Then
             lnkPortAll.Text = LocalizedResources.GetText494()
             lnkPortOnly.Text = LocalizedResources.GetText493()
             lnkPortPreviews.Text = LocalizedResources.GetText492()
