@@ -11,8 +11,8 @@ Friend NotInheritable Class FolderCopier
     Friend Event Finished As CompletedHandler
 
     Private m_DeleteSource As Boolean
+    Private m_DestinationPath As String
     Private m_SourcePath As String
-    Private m_TargetPath As String
 
     Private Sub DoCopy(ByVal SourceFolder As String, ByVal DestFolder As String)
 
@@ -50,8 +50,7 @@ Friend NotInheritable Class FolderCopier
 
     Friend Sub Run()
         Try
-            ' m_TargetPath is passed as the source and m_SourcePath as the destination.
-            DoCopy(m_TargetPath, m_SourcePath)
+            DoCopy(m_SourcePath, m_DestinationPath)
             ' Raised only when the whole copy finishes. Any exception stops the copy partway and
             ' is reported as a message instead.
             RaiseEvent Finished()
@@ -68,19 +67,19 @@ Friend NotInheritable Class FolderCopier
         m_DeleteSource = value
     End Sub
 
+    Friend Function GetDestinationPath() As String
+        Return m_DestinationPath
+    End Function
+
+    Friend Sub SetDestinationPath(ByVal value As String)
+        m_DestinationPath = value
+    End Sub
+
     Friend Function GetSourcePath() As String
         Return m_SourcePath
     End Function
 
     Friend Sub SetSourcePath(ByVal value As String)
         m_SourcePath = value
-    End Sub
-
-    Friend Function GetTargetPath() As String
-        Return m_TargetPath
-    End Function
-
-    Friend Sub SetTargetPath(ByVal value As String)
-        m_TargetPath = value
     End Sub
 End Class

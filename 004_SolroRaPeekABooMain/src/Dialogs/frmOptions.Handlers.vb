@@ -57,9 +57,8 @@ Partial Public Class frmOptions
             Cursor = Cursors.WaitCursor
             If _waitForm.IsDisposed Then _waitForm = New frmWait
             _waitForm.Show(Me)
-            ' FolderCopier.Run copies its target path into its source path.
-            _copyFiles.SetTargetPath(String.Format("{0}\{1}", TextBox1.Text, My.Application.Info.ProductName))
-            _copyFiles.SetSourcePath(String.Format("{0}\{1}", FolderBrowserDialog2.SelectedPath, My.Application.Info.ProductName))
+            _copyFiles.SetSourcePath(String.Format("{0}\{1}", TextBox1.Text, My.Application.Info.ProductName))
+            _copyFiles.SetDestinationPath(String.Format("{0}\{1}", FolderBrowserDialog2.SelectedPath, My.Application.Info.ProductName))
             _workerThread = New System.Threading.Thread(AddressOf _copyFiles.Run)
             _workerThread.Start()
         End If
