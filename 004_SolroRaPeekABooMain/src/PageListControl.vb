@@ -19,9 +19,9 @@ Public Partial Class PageListControl
         Dim btn As KryptonCheckButton = Nothing
         ' Every child must be a KryptonCheckButton whose name ends in "_count", or this loop
         ' fails.
-        For Each buttn As KryptonCheckButton In Me.flpMain.Controls
-            If buttn.Name.Substring(0, buttn.Name.LastIndexOf("_")) = pageKey Then
-                btn = buttn
+        For Each pageButton As KryptonCheckButton In Me.flpMain.Controls
+            If pageButton.Name.Substring(0, pageButton.Name.LastIndexOf("_")) = pageKey Then
+                btn = pageButton
                 ' Each repeat adds one point from the starting 10, so 18 repeats reach 28. After
                 ' that the size stays and the text turns red.
                 If btn.StateCommon.Content.ShortText.Font Is Nothing OrElse btn.StateCommon.Content.ShortText.Font.Size < 28 Then
