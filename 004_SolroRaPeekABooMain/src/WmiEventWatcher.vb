@@ -3,9 +3,9 @@ Imports System.Management
 Friend NotInheritable Class WmiEventWatcher
     Inherits ManagementEventWatcher
 
-    Friend Event FirstKind As PayloadCallback
-    Friend Event SecondKind As PayloadCallback
-    Friend Event ThirdKind As PayloadCallback
+    Friend Event ProcessCreated As PayloadCallback
+    Friend Event ProcessDeleted As PayloadCallback
+    Friend Event ProcessModified As PayloadCallback
     ''' <summary>
     ''' The base event matches creation, deletion and modification. WITHIN 1 makes WMI poll once a
     ''' second, so a process that lives shorter may go unreported.
@@ -44,11 +44,11 @@ Friend NotInheritable Class WmiEventWatcher
         Dim proc As ManagementObjectWrapper = New ManagementObjectWrapper(TryCast(e.NewEvent("TargetInstance"), System.Management.ManagementBaseObject))
         Select Case eventClassName
             Case "__InstanceCreationEvent"
-                RaiseEvent FirstKind(proc)
+                RaiseEvent ProcessCreated(proc)
             Case "__InstanceDeletionEvent"
-                RaiseEvent SecondKind(proc)
+                RaiseEvent ProcessDeleted(proc)
             Case "__InstanceModificationEvent"
-                RaiseEvent ThirdKind(proc)
+                RaiseEvent ProcessModified(proc)
         End Select
     End Sub
 
