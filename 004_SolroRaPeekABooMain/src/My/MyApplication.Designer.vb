@@ -22,18 +22,18 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateSplashScreen()
-            Dim NoStartText As Boolean = False
+            Dim NoSplash As Boolean = False
             If My.Application.CommandLineArgs.Count > 0 Then
                 Dim sCmdLineArg As String
                 For Each sCmdLineArg In My.Application.CommandLineArgs
                     sCmdLineArg = sCmdLineArg.Replace("/", String.Empty).Replace("-", String.Empty)
                     Select Case sCmdLineArg.ToUpper
                         Case "NOSPLASH"
-                            NoStartText = True
+                            NoSplash = True
                     End Select
                 Next
             End If
-            If Not NoStartText Then
+            If Not NoSplash Then
                 Me.SplashScreen = Global.SolroRa.PeekABoo.Main.frmSplash
             End If
         End Sub
