@@ -109,7 +109,7 @@ Namespace Community
         ''' RegistrationCode must be set before the form loads, because the proxy is built from it
         ''' here.
         ''' </summary>
-        Private Sub frmCommunityLogin_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Private Sub frmCommunityCreateUser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
             Me.Opacity = 0
             ' The designer gives btnCancel DialogResult.Cancel, which would close the form at
             ' once. Clearing it lets the click handler run the fade-out first.
