@@ -143,7 +143,7 @@ Public Class frmCommunityJoin
         Dim blnOkay As Boolean
         Dim strGroup As String
         Dim intRowNumber As Integer
-        Dim strError As String = String.Empty
+        Dim strGroupKey As String = String.Empty
         Dim intPos As Integer
         Dim dgrTemp As DataGridViewRow
         Dim blnFound As Boolean
@@ -177,18 +177,18 @@ Public Class frmCommunityJoin
                             intPos += 1
                         End While
 
-                        strError = strGroup
+                        strGroupKey = strGroup
                         blnOkay = True
                     Case ViewGrouping.FolderView
                         blnOkay = True
                         ' The folder key comes out as "#" plus the id, so folder 7 is grouped
                         ' under "#7".
-                        strError = String.Format("Folder id: {0}", drNext.folder_id)
-                        strError = strError.Replace("Folder id: ", "#")
+                        strGroupKey = String.Format("Folder id: {0}", drNext.folder_id)
+                        strGroupKey = strGroupKey.Replace("Folder id: ", "#")
 
                     Case ViewGrouping.WebsiteView
                         blnOkay = True
-                        strError = drNext.web_site
+                        strGroupKey = drNext.web_site
 
                 End Select
 
@@ -198,7 +198,7 @@ Public Class frmCommunityJoin
                     ' bookmark with the same key goes beneath that one header.
                     blnFound = False
                     For Each dgrTemp In Me.LinksGrid.Rows
-                        If CStr(dgrTemp.Cells(LinkNameColumn.Name).Value) = strError Then
+                        If CStr(dgrTemp.Cells(LinkNameColumn.Name).Value) = strGroupKey Then
                             blnFound = True
                             Exit For
                         End If
@@ -208,7 +208,7 @@ Public Class frmCommunityJoin
                         ' Header rows get an unchecked box and no Tag. SelectAction and
                         ' LoadSelectedGrid rely on the missing Tag to tell headers apart from
                         ' bookmarks.
-                        intRowNumber = Me.LinksGrid.Rows.Add(False, strError)
+                        intRowNumber = Me.LinksGrid.Rows.Add(False, strGroupKey)
 
                         'Make text appear different for a group
                         Dim dgrGroupHeader As DataGridViewRow
