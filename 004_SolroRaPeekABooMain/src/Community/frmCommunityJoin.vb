@@ -541,7 +541,7 @@ Public Class frmCommunityJoin
         Dim strError As String
         Dim ctlFocus As ComponentFactory.Krypton.Toolkit.KryptonTextBox = Nothing
         Me.UserErrorLabel.Text = String.Empty
-        Dim objCommunity As SolroRa.PeekABoo.Main.Forms.frmMain
+        Dim objMainForm As SolroRa.PeekABoo.Main.Forms.frmMain
 
         ' An empty color lets the palette border apply again, which clears red marks left by a
         ' previous attempt.
@@ -601,10 +601,10 @@ Public Class frmCommunityJoin
         Else
 
             'Update user data
-            objCommunity = My.Forms.frmMain
+            objMainForm = My.Forms.frmMain
             ' The first three characters of the reply are dropped, and the rest is passed as the
             ' second argument.
-            objCommunity.SaveCommunityUser(Me.UserNameBox.Text.Trim, strError.Substring(3), Me.UserEmailBox.Text.Trim, Me.UserPasswordBox.Text.Trim)
+            objMainForm.SaveCommunityUser(Me.UserNameBox.Text.Trim, strError.Substring(3), Me.UserEmailBox.Text.Trim, Me.UserPasswordBox.Text.Trim)
 
             intPage += 1
             ChangeGroup()
