@@ -156,7 +156,7 @@ Public Class frmCommunityJoin
         Dim drBookmarks() As PeekABoo.Data.Bookmarks.peek_bookmarksRow = PeekABoo.Data.BLL.BookmarkDB.ds.peek_bookmarks.Select(String.Format("bookmark_type = {0}", 0))
 
         For Each drNext As PeekABoo.Data.Bookmarks.peek_bookmarksRow In drBookmarks
-            If drNext.bookmark_type = 0 Then
+            If drNext.bookmark_type = TypeOfBookmark.IE Then
                 blnOkay = False
 
                 '***

@@ -332,11 +332,11 @@ Partial Public Class frmCommunitySelect
 						parentNode = CategoryTree.GetNodeByKey(folder.KeyParent)
 						If parentNode Is Nothing Then
 							Select Case folder.folder_type
-								Case 1
+								Case TypeOfBookmark.FireFox
 									InsertNodeSortedByFolder(firefoxNode.Nodes, folderNode, folder.Key)
-								Case 0
+								Case TypeOfBookmark.IE
 									InsertNodeSortedByFolder(ieNode.Nodes, folderNode, folder.Key)
-								Case 2
+								Case TypeOfBookmark.Chrome
 									InsertNodeSortedByFolder(chromeNode.Nodes, folderNode, folder.Key)
 							End Select
 						Else
@@ -352,9 +352,9 @@ Partial Public Class frmCommunitySelect
 					folderNode = BuildBookmarkNode(bookmark, Nothing)
 					If parentNode Is Nothing Then
 						Select Case bookmark.bookmark_type
-							Case 1
+							Case TypeOfBookmark.FireFox
 								InsertNodeSortedByName(firefoxNode.Nodes, folderNode, bookmark.Key)
-							Case 2
+							Case TypeOfBookmark.Chrome
 								InsertNodeSortedByName(chromeNode.Nodes, folderNode, bookmark.Key)
 							' Any bookmark type other than 1 or 2 is filed under the Internet
 							' Explorer root.

@@ -72,13 +72,13 @@ Partial Public Class frmCommunitySelect
         ' Other types keep the state image, or no image when the state is normal or updated.
         If reader.Isweb_site_iconNull = True OrElse reader.web_site_icon.Length = 0 Then
           Select Case reader.bookmark_type
-            Case 0
+            Case BLL.TypeOfBookmark.IE
               .Image = PeekResources.App_Page_IE_16
-            Case 1
+            Case BLL.TypeOfBookmark.FireFox
               .Image = PeekResources.App_Page_Firefox_16
-            Case 2
+            Case BLL.TypeOfBookmark.Chrome
               .Image = PeekResources.App_Page_Chrome_16
-            Case 7
+            Case BLL.TypeOfBookmark.RemoteComputer
               .Image = PeekResources.App_Page_IE_16
             Case Else
               Exit Select
