@@ -23,10 +23,10 @@ Partial Public Class frmCommunitySelect
     ''' The node's state styling is chosen by the first matching branch, in this order: dead page or
     ''' missing URL, login needed, soft error, updated, normal.
     ''' </summary>
-    Private Function BuildBookmarkNode(ByRef reader As peek_bookmarksRow, ByRef node As Node) As Node
+    Private Function BuildBookmarkNode(ByRef bookmark As peek_bookmarksRow, ByRef node As Node) As Node
       Dim frmMain As Main.Forms.frmMain
       'use any node that might already exist
-      Dim n As Node = If(node Is Nothing, New Node(reader.bookmark_name), node)
+      Dim n As Node = If(node Is Nothing, New Node(bookmark.bookmark_name), node)
 
       ' Each call creates its own NodeStyle, so colour and font changes affect only this node.
       Dim ns As New NodeStyle()
@@ -35,29 +35,29 @@ Partial Public Class frmCommunitySelect
       ns.CheckBoxStyle = Me.CategoryTree.Style.NodeStyle.CheckBoxStyle
 
       With n
-        .Tag = reader.Key
+        .Tag = bookmark.Key
         .NodeStyle = ns
         .NodeStyleSource = NodeStyleSource.FromNode
 
-        If reader.page_is_dead OrElse reader.url Is Nothing Then
+        If bookmark.page_is_dead OrElse bookmark.url Is Nothing Then
                     .NodeStyle.ForeColor = frmMain.ErrorColor
                     .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Strikeout)
                     .Image = PeekResources.Favorite_BrokenLink_16
                     .Flag = New NodeFlag(frmMain.ErrorColor, NodeFlagStyle.Text)
           .FlagVisible = True
-        ElseIf reader.page_req_security Then
+        ElseIf bookmark.page_req_security Then
                     .NodeStyle.ForeColor = frmMain.ThemeBackColor
                     .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Italic)
                     .Image = PeekResources.Favorite_Password_Needed_16
                     .Flag = New NodeFlag(frmMain.ThemeBackColor, NodeFlagStyle.Diamond)
           .FlagVisible = True
-        ElseIf reader.page_soft_error Then
+        ElseIf bookmark.page_soft_error Then
                     .NodeStyle.ForeColor = frmMain.CriticalColor
                     .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Italic)
                     .Image = PeekResources.Favorite_SoftError_16
                     .Flag = New NodeFlag(frmMain.CriticalColor, NodeFlagStyle.Square)
           .FlagVisible = True
-        ElseIf reader.is_updated Then
+        ElseIf bookmark.is_updated Then
                     .NodeStyle.ForeColor = frmMain.HighlightColor2
                     .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Bold)
                     .Flag = New NodeFlag(frmMain.HighlightColor2, NodeFlagStyle.Arrow)
@@ -70,8 +70,8 @@ Partial Public Class frmCommunitySelect
 
         ' Bookmark types 0, 1, 2 and 7 replace any state image set above with a browser icon.
         ' Other types keep the state image, or no image when the state is normal or updated.
-        If reader.Isweb_site_iconNull = True OrElse reader.web_site_icon.Length = 0 Then
-          Select Case reader.bookmark_type
+        If bookmark.Isweb_site_iconNull = True OrElse bookmark.web_site_icon.Length = 0 Then
+          Select Case bookmark.bookmark_type
             Case BLL.TypeOfBookmark.IE
               .Image = PeekResources.App_Page_IE_16
             Case BLL.TypeOfBookmark.FireFox
@@ -86,13 +86,13 @@ Partial Public Class frmCommunitySelect
         Else
           ' Icons are cached by URL in the shared list, so the first icon stored for a URL is
           ' reused for every bookmark with that URL.
-          If Me.IconList.Images.ContainsKey(reader.url) = False Then
-            Me.IconList.Images.Add(reader.url, reader.WebSiteIcon)
+          If Me.IconList.Images.ContainsKey(bookmark.url) = False Then
+            Me.IconList.Images.Add(bookmark.url, bookmark.WebSiteIcon)
           End If
-          .ImageIndex = Me.IconList.Images.IndexOfKey(reader.url)
+          .ImageIndex = Me.IconList.Images.IndexOfKey(bookmark.url)
         End If
 
-        .Text = reader.bookmark_name
+        .Text = bookmark.bookmark_name
       End With
 
       Return n
