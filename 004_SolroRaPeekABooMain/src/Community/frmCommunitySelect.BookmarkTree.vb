@@ -383,7 +383,7 @@ Partial Public Class frmCommunitySelect
 	''' All uploads in one run share the computer name and the _lastUpdate stamp set here. The same
 	''' values go to AccountRemoveOldAsync at the end and, through _lastUpdate, to AddSyncSummary.
 	''' </summary>
-	Private Function SyncCheckedBookmarks2() As Integer
+	Private Function SyncCheckedBookmarksToAccount() As Integer
 		Dim synced As Integer
 		Dim computerName As String = AppServices.GetComputer().Name
 		' While a debugger is attached, a suffix is added to the computer name, so uploads go

@@ -39,7 +39,7 @@ Namespace Community
             ClearHeader.Enabled = CK.ButtonEnabled.False
 
             OkButton.Visible = True
-            intItems = SyncCheckedBookmarks2()
+            intItems = SyncCheckedBookmarksToAccount()
 
             SelectHeader.Enabled = CK.ButtonEnabled.True
             ImportHeader.Enabled = CK.ButtonEnabled.True
