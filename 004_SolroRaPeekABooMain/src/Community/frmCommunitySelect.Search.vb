@@ -103,15 +103,15 @@ Exit_Routine:
       End Sub
 
       Private Sub OnGroupButtonClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportHeader.Click, SelectHeader.Click, ClearHeader.Click
-         Dim khbs As CK.ButtonSpecHeaderGroup = DirectCast(sender, CK.ButtonSpecHeaderGroup)
+         Dim clickedButton As CK.ButtonSpecHeaderGroup = DirectCast(sender, CK.ButtonSpecHeaderGroup)
          ' All three view buttons are checked and then only the clicked one is unchecked, so
          ' exactly one view is marked active.
          ImportHeader.Checked = CK.ButtonCheckState.Checked
          SelectHeader.Checked = CK.ButtonCheckState.Checked
          ClearHeader.Checked = CK.ButtonCheckState.Checked
-         khbs.Checked = CK.ButtonCheckState.Unchecked
+         clickedButton.Checked = CK.ButtonCheckState.Unchecked
 
-         Select Case khbs.UniqueName
+         Select Case clickedButton.UniqueName
             Case ImportHeader.UniqueName
                LoadFolderTree()
             Case SelectHeader.UniqueName
@@ -122,20 +122,20 @@ Exit_Routine:
       End Sub
 
       Private Sub OnCheckAllNodesClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionHeader.Click, ExportHeader.Click
-         Dim khbs As CK.ButtonSpecHeaderGroup = DirectCast(sender, CK.ButtonSpecHeaderGroup)
-         Dim kvn As SolroRa.EntrySet.Lists.Node
+         Dim clickedButton As CK.ButtonSpecHeaderGroup = DirectCast(sender, CK.ButtonSpecHeaderGroup)
+         Dim node As SolroRa.EntrySet.Lists.Node
 
-         Select Case khbs.UniqueName
+         Select Case clickedButton.UniqueName
             Case ActionHeader.UniqueName
                ' Only top-level nodes are set here. CountBookmarkNodes then runs on each of them.
-               For Each kvn In CategoryTree.Nodes
-                  kvn.Checked = True
-                  CountBookmarkNodes(kvn)
+               For Each node In CategoryTree.Nodes
+                  node.Checked = True
+                  CountBookmarkNodes(node)
                Next
             Case ExportHeader.UniqueName
-               For Each kvn In CategoryTree.Nodes
-                  kvn.Checked = False
-                  CountBookmarkNodes(kvn)
+               For Each node In CategoryTree.Nodes
+                  node.Checked = False
+                  CountBookmarkNodes(node)
                Next
          End Select
       End Sub
@@ -151,7 +151,7 @@ Exit_Routine:
          Dim strParent As String = String.Empty
          Dim intItem As Integer
          Dim strList As String
-         Dim kvn As SolroRa.EntrySet.Lists.Node
+         Dim node As SolroRa.EntrySet.Lists.Node
 
          Cursor.Current = Cursors.WaitCursor
          ' The proxy and its completion handler are set up before any mode loads, so any search
@@ -172,16 +172,16 @@ Exit_Routine:
                LoadFolderTree()
                If SelectedList.Count > 0 Then
                   For Each strList In SelectedList
-                     kvn = CategoryTree.GetNodeByKey(strList)
-                     If kvn IsNot Nothing Then
-                        strParent = kvn.Text
+                     node = CategoryTree.GetNodeByKey(strList)
+                     If node IsNot Nothing Then
+                        strParent = node.Text
                         intItem += 1
-                        kvn.Checked = True
-                        kvn.EnsureVisible()
-                        kvn.ExpandAll()
+                        node.Checked = True
+                        node.EnsureVisible()
+                        node.ExpandAll()
                         ' intItem is overwritten by each count, so after the loop it and strParent
                         ' reflect the last preselected key found in the tree.
-                        intItem = CountBookmarkNodes(kvn)
+                        intItem = CountBookmarkNodes(node)
                      End If
                   Next
                End If
