@@ -297,14 +297,10 @@ Exit_Routine:
 
          Dim strTimeRange As String = GetCheckedFilters()
 
-         Dim dt As OutlookStyleControls.OutlookGrid = ResultGrid
-
-         dt.Rows.Clear()
+         ResultGrid.Rows.Clear()
          ' The grid may have no columns before the first result arrives, so the header is set only
          ' when one exists.
-         If dt.Columns.Count <> 0 Then dt.Columns(0).HeaderText = LocalizedResources.GetText1292()
-
-         dt = Nothing
+         If ResultGrid.Columns.Count <> 0 Then ResultGrid.Columns(0).HeaderText = LocalizedResources.GetText1292()
 
          ' The call returns at once. Results arrive in OnLibrarySearchCompleted, which turns the
          ' run and export buttons back on.
@@ -339,34 +335,31 @@ Exit_Routine:
          ' A null result skips the grid, but the buttons below are still re-enabled so the user
          ' can search again.
          If e.Result IsNot Nothing Then
-            Dim gv As OutlookStyleControls.OutlookGrid = ResultGrid
-            gv.BindData(e.Result, ResourceStrings.DecodeString(118736650))
-            DirectCast(gv, DataGridView).AllowUserToResizeColumns = True
+            ResultGrid.BindData(e.Result, ResourceStrings.DecodeString(118736650))
+            DirectCast(ResultGrid, DataGridView).AllowUserToResizeColumns = True
             ' When binding yields no columns, three empty placeholder columns are added so the
             ' column setup below can index 0 to 2. Print stays off because there is nothing to
             ' add.
-            If gv.Columns.Count = 0 Then
-               gv.Columns.Add(ResourceStrings.DecodeString(118736673), String.Empty)
-               gv.Columns.Add(ResourceStrings.DecodeString(118736733), String.Empty)
-               gv.Columns.Add(ResourceStrings.DecodeString(118736713), String.Empty)
+            If ResultGrid.Columns.Count = 0 Then
+               ResultGrid.Columns.Add(ResourceStrings.DecodeString(118736673), String.Empty)
+               ResultGrid.Columns.Add(ResourceStrings.DecodeString(118736733), String.Empty)
+               ResultGrid.Columns.Add(ResourceStrings.DecodeString(118736713), String.Empty)
                PrintButton.Enabled = False
             Else
                PrintButton.Enabled = True
             End If
             ' This assumes the result holds at least one table and reports that table's row count
             ' in the header.
-            gv.Columns(0).HeaderText = String.Format(LocalizedResources.GetText1294(), Environment.NewLine, e.Result.Tables(0).Rows.Count)
-            gv.Columns(0).Width = 140
-            gv.Columns(0).Frozen = True
-            gv.Columns(0).DefaultCellStyle.BackColor = Color.LightYellow
-            gv.Columns(1).HeaderText = String.Format(LocalizedResources.GetText1293(), Environment.NewLine)
-            gv.Columns(1).Width = 70
-            gv.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            gv.Columns(2).HeaderText = LocalizedResources.GetText233()
-            gv.Columns(2).Width = 400
-            gv.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-
-            gv = Nothing
+            ResultGrid.Columns(0).HeaderText = String.Format(LocalizedResources.GetText1294(), Environment.NewLine, e.Result.Tables(0).Rows.Count)
+            ResultGrid.Columns(0).Width = 140
+            ResultGrid.Columns(0).Frozen = True
+            ResultGrid.Columns(0).DefaultCellStyle.BackColor = Color.LightYellow
+            ResultGrid.Columns(1).HeaderText = String.Format(LocalizedResources.GetText1293(), Environment.NewLine)
+            ResultGrid.Columns(1).Width = 70
+            ResultGrid.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            ResultGrid.Columns(2).HeaderText = LocalizedResources.GetText233()
+            ResultGrid.Columns(2).Width = 400
+            ResultGrid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
          End If
 
