@@ -385,8 +385,7 @@ Exit_Routine:
       End Sub
 
       Private Sub OnEnterKeyPressed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FilterTextBox.KeyDown
-         Dim key As System.Windows.Forms.Keys = e.KeyCode
-         If key = Keys.Enter Then
+         If e.KeyCode = Keys.Enter Then
             ' Marking the key handled keeps Enter from being processed further once the search
             ' starts.
             e.Handled = True
