@@ -404,14 +404,14 @@ Namespace Community
             For Each DataRow As Data.Bookmarks.peek_bookmarksRow In bookmarks
                 typeMatches = False
                 countryMatches = False
-                For Each red As DataGridViewRow In SummaryGrid.Rows
-                    typeMatches = DataRow.type_id = CInt(red.Cells(GroupColumn.Name).Value)
-                    countryMatches = DataRow.country_id = CInt(red.Cells(StateColumn.Name).Value)
+                For Each summaryRow As DataGridViewRow In SummaryGrid.Rows
+                    typeMatches = DataRow.type_id = CInt(summaryRow.Cells(GroupColumn.Name).Value)
+                    countryMatches = DataRow.country_id = CInt(summaryRow.Cells(StateColumn.Name).Value)
                     If typeMatches AndAlso countryMatches Then
                         found = True
                         ' The type cell holds strings, so the incremented count is written back as
                         ' text to match the combo items.
-                        red.Cells(TypeColumn.Name).Value = (CInt(red.Cells(TypeColumn.Name).Value) + 1).ToString
+                        summaryRow.Cells(TypeColumn.Name).Value = (CInt(summaryRow.Cells(TypeColumn.Name).Value) + 1).ToString
                         Exit For
                     End If
                 Next
