@@ -31,8 +31,8 @@ Namespace Community
             ' matches get a real rank again, and any row in bookmarks still at -1 when the cleanup
             ' loop runs is deleted along with its files.
             bookmarks = CType(BLL.BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118736741), 5)), SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow())
-            For Each DataRow As Data.Bookmarks.peek_bookmarksRow In bookmarks
-                DataRow.type_rank = -1
+            For Each bookmark As Data.Bookmarks.peek_bookmarksRow In bookmarks
+                bookmark.type_rank = -1
             Next
 
             For Each row In SummaryGrid.Rows
@@ -88,16 +88,16 @@ Namespace Community
                         ' and url are refreshed, and setting the rank is what keeps it out of the
                         ' cleanup.
                         If bookmarks.Length > 0 Then
-                            Dim DataRow As Data.Bookmarks.peek_bookmarksRow = bookmarks(0)
-                            With DataRow
+                            Dim bookmark As Data.Bookmarks.peek_bookmarksRow = bookmarks(0)
+                            With bookmark
                                 .type_rank = CInt(drv(ResourceStrings.DecodeString(118736307)))
                                 .bookmark_name = String.Format(ResourceStrings.DecodeString(118736842), drv(ResourceStrings.DecodeString(118736307)).ToString, drv(ResourceStrings.DecodeString(118736297)))
                                 .url = drv(ResourceStrings.DecodeString(118736216)).ToString
                             End With
                         Else
 
-                            Dim DataRow As Data.Bookmarks.peek_bookmarksRow = BLL.BookmarkDB.ds.peek_bookmarks.Newpeek_bookmarksRow
-                            With DataRow
+                            Dim bookmark As Data.Bookmarks.peek_bookmarksRow = BLL.BookmarkDB.ds.peek_bookmarks.Newpeek_bookmarksRow
+                            With bookmark
                                 .BaseFileDirectory = SettingsAccessor.GetSettings.Option_Base_File_Location
                                 .bookmark_name = String.Format(ResourceStrings.DecodeString(118736842), drv(ResourceStrings.DecodeString(118736307)).ToString, drv(ResourceStrings.DecodeString(118736297)))
                                 .bookmark_type = Data.Folders.eFolderType.tCommunityTopSearchResults
@@ -147,13 +147,13 @@ Namespace Community
                                 .web_site = New Uri(.url).Host
                                 .web_site_location = String.Empty
                             End With
-                            BLL.BookmarkDB.ds.peek_bookmarks.Addpeek_bookmarksRow(DataRow)
+                            BLL.BookmarkDB.ds.peek_bookmarks.Addpeek_bookmarksRow(bookmark)
                             Try
                                 ' A preview is downloaded only when its file is not already on
                                 ' disk. A failed download only increments the counter and never
                                 ' stops the sync.
-                                If Not IO.File.Exists(DataRow.HTMLImagePage(False)) AndAlso failedDownloads < 5 Then
-                                    AppServices.GetComputer().Network.DownloadFile(String.Format(ResourceStrings.DecodeString(118735494), DataRow.type_name, DataRow.SafeFileName), DataRow.HTMLImagePage(False), Nothing, Nothing)
+                                If Not IO.File.Exists(bookmark.HTMLImagePage(False)) AndAlso failedDownloads < 5 Then
+                                    AppServices.GetComputer().Network.DownloadFile(String.Format(ResourceStrings.DecodeString(118735494), bookmark.type_name, bookmark.SafeFileName), bookmark.HTMLImagePage(False), Nothing, Nothing)
                                     Application.DoEvents()
                                 End If
                             Catch ex As Exception
@@ -181,13 +181,13 @@ Namespace Community
             ' This loop walks whatever bookmarks holds at this point. Each row still ranked -1 has
             ' its preview and MHTML files deleted before the row is removed, because both paths
             ' are read from the row itself.
-            For Each DataRow As Data.Bookmarks.peek_bookmarksRow In bookmarks
-                Select Case DataRow.bookmark_type
+            For Each bookmark As Data.Bookmarks.peek_bookmarksRow In bookmarks
+                Select Case bookmark.bookmark_type
                     Case Data.Folders.eFolderType.tCommunityTopSearchResults, Data.Folders.eFolderType.tCommunitySearchResults
-                        If DataRow.type_rank = -1 Then
-                            If IO.File.Exists(DataRow.HTMLImagePage(False)) Then IO.File.Delete(DataRow.HTMLImagePage(False))
-                            If IO.File.Exists(DataRow.MHTLMFilename(False)) Then IO.File.Delete(DataRow.MHTLMFilename(False))
-                            BLL.BookmarkDB.ds.peek_bookmarks.Removepeek_bookmarksRow(DataRow)
+                        If bookmark.type_rank = -1 Then
+                            If IO.File.Exists(bookmark.HTMLImagePage(False)) Then IO.File.Delete(bookmark.HTMLImagePage(False))
+                            If IO.File.Exists(bookmark.MHTLMFilename(False)) Then IO.File.Delete(bookmark.MHTLMFilename(False))
+                            BLL.BookmarkDB.ds.peek_bookmarks.Removepeek_bookmarksRow(bookmark)
                         End If
                 End Select
             Next
@@ -270,8 +270,8 @@ Namespace Community
                         found = True
                     End If
                     If found = False Then
-                        Dim DataRow As Data.Bookmarks.peek_bookmarksRow = BLL.BookmarkDB.ds.peek_bookmarks.Newpeek_bookmarksRow
-                        With DataRow
+                        Dim bookmark As Data.Bookmarks.peek_bookmarksRow = BLL.BookmarkDB.ds.peek_bookmarks.Newpeek_bookmarksRow
+                        With bookmark
                             .BaseFileDirectory = SettingsAccessor.GetSettings.Option_Base_File_Location
                             .bookmark_name = String.Format(ResourceStrings.DecodeString(118736842), resultCount.ToString.PadLeft(3, "0"c), resultRow(ResourceStrings.DecodeString(118735766)))
                             .bookmark_type = Data.Folders.eFolderType.tCommunitySearchResults
@@ -319,18 +319,18 @@ Namespace Community
                             .web_site = New Uri(.url).Host
                             .web_site_location = String.Empty
                         End With
-                        BLL.BookmarkDB.ds.peek_bookmarks.Addpeek_bookmarksRow(DataRow)
+                        BLL.BookmarkDB.ds.peek_bookmarks.Addpeek_bookmarksRow(bookmark)
                     End If
                 Next
             Next
 
-            For Each DataRow As Data.Bookmarks.peek_bookmarksRow In bookmarks
-                Select Case DataRow.bookmark_type
+            For Each bookmark As Data.Bookmarks.peek_bookmarksRow In bookmarks
+                Select Case bookmark.bookmark_type
                     Case Data.Folders.eFolderType.tCommunityTopSearchResults, Data.Folders.eFolderType.tCommunitySearchResults
-                        If DataRow.type_rank = -1 Then
-                            If IO.File.Exists(DataRow.HTMLImagePage(False)) Then IO.File.Delete(DataRow.HTMLImagePage(False))
-                            If IO.File.Exists(DataRow.MHTLMFilename(False)) Then IO.File.Delete(DataRow.MHTLMFilename(False))
-                            BLL.BookmarkDB.ds.peek_bookmarks.Removepeek_bookmarksRow(DataRow)
+                        If bookmark.type_rank = -1 Then
+                            If IO.File.Exists(bookmark.HTMLImagePage(False)) Then IO.File.Delete(bookmark.HTMLImagePage(False))
+                            If IO.File.Exists(bookmark.MHTLMFilename(False)) Then IO.File.Delete(bookmark.MHTLMFilename(False))
+                            BLL.BookmarkDB.ds.peek_bookmarks.Removepeek_bookmarksRow(bookmark)
                         End If
                 End Select
             Next
@@ -401,12 +401,12 @@ Namespace Community
             Dim groupRow As DataRow
             Dim bookmarks() As Data.Bookmarks.peek_bookmarksRow = CType(BLL.BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118736741), Data.Folders.eFolderType.tCommunityTopSearchResults)), SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow())
 
-            For Each DataRow As Data.Bookmarks.peek_bookmarksRow In bookmarks
+            For Each bookmark As Data.Bookmarks.peek_bookmarksRow In bookmarks
                 typeMatches = False
                 countryMatches = False
                 For Each summaryRow As DataGridViewRow In SummaryGrid.Rows
-                    typeMatches = DataRow.type_id = CInt(summaryRow.Cells(GroupColumn.Name).Value)
-                    countryMatches = DataRow.country_id = CInt(summaryRow.Cells(StateColumn.Name).Value)
+                    typeMatches = bookmark.type_id = CInt(summaryRow.Cells(GroupColumn.Name).Value)
+                    countryMatches = bookmark.country_id = CInt(summaryRow.Cells(StateColumn.Name).Value)
                     If typeMatches AndAlso countryMatches Then
                         found = True
                         ' The type cell holds strings, so the incremented count is written back as
@@ -417,7 +417,7 @@ Namespace Community
                 Next
                 If typeMatches = False Then
                     ' The values are given in column order: selected, group, country, type.
-                    SummaryGrid.Rows.Add(True, CInt(DataRow.type_id), CInt(DataRow.country_id), ResourceStrings.DecodeString(118735734))
+                    SummaryGrid.Rows.Add(True, CInt(bookmark.type_id), CInt(bookmark.country_id), ResourceStrings.DecodeString(118735734))
                 End If
             Next
             ' Default rows with every country are seeded only in TopSearch mode and only when no
