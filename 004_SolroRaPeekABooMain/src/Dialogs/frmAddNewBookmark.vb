@@ -19,7 +19,7 @@ Partial Public Class frmAddNewBookmark
         Me.Text = Heading
     End Sub
 
-    Private Sub bntCancel_Click(ByVal sender As Object, _
+    Private Sub btnCancel_Click(ByVal sender As Object, _
                                 ByVal e As System.EventArgs) Handles btnCancel.Click
 
         ' Closing waits for the fade-out. Cancel ends as No and OK as Yes.
