@@ -68,8 +68,8 @@ Partial Public Class frmAddNewBookmark
 
     Private Function IsMatch(ByVal strText As String) As Boolean
 
-        Dim m_sWebAddress As New System.Text.StringBuilder
-        With m_sWebAddress
+        Dim pattern As New System.Text.StringBuilder
+        With pattern
             .Append("^(http://www\.|http://|www\.|https://)")
             .Append("([a-zA-Z0-9_-]+\.)")
             .Append("*")
@@ -77,7 +77,7 @@ Partial Public Class frmAddNewBookmark
             .Append("[a-zA-Z0-9\./]*$")
         End With
 
-        Return Regex.IsMatch(strText, m_sWebAddress.ToString)
+        Return Regex.IsMatch(strText, pattern.ToString)
 
     End Function
 
