@@ -209,14 +209,14 @@ Partial Public Class frmAddNewBookmark
 
     Private Sub btnAddFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddFolder.Click
 
-        Dim frmAddFolder As SolroRa.PeekABoo.Main.Forms.frmMain = My.Forms.frmMain
+        Dim mainForm As SolroRa.PeekABoo.Main.Forms.frmMain = My.Forms.frmMain
         If trvFolders.SelectedNode IsNot Nothing Then
             Dim folderData As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow = trvFolders.SelectedNode.Tag
             Dim selectedFolders As New List(Of String)
             selectedFolders.Add(folderData.Key)
-            frmAddFolder.AddFolder(selectedFolders)
+            mainForm.AddFolder(selectedFolders)
         Else
-            frmAddFolder.AddFolder(New List(Of String))
+            mainForm.AddFolder(New List(Of String))
         End If
 
     End Sub
@@ -312,11 +312,11 @@ Partial Public Class frmAddNewBookmark
     Private Sub cmbNewURL_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbNewURL.SelectedIndexChanged
 
         Try
-            Dim uriFoo As Uri = New Uri(Me.cmbNewURL.Text)
+            Dim address As Uri = New Uri(Me.cmbNewURL.Text)
             ' For the host "news.example.org", the first dot is at index 4, which is greater than
             ' 2, so the name becomes "news". For "bb.example.org" the index is 2, so the whole
             ' host is kept.
-            Dim strName As String = uriFoo.Host.Replace(WebsiteStrings.WWW, String.Empty)
+            Dim strName As String = address.Host.Replace(WebsiteStrings.WWW, String.Empty)
             If Me.txtNewName.Text = String.Empty Then
                 If strName.IndexOf(".") > 2 Then
                     Me.txtNewName.Text = strName.Substring(0, strName.IndexOf("."))
@@ -325,11 +325,11 @@ Partial Public Class frmAddNewBookmark
                 End If
             End If
             Me.Cursor = Cursors.WaitCursor
-            Dim waitGrabDesc As New InternetOptionsHelper
+            Dim descriptionHelper As New InternetOptionsHelper
             ' Notes are replaced on every selection change, while the name is only filled when
             ' empty. A relative address makes the Uri constructor throw, and then nothing is
             ' suggested.
-            txtNotes.Text = waitGrabDesc.GetDescription(Me.cmbNewURL.Text, Me.txtNewName.Text)
+            txtNotes.Text = descriptionHelper.GetDescription(Me.cmbNewURL.Text, Me.txtNewName.Text)
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
