@@ -5,10 +5,10 @@ Imports SolroRa.EntrySet.Lists
 
 Namespace Dialogs
 Partial Public Class frmAddNewBookmark
-    Private m_Fading As Boolean
+    Private m_FadingIn As Boolean
     Private m_FadeDialogResult As DialogResult
-    Private m_Fader As Timer
-    Private m_FadeIn As Timer
+    Private m_IdleTimer As Timer
+    Private m_FadeTimer As Timer
 
     Sub New()
         InitializeComponent()
@@ -24,8 +24,8 @@ Partial Public Class frmAddNewBookmark
 
         ' Closing waits for the fade-out. Cancel ends as No and OK as Yes.
         m_FadeDialogResult = DialogResult.No
-        m_Fading = False
-        m_FadeIn.Start()
+        m_FadingIn = False
+        m_FadeTimer.Start()
 
     End Sub
 
@@ -39,8 +39,8 @@ Partial Public Class frmAddNewBookmark
             Dim bValid As Boolean = IsMatch(cmbNewURL.Text)
             If bValid Then
                 m_FadeDialogResult = DialogResult.Yes
-                m_Fading = False
-                m_FadeIn.Start()
+                m_FadingIn = False
+                m_FadeTimer.Start()
             Else
                 With vdWarning
                     .TopMost = True
@@ -109,17 +109,17 @@ Partial Public Class frmAddNewBookmark
                 If trvFolders.SelectedNode IsNot Nothing Then trvFolders.SelectedNode.EnsureVisible()
             End If
         End If
-        m_Fading = True
-        m_FadeIn = New Timer
-        m_FadeIn.Interval = 10
-        AddHandler m_FadeIn.Tick, AddressOf FadeHandler
-        m_FadeIn.Start()
-        m_Fader = New Timer
+        m_FadingIn = True
+        m_FadeTimer = New Timer
+        m_FadeTimer.Interval = 10
+        AddHandler m_FadeTimer.Tick, AddressOf FadeHandler
+        m_FadeTimer.Start()
+        m_IdleTimer = New Timer
         ' This fires 90 seconds after load, and its handler stops it. Nothing here restarts it on
         ' input, so the dialog then fades out with DialogResult None unless a button was clicked.
-        m_Fader.Interval = 90000
-        AddHandler m_Fader.Tick, AddressOf UserNotTalkingHandler
-        m_Fader.Start()
+        m_IdleTimer.Interval = 90000
+        AddHandler m_IdleTimer.Tick, AddressOf UserNotTalkingHandler
+        m_IdleTimer.Start()
         LoadURLs()
     End Sub
 
@@ -147,29 +147,29 @@ Partial Public Class frmAddNewBookmark
 
     Private Sub UserNotTalkingHandler(ByVal sender As Object, _
                                       ByVal e As System.EventArgs)
-        m_Fader.Stop()
-        m_Fading = False
+        m_IdleTimer.Stop()
+        m_FadingIn = False
         ' The fade-out ticks every 5 ms, twice the fade-in rate.
-        m_FadeIn = New Timer
-        m_FadeIn.Interval = 5
-        AddHandler m_FadeIn.Tick, AddressOf FadeHandler
-        m_FadeIn.Start()
+        m_FadeTimer = New Timer
+        m_FadeTimer.Interval = 5
+        AddHandler m_FadeTimer.Tick, AddressOf FadeHandler
+        m_FadeTimer.Start()
     End Sub
 
     ''' <summary>
-    ''' One handler serves both directions. When m_Fading is True, opacity rises by 0.04 per tick,
+    ''' One handler serves both directions. When m_FadingIn is True, opacity rises by 0.04 per tick,
     ''' about 25 ticks from 0. When it is False, opacity falls and the form closes at zero.
     ''' </summary>
     Private Sub FadeHandler(ByVal sender As Object, _
                             ByVal e As EventArgs)
 
         If Me.Disposing Then Return
-        If m_Fading Then
+        If m_FadingIn Then
             Me.Opacity += 0.04
             If Me.Opacity >= 0.99 Then
-                m_FadeIn.Stop()
+                m_FadeTimer.Stop()
                 Me.Refresh()
-                m_Fading = False
+                m_FadingIn = False
             End If
         Else
             Me.Opacity -= 0.04
