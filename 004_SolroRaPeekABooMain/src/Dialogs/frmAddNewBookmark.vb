@@ -223,11 +223,11 @@ Partial Public Class frmAddNewBookmark
 
     Friend Function IsTreeVisible() As Boolean
 
-        Return m_LongMode
+        Return m_TreeVisible
 
     End Function
 
-    Private m_LongMode As Boolean
+    Private m_TreeVisible As Boolean
 
     ''' <summary>
     ''' Call this before the form loads, because Load fills the tree only when this was set True.
@@ -239,7 +239,7 @@ Partial Public Class frmAddNewBookmark
             Me.Height = 128
             trvFolders.Visible = False
         End If
-        m_LongMode = bValue
+        m_TreeVisible = bValue
 
     End Sub
 
