@@ -102,7 +102,7 @@ Public Class frmBookmarkDelete
 	End Sub
 
 	Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        SetRDLCImages()
+        SetLabelImages()
 
 		' Start with form being completely invisible
 		Me.Opacity = 0
@@ -127,7 +127,7 @@ Public Class frmBookmarkDelete
 
     End Sub
 
-    Private Sub SetRDLCImages()
+    Private Sub SetLabelImages()
         LastUpdatedLabel.Values.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.Favorite_Last_Visited_16
         NameLabel.Values.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.Favorite_Page_16
         VisitCountLabel.Values.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.Favorite_Schedule_16

@@ -78,7 +78,7 @@ Public Class frmBookmarkRename
 
     Private Sub frmBookmarkRename_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        Me.LoadToolTips()
+        Me.SetLabelImages()
 
         Me.Opacity = 0
         ' The designer gives Cancel a DialogResult that would close the form at once; clearing it
@@ -100,7 +100,7 @@ Public Class frmBookmarkRename
 
     End Sub
 
-    Private Sub LoadToolTips()
+    Private Sub SetLabelImages()
         Me.NameHintLabel.Values.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.Favorite_Last_Visited_16
         Me.NewNameLabel.Values.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.Favorite_Last_Visited_16
     End Sub
