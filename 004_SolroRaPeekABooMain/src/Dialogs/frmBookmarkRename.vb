@@ -8,11 +8,11 @@ Public Class frmBookmarkRename
     ''' When True, OnFadeCheck raises Opacity (fade in); when False it lowers it and closes the form
     ''' at zero.
     ''' </summary>
-    Private _FadeToHide As Boolean
+    Private _FadingIn As Boolean
 
     Private _CloseDialogResult As DialogResult
 
-    Private _FadeTimer As Timer
+    Private _AutoCloseTimer As Timer
     Private _FaderCheck As Timer
 
 #Region " Bookmark information "
@@ -61,7 +61,7 @@ Public Class frmBookmarkRename
 
         ' The caller receives No, not Cancel, when the dialog is cancelled.
         Me._CloseDialogResult = DialogResult.No
-        Me._FadeToHide = False
+        Me._FadingIn = False
 
         Me._FaderCheck.Start()
 
@@ -70,7 +70,7 @@ Public Class frmBookmarkRename
     Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
 
         Me._CloseDialogResult = DialogResult.OK
-        Me._FadeToHide = False
+        Me._FadingIn = False
 
         Me._FaderCheck.Start()
 
@@ -84,19 +84,19 @@ Public Class frmBookmarkRename
         ' The designer gives Cancel a DialogResult that would close the form at once; clearing it
         ' lets the fade-out run before closing.
         Me.CancelButton.DialogResult = DialogResult.None
-        Me._FadeToHide = True
+        Me._FadingIn = True
 
         Me._FaderCheck = New Timer
         Me._FaderCheck.Interval = 10
         AddHandler Me._FaderCheck.Tick, AddressOf OnFadeCheck
         Me._FaderCheck.Start()
 
-        Me._FadeTimer = New Timer
+        Me._AutoCloseTimer = New Timer
         ' After 90000 ms (90 s) with no button pressed, the dialog fades out by itself, with
         ' _CloseDialogResult still at its default None.
-        Me._FadeTimer.Interval = 90000
-        AddHandler Me._FadeTimer.Tick, AddressOf OnFadeTick
-        Me._FadeTimer.Start()
+        Me._AutoCloseTimer.Interval = 90000
+        AddHandler Me._AutoCloseTimer.Tick, AddressOf OnFadeTick
+        Me._AutoCloseTimer.Start()
 
     End Sub
 
@@ -117,9 +117,9 @@ Public Class frmBookmarkRename
 
     Private Sub OnFadeTick(ByVal sender As Object, ByVal e As EventArgs)
 
-        Me._FadeTimer.Stop()
+        Me._AutoCloseTimer.Stop()
 
-        Me._FadeToHide = False
+        Me._FadingIn = False
         ' Opacity steps by 0.04, so a full fade takes 25 ticks: about 125 ms at 5 ms, or 250 ms at
         ' 10 ms, before timer resolution stretches it.
         Me._FaderCheck.Interval = 5
@@ -132,7 +132,7 @@ Public Class frmBookmarkRename
         'Exit if the control is going to be (or is) disposed.
         If Me.Disposing Then Exit Sub
 
-        If Me._FadeToHide Then
+        If Me._FadingIn Then
 
             'Increase the Opacity property by a small amount.
             Me.Opacity = Me.Opacity + 0.04
@@ -143,7 +143,7 @@ Public Class frmBookmarkRename
                 Me._FaderCheck.Stop()
                 Me.Refresh()
 
-                Me._FadeToHide = False
+                Me._FadingIn = False
             End If
 
         Else
