@@ -66,14 +66,14 @@ Public Class frmNewBookmark
 #End Region
 #Region "Private Methods"
     Private Sub frmNewBookmark_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim intScreenWidth As Size = SystemInformation.WorkingArea.Size
+        Dim workArea As Size = SystemInformation.WorkingArea.Size
 
         'Ajust working area for transparent setting for taskbar
         If Me.StartPosition = FormStartPosition.Manual Then
             ' With manual placement, the dialog sits 50 pixels in from the bottom-right of the
             ' working area.
-            Me.Top = intScreenWidth.Height - (Me.Height + 50)
-            Me.Left = intScreenWidth.Width - (Me.Width + 50)
+            Me.Top = workArea.Height - (Me.Height + 50)
+            Me.Left = workArea.Width - (Me.Width + 50)
         End If
         Me.Opacity = 0
 
@@ -83,7 +83,7 @@ Public Class frmNewBookmark
         NameLabel.Values.Text = Me.CurrentBookmark.bookmark_name
         System.Media.SystemSounds.Question.Play()
 
-        ReadMode = True
+        FadingIn = True
         FadeTimer = New Timer
         FadeTimer.Interval = 10
         AddHandler FadeTimer.Tick, AddressOf FadeHandler
@@ -105,7 +105,7 @@ Public Class frmNewBookmark
     End Sub
     Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         FadeResult = DialogResult.No
-        ReadMode = False
+        FadingIn = False
         FadeTimer.Start()
     End Sub
     Private Sub GetNotesButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetNotesButton.Click
@@ -117,7 +117,7 @@ Public Class frmNewBookmark
     End Sub
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
         FadeResult = DialogResult.OK
-        ReadMode = False
+        FadingIn = False
         FadeTimer.Start()
     End Sub
 
@@ -127,7 +127,7 @@ Public Class frmNewBookmark
     End Sub
     Private Sub IdleTimeoutHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         IdleTimer.Stop()
-        ReadMode = False
+        FadingIn = False
         FadeTimer = New Timer
         FadeTimer.Interval = 5
         AddHandler FadeTimer.Tick, AddressOf FadeHandler
@@ -138,14 +138,14 @@ Public Class frmNewBookmark
             Exit Sub
         End If
 
-        If ReadMode Then
+        If FadingIn Then
             Me.Opacity = Me.Opacity + 0.04
-            ' At 0.04 per 10 ms tick, the fade-in takes about 25 ticks. ReadMode is then cleared
+            ' At 0.04 per 10 ms tick, the fade-in takes about 25 ticks. FadingIn is then cleared
             ' so that the next FadeTimer.Start fades out.
             If Me.Opacity >= 0.99 Then
                 FadeTimer.Stop()
                 Me.Refresh()
-                ReadMode = False
+                FadingIn = False
             End If
         Else
             Me.Opacity = Me.Opacity - 0.04
@@ -167,7 +167,7 @@ Public Class frmNewBookmark
 #Region "Private Declarations"
     Private CurrentBookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow
     Private CurrentFolder As SolroRa.PeekABoo.Data.Bookmarks.peek_foldersRow
-    Private ReadMode As Boolean
+    Private FadingIn As Boolean
     Private FadeResult As DialogResult
     Private IdleTimer As Timer
     Private FadeTimer As Timer
