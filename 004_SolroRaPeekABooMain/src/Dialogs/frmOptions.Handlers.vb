@@ -283,10 +283,10 @@ Partial Public Class frmOptions
     ''' </summary>
     Friend Property RunState() As Defaults.CommunitySelectMode
         Get
-            Return _handler
+            Return _runState
         End Get
         Set(ByVal value As Defaults.CommunitySelectMode)
-            _handler = value
+            _runState = value
         End Set
     End Property
 

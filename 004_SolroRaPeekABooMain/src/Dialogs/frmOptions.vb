@@ -75,7 +75,7 @@ Partial Public Class frmOptions
     ''' </summary>
     Dim _fadeTimer As System.Windows.Forms.Timer
     Dim _waitForm As frmWait
-    Dim _handler As Defaults.CommunitySelectMode
+    Dim _runState As Defaults.CommunitySelectMode
 
     ''' <summary>
     ''' Starts False, like every Boolean field, until code in this class sets it.
