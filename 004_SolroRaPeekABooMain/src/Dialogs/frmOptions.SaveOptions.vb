@@ -304,11 +304,11 @@ Namespace Dialogs
         End Sub
 
         Friend Function GetPendingChange() As Boolean
-            Return _initialized
+            Return _pendingChange
         End Function
 
         Friend Sub SetPendingChange(value As Boolean)
-            _initialized = value
+            _pendingChange = value
         End Sub
 
 #End Region

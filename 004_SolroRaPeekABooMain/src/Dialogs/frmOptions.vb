@@ -80,7 +80,7 @@ Partial Public Class frmOptions
     ''' <summary>
     ''' Starts False, like every Boolean field, until code in this class sets it.
     ''' </summary>
-    Dim _initialized As Boolean
+    Dim _pendingChange As Boolean
 
 End Class
 End Namespace
