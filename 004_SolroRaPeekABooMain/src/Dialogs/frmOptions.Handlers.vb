@@ -206,7 +206,7 @@ Partial Public Class frmOptions
         _fadeTimer.Start()
     End Sub
 
-    Private Sub OnFormShown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim bEnabled As Boolean = True
 
         Me.ApplyTextAndImages()
