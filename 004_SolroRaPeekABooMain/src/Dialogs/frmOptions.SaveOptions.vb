@@ -224,14 +224,14 @@ Namespace Dialogs
         ''' </summary>
         Private Sub OnSetScheduleClick(sender As System.Object, e As System.EventArgs) Handles BrowseButton.Click
 
-            Dim sheduleDialog As New frmSetSchedule
-            sheduleDialog.ShowWebFields = False
+            Dim scheduleDialog As New frmSetSchedule
+            scheduleDialog.ShowWebFields = False
             If _servicesSchedule Is Nothing Then
                 _servicesSchedule = New ScheduleItem
             End If
-            sheduleDialog.Schedule = _servicesSchedule
-            If sheduleDialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                _servicesSchedule = sheduleDialog.Schedule
+            scheduleDialog.Schedule = _servicesSchedule
+            If scheduleDialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+                _servicesSchedule = scheduleDialog.Schedule
                 If _servicesSchedule Is Nothing Then
                     PathTextBox.Text = SettingsAccessor.GetSettings().Update_Default_Services_Check
                     _servicesSchedule = New ScheduleItem
