@@ -166,9 +166,9 @@ Partial Public Class frmOptions
     ''' Invoke runs ShowErrorMessage on the thread that owns the form and blocks the caller until it
     ''' returns. It throws if the form's handle has not been created.
     ''' </summary>
-    Private Sub PostMessageToUi(ByVal _file As String) Handles _copyFiles.UpdateStatus
+    Private Sub PostMessageToUi(ByVal message As String) Handles _copyFiles.UpdateStatus
         Dim d As New StatusCallback(AddressOf Me.ShowErrorMessage)
-        Me.Invoke(d, New Object() {_file})
+        Me.Invoke(d, New Object() {message})
     End Sub
 
     ''' <summary>
