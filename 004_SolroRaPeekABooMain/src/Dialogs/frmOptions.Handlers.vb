@@ -22,25 +22,21 @@ Partial Public Class frmOptions
 
     Private Sub OnBrowseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button36.Click
 
-        Dim dlgBrowse As System.Windows.Forms.FolderBrowserDialog = FolderBrowserDialog1
-
         ' The browser is preselected only with a folder that exists. Otherwise it keeps its own
         ' starting path.
         If (TextBox40.Text.Length > 0) Then
             If System.IO.Directory.Exists(TextBox40.Text) Then
-                dlgBrowse.SelectedPath = Me.TextBox40.Text
+                FolderBrowserDialog1.SelectedPath = Me.TextBox40.Text
             End If
         End If
 
-        If (dlgBrowse.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-            TextBox40.Text = dlgBrowse.SelectedPath
+        If (FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
+            TextBox40.Text = FolderBrowserDialog1.SelectedPath
 
             Dim checkPath As String = String.Format(ResourceStrings.DecodeString(118730594), TextBox40.Text, Now.ToShortTimeString, Now.ToShortDateString)
             ' Button42 is enabled only when the expected file exists for the chosen folder.
             Button42.Enabled = System.IO.File.Exists(checkPath)
         End If
-
-        dlgBrowse = Nothing
 
     End Sub
 
