@@ -93,11 +93,11 @@ Partial Public Class frmSetSchedule
         Next
         ' The daily numbers are matched by the row they sit on: minutes, hours (nudDailyEveryNdays)
         ' and days (nudDailyEveryNhours).
-        optDailyMinute.Checked = s.ScheduleDailyOption = 0
-        optDailyHour.Checked = s.ScheduleDailyOption = 1
-        optDailyDay.Checked = s.ScheduleDailyOption = 2
-        optDailyWeek.Checked = s.ScheduleDailyOption = 3
-        optDailyDays.Checked = s.ScheduleDailyOption = 4
+        optDailyMinute.Checked = s.ScheduleDailyOption = SCHEDULE_DAILY.EVERYMINUTE
+        optDailyHour.Checked = s.ScheduleDailyOption = SCHEDULE_DAILY.EVERYHOUR
+        optDailyDay.Checked = s.ScheduleDailyOption = SCHEDULE_DAILY.EVERYDAY
+        optDailyWeek.Checked = s.ScheduleDailyOption = SCHEDULE_DAILY.EVERYWEEKDAY
+        optDailyDays.Checked = s.ScheduleDailyOption = SCHEDULE_DAILY.EVERYDAYS
         nudDailyEveryNminutes.Value = s.ScheduleDailyMinutes
         nudDailyEveryNdays.Value = s.ScheduleDailyHours
         nudDailyEveryNhours.Value = s.ScheduleDailyDays
@@ -114,10 +114,10 @@ Partial Public Class frmSetSchedule
         For Each box As KryptonCheckBox In MonthBoxes()
             box.Checked = s.ScheduleMonthlyMonths.Contains(BoxKey(box, True))
         Next
-        optIntervalScheduleDaily.Checked = s.ScheduleOption = 0
-        optIntervalScheduleWeekly.Checked = s.ScheduleOption = 1
-        optIntervalScheduleMonthly.Checked = s.ScheduleOption = 2
-        optIntervalScheduleOneTime.Checked = s.ScheduleOption = 3
+        optIntervalScheduleDaily.Checked = s.ScheduleOption = SCHEDULE_OPTIONS.DAILY
+        optIntervalScheduleWeekly.Checked = s.ScheduleOption = SCHEDULE_OPTIONS.WEEKLY
+        optIntervalScheduleMonthly.Checked = s.ScheduleOption = SCHEDULE_OPTIONS.MONTHLY
+        optIntervalScheduleOneTime.Checked = s.ScheduleOption = SCHEDULE_OPTIONS.ONETIME
         ShowIntervalGroup()
     End Sub
 
@@ -135,7 +135,7 @@ Partial Public Class frmSetSchedule
         Dim s As ScheduleItem = _scheduleItem
         Dim startDate, startTime As KryptonDateTimePicker
         If optIntervalScheduleWeekly.Checked Then
-            s.ScheduleOption = 1
+            s.ScheduleOption = SCHEDULE_OPTIONS.WEEKLY
             startDate = dtpWeeklyStartDate : startTime = dtpWeeklyStartTime
             s.ScheduleWeeklyDays = New Collection
             For Each box As KryptonCheckBox In WeekDayBoxes()
@@ -143,7 +143,7 @@ Partial Public Class frmSetSchedule
             Next
             s.ScheduleWeeklyWeeks = CInt(nudWeeklyEveryNWeeks.Value)
         ElseIf optIntervalScheduleMonthly.Checked Then
-            s.ScheduleOption = 2
+            s.ScheduleOption = SCHEDULE_OPTIONS.MONTHLY
             startDate = dtpMonthlyStartDate : startTime = dtpMonthlyStartTime
             s.ScheduleMonthlyOption = If(optMonthlyThe.Checked, 1, 0)
             s.ScheduleMonthlyDayNo = CInt(nudMonthlyEveryNdays.Value)
@@ -154,12 +154,12 @@ Partial Public Class frmSetSchedule
                 If box.Checked Then s.ScheduleMonthlyMonths.Add(BoxKey(box, True), BoxKey(box, True))
             Next
         ElseIf optIntervalScheduleOneTime.Checked Then
-            s.ScheduleOption = 3
+            s.ScheduleOption = SCHEDULE_OPTIONS.ONETIME
             startDate = dtpOneTimeStartDate : startTime = dtpOneTimeStartTime
         Else
-            s.ScheduleOption = 0
+            s.ScheduleOption = SCHEDULE_OPTIONS.DAILY
             startDate = dtpDailyStartDate : startTime = dtpDailyStartTime
-            s.ScheduleDailyOption = If(optDailyMinute.Checked, 0, If(optDailyHour.Checked, 1, If(optDailyDay.Checked, 2, If(optDailyWeek.Checked, 3, 4))))
+            s.ScheduleDailyOption = If(optDailyMinute.Checked, SCHEDULE_DAILY.EVERYMINUTE, If(optDailyHour.Checked, SCHEDULE_DAILY.EVERYHOUR, If(optDailyDay.Checked, SCHEDULE_DAILY.EVERYDAY, If(optDailyWeek.Checked, SCHEDULE_DAILY.EVERYWEEKDAY, SCHEDULE_DAILY.EVERYDAYS))))
             s.ScheduleDailyMinutes = CInt(nudDailyEveryNminutes.Value)
             s.ScheduleDailyHours = CInt(nudDailyEveryNdays.Value)
             s.ScheduleDailyDays = CInt(nudDailyEveryNhours.Value)
