@@ -10,7 +10,7 @@ Partial Public Class frmVersionCheck
 
     Private strOnLineVersion As String
     Private strRegCode As String
-    Private _bComplete As Boolean
+    Private _bUpdateAvailable As Boolean
     Private strUri As String = String.Empty
     Private strInfo As String = String.Empty
     Private _bCancel As Boolean
@@ -93,10 +93,10 @@ Partial Public Class frmVersionCheck
 
     Friend Property IsUpdateAvailable() As Boolean
         Get
-            Return Me._bComplete
+            Return Me._bUpdateAvailable
         End Get
         Set(ByVal Value As Boolean)
-            _bComplete = Value
+            _bUpdateAvailable = Value
         End Set
     End Property
 
