@@ -119,7 +119,7 @@ Partial Public Class frmVersionCheck
     End Property
 
     Friend Sub CheckForUpdates()
-        Dim VS As New WSUpdaterProxy(RegistrationCode)
+        Dim updater As New WSUpdaterProxy(RegistrationCode)
         Dim strNewVersion As String
 
         Try
@@ -127,7 +127,7 @@ Partial Public Class frmVersionCheck
             prgDownload.Visible = True
             prgDownload.Style = ProgressBarStyle.Marquee
             Refresh()
-            With VS
+            With updater
                 strNewVersion = .GetVersion(DownloadUrl, InstallerPath)
                 .Dispose()
             End With
@@ -162,7 +162,7 @@ Partial Public Class frmVersionCheck
             MessageBoxHelper.ShowError(ex, ResourceStrings.DecodeString(118723201))
             Me.Close()
         Finally
-            VS = Nothing
+            updater = Nothing
         End Try
 
     End Sub
