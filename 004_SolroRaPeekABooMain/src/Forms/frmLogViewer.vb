@@ -271,7 +271,7 @@ Public Class frmLogViewer
                 Me.Close()
                 'Copy to clipboard
             Case CopyMenuItem.Name
-                Dim objDataGrid As StringBuilder = New StringBuilder
+                Dim objClipboardText As StringBuilder = New StringBuilder
                 Dim objDataRow As Windows.Forms.DataGridViewRow
                 Dim objDataCells As Windows.Forms.DataGridViewCell
 
@@ -280,14 +280,14 @@ Public Class frmLogViewer
                         For Each objDataCells In objDataRow.Cells
                             ' Every cell, including the last, is followed by a bar. A four-cell
                             ' row copies as "a|b|c|d|" plus a newline.
-                            objDataGrid.AppendFormat("{0}|", objDataCells.FormattedValue)
+                            objClipboardText.AppendFormat("{0}|", objDataCells.FormattedValue)
                         Next objDataCells
-                        objDataGrid.Append(Environment.NewLine)
+                        objClipboardText.Append(Environment.NewLine)
                     End If
                 Next objDataRow
 
                 My.Computer.Clipboard.Clear()
-                My.Computer.Clipboard.SetText(objDataGrid.ToString, TextDataFormat.Text)
+                My.Computer.Clipboard.SetText(objClipboardText.ToString, TextDataFormat.Text)
 
             Case SelectAllMenuItem.Name
                 LogGrid.SelectAll()
