@@ -219,10 +219,10 @@ Partial Public NotInheritable Class BookmarkPopup
     Private Sub KsdSize_ValueChanged(ByVal sender As SolroRa.ControlsV.KryptonSlider, ByVal e As SolroRa.ControlsV.KryptonSlider.SliderEventArgs) Handles KsdSize.ValueChanged
         Dim page As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow
         Dim WorkArea As Size
-        Dim Factor As Integer
+        Dim newHeight As Integer
         Dim tmpPopup As SolroRa.Controls.PopupControl.Popup
         Dim side As Integer
-        Dim newSize As Integer
+        Dim newWidth As Integer
 
         ' Shifts the slider value so its default of -2 maps to side 0, the 360 by 360 base size.
         side = e.NewValue + 2
@@ -236,26 +236,25 @@ Partial Public NotInheritable Class BookmarkPopup
         page = SolroRa.PeekABoo.Data.BLL.BookmarkDB.GetBookmarkByKey(PageID)
 
         If side = 0 Then
-            newSize = 360 '360 pixels
-            Factor = 360
+            newWidth = 360 '360 pixels
+            newHeight = 360
         Else
             ' Width grows by the thumbnail width of 341 and height by 256 for each quarter, so
-            ' side 2 gives CInt(530.5) = 530 by 488, and side 4 gives 701 by 616. Factor holds the
-            ' height.
-            newSize = CInt(360 + (341 * (side / 4)))
-            Factor = CInt(360 + (256 * (side / 4)))
+            ' side 2 gives CInt(530.5) = 530 by 488, and side 4 gives 701 by 616.
+            newWidth = CInt(360 + (341 * (side / 4)))
+            newHeight = CInt(360 + (256 * (side / 4)))
         End If
 
-        tmpPopup.Size = New Size(newSize, Factor)
+        tmpPopup.Size = New Size(newWidth, newHeight)
         ' Places the popup 50 pixels in from the right and bottom of the primary screen's working
         ' area, so every resize also moves it.
-        tmpPopup.Location = New Point(WorkArea.Width - (newSize + 50), WorkArea.Height - (Factor + 50))
+        tmpPopup.Location = New Point(WorkArea.Width - (newWidth + 50), WorkArea.Height - (newHeight + 50))
 
         WindowPath = CreateRoundRectangle(Me.Width - 1, Me.Height - 1, 5)
         ' Rounded corners
         Me.Region = New Region(WindowPath)
 
-        Me.LblName.MaximumSize = New Size(newSize - 45, 0)
+        Me.LblName.MaximumSize = New Size(newWidth - 45, 0)
 
         If File.Exists(page.HTMLImagePage(False)) Then
             Me.PicIcon.Image = page.GetHTMLImage(PicIcon.Width, PicIcon.Height, Nothing, True)
