@@ -133,20 +133,20 @@ Partial Public NotInheritable Class BookmarkPopup
     ''' </returns>
     Private Shared Function CreateRoundRectangle(ByVal Width As Integer, ByVal Height As Integer, ByVal Radius As Integer) As GraphicsPath
         ' Each arc box is the corner diameter, so a radius of 6 gives 12 by 12.
-        Dim RadiusF As Integer = Radius << 1
+        Dim Diameter As Integer = Radius << 1
 
         Dim CurrentPath As New GraphicsPath
         With CurrentPath
             .StartFigure()
-            .AddArc(New Rectangle(0, 0, RadiusF, RadiusF), 180, 90)
+            .AddArc(New Rectangle(0, 0, Diameter, Diameter), 180, 90)
             .AddLine(Radius, 0, Width - Radius, 0)
-            .AddArc(New Rectangle(Width - RadiusF, 0, RadiusF, RadiusF), 270, 90)
+            .AddArc(New Rectangle(Width - Diameter, 0, Diameter, Diameter), 270, 90)
             ' The right and bottom edges sit one pixel past Width and Height. Callers pass
             ' Me.Width - 1, so a 360 wide control gets its right edge at x = 360.
             .AddLine(Width + 1, Radius, Width + 1, Height - Radius)
-            .AddArc(New Rectangle(Width - RadiusF, Height - RadiusF, RadiusF, RadiusF), 0, 90)
+            .AddArc(New Rectangle(Width - Diameter, Height - Diameter, Diameter, Diameter), 0, 90)
             .AddLine(Width - Radius, Height + 1, Radius, Height + 1)
-            .AddArc(New Rectangle(0, Height - RadiusF, RadiusF, RadiusF), 90, 90)
+            .AddArc(New Rectangle(0, Height - Diameter, Diameter, Diameter), 90, 90)
             .AddLine(0, Height - Radius, 0, Radius)
             .CloseFigure()
         End With
