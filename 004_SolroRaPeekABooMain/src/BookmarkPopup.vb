@@ -14,7 +14,7 @@ Partial Public NotInheritable Class BookmarkPopup
 
 
 #Region "Dragable and Resizable Control"
-    Private _isResizeable As Boolean
+    Private _isDragging As Boolean
 
 #Region "Public - Rounded Control"
 
@@ -266,14 +266,14 @@ Partial Public NotInheritable Class BookmarkPopup
 
     Private Sub LblName_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LblName.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            _isResizeable = True
+            _isDragging = True
             _startLocation = e.Location
         End If
 
     End Sub
 
     Private Sub LblName_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LblName.MouseMove
-        If _isResizeable Then
+        If _isDragging Then
             ' Subtracting the grab point keeps the cursor at the same offset in the popup as at
             ' mouse-down.
             Parent.Location = New Point(Cursor.Position.X - (_startLocation.X), Cursor.Position.Y - (_startLocation.Y))
@@ -282,7 +282,7 @@ Partial Public NotInheritable Class BookmarkPopup
     End Sub
 
     Private Sub LblName_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LblName.MouseUp
-        _isResizeable = False
+        _isDragging = False
         _startLocation = Point.Empty
         ' Raised on every mouse-up over the label, whether or not it moved.
         RaiseEvent Relocate(Parent.Location)
