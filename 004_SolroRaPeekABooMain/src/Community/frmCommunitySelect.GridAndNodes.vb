@@ -24,13 +24,13 @@ Partial Public Class frmCommunitySelect
     ''' missing URL, login needed, soft error, updated, normal.
     ''' </summary>
     Private Function BuildBookmarkNode(ByRef bookmark As peek_bookmarksRow, ByRef node As Node) As Node
-      Dim frmMain As Main.Forms.frmMain
+      Dim mainForm As Main.Forms.frmMain
       'use any node that might already exist
       Dim n As Node = If(node Is Nothing, New Node(bookmark.bookmark_name), node)
 
       ' Each call creates its own NodeStyle, so colour and font changes affect only this node.
       Dim ns As New NodeStyle()
-      frmMain = AppServices.GetInstance().GetMainForm()
+      mainForm = AppServices.GetInstance().GetMainForm()
 
       ns.CheckBoxStyle = Me.CategoryTree.Style.NodeStyle.CheckBoxStyle
 
@@ -40,30 +40,30 @@ Partial Public Class frmCommunitySelect
         .NodeStyleSource = NodeStyleSource.FromNode
 
         If bookmark.page_is_dead OrElse bookmark.url Is Nothing Then
-                    .NodeStyle.ForeColor = frmMain.ErrorColor
+                    .NodeStyle.ForeColor = mainForm.ErrorColor
                     .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Strikeout)
                     .Image = PeekResources.Favorite_BrokenLink_16
-                    .Flag = New NodeFlag(frmMain.ErrorColor, NodeFlagStyle.Text)
+                    .Flag = New NodeFlag(mainForm.ErrorColor, NodeFlagStyle.Text)
           .FlagVisible = True
         ElseIf bookmark.page_req_security Then
-                    .NodeStyle.ForeColor = frmMain.ThemeBackColor
+                    .NodeStyle.ForeColor = mainForm.ThemeBackColor
                     .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Italic)
                     .Image = PeekResources.Favorite_Password_Needed_16
-                    .Flag = New NodeFlag(frmMain.ThemeBackColor, NodeFlagStyle.Diamond)
+                    .Flag = New NodeFlag(mainForm.ThemeBackColor, NodeFlagStyle.Diamond)
           .FlagVisible = True
         ElseIf bookmark.page_soft_error Then
-                    .NodeStyle.ForeColor = frmMain.CriticalColor
+                    .NodeStyle.ForeColor = mainForm.CriticalColor
                     .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Italic)
                     .Image = PeekResources.Favorite_SoftError_16
-                    .Flag = New NodeFlag(frmMain.CriticalColor, NodeFlagStyle.Square)
+                    .Flag = New NodeFlag(mainForm.CriticalColor, NodeFlagStyle.Square)
           .FlagVisible = True
         ElseIf bookmark.is_updated Then
-                    .NodeStyle.ForeColor = frmMain.HighlightColor2
+                    .NodeStyle.ForeColor = mainForm.HighlightColor2
                     .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Bold)
-                    .Flag = New NodeFlag(frmMain.HighlightColor2, NodeFlagStyle.Arrow)
+                    .Flag = New NodeFlag(mainForm.HighlightColor2, NodeFlagStyle.Arrow)
           .FlagVisible = True
         Else
-                    .NodeStyle.ForeColor = frmMain.TextColor
+                    .NodeStyle.ForeColor = mainForm.TextColor
                     .NodeStyle.Font = New Font(SystemFonts.MenuFont, FontStyle.Regular)
           .FlagVisible = False
         End If
