@@ -255,20 +255,20 @@ Partial Public Class frmMain
 
     Private Sub UpdateBookmarkEntry(ByVal e As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow)
 
-        Dim _strClickURL As String = MakeTooltip(e)
-        Dim kni As EntrySet.Lists.Node
-        Dim kroe As KryptonRibbonRecentDoc
+        Dim tooltip As String = MakeTooltip(e)
+        Dim node As EntrySet.Lists.Node
+        Dim recentDoc As KryptonRibbonRecentDoc
 
-        kni = _bookmarksTreeView.GetNodeByKey(e.Key)
-        If kni IsNot Nothing Then
-            kni.Tooltip = _strClickURL
+        node = _bookmarksTreeView.GetNodeByKey(e.Key)
+        If node IsNot Nothing Then
+            node.Tooltip = tooltip
         End If
 
-        Dim goir As ControlsV.ToolStripMenuItemEx = FindMenuItem(_bookmarkMenu.Items, e.Key)
-        If goir IsNot Nothing Then
-            goir.Text = e.bookmark_name
+        Dim menuItem As ControlsV.ToolStripMenuItemEx = FindMenuItem(_bookmarkMenu.Items, e.Key)
+        If menuItem IsNot Nothing Then
+            menuItem.Text = e.bookmark_name
             If Not e.WebSiteIcon Is Nothing Then
-                goir.Image = e.WebSiteIcon
+                menuItem.Image = e.WebSiteIcon
             End If
         End If
 
@@ -278,7 +278,7 @@ Partial Public Class frmMain
             iv = TryCast(c, SolroRa.Controls.ThumbnailViewer.ImageViewer)
             If Not iv Is Nothing Then
                 If MessageBoxHelper.GetTag(iv.Tag) = e.Key Then
-                    _superToolTip.SetSuperToolTipText(iv, _strClickURL)
+                    _superToolTip.SetSuperToolTipText(iv, tooltip)
                 End If
             End If
         Next
@@ -287,14 +287,14 @@ Partial Public Class frmMain
 
         BookmarkDB.UpdateDS(False)
 
-        kroe = New KryptonRibbonRecentDoc
-        With kroe
+        recentDoc = New KryptonRibbonRecentDoc
+        With recentDoc
             .Text = e.MenuName(0)
             .ExtraText = String.Format(ResourceStrings.DecodeString(118709847), Now())
             .Tag = e.Key
         End With
-        AddHandler kroe.Click, AddressOf OnRecentItemClick
-        _mainRibbon.RibbonAppButton.AppButtonRecentDocs.Insert(0, kroe)
+        AddHandler recentDoc.Click, AddressOf OnRecentItemClick
+        _mainRibbon.RibbonAppButton.AppButtonRecentDocs.Insert(0, recentDoc)
     End Sub
 
     Private Sub ShowRegistrationDialog()
