@@ -618,7 +618,7 @@ Partial Public Class frmMain
             End Select
 
             _imageFilesWatcher.EnableRaisingEvents = False
-            _mhmlFilesWatcher.EnableRaisingEvents = False
+            _mhtmlFilesWatcher.EnableRaisingEvents = False
             _shortCutsWatcher.EnableRaisingEvents = False
             Me.Cursor = Cursors.WaitCursor
 
@@ -643,7 +643,7 @@ Partial Public Class frmMain
             End Select
 
             _imageFilesWatcher.EnableRaisingEvents = True
-            _mhmlFilesWatcher.EnableRaisingEvents = True
+            _mhtmlFilesWatcher.EnableRaisingEvents = True
             _shortCutsWatcher.EnableRaisingEvents = True
 
             _thumbnailFlowPanel.Tag = Nothing

@@ -63,7 +63,7 @@ Partial Public Class frmMain
 		' watcher events while the move runs. They are switched back on at the bottom of the
 		' method.
 		_imageFilesWatcher.EnableRaisingEvents = False
-		_mhmlFilesWatcher.EnableRaisingEvents = False
+		_mhtmlFilesWatcher.EnableRaisingEvents = False
 
 		If dragged.StartsWith(ResourceStrings.DecodeString(118735197)) Then
 			Try
@@ -350,7 +350,7 @@ Partial Public Class frmMain
 		_linksDataGridView.Tag = String.Empty
 		_thumbnailFlowPanel.Tag = String.Empty
 		_imageFilesWatcher.EnableRaisingEvents = True
-		_mhmlFilesWatcher.EnableRaisingEvents = True
+		_mhtmlFilesWatcher.EnableRaisingEvents = True
 	End Sub
 
 	''' <summary>

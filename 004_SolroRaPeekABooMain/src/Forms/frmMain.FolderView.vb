@@ -516,7 +516,7 @@ Namespace Forms
             ' The favourites folder is watched for .url files and folders, the program's folder for
             ' page images and archives; events arrive on this form's thread.
             Directory.CreateDirectory(BookmarkDB.FavoritesFolder)
-            For Each watcher As FileSystemWatcher In New FileSystemWatcher() {_shortCutsWatcher, _imageFilesWatcher, _mhmlFilesWatcher}
+            For Each watcher As FileSystemWatcher In New FileSystemWatcher() {_shortCutsWatcher, _imageFilesWatcher, _mhtmlFilesWatcher}
                 watcher.Path = If(watcher Is _shortCutsWatcher, BookmarkDB.FavoritesFolder, _appDataFolder)
                 watcher.IncludeSubdirectories = True
                 watcher.SynchronizingObject = Me

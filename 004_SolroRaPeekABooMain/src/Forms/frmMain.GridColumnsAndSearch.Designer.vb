@@ -10,7 +10,7 @@ Partial Public Class frmMain
 	Friend WithEvents _backupWorker As System.ComponentModel.BackgroundWorker
 	Friend WithEvents _utilitySyncLibraryItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
 	Friend WithEvents _utilitySyncAccountItem As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
-	Friend WithEvents _mhmlFilesWatcher As System.IO.FileSystemWatcher
+	Friend WithEvents _mhtmlFilesWatcher As System.IO.FileSystemWatcher
 	Friend WithEvents _previewByUrlRadioButton As ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupRadioButton
 	Friend WithEvents _selectedColumn As ComponentFactory.Krypton.Toolkit.KryptonDataGridViewCheckBoxColumn
 	Friend WithEvents _pageIconColumn As System.Windows.Forms.DataGridViewImageColumn

@@ -53,7 +53,7 @@ Namespace Forms
             _backupWorker = New System.ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True}
             _shortCutsWatcher = New IO.FileSystemWatcher()
             _imageFilesWatcher = New IO.FileSystemWatcher With {.Filter = "*.jpg"}
-            _mhmlFilesWatcher = New IO.FileSystemWatcher With {.Filter = "*.mht"}
+            _mhtmlFilesWatcher = New IO.FileSystemWatcher With {.Filter = "*.mht"}
             _trayNotifyIcon = New NotifyIcon()
             _components.Add(_trayNotifyIcon)
             _printDocument = New System.Drawing.Printing.PrintDocument()
