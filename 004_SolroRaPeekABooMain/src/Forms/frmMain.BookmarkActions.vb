@@ -831,12 +831,12 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub UpdateBookmarkCounts()
         With BookmarkDB.ds.peek_bookmarks
-            _addedCount = .Select(String.Format("bookmark_type = {0}", CInt(TypeOfBookmark.IE))).Length
+            _ieCount = .Select(String.Format("bookmark_type = {0}", CInt(TypeOfBookmark.IE))).Length
             _firefoxCount = .Select(String.Format("bookmark_type = {0}", CInt(TypeOfBookmark.FireFox))).Length
             _chromeCount = .Select(String.Format("bookmark_type = {0}", CInt(TypeOfBookmark.Chrome))).Length
             _deadCount = .Select("page_is_dead = True").Length
-            _errorCount = .Select("page_req_security = True").Length
-            _errorCount2 = .Select("page_soft_error = True").Length
+            _securityRequiredCount = .Select("page_req_security = True").Length
+            _softErrorCount = .Select("page_soft_error = True").Length
         End With
     End Sub
 
@@ -845,7 +845,7 @@ Partial Public Class frmMain
     ''' the duplicates and dead pages on their pages.
     ''' </summary>
     Private Sub UpdateStatusBar()
-        _bookmarksStatusLabel.Text = (_addedCount + _firefoxCount + _chromeCount).ToString()
+        _bookmarksStatusLabel.Text = (_ieCount + _firefoxCount + _chromeCount).ToString()
         _deadLinksStatusLabel.Text = _deadCount.ToString()
         _duplicatesStatusLabel.Text = BookmarkDB.CountDuplicates(String.Empty).ToString()
         SetDeadVisibility()

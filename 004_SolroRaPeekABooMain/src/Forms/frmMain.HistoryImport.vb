@@ -450,18 +450,18 @@ Time_To_Update_Display:
                 ' The argument order must match the placeholders in the localized text. Counts are
                 ' padded to width 3, so 7 becomes "  7", while 1234 keeps all four characters.
                 formatstr = String.Format(formatstr, _
-                                          (_addedCount + _firefoxCount + _chromeCount).ToString.PadLeft(3), _
+                                          (_ieCount + _firefoxCount + _chromeCount).ToString.PadLeft(3), _
                                           Environment.NewLine, _
                                           _deadCount.ToString.PadLeft(3), _
-                                          _errorCount.ToString.PadLeft(3), _
-                                          _errorCount2.ToString.PadLeft(3), _
+                                          _securityRequiredCount.ToString.PadLeft(3), _
+                                          _softErrorCount.ToString.PadLeft(3), _
                                           MessageBoxHelper.FormatBookmarkLastCheckedTooltip(SettingsAccessor.GetSettings().Update_Schedule_Last_RunDate, LocalizedResources.GetText543(), LocalizedResources.GetText1319(), Nothing), _
                                           _columnWidth.ToString.PadLeft(3), _
                                           _columnHeight.ToString.PadLeft(3), _
                                           _dragOffset.ToString.PadLeft(3), _
                                           If(_viewIeMenuItem.Checked, _
                                              String.Format(ResourceStrings.DecodeString(118705001), _
-                                                           _addedCount.ToString.PadLeft(3), _
+                                                           _ieCount.ToString.PadLeft(3), _
                                                            Environment.NewLine), _
                                              String.Empty), _
                                           If(BookmarkDB.FirefoxInstalled _

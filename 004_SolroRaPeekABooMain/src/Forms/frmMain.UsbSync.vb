@@ -165,8 +165,8 @@ Namespace Forms
               End Select
             Catch
             End Try
-            If _addedCount + _firefoxCount + _chromeCount > 0 Then
-              _usbSyncWorker.ReportProgress(CInt(((i) / (_addedCount + _firefoxCount + _chromeCount)) * 100))
+            If _ieCount + _firefoxCount + _chromeCount > 0 Then
+              _usbSyncWorker.ReportProgress(CInt(((i) / (_ieCount + _firefoxCount + _chromeCount)) * 100))
             End If
             If _usbSyncWorker.CancellationPending Then
               _usbSyncWorker.CancelAsync()

@@ -90,12 +90,12 @@ Namespace Forms
 		''' </summary>
 		Private Shared _appDataFolder As String
 
-		Private _addedCount As Integer
+		Private _ieCount As Integer
 		Private _firefoxCount As Integer
 		Private _chromeCount As Integer
 		Private _deadCount As Integer
-		Private _errorCount As Integer
-		Private _errorCount2 As Integer
+		Private _securityRequiredCount As Integer
+		Private _softErrorCount As Integer
 		Private _columnWidth As Integer
 		Private _columnHeight As Integer
 		Private _dragOffset As Integer
