@@ -30,7 +30,7 @@ Public Class DockingLayoutTests
                            ListFolder(form, "News")
                            Assert.True(list.Rows.Count = 1 AndAlso list.Focus())
                            CType(Member(form, "_viewResetLayoutButton"), KryptonRibbonGroupButton).PerformClick()
-                           Assert.Same(Member(form, "_deferredPage1"), CType(Member(form, "_dockingManager"), KryptonDockingManager).Cells(0).SelectedPage)
+                           Assert.Same(Member(form, "_listPage"), CType(Member(form, "_dockingManager"), KryptonDockingManager).Cells(0).SelectedPage)
                            Assert.True(list.Visible)
                            ' A clicked thumbnail stays the form's active control while its hover preview has the focus.
                            Dim panel = CType(Member(form, "_thumbnailFlowPanel"), Control)
@@ -44,7 +44,7 @@ Public Class DockingLayoutTests
                                Assert.False(form.ContainsFocus)
                                CType(Member(form, "_viewResetLayoutButton"), KryptonRibbonGroupButton).PerformClick()
                            End Using
-                           Assert.Same(Member(form, "_deferredPage1"), CType(Member(form, "_dockingManager"), KryptonDockingManager).Cells(0).SelectedPage)
+                           Assert.Same(Member(form, "_listPage"), CType(Member(form, "_dockingManager"), KryptonDockingManager).Cells(0).SelectedPage)
                            Assert.True(panel.Visible)
                        End Sub)
     End Sub

@@ -69,18 +69,18 @@ Namespace Forms
         _dockingManager.ManageFloating(Me)
 
         ' Create a page that contains the main navigator (the list, duplicates, dead links and search)
-        _deferredPage1 = New KryptonPage("frmMain_pageList_Name")
+        _listPage = New KryptonPage("frmMain_pageList_Name")
 
-        With _deferredPage1
+        With _listPage
             .Controls.Add(_mainNavigator)
             .Name = "pageList"
             ' The docking manager matches pages by UniqueName, including when it loads a saved
             ' layout, so these names must stay stable.
-            .UniqueName = _deferredPage1.Name
+            .UniqueName = _listPage.Name
         End With
         _mainNavigator.Dock = DockStyle.Fill
 
-        _dockingManager.AddToWorkspace("Workspace", New KryptonPage() {_deferredPage1})
+        _dockingManager.AddToWorkspace("Workspace", New KryptonPage() {_listPage})
 
         ' Cells(0) is the workspace cell just created for the list page; hiding its close button
         ' keeps the main list from being closed.
@@ -91,9 +91,9 @@ Namespace Forms
         End With
 
         ' Create a page that shows the folder tree; "Categories" is the name the Folders Pane button asks for
-        _deferredPage2 = New KryptonPage("Folders")
+        _foldersPage = New KryptonPage("Folders")
 
-        With _deferredPage2
+        With _foldersPage
             .Name = "Categories"
             .TextTitle = "Folders"
             .UniqueName = .Name
@@ -103,12 +103,12 @@ Namespace Forms
             .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.DockingAllowWorkspace)
             .Controls.Add(_bookmarkTreePanel)
         End With
-        _dockingManager.AddDockspace("Control", DockingEdge.Left, New KryptonPage() {_deferredPage2})
+        _dockingManager.AddDockspace("Control", DockingEdge.Left, New KryptonPage() {_foldersPage})
 
         ' Create a page that shows the bookmark's details; "Favorites" is the name the Details Pane button asks for
-        _deferredPage3 = New KryptonPage("Details")
+        _detailsPage = New KryptonPage("Details")
 
-        With _deferredPage3
+        With _detailsPage
             .Name = "Favorites"
             .TextTitle = "Details"
             .UniqueName = .Name
@@ -117,7 +117,7 @@ Namespace Forms
             .ClearFlags(KryptonPageFlags.PageInOverflowBarForOutlookMode Or KryptonPageFlags.DockingAllowWorkspace)
             .Controls.Add(_bookmarkDetailsPanel)
         End With
-        _dockingManager.AddDockspace("Control", DockingEdge.Bottom, New KryptonPage() {_deferredPage3})
+        _dockingManager.AddDockspace("Control", DockingEdge.Bottom, New KryptonPage() {_detailsPage})
 
         ' Cells(2) is the details cell only because it is the third cell created, after the workspace
         ' and the left dockspace; reordering those calls changes the index.
@@ -141,10 +141,10 @@ Namespace Forms
     ' Restore our cells to our default docking positions
     Private Sub ResetDockingLayout()
         ' Remove all content from across the whole workspace
-        _dockingManager.RemovePages(New KryptonPage() {_deferredPage1, _deferredPage2, _deferredPage3}, False)
+        _dockingManager.RemovePages(New KryptonPage() {_listPage, _foldersPage, _detailsPage}, False)
 
         ' Add the main page back into the workspace
-        _dockingManager.AddToWorkspace("Workspace", New KryptonPage() {_deferredPage1})
+        _dockingManager.AddToWorkspace("Workspace", New KryptonPage() {_listPage})
 
         ' Set correct properties for the workspace cells
         With _dockingManager.Cells(0).Button
@@ -156,8 +156,8 @@ Namespace Forms
         _dockingManager.Cells(0).Enabled = True
 
         ' Add the folders and details back into spaces
-        _dockingManager.AddDockspace("Control", DockingEdge.Left, New KryptonPage() {_deferredPage2})
-        _dockingManager.AddDockspace("Control", DockingEdge.Bottom, New KryptonPage() {_deferredPage3})
+        _dockingManager.AddDockspace("Control", DockingEdge.Left, New KryptonPage() {_foldersPage})
+        _dockingManager.AddDockspace("Control", DockingEdge.Bottom, New KryptonPage() {_detailsPage})
 
         _dockingManager.Cells(2).StarSize = "170"
 

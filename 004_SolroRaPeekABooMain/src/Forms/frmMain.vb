@@ -56,9 +56,9 @@ Namespace Forms
 
 #Region " Tab Pages "
 
-		Private _deferredPage1 As ComponentFactory.Krypton.Navigator.KryptonPage
-		Private _deferredPage2 As ComponentFactory.Krypton.Navigator.KryptonPage
-		Private _deferredPage3 As ComponentFactory.Krypton.Navigator.KryptonPage
+		Private _listPage As ComponentFactory.Krypton.Navigator.KryptonPage
+		Private _foldersPage As ComponentFactory.Krypton.Navigator.KryptonPage
+		Private _detailsPage As ComponentFactory.Krypton.Navigator.KryptonPage
 
 #End Region
 
