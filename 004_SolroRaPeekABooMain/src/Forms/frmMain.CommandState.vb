@@ -317,7 +317,7 @@ Partial Public Class frmMain
         Me._favoritePageChangesMenuItem.Enabled = bUpdate
         Me._favoritePageChangesButton.Enabled = bUpdate
         Me._quickAccessFavoriteChangesButton.Enabled = bUpdate
-        Me._mainPanel2.BtnViewChanges.Enabled = bUpdate
+        Me._notificationPanel.BtnViewChanges.Enabled = bUpdate
         Me._syncWithIeMenuItem.Enabled = True
         Me._syncWithFirefoxMenuItem.Enabled = True
         Me._syncWithChromeMenuItem.Enabled = True

@@ -486,8 +486,8 @@ Namespace Forms
             _bookmarkMenu = New ContextMenuStrip
             _bookmarkTooltip = New SolroRa.ControlsV.TooltipPopup
             _contextPopup = New Popup(_bookmarkTooltip)
-            _mainPanel2 = New BookmarkPopup
-            _activePopup = New Popup(_mainPanel2)
+            _notificationPanel = New BookmarkPopup
+            _activePopup = New Popup(_notificationPanel)
             _menuPopup = New frmMenuPopup
 
             ' The registration code and name that ShowRegistrationDialog keeps; a fresh machine has

@@ -288,15 +288,15 @@ Namespace Forms
             AddHandler _contextPopup.Closed, AddressOf OnPopupTimerTick
             AddHandler _activePopup.Closed, AddressOf OnPopupTimerTick
             AddHandler _activePopup.Closed, Sub() _notificationClosed.Set()
-            AddHandler _mainPanel2.NoThanks, AddressOf ShowBookmarks
-            AddHandler _mainPanel2.ShowChanges, AddressOf AddListItem
-            AddHandler _mainPanel2.OnSizeChange, Sub(size, index)
+            AddHandler _notificationPanel.NoThanks, AddressOf ShowBookmarks
+            AddHandler _notificationPanel.ShowChanges, AddressOf AddListItem
+            AddHandler _notificationPanel.OnSizeChange, Sub(size, index)
                                                      _currentPageIndex = index
                                                      SettingsAccessor.GetSettings().Option_NotifyWindow_Size = size
                                                  End Sub
-            AddHandler _mainPanel2.Relocate, AddressOf SetAnchorPoint
-            AddHandler _mainPanel2.OnChange, AddressOf HandleButtonClick
-            AddHandler _mainPanel2.NotificationShowEnds, AddressOf OnSubPopupClosed
+            AddHandler _notificationPanel.Relocate, AddressOf SetAnchorPoint
+            AddHandler _notificationPanel.OnChange, AddressOf HandleButtonClick
+            AddHandler _notificationPanel.NotificationShowEnds, AddressOf OnSubPopupClosed
             AddHandler _bookmarkMenu.Opened, AddressOf OnTrayPopupOpened
             AddHandler _bookmarkMenu.Closed, AddressOf RestartPopupTimers
             _trayNotifyIcon.ContextMenuStrip = _bookmarkMenu
@@ -569,9 +569,9 @@ Namespace Forms
             _activePopup.AutoClose = False
             _activePopup.FocusOnOpen = False
             _activePopup.Size = SettingsAccessor.GetSettings().Option_NotifyWindow_Size
-            _mainPanel2.SetPageSize(_activePopup.Size)
-            _mainPanel2.SetNotifyValue(_currentPageIndex)
-            _mainPanel2.LoadBookmark(bookmark.Key, bookmark.bookmark_name)
+            _notificationPanel.SetPageSize(_activePopup.Size)
+            _notificationPanel.SetNotifyValue(_currentPageIndex)
+            _notificationPanel.LoadBookmark(bookmark.Key, bookmark.bookmark_name)
             Dim area As Rectangle = Screen.PrimaryScreen.WorkingArea
             Dim place As Point = If(_anchorPoint.IsEmpty, New Point(area.Right - _activePopup.Width - 50, area.Bottom - _activePopup.Height - 50), _anchorPoint)
             ' The fade out of the popup before must not take this one.

@@ -406,7 +406,7 @@ Partial Public Class frmMain
         _favoritePageChangesButton.Enabled = bEnable
         _quickAccessFavoriteChangesButton.Enabled = bEnable
         _changeStatusLink.Enabled = bEnable
-        _mainPanel2.BtnViewChanges().Enabled = bEnable
+        _notificationPanel.BtnViewChanges().Enabled = bEnable
         _favoritePageChangesButton.ToolTipBody = AdjustTooltipText(_favoritePageChangesButton.ToolTipBody)
         _quickAccessFavoriteChangesButton.ToolTipBody = AdjustTooltipText(_quickAccessFavoriteChangesButton.ToolTipBody)
         _communityUserLoginButton.Enabled = True

@@ -116,7 +116,7 @@ Namespace Forms
 
 		Private _communityProxy2 As WSCommunityProxy
 		Private _searchModel As BookmarkLoader
-		Private _mainPanel2 As BookmarkPopup
+		Private _notificationPanel As BookmarkPopup
 		Private _bookmarkTooltip As SolroRa.ControlsV.TooltipPopup
 		Private _pendingItems As Collection
 
