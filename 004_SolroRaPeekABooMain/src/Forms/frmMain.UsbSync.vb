@@ -46,7 +46,7 @@ Namespace Forms
             If sDrive.Name = e.Drive Then
               s = sDrive
               d = sDrive.VolumeLabel
-              _activeBookmarkUrl = sDrive.Name
+              _activeDriveName = sDrive.Name
             End If
           Next
           If s IsNot Nothing Then
@@ -60,15 +60,15 @@ Namespace Forms
               _utilitySyncUsbItem.Enabled = True
               Dim bFound As Boolean = False
               For Each kcm As KryptonContextMenuItem In _syncUsbItems.Items
-                If kcm.Text.StartsWith(_activeBookmarkUrl) Then
+                If kcm.Text.StartsWith(_activeDriveName) Then
                   bFound = True
                 End If
               Next
               ' If drive letter not found add it.
               If Not bFound Then
-                Dim iNewItem As New KryptonContextMenuItem(String.Format(ResourceStrings.DecodeString(118718509), _activeBookmarkUrl, d))
+                Dim iNewItem As New KryptonContextMenuItem(String.Format(ResourceStrings.DecodeString(118718509), _activeDriveName, d))
                 iNewItem.Checked = True
-                iNewItem.Tag = _activeBookmarkUrl
+                iNewItem.Tag = _activeDriveName
                 _syncUsbItems.Items.Add(iNewItem)
               End If
               UpdateDriveSizeLabel(s.TotalSize, s.AvailableFreeSpace)
@@ -89,7 +89,7 @@ Namespace Forms
         If _viewSettings = Defaults.CommunitySelectMode.BackupSynchronize OrElse _viewSettings = Defaults.CommunitySelectMode.Synchronize Then
           For idx As Integer = _syncUsbItems.Items.Count - 1 To 0 Step -1
             Dim iInt As KryptonContextMenuItem = DirectCast(_syncUsbItems.Items(idx), KryptonContextMenuItem)
-            If iInt.Text.StartsWith(_activeBookmarkUrl) Then
+            If iInt.Text.StartsWith(_activeDriveName) Then
               _syncUsbItems.Items.Remove(iInt)
             End If
           Next
@@ -97,8 +97,8 @@ Namespace Forms
             _optionsSyncUsbButton.Enabled = False
             _utilitySyncUsbItem.Enabled = False
           End If
-          If _activeBookmarkUrl = e.Drive Then
-            _activeBookmarkUrl = String.Empty
+          If _activeDriveName = e.Drive Then
+            _activeDriveName = String.Empty
           End If
         End If
       Catch Ex As Exception

@@ -293,7 +293,7 @@ Namespace Forms
 
 #Region " Strings "
 
-		Private _activeBookmarkUrl As String
+		Private _activeDriveName As String
 
 #End Region
 
