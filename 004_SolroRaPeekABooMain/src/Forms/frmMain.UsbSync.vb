@@ -88,9 +88,9 @@ Namespace Forms
       Try
         If _viewSettings = Defaults.CommunitySelectMode.BackupSynchronize OrElse _viewSettings = Defaults.CommunitySelectMode.Synchronize Then
           For idx As Integer = _syncUsbItems.Items.Count - 1 To 0 Step -1
-            Dim iInt As KryptonContextMenuItem = DirectCast(_syncUsbItems.Items(idx), KryptonContextMenuItem)
-            If iInt.Text.StartsWith(_activeDriveName) Then
-              _syncUsbItems.Items.Remove(iInt)
+            Dim item As KryptonContextMenuItem = DirectCast(_syncUsbItems.Items(idx), KryptonContextMenuItem)
+            If item.Text.StartsWith(_activeDriveName) Then
+              _syncUsbItems.Items.Remove(item)
             End If
           Next
           If _syncUsbItems.Items.Count = 0 Then
@@ -127,10 +127,9 @@ Namespace Forms
 
     Private Sub ExportBookmarksToUsb(ByVal drive As String)
       Try
-        Dim sDrive As String = drive
-        Dim s As String = String.Format(ResourceStrings.DecodeString(118695659), sDrive, AppServices.Application.Info.ProductName, AppServices.Computer.Name)
+        Dim s As String = String.Format(ResourceStrings.DecodeString(118695659), drive, AppServices.Application.Info.ProductName, AppServices.Computer.Name)
         Dim i As Integer = 0
-        Dim fDir As String = String.Format(ResourceStrings.DecodeString(118695432), sDrive, AppServices.Application.Info.ProductName, AppServices.Computer.Name)
+        Dim fDir As String = String.Format(ResourceStrings.DecodeString(118695432), drive, AppServices.Application.Info.ProductName, AppServices.Computer.Name)
         If File.Exists(s) Then File.Delete(s)
         If Not Directory.Exists(fDir) Then Directory.CreateDirectory(fDir)
         ' Create a new zip file.
@@ -207,7 +206,7 @@ Namespace Forms
           For Each LocalUpdate As String In sFiles
             If LocalUpdate IsNot Nothing Then
               Try
-                File.Copy(LocalUpdate, String.Format(ResourceStrings.DecodeString(118695154), sDrive, AppServices.Application.Info.ProductName, LocalUpdate.Replace(s1, String.Empty)), True)
+                File.Copy(LocalUpdate, String.Format(ResourceStrings.DecodeString(118695154), drive, AppServices.Application.Info.ProductName, LocalUpdate.Replace(s1, String.Empty)), True)
               Catch
               End Try
             End If
@@ -215,17 +214,17 @@ Namespace Forms
           Dim sLang As String = SettingsAccessor.GetSettings().Option_Language
           Select Case sLang
           Case ResourceStrings.DecodeString(118730520)
-            If Not Directory.Exists(String.Format(ResourceStrings.DecodeString(118695138), sDrive, AppServices.Application.Info.ProductName)) Then Directory.CreateDirectory(String.Format(ResourceStrings.DecodeString(118695138), sDrive, AppServices.Application.Info.ProductName))
-            File.Copy(String.Format(ResourceStrings.DecodeString(118694930), s1), String.Format(ResourceStrings.DecodeString(118694945), sDrive, AppServices.Application.Info.ProductName), True)
+            If Not Directory.Exists(String.Format(ResourceStrings.DecodeString(118695138), drive, AppServices.Application.Info.ProductName)) Then Directory.CreateDirectory(String.Format(ResourceStrings.DecodeString(118695138), drive, AppServices.Application.Info.ProductName))
+            File.Copy(String.Format(ResourceStrings.DecodeString(118694930), s1), String.Format(ResourceStrings.DecodeString(118694945), drive, AppServices.Application.Info.ProductName), True)
           Case ResourceStrings.DecodeString(118730049)
-            If Not Directory.Exists(String.Format(ResourceStrings.DecodeString(118695025), sDrive, AppServices.Application.Info.ProductName)) Then Directory.CreateDirectory(String.Format(ResourceStrings.DecodeString(118695025), sDrive, AppServices.Application.Info.ProductName))
-            File.Copy(String.Format(ResourceStrings.DecodeString(118695009), s1), String.Format(ResourceStrings.DecodeString(118695348), sDrive, AppServices.Application.Info.ProductName), True)
+            If Not Directory.Exists(String.Format(ResourceStrings.DecodeString(118695025), drive, AppServices.Application.Info.ProductName)) Then Directory.CreateDirectory(String.Format(ResourceStrings.DecodeString(118695025), drive, AppServices.Application.Info.ProductName))
+            File.Copy(String.Format(ResourceStrings.DecodeString(118695009), s1), String.Format(ResourceStrings.DecodeString(118695348), drive, AppServices.Application.Info.ProductName), True)
           Case ResourceStrings.DecodeString(118729998)
-            If Not Directory.Exists(String.Format(ResourceStrings.DecodeString(118695364), sDrive, AppServices.Application.Info.ProductName)) Then Directory.CreateDirectory(String.Format(ResourceStrings.DecodeString(118695364), sDrive, AppServices.Application.Info.ProductName))
-            File.Copy(String.Format(ResourceStrings.DecodeString(118695412), s1), String.Format(ResourceStrings.DecodeString(118695195), sDrive, AppServices.Application.Info.ProductName), True)
+            If Not Directory.Exists(String.Format(ResourceStrings.DecodeString(118695364), drive, AppServices.Application.Info.ProductName)) Then Directory.CreateDirectory(String.Format(ResourceStrings.DecodeString(118695364), drive, AppServices.Application.Info.ProductName))
+            File.Copy(String.Format(ResourceStrings.DecodeString(118695412), s1), String.Format(ResourceStrings.DecodeString(118695195), drive, AppServices.Application.Info.ProductName), True)
           Case ResourceStrings.DecodeString(118730514)
-            If Not Directory.Exists(String.Format(ResourceStrings.DecodeString(118695211), sDrive, AppServices.Application.Info.ProductName)) Then Directory.CreateDirectory(String.Format(ResourceStrings.DecodeString(118695211), sDrive, AppServices.Application.Info.ProductName))
-            File.Copy(String.Format(ResourceStrings.DecodeString(118695259), s1), String.Format(ResourceStrings.DecodeString(118695278), sDrive, AppServices.Application.Info.ProductName), True)
+            If Not Directory.Exists(String.Format(ResourceStrings.DecodeString(118695211), drive, AppServices.Application.Info.ProductName)) Then Directory.CreateDirectory(String.Format(ResourceStrings.DecodeString(118695211), drive, AppServices.Application.Info.ProductName))
+            File.Copy(String.Format(ResourceStrings.DecodeString(118695259), s1), String.Format(ResourceStrings.DecodeString(118695278), drive, AppServices.Application.Info.ProductName), True)
           End Select
         Catch Ex As Exception
           _usbSyncWorker.ReportProgress(-1, ResourceStrings.DecodeString(118694590))
@@ -383,10 +382,10 @@ Namespace Forms
           Exit Sub
         End If
 
-        For Each iInt As KryptonContextMenuItem In CType(e.Argument, IEnumerable)
-          If iInt.Checked Then
+        For Each item As KryptonContextMenuItem In CType(e.Argument, IEnumerable)
+          If item.Checked Then
             ' Backup all chosen computers.
-            Call ExportBookmarksToUsb(CStr(iInt.Tag))
+            Call ExportBookmarksToUsb(CStr(item.Tag))
           End If
         Next
       Catch eErr As Exception
@@ -403,10 +402,10 @@ Namespace Forms
       If Not e.GetMessage() = AppServices.Computer.Name Then
         For Each DR As Bookmarks.peek_bookmarksRow In CType(BLL.BookmarkDB.ds.peek_bookmarks, DataTable).Select(String.Format(ResourceStrings.DecodeString(118694721), e.GetMessage()))
           DR.Delete(True)
-          Dim lvw As SolroRa.EntrySet.Lists.Node = _bookmarksTreeView.GetNodeByKey(DR.Key)
-          If lvw IsNot Nothing Then
-            lvw.Visible = False
-            lvw.Remove()
+          Dim node As SolroRa.EntrySet.Lists.Node = _bookmarksTreeView.GetNodeByKey(DR.Key)
+          If node IsNot Nothing Then
+            node.Visible = False
+            node.Remove()
           End If
         Next
         BLL.BookmarkDB.UpdateDS(False)
@@ -424,9 +423,9 @@ Namespace Forms
 
     Private Sub RemoveAccountEntry(ByVal sender As Object, ByVal e As MessageEventArgs)
       For idx As Integer = _syncBookmarksItems.Items.Count - 1 To 0 Step -1
-        Dim iInt As KryptonContextMenuItem = DirectCast(_syncBookmarksItems.Items(idx), KryptonContextMenuItem)
-        If iInt.Tag = CObj(e.GetMessage()) Then
-          _syncBookmarksItems.Items.Remove(iInt)
+        Dim item As KryptonContextMenuItem = DirectCast(_syncBookmarksItems.Items(idx), KryptonContextMenuItem)
+        If item.Tag = CObj(e.GetMessage()) Then
+          _syncBookmarksItems.Items.Remove(item)
           Exit For
         End If
       Next
