@@ -15,20 +15,20 @@ Partial Public Class frmMain
 #Region "Local Variables "
 
     'current search string
-    Private _commandLineArgs() As String
+    Private _highlightedTerms() As String
 
 #End Region
 
 #Region "Search Sutff"
 
     ''' <summary>
-    ''' Highlights every term in the space-separated text in browser m and records what is needed to
+    ''' Highlights every term in the space-separated text in the browser and records what is needed to
     ''' undo it. Returns the number of matches handled.
     ''' </summary>
-    Private Function HighlightTerms(ByVal text As String, ByVal m As ExtendedWebBrowser) As Integer
+    Private Function HighlightTerms(ByVal text As String, ByVal browser As ExtendedWebBrowser) As Integer
         Dim counter As Integer
         Dim docText As IHTMLTxtRange
-        Dim cntDummy As Integer
+        Dim matchCount As Integer
         Dim searchString() As String = Nothing
 
         Dim options() As String = {ResourceStrings.DecodeString(118694021), ResourceStrings.DecodeString(118694024), ResourceStrings.DecodeString(118694072), ResourceStrings.DecodeString(118694059)}
@@ -37,22 +37,22 @@ Partial Public Class frmMain
             searchString = text.Trim.Split(" "c)
             ' The previous terms are cleared before they are replaced, because ClearHighlights
             ' needs the old term list to rebuild the same keys.
-            If _commandLineArgs IsNot Nothing Then
-                ClearHighlights(_commandLineArgs, m)
+            If _highlightedTerms IsNot Nothing Then
+                ClearHighlights(_highlightedTerms, browser)
             End If
 
-            _commandLineArgs = searchString
+            _highlightedTerms = searchString
 
             If _searchCaseCheckBox.Checked Then countOption += 4
             If _searchWholeWordCheckBox.Checked Then countOption += 2
 
             _pendingItems.Clear()
-            cntDummy = 0
+            matchCount = 0
             If (text.Length > 0) _
-                        AndAlso (m.Document IsNot Nothing) _
-                        AndAlso (m.Document.DomDocument IsNot Nothing) _
-                        AndAlso (CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
-                docText = CType(CallByName(CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
+                        AndAlso (browser.Document IsNot Nothing) _
+                        AndAlso (browser.Document.DomDocument IsNot Nothing) _
+                        AndAlso (CallByName(browser.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
+                docText = CType(CallByName(CallByName(browser.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
                 For Each str As String In searchString
                     ' Flag 4 asks findText to match case and flag 2 to match whole words, so the
                     ' two check boxes add up to 0, 2, 4 or 6. A positive count of 500 searches
@@ -64,16 +64,16 @@ Partial Public Class frmMain
                             ' first. The two values saved here are read before execCommand changes
                             ' them, so ClearHighlights can put them back for the same browser,
                             ' match index and term.
-                            If Not .Contains(String.Format(ResourceStrings.DecodeString(118694119), m.Name(), cntDummy, str)) Then
+                            If Not .Contains(String.Format(ResourceStrings.DecodeString(118694119), browser.Name(), matchCount, str)) Then
                                 .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693915)), _
-                                        String.Format(ResourceStrings.DecodeString(118694119), m.Name(), cntDummy, str), Nothing, Nothing)
+                                        String.Format(ResourceStrings.DecodeString(118694119), browser.Name(), matchCount, str), Nothing, Nothing)
                             End If
-                            If Not .Contains(String.Format(ResourceStrings.DecodeString(118693899), m.Name(), cntDummy, str)) Then
+                            If Not .Contains(String.Format(ResourceStrings.DecodeString(118693899), browser.Name(), matchCount, str)) Then
                                 .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693935)), _
-                                        String.Format(ResourceStrings.DecodeString(118693899), m.Name(), cntDummy, str), Nothing, Nothing)
+                                        String.Format(ResourceStrings.DecodeString(118693899), browser.Name(), matchCount, str), Nothing, Nothing)
                             End If
-                            If Not .Contains(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), cntDummy)) Then
-                                .Add(docText.getBookmark, String.Format(ResourceStrings.DecodeString(118693983), m.Name(), cntDummy), Nothing, Nothing)
+                            If Not .Contains(String.Format(ResourceStrings.DecodeString(118693983), browser.Name(), matchCount)) Then
+                                .Add(docText.getBookmark, String.Format(ResourceStrings.DecodeString(118693983), browser.Name(), matchCount), Nothing, Nothing)
                             End If
                         End With
                         With docText
@@ -86,13 +86,13 @@ Partial Public Class frmMain
                             .scrollIntoView(True) '  Set to True to scroll the start or anchor of the element or text range into view
                             .select()
                         End With
-                        cntDummy += 1
+                        matchCount += 1
                         ' DoEvents keeps the window responsive during long searches. It also lets
                         ' other events run in the middle of the loop.
                         System.Windows.Forms.Application.DoEvents()
-                        ' cntDummy counts across all terms, so once it passes 500 every later term
+                        ' matchCount counts across all terms, so once it passes 500 every later term
                         ' gets at most one more match before this exit.
-                        If cntDummy > 500 Then Exit While
+                        If matchCount > 500 Then Exit While
                     End While
                     ' Each term takes the next of the four options and wraps around. With five
                     ' terms the options used are 0, 1, 2, 3, 0.
@@ -109,21 +109,21 @@ Partial Public Class frmMain
 
         ' Any exception is swallowed. The count returned is the number of matches handled before
         ' the failure.
-        Return cntDummy
+        Return matchCount
     End Function
 
-    Private Sub ScrollToMatch(ByVal nBookMark As Integer, ByVal m As ExtendedWebBrowser)
+    Private Sub ScrollToMatch(ByVal matchIndex As Integer, ByVal browser As ExtendedWebBrowser)
         Dim docText As IHTMLTxtRange
         Try
-            If (m.Document IsNot Nothing) _
-            AndAlso (m.Document.DomDocument IsNot Nothing) _
-            AndAlso (CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
+            If (browser.Document IsNot Nothing) _
+            AndAlso (browser.Document.DomDocument IsNot Nothing) _
+            AndAlso (CallByName(browser.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
                 ' A match index with no saved bookmark does nothing, so out-of-range navigation
                 ' fails silently.
-                If _pendingItems.Contains(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), nBookMark)) Then
-                    docText = CType(CallByName(CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
+                If _pendingItems.Contains(String.Format(ResourceStrings.DecodeString(118693983), browser.Name(), matchIndex)) Then
+                    docText = CType(CallByName(CallByName(browser.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
                     With docText
-                        .moveToBookmark(CStr(_pendingItems(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), nBookMark))))
+                        .moveToBookmark(CStr(_pendingItems(String.Format(ResourceStrings.DecodeString(118693983), browser.Name(), matchIndex))))
                         .scrollIntoView(True)
                         .select()
                     End With
@@ -138,44 +138,44 @@ Partial Public Class frmMain
     ''' Restores the formatting saved by HighlightTerms or ApplySearchTerm for each term, then drops
     ''' the saved keys. Empty terms are skipped.
     ''' </summary>
-    Private Sub ClearHighlights(ByVal searchString() As String, ByVal m As ExtendedWebBrowser)
+    Private Sub ClearHighlights(ByVal searchString() As String, ByVal browser As ExtendedWebBrowser)
         Dim docText As IHTMLTxtRange
-        Dim dummyCounter As Integer
+        Dim matchIndex As Integer
 
         Try
             If (searchString.Length > 0) _
-                        AndAlso (m.Document IsNot Nothing) _
-                        AndAlso (m.Document.DomDocument IsNot Nothing) _
-                        AndAlso (CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
-                docText = CType(CallByName(CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
+                        AndAlso (browser.Document IsNot Nothing) _
+                        AndAlso (browser.Document.DomDocument IsNot Nothing) _
+                        AndAlso (CallByName(browser.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
+                docText = CType(CallByName(CallByName(browser.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
                 For Each str As String In searchString
                     If str.Length > 0 Then
 
                         ' Restoring depends on this walk finding matches in the same order that
-                        ' HighlightTerms stored them, because dummyCounter must equal the saved
+                        ' HighlightTerms stored them, because matchIndex must equal the saved
                         ' match index for the keys to match. A match with no saved keys is only
                         ' skipped.
                         While docText.findText(str, 1073741823, 0)
 
-                            If _pendingItems.Contains(String.Format(ResourceStrings.DecodeString(118694119), m.Name(), dummyCounter, str)) Then
+                            If _pendingItems.Contains(String.Format(ResourceStrings.DecodeString(118694119), browser.Name(), matchIndex, str)) Then
                                 docText.execCommand(ResourceStrings.DecodeString(118693915), False, _
                                                          _pendingItems(String.Format(ResourceStrings.DecodeString(118694119), _
-                                                                             m.Name(), dummyCounter, str)))
+                                                                             browser.Name(), matchIndex, str)))
                                 docText.execCommand(ResourceStrings.DecodeString(118693935), False, _
                                                          _pendingItems(String.Format(ResourceStrings.DecodeString(118693899), _
-                                                                             m.Name, dummyCounter, str)))
+                                                                             browser.Name, matchIndex, str)))
                                 ' Removing the keys stops a match from being restored twice and
                                 ' lets a later highlight add the same keys again without Add
                                 ' throwing.
                                 With _pendingItems
-                                    .Remove(String.Format(ResourceStrings.DecodeString(118694119), m.Name, dummyCounter, str))
-                                    .Remove(String.Format(ResourceStrings.DecodeString(118693899), m.Name, dummyCounter, str))
-                                    .Remove(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), dummyCounter))
+                                    .Remove(String.Format(ResourceStrings.DecodeString(118694119), browser.Name, matchIndex, str))
+                                    .Remove(String.Format(ResourceStrings.DecodeString(118693899), browser.Name, matchIndex, str))
+                                    .Remove(String.Format(ResourceStrings.DecodeString(118693983), browser.Name(), matchIndex))
                                 End With
                             End If
 
                             docText.collapse(False)
-                            dummyCounter += 1
+                            matchIndex += 1
 
                         End While
                     End If
@@ -297,7 +297,7 @@ Partial Public Class frmMain
     ''' Highlights the first match of each term separated by "|" in strSearch, after undoing this
     ''' browser's previous terms.
     ''' </summary>
-    Private Sub ApplySearchTerm(ByVal strSearch As String, ByVal m As ExtendedWebBrowser)
+    Private Sub ApplySearchTerm(ByVal strSearch As String, ByVal browser As ExtendedWebBrowser)
         Dim countOption As Integer = 0
         Dim searchString() As String
         Dim counter As Integer
@@ -305,15 +305,15 @@ Partial Public Class frmMain
 
         ' This browser's previous term list is cleared and its key removed before the new list is
         ' stored under the same key, because Add would throw on the existing key.
-        If _pendingItems.Contains(String.Format(ResourceStrings.DecodeString(118694186), m.Name)) Then
-            searchString = CType(CallByName(CallByName(_pendingItems(String.Format(ResourceStrings.DecodeString(118694186), m.Name)), _
+        If _pendingItems.Contains(String.Format(ResourceStrings.DecodeString(118694186), browser.Name)) Then
+            searchString = CType(CallByName(CallByName(_pendingItems(String.Format(ResourceStrings.DecodeString(118694186), browser.Name)), _
                                     ResourceStrings.DecodeString(118694209), CallType.Get, ResourceStrings.DecodeString(118717699), ResourceStrings.DecodeString(118739889)), _
                                 ResourceStrings.DecodeString(118694263), CallType.Get, ResourceStrings.DecodeString(118739889)), String())
-            ClearHighlights(searchString, m)
-            _pendingItems.Remove(String.Format(ResourceStrings.DecodeString(118694186), m.Name))
+            ClearHighlights(searchString, browser)
+            _pendingItems.Remove(String.Format(ResourceStrings.DecodeString(118694186), browser.Name))
         End If
 
-        _pendingItems.Add(strSearch, String.Format(ResourceStrings.DecodeString(118694186), m.Name), Nothing, Nothing)
+        _pendingItems.Add(strSearch, String.Format(ResourceStrings.DecodeString(118694186), browser.Name), Nothing, Nothing)
         searchString = strSearch.Replace(ResourceStrings.DecodeString(118717699), ResourceStrings.DecodeString(118739889)).Split(CChar("|"))
 
         ' This always uses case matching plus whole words (4 + 2 = 6), whatever the check boxes
@@ -321,10 +321,10 @@ Partial Public Class frmMain
         countOption += 4
         countOption += 2
 
-        If (m.Document IsNot Nothing) _
-                                AndAlso (m.Document.DomDocument IsNot Nothing) _
-                                AndAlso (CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
-            docText = CType(CallByName(CallByName(m.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
+        If (browser.Document IsNot Nothing) _
+                                AndAlso (browser.Document.DomDocument IsNot Nothing) _
+                                AndAlso (CallByName(browser.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get) IsNot Nothing) Then
+            docText = CType(CallByName(CallByName(browser.Document.DomDocument, ResourceStrings.DecodeString(118694084), CallType.Get), ResourceStrings.DecodeString(118694089), CallType.Get), IHTMLTxtRange)
             For Each str As String In searchString
                 If str.Length > 0 Then
                     ' Only the first forward match of each term is highlighted here. counter
@@ -335,10 +335,10 @@ Partial Public Class frmMain
                                 ' These two adds are not checked first. A duplicate key throws,
                                 ' the Catch skips this match's highlight, and counter still
                                 ' advances.
-                                .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693915)), String.Format(ResourceStrings.DecodeString(118694119), m.Name(), counter, str), Nothing, Nothing)
-                                .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693935)), String.Format(ResourceStrings.DecodeString(118693899), m.Name(), counter, str), Nothing, Nothing)
-                                If .Contains(String.Format(ResourceStrings.DecodeString(118693983), m.Name(), counter)) = False Then
-                                    .Add(docText.getBookmark, String.Format(ResourceStrings.DecodeString(118693983), m.Name(), counter), Nothing, Nothing)
+                                .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693915)), String.Format(ResourceStrings.DecodeString(118694119), browser.Name(), counter, str), Nothing, Nothing)
+                                .Add(docText.queryCommandValue(ResourceStrings.DecodeString(118693935)), String.Format(ResourceStrings.DecodeString(118693899), browser.Name(), counter, str), Nothing, Nothing)
+                                If .Contains(String.Format(ResourceStrings.DecodeString(118693983), browser.Name(), counter)) = False Then
+                                    .Add(docText.getBookmark, String.Format(ResourceStrings.DecodeString(118693983), browser.Name(), counter), Nothing, Nothing)
                                 End If
 
                             End With
@@ -369,8 +369,8 @@ Partial Public Class frmMain
         Dim browser As ExtendedWebBrowser = If(current, _currentWebBrowser, _previousWebBrowser)
         If highlight AndAlso _searchComboBox.Text.Trim().Length > 0 Then
             ApplySearchTerm(_searchComboBox.Text.Trim().Replace(" "c, "|"c), browser)
-        ElseIf _commandLineArgs IsNot Nothing Then
-            ClearHighlights(_commandLineArgs, browser)
+        ElseIf _highlightedTerms IsNot Nothing Then
+            ClearHighlights(_highlightedTerms, browser)
         End If
     End Sub
 
@@ -386,11 +386,11 @@ Partial Public Class frmMain
     Private Sub OnPageDocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
         ' Runs before the page check below, so it fires on every completed load.
         HighlightSearchResults(True, True)
-        Dim sKey As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow
-        sKey = BookmarkDB.GetBookmarkByKey(MessageBoxHelper.ToText(_currentWebBrowser.Tag))
+        Dim bookmark As SolroRa.PeekABoo.Data.Bookmarks.peek_bookmarksRow
+        bookmark = BookmarkDB.GetBookmarkByKey(MessageBoxHelper.ToText(_currentWebBrowser.Tag))
         ' Terms are highlighted only when that page is selected and the loaded address equals the
         ' stored bookmark's url.
-        If (Me._mainNavigator.SelectedPage Is Me._searchPage) AndAlso (CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Url.AbsoluteUri = sKey.url) Then
+        If (Me._mainNavigator.SelectedPage Is Me._searchPage) AndAlso (CType(_currentWebBrowser, System.Windows.Forms.WebBrowser).Url.AbsoluteUri = bookmark.url) Then
             _currentMatchCount = HighlightTerms(Me._searchComboBox.Text, _currentWebBrowser)
             ' After a new highlight, back starts disabled and next is enabled only if something
             ' matched.
