@@ -16,7 +16,7 @@ Namespace Forms
 
 #Region "Declarations"
 
-        Private _retryCount As Integer
+        Private _scheduleTickCount As Integer
 
 #End Region
 
@@ -73,9 +73,9 @@ Namespace Forms
         ''' Adds the value as 100-nanosecond ticks to 1970-01-01. For example, 10,000,000 gives
         ''' 1970-01-01 00:00:01.
         ''' </summary>
-        Private Function ConvertChromeTime(ByVal FireFoxDate As ULong) As DateTime
+        Private Function ConvertChromeTime(ByVal ticks As ULong) As DateTime
             Dim dtEpoch As DateTime = New DateTime(1970, 1, 1)
-            Return dtEpoch.AddTicks(CLng(FireFoxDate))
+            Return dtEpoch.AddTicks(CLng(ticks))
         End Function
 
         ''' <summary>
@@ -276,14 +276,14 @@ Namespace Forms
 
             Dim BookmarkRow As Bookmarks.peek_bookmarksRow
 
-            _retryCount += 1
+            _scheduleTickCount += 1
 
             ' Housekeeping (trim, settings save, log purge, display refresh) runs on every fifth
             ' tick only, and the counter then starts again at 0.
-            If _retryCount = 5 Then
+            If _scheduleTickCount = 5 Then
                 TrimWorkingSet()
 
-                _retryCount = 0
+                _scheduleTickCount = 0
                 Try
                     SettingsAccessor.GetSettings().Save()
                 Catch ex As Exception
@@ -318,11 +318,11 @@ Time_To_Update_Display:
                 LoadBookmarks()
             End If
 
-            Dim arr_both As List(Of Bookmarks.peek_bookmarksRow)
+            Dim dueBookmarks As List(Of Bookmarks.peek_bookmarksRow)
             ' Per-bookmark schedules are checked only in the search or download view.
             If GetCurrentSelectedStartView() = Defaults.CommunitySelectMode.icSearch _
               OrElse GetCurrentSelectedStartView() = Defaults.CommunitySelectMode.icDownload Then
-                arr_both = New List(Of Bookmarks.peek_bookmarksRow)
+                dueBookmarks = New List(Of Bookmarks.peek_bookmarksRow)
                 For intI As Integer = 0 To BookmarkDB.ds.peek_bookmarks.Count - 1
                     BookmarkRow = BookmarkDB.ds.peek_bookmarks.Item(intI)
                     If Not BookmarkRow.IsscheduleNull() AndAlso BookmarkRow.schedule <> String.Empty Then
@@ -330,15 +330,15 @@ Time_To_Update_Display:
                         RowItem.SetData(BookmarkRow.schedule)
                         RowItem.StartedProcessingDate = Now
                         If RowItem.RunUpdateNow(BookmarkRow.date_last_updated) Then
-                            arr_both.Add(BookmarkRow)
+                            dueBookmarks.Add(BookmarkRow)
                         End If
                     End If
                 Next
-                If arr_both.Count > 0 Then
+                If dueBookmarks.Count > 0 Then
                     ' If the scan worker is busy, the collected rows are dropped. They are
                     ' gathered again on a later tick.
                     If _updateAllBookmarksWorker.IsBusy = False Then
-                        LoadThumbnails(False, arr_both)
+                        LoadThumbnails(False, dueBookmarks)
                         _trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Update_Refresh
                     End If
                 End If
@@ -554,10 +554,10 @@ Time_To_Update_Display:
             If _isDialogOpen Then Exit Sub
 
             ' sender.Tag is late-bound, so this file depends on Option Strict being off.
-            Dim ClipBoardStr As String = MessageBoxHelper.ToSafeString(sender.Tag)
-            Dim urls As New List(Of String)(New String() {MessageBoxHelper.ToSafeString(ClipBoardStr)})
+            Dim key As String = MessageBoxHelper.ToSafeString(sender.Tag)
+            Dim keys As New List(Of String)(New String() {MessageBoxHelper.ToSafeString(key)})
 
-            If Not String.IsNullOrEmpty(ClipBoardStr) Then
+            If Not String.IsNullOrEmpty(key) Then
 
                 ' _pressedButton is set elsewhere. Any button other than right or middle behaves
                 ' like a left click.
@@ -565,15 +565,15 @@ Time_To_Update_Display:
                     Case Windows.Forms.MouseButtons.Left
                         _bookmarkMenu.Close()
                         _popupMenuFadeOutTimer.Start()
-                        OpenBookmarks(urls)
+                        OpenBookmarks(keys)
                     Case Windows.Forms.MouseButtons.Right
-                        ShowBookmarkTooltip(ClipBoardStr)
+                        ShowBookmarkTooltip(key)
                     Case Windows.Forms.MouseButtons.Middle
                         _popupMenuFadeInTimer.Start()
                     Case Else
                         _bookmarkMenu.Close()
                         _popupMenuFadeOutTimer.Start()
-                        OpenBookmarks(urls)
+                        OpenBookmarks(keys)
                 End Select
 
             End If
@@ -584,16 +584,16 @@ Time_To_Update_Display:
         End Sub
 
         Private Sub OnAddressSubmitted(ByVal sender As Object, ByVal e As EventArgs)
-            Dim ClipBoardStr As String = MessageBoxHelper.ToSafeString(sender.Tag)
-            If Not String.IsNullOrEmpty(ClipBoardStr) Then
+            Dim key As String = MessageBoxHelper.ToSafeString(sender.Tag)
+            If Not String.IsNullOrEmpty(key) Then
                 _pendingPaths.Clear()
-                _pendingPaths.Add(ClipBoardStr)
-                If ClipBoardStr.StartsWith(ResourceStrings.DecodeString(118735197)) Then
+                _pendingPaths.Add(key)
+                If key.StartsWith(ResourceStrings.DecodeString(118735197)) Then
                     _popupMenuFadeInTimer.Start()
                 Else
                     _toolTipTimer.Interval = 10
                     ' Invoke runs synchronously on the UI thread.
-                    Invoke(New NavigateInvoker(AddressOf ShowBookmarkTooltip), ClipBoardStr)
+                    Invoke(New NavigateInvoker(AddressOf ShowBookmarkTooltip), key)
                 End If
 
             End If
