@@ -14,27 +14,27 @@ Partial Public Class frmMain
 
     Private Sub ShowBookmarkDiff(ByVal bkey As String)
         Dim bm As Bookmarks.peek_bookmarksRow
-        Dim v As System.Collections.ArrayList
+        Dim report As System.Collections.ArrayList
         Dim strOld, strNew As String
         Dim Diffs As DiffEngine
         Dim newDoc As DiffList_TextString
         Dim oldDoc As DiffList_TextString
-        Dim iIndex, iPageNum As Integer
+        Dim iIndex, iLineNum As Integer
         Dim iDeleted, iInserted, iUnchanged, iChanged As Integer
         Dim iLoop As Integer
 
         bm = BookmarkDB.GetBookmarkByKey(bkey)
 
         If Not bm Is Nothing Then
-            Dim ahis As Bookmarks.peek_update_historyRow()
-            ahis = bm.Getpeek_update_historyRows
+            Dim history As Bookmarks.peek_update_historyRow()
+            history = bm.Getpeek_update_historyRows
             strOld = String.Empty
             strNew = String.Empty
             ' The first history row is treated as the newest text and the second as the one before
             ' it. With a single row the old text stays empty, so every line shows as inserted.
             ' With no rows both sides are empty and the grid ends up blank.
-            If ahis.Length >= 1 Then strNew = ahis(0).bookmark_text
-            If ahis.Length >= 2 Then strOld = ahis(1).bookmark_text
+            If history.Length >= 1 Then strNew = history(0).bookmark_text
+            If history.Length >= 2 Then strOld = history(1).bookmark_text
             oldDoc = New DiffList_TextString(strOld)
             newDoc = New DiffList_TextString(strNew)
             Diffs = New DiffEngine
@@ -42,36 +42,36 @@ Partial Public Class frmMain
             ' never mix with this one.
             _textDiffDataGridView.Rows.Clear()
             Diffs.ProcessDiff(oldDoc, newDoc, DiffEngineLevel.SlowPerfect)
-            v = Diffs.DiffReport()
-            ' The counters and iPageNum advance for every line even when its filter button is
+            report = Diffs.DiffReport()
+            ' The counters and iLineNum advance for every line even when its filter button is
             ' unchecked. The button captions therefore always count all lines, and row numbers
             ' keep their diff position when some kinds are hidden.
-            For Each change As DiffResultSpan In v
+            For Each change As DiffResultSpan In report
                 Select Case change.Status
                     Case DiffResultSpanStatus.DeleteSource
                         For iLoop = 0 To change.Length - 1
                             If _filterDeleteButton.Checked Then
                                 ' A deleted line has no counterpart, so the new-text column is
                                 ' left empty and only the old-text column is filled.
-                                iIndex = _textDiffDataGridView.Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), String.Empty, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
+                                iIndex = _textDiffDataGridView.Rows.Add(iLineNum.ToString(ResourceStrings.DecodeString(118704715)), String.Empty, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
                                 With _textDiffDataGridView.Rows(iIndex)
                                     .Cells(_textPreviousColumn.Name).Style.ForeColor = Color.Red
                                     .Cells(_textColumn.Name).Style.BackColor = Color.LightGray
                                 End With
                             End If
-                            iPageNum += 1
+                            iLineNum += 1
                             iDeleted += 1
                         Next
                     Case DiffResultSpanStatus.AddDestination
                         For iLoop = 0 To change.Length - 1
                             If _filterAddToButton.Checked Then
-                                iIndex = _textDiffDataGridView.Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, String.Empty)
+                                iIndex = _textDiffDataGridView.Rows.Add(iLineNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, String.Empty)
                                 With _textDiffDataGridView.Rows(iIndex)
                                     .Cells(_textPreviousColumn.Name).Style.BackColor = Color.LightGray
                                     .Cells(_textColumn.Name).Style.ForeColor = Color.Green
                                 End With
                             End If
-                            iPageNum += 1
+                            iLineNum += 1
                             iInserted += 1
                         Next
                     Case DiffResultSpanStatus.Replace
@@ -79,25 +79,25 @@ Partial Public Class frmMain
                             If _filterReplacedButton.Checked Then
                                 ' A replaced span pairs line SourceIndex+i with DestIndex+i,
                                 ' walking both documents in step for the span's length.
-                                iIndex = _textDiffDataGridView.Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
+                                iIndex = _textDiffDataGridView.Rows.Add(iLineNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
                                 With _textDiffDataGridView.Rows(iIndex)
                                     .Cells(_textPreviousColumn.Name).Style.ForeColor = Color.Red
                                     .Cells(_textColumn.Name).Style.ForeColor = Color.Green
                                 End With
                             End If
-                            iPageNum += 1
+                            iLineNum += 1
                             iChanged += 1
                         Next
                     Case DiffResultSpanStatus.NoChange
                         For iLoop = 0 To change.Length - 1
                             If _filterNoChangeButton.Checked Then
-                                iIndex = _textDiffDataGridView.Rows.Add(iPageNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
+                                iIndex = _textDiffDataGridView.Rows.Add(iLineNum.ToString(ResourceStrings.DecodeString(118704715)), TryCast(newDoc.GetByIndex(change.DestIndex + iLoop), TextLine).Line, TryCast(oldDoc.GetByIndex(change.SourceIndex + iLoop), TextLine).Line)
                                 With _textDiffDataGridView.Rows(iIndex)
                                     .Cells(_textPreviousColumn.Name).Style.BackColor = Color.White
                                     .Cells(_textColumn.Name).Style.BackColor = Color.White
                                 End With
                             End If
-                            iPageNum += 1
+                            iLineNum += 1
                             iUnchanged += 1
                         Next
                 End Select
@@ -120,59 +120,59 @@ Partial Public Class frmMain
 #Region "VersionLink"
 
     ''' <summary>
-    ''' v is True for online and False for offline. The ribbon toggle and the popup menu's offline
-    ''' item both show Not v.
+    ''' online is True to go online and False to go offline. The ribbon toggle and the popup menu's
+    ''' offline item both show Not online.
     ''' </summary>
-    Friend Sub SetOnlineState(ByVal v As Boolean)
-        Dim bm As Bookmarks.peek_bookmarksRow
-        Dim abkey As List(Of String)
+    Friend Sub SetOnlineState(ByVal online As Boolean)
+        Dim bookmark As Bookmarks.peek_bookmarksRow
+        Dim keys As List(Of String)
         Dim fUpdateAccount As Boolean
-        Dim fOnline As Boolean
+        Dim fHasUser As Boolean
 
-        abkey = GetSelectedKeys()
-        fOnline = SettingsAccessor.GetSettings().Community_UserName.Length > 0
+        keys = GetSelectedKeys()
+        fHasUser = SettingsAccessor.GetSettings().Community_UserName.Length > 0
         fUpdateAccount = Me.GetKeepAccountSummary() = Defaults.CommunitySelectMode.KeepBoth Or Me.GetKeepAccountSummary() = Defaults.CommunitySelectMode.KeepSummary
-        bm = Nothing
-        If abkey.Count > 0 Then
+        bookmark = Nothing
+        If keys.Count > 0 Then
             ' A bookmark row is loaded only when the first active key has the bookmark prefix. Any
-            ' other key leaves bm Nothing, which disables the compare buttons further down.
-            If abkey(0).StartsWith(ResourceStrings.DecodeString(118743483)) Then bm = BookmarkDB.GetBookmarkByKey(abkey(0))
+            ' other key leaves bookmark Nothing, which disables the compare buttons further down.
+            If keys(0).StartsWith(ResourceStrings.DecodeString(118743483)) Then bookmark = BookmarkDB.GetBookmarkByKey(keys(0))
         End If
-        Me._favoriteWorkOfflineButton.Checked = Not v
-        Me._menuPopup.MenuControl().WorkOfflineItem().Checked = Not v
+        Me._favoriteWorkOfflineButton.Checked = Not online
+        Me._menuPopup.MenuControl().WorkOfflineItem().Checked = Not online
         ' The form is locked whenever it is offline.
-        Me._isLocked = Not v
+        Me._isLocked = Not online
         ' This button also stays disabled while the folder view is busy. The two menu items that
-        ' follow copy its state rather than v.
-        Me._favoriteUpdatePageButton.Enabled = v And Not Me._updateBookmarkWorker.IsBusy
+        ' follow copy its state rather than online.
+        Me._favoriteUpdatePageButton.Enabled = online And Not Me._updateBookmarkWorker.IsBusy
         Me._favoriteUpdatePageMenuItem.Enabled = Me._favoriteUpdatePageButton.Enabled
         Me._favoriteUpdatePageMenuItem.Enabled = Me._favoriteUpdatePageButton.Enabled
-        Me._optionsToolsReindexButton.Enabled = v
+        Me._optionsToolsReindexButton.Enabled = online
         ' While a scan or a folder view load is running, these controls are left untouched, so
         ' going online does not re-enable them mid-run.
         If Not Me._updateAllBookmarksWorker.IsBusy AndAlso Not Me._updateBookmarkWorker.IsBusy Then
-            Me._optionsStartButton.Enabled = v
-            Me._favoriteStartButton.Enabled = v
-            Me._menuPopup.MenuControl().PreviewUpdateItem().Enabled = v
+            Me._optionsStartButton.Enabled = online
+            Me._favoriteStartButton.Enabled = online
+            Me._menuPopup.MenuControl().PreviewUpdateItem().Enabled = online
         End If
-        Me._communityLearnMoreButton.Enabled = v
-        Me._communityJoinButton.Enabled = v And Not fOnline
-        Me._communityUserCreateButton.Enabled = v And Not fOnline
-        Me._communityUserLoginButton.Enabled = v
-        Me._remoteUserLoginButton.Enabled = v
-        Me._communityUserCreateButton.Enabled = v
-        Me._remoteUserCreateButton.Enabled = v
-        Me._communityTopWebSitesButton.Enabled = v
-        Me._communitySyncLibraryButton.Enabled = v
-        Me._communityInterestButton.Enabled = v
-        Me._helpCheckUpdatesButton.Enabled = v
-        Me._helpVisitWebSiteButton.Enabled = v
-        Me._helpUpgradeButton.Enabled = v
-        Me._helpPurchaseButton.Enabled = v
-        If v = False Then
-            Me._communityAddButton.Enabled = v
+        Me._communityLearnMoreButton.Enabled = online
+        Me._communityJoinButton.Enabled = online And Not fHasUser
+        Me._communityUserCreateButton.Enabled = online And Not fHasUser
+        Me._communityUserLoginButton.Enabled = online
+        Me._remoteUserLoginButton.Enabled = online
+        Me._communityUserCreateButton.Enabled = online
+        Me._remoteUserCreateButton.Enabled = online
+        Me._communityTopWebSitesButton.Enabled = online
+        Me._communitySyncLibraryButton.Enabled = online
+        Me._communityInterestButton.Enabled = online
+        Me._helpCheckUpdatesButton.Enabled = online
+        Me._helpVisitWebSiteButton.Enabled = online
+        Me._helpUpgradeButton.Enabled = online
+        Me._helpPurchaseButton.Enabled = online
+        If online = False Then
+            Me._communityAddButton.Enabled = online
             Me._utilitySyncLibraryItem.Enabled = Me._communityAddButton.Enabled
-            Me.SetSearchEnabled(v And fUpdateAccount)
+            Me.SetSearchEnabled(online And fUpdateAccount)
         Else
             Me.UpdateMenuState()
             Try
@@ -183,10 +183,10 @@ Partial Public Class frmMain
             End Try
         End If
         If Not Me._browserFilterButton Is Nothing Then
-            Me._browserFilterButton.Enabled = v
+            Me._browserFilterButton.Enabled = online
         End If
 
-        If v Then
+        If online Then
             Me._networkStatusLabel.Image = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Network_Online_16
             Me._networkStatusLabel.Text = LocalizedResources.GetText624()
         Else
@@ -196,16 +196,16 @@ Partial Public Class frmMain
 
         ' The compare commands need a bookmark that has an update. Without one they stay disabled
         ' even when online.
-        If bm Is Nothing OrElse Not bm.is_updated Then
+        If bookmark Is Nothing OrElse Not bookmark.is_updated Then
             Me._favoritePageChangesButton.Enabled = False
             Me._favoritePageChangesMenuItem.Enabled = False
             Me._quickAccessFavoriteChangesButton.Enabled = False
         Else
-            Me._favoritePageChangesButton.Enabled = v
-            Me._favoritePageChangesMenuItem.Enabled = v
-            Me._quickAccessFavoriteChangesButton.Enabled = v
+            Me._favoritePageChangesButton.Enabled = online
+            Me._favoritePageChangesMenuItem.Enabled = online
+            Me._quickAccessFavoriteChangesButton.Enabled = online
         End If
-        ' Caption and images are chosen from Checked, which was set to Not v above.
+        ' Caption and images are chosen from Checked, which was set to Not online above.
         With Me._favoriteWorkOfflineButton
             If Not .Checked Then
                 .TextLine2 = LocalizedResources.GetText685()
@@ -291,39 +291,39 @@ Partial Public Class frmMain
                 End While
             End If
         ElseIf c = ResourceStrings.DecodeString(118737876) Then
-            Dim fsfv As KryptonContextMenuCheckBox
-            fsfv = DirectCast(dataitem.GetValue(), KryptonContextMenuCheckBox)
+            Dim checkBox As KryptonContextMenuCheckBox
+            checkBox = DirectCast(dataitem.GetValue(), KryptonContextMenuCheckBox)
             ' The browser is matched by the checkbox caption. The filter is handed the buttons'
             ' state and the folder view is refreshed even when no caption matches.
-            Select Case fsfv.Text
+            Select Case checkBox.Text
                 Case ResourceStrings.DecodeString(118705055)
-                    Me._ieOptionsButton.Checked = fsfv.Checked
-                    Me._viewIeMenuItem.Checked = fsfv.Checked
+                    Me._ieOptionsButton.Checked = checkBox.Checked
+                    Me._viewIeMenuItem.Checked = checkBox.Checked
                 Case ResourceStrings.DecodeString(118705079)
-                    Me._firefoxOptionsButton.Checked = fsfv.Checked
-                    Me._viewFirefoxMenuItem.Checked = fsfv.Checked
+                    Me._firefoxOptionsButton.Checked = checkBox.Checked
+                    Me._viewFirefoxMenuItem.Checked = checkBox.Checked
                 Case ResourceStrings.DecodeString(118705061)
-                    Me._viewChromeMenuItem.Checked = fsfv.Checked
-                    Me._chromeOptionsButton.Checked = fsfv.Checked
+                    Me._viewChromeMenuItem.Checked = checkBox.Checked
+                    Me._chromeOptionsButton.Checked = checkBox.Checked
             End Select
-            Me.SyncBrowserFilterMenu(fsfv, EventArgs.Empty)
+            Me.SyncBrowserFilterMenu(checkBox, EventArgs.Empty)
         ElseIf c = ResourceStrings.DecodeString(118737794) Then
             ' The value is trimmed and compared with localized captions, giving folder views 0 to
             ' 3. An unmatched value changes nothing.
-            Dim m As String = CStr(dataitem.GetValue()).Trim
-            If m = LocalizedResources.GetText240() Then
+            Dim caption As String = CStr(dataitem.GetValue()).Trim
+            If caption = LocalizedResources.GetText240() Then
                 Me._favoriteSortByFolderButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 0
                 Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByFolderButton, New EventArgs)
-            ElseIf m = LocalizedResources.GetText1295() Then
+            ElseIf caption = LocalizedResources.GetText1295() Then
                 Me._favoriteSortByWebSiteButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 1
                 Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByWebSiteButton, New EventArgs)
-            ElseIf m = LocalizedResources.GetText065() Then
+            ElseIf caption = LocalizedResources.GetText065() Then
                 Me._favoriteSortByAtoZButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 2
                 Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByAtoZButton, New EventArgs)
-            ElseIf m = LocalizedResources.GetText110() Then
+            ElseIf caption = LocalizedResources.GetText110() Then
                 Me._favoriteSortByTagsButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 3
                 Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByTagsButton, New EventArgs)
@@ -398,40 +398,40 @@ Partial Public Class frmMain
 #Region "Menu Popup Functions"
 
     ''' <summary>
-    ''' When u1 is given, that node is used directly. Otherwise the node is found by key, the old
+    ''' When node is given, that node is used directly. Otherwise the node is found by key, the old
     ''' node's parent may be collapsed, and the new node is scrolled into view.
     ''' </summary>
-    Private Sub SelectNodeByKey(ByVal key As String, ByVal u1 As Node)
-        Dim u As Node
-        Dim u2 As Font
-        Dim us As Node
+    Private Sub SelectNodeByKey(ByVal key As String, ByVal node As Node)
+        Dim previousNode As Node
+        Dim nodeFont As Font
+        Dim selectedNode As Node
         'set current node
-        u2 = Nothing
+        nodeFont = Nothing
         If Not Me._previousBookmarkNode Is Nothing Then
             If Me._previousBookmarkNode.Tag.ToString().StartsWith(ResourceStrings.DecodeString(118743483)) Then
-                u = Me._previousBookmarkNode
+                previousNode = Me._previousBookmarkNode
                 ' The parent is collapsed only for lookups by key and only for nodes deeper than
                 ' level 1.
-                If Not u.Parent Is Nothing AndAlso u1 Is Nothing AndAlso u.IndentLevel > 1 Then
+                If Not previousNode.Parent Is Nothing AndAlso node Is Nothing AndAlso previousNode.IndentLevel > 1 Then
                     Me._previousBookmarkNode.Parent.Collapse()
                 End If
-                If Not u.NodeStyle Is Nothing Then u2 = u.NodeStyle.Font
-                If Not u2 Is Nothing Then
-                    If (u2.Style And FontStyle.Underline) <> 0 Then
+                If Not previousNode.NodeStyle Is Nothing Then nodeFont = previousNode.NodeStyle.Font
+                If Not nodeFont Is Nothing Then
+                    If (nodeFont.Style And FontStyle.Underline) <> 0 Then
                         Dim styleBits As Integer
                         ' The font is rebuilt from the Bold (1), Italic (2) and Strikeout (8)
                         ' bits, which drops only Underline (4). Family and size come from the menu
                         ' font, not the old font.
-                        styleBits = If(u2.Bold, 1, 0)
-                        styleBits += If(u2.Strikeout, 8, 0)
-                        styleBits += If(u2.Italic, 2, 0)
-                        u.NodeStyle.Font = New Font(SystemFonts.MenuFont, CType(styleBits, FontStyle))
+                        styleBits = If(nodeFont.Bold, 1, 0)
+                        styleBits += If(nodeFont.Strikeout, 8, 0)
+                        styleBits += If(nodeFont.Italic, 2, 0)
+                        previousNode.NodeStyle.Font = New Font(SystemFonts.MenuFont, CType(styleBits, FontStyle))
                         ' The colour saved at selection time is restored, except when that saved
                         ' colour was White.
                         If Me._hoverColor <> Color.White Then
-                            u.NodeStyle.ForeColor = Me._hoverColor
+                            previousNode.NodeStyle.ForeColor = Me._hoverColor
                         End If
-                        u.IsSelected = False
+                        previousNode.IsSelected = False
                     End If
                 End If
             End If
@@ -439,26 +439,26 @@ Partial Public Class frmMain
         'select bookmark if this is a bookmark node
         If key.StartsWith(ResourceStrings.DecodeString(118743483)) Then
 
-            If u1 Is Nothing Then
+            If node Is Nothing Then
                 Me._previousBookmarkNode = Me._bookmarksTreeView.GetNodeByKey(key)
             Else
-                Me._previousBookmarkNode = u1
+                Me._previousBookmarkNode = node
             End If
             If Not Me._previousBookmarkNode Is Nothing Then
-                us = Me._previousBookmarkNode
-                If u1 Is Nothing AndAlso us.Visible Then us.EnsureVisible()
-                u2 = us.NodeStyle.Font
-                If Not u2 Is Nothing Then us.NodeStyle.Font = New Font(SystemFonts.MenuFont, CType(u2.Style + FontStyle.Underline, FontStyle))
+                selectedNode = Me._previousBookmarkNode
+                If node Is Nothing AndAlso selectedNode.Visible Then selectedNode.EnsureVisible()
+                nodeFont = selectedNode.NodeStyle.Font
+                If Not nodeFont Is Nothing Then selectedNode.NodeStyle.Font = New Font(SystemFonts.MenuFont, CType(nodeFont.Style + FontStyle.Underline, FontStyle))
                 ' The flag is True only around the IsSelected assignment and is reset immediately
                 ' afterwards.
                 Me._isDriveScanning = True
                 ' The colour is saved before it may be turned white, so the restore step above can
                 ' put it back.
-                Me._hoverColor = us.NodeStyle.ForeColor
+                Me._hoverColor = selectedNode.NodeStyle.ForeColor
                 ' On a background whose blue component is below 150, the text is switched to
                 ' white.
-                If Me.SecondaryBackColor.B < 150 Then us.NodeStyle.ForeColor = Color.White
-                us.IsSelected = True
+                If Me.SecondaryBackColor.B < 150 Then selectedNode.NodeStyle.ForeColor = Color.White
+                selectedNode.IsSelected = True
                 Me._isDriveScanning = False
             End If
         ElseIf key.StartsWith(ResourceStrings.DecodeString(118735197)) Then
