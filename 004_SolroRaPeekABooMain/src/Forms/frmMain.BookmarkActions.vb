@@ -90,28 +90,28 @@ Partial Public Class frmMain
             If _focusedControl.Parent Is Nothing Then Exit Sub
 
             ' To temporarily hold the dimensions and location for later usage
-            Dim ComboBox_Location As Point
+            Dim viewerLocation As Point
             Dim ImageViewer_Dimension As Rectangle
 
             ' Location is relative to the parent, so the parent converts it to screen coordinates.
             ' The popup is anchored at the viewer's horizontal centre.
-            ComboBox_Location = _focusedControl.Parent.PointToScreen(_focusedControl.Location)
+            viewerLocation = _focusedControl.Parent.PointToScreen(_focusedControl.Location)
             ImageViewer_Dimension = New Rectangle(_focusedControl.Location, _focusedControl.Size)
             If (Cursor.Position.X < (Screen.PrimaryScreen.WorkingArea.Width / 2)) Then
                 If (Cursor.Position.Y < (Screen.PrimaryScreen.WorkingArea.Height / 2)) Then
-                    tt_Left = ComboBox_Location.X + CInt((ImageViewer_Dimension.Width / 2))
-                    tt_top = ComboBox_Location.Y + ImageViewer_Dimension.Height
+                    tt_Left = viewerLocation.X + CInt((ImageViewer_Dimension.Width / 2))
+                    tt_top = viewerLocation.Y + ImageViewer_Dimension.Height
                 Else
-                    tt_Left = ComboBox_Location.X + CInt((ImageViewer_Dimension.Width / 2))
-                    tt_top = ComboBox_Location.Y - _contextPopup.Height
+                    tt_Left = viewerLocation.X + CInt((ImageViewer_Dimension.Width / 2))
+                    tt_top = viewerLocation.Y - _contextPopup.Height
                 End If
             Else
-                If (ComboBox_Location.Y < (Screen.PrimaryScreen.WorkingArea.Height / 2)) Then
-                    tt_Left = ComboBox_Location.X + CInt((ImageViewer_Dimension.Width / 2)) - _contextPopup.Width
-                    tt_top = ComboBox_Location.Y + ImageViewer_Dimension.Height
+                If (viewerLocation.Y < (Screen.PrimaryScreen.WorkingArea.Height / 2)) Then
+                    tt_Left = viewerLocation.X + CInt((ImageViewer_Dimension.Width / 2)) - _contextPopup.Width
+                    tt_top = viewerLocation.Y + ImageViewer_Dimension.Height
                 Else
-                    tt_Left = ComboBox_Location.X + CInt((ImageViewer_Dimension.Width / 2)) - _contextPopup.Width
-                    tt_top = ComboBox_Location.Y - _contextPopup.Height
+                    tt_Left = viewerLocation.X + CInt((ImageViewer_Dimension.Width / 2)) - _contextPopup.Width
+                    tt_top = viewerLocation.Y - _contextPopup.Height
                 End If
             End If
         End If
@@ -158,7 +158,7 @@ Partial Public Class frmMain
 
     Private Sub OnBookmarkActionClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        Dim FolderList_for_Post As List(Of String) = GetSelectedKeys()
+        Dim keys As List(Of String) = GetSelectedKeys()
         ' This starts for every sender, including one that no branch matches.
         _toolTipFadeOutTimer.Start()
         ' Because this flag is always True, each test below reduces to "sender Is X". The first
@@ -167,38 +167,38 @@ Partial Public Class frmMain
 
         If cd_ap_Send = (sender Is _favoritePageChangesMenuItem) OrElse
             cd_ap_Send = (sender Is _favoritePageChangesButton) Then
-            ShowBookmarks(FolderList_for_Post, True)
+            ShowBookmarks(keys, True)
         ElseIf cd_ap_Send = (sender Is _favoriteDeleteMenuItem) OrElse
             cd_ap_Send = (sender Is _favoriteDeleteButton) Then
             ' Ignore the action while the user is typing in one of the text fields
             If Not _notesTextBox.Focused AndAlso Not _tagsTextBox.Focused AndAlso Not _searchComboBox.Focused Then
-                RemoveBookmarks(FolderList_for_Post, True)
+                RemoveBookmarks(keys, True)
             End If
         ElseIf cd_ap_Send = (sender Is _favoriteUpdatePageMenuItem) OrElse
             cd_ap_Send = (sender Is _favoriteUpdatePageButton) Then
-            QueueBookmarkLoad(FolderList_for_Post)
+            QueueBookmarkLoad(keys)
         ElseIf cd_ap_Send = (sender Is _favoriteOpenMenuItem) OrElse
             cd_ap_Send = (sender Is _favoriteOpenButton) Then
-            OpenBookmarks(FolderList_for_Post)
+            OpenBookmarks(keys)
         ElseIf cd_ap_Send = (sender Is _favoriteNewBookmarkMenuItem) OrElse
             cd_ap_Send = (sender Is _favoriteNewBookmarkButton) Then
-            CopyBookmarks(FolderList_for_Post)
+            CopyBookmarks(keys)
         ElseIf cd_ap_Send = (sender Is _favoriteNewFolderMenuItem) OrElse
             cd_ap_Send = (sender Is _favoriteNewFolderButton) Then
-            AddFolder(FolderList_for_Post)
+            AddFolder(keys)
         ElseIf cd_ap_Send = (sender Is _favoriteRenameMenuItem) OrElse
             cd_ap_Send = (sender Is _favoriteRenameButton) Then
-            RenameBookmarks(FolderList_for_Post)
+            RenameBookmarks(keys)
         ElseIf cd_ap_Send = (sender Is _favoriteScheduleMenuItem) OrElse
             cd_ap_Send = (sender Is _favoriteScheduleButton) Then
-            EditSchedules(FolderList_for_Post)
+            EditSchedules(keys)
         ElseIf cd_ap_Send = (sender Is _favoriteAddNotesMenuItem) OrElse
             cd_ap_Send = (sender Is _favoriteAddNotesButton) Then
-            EditBookmarks(FolderList_for_Post)
+            EditBookmarks(keys)
         ElseIf cd_ap_Send = (sender Is _favoritePropertiesMenuItem) Then
             ' Properties open for the first selected key only. An empty selection does nothing.
-            If FolderList_for_Post.Count > 0 Then
-                ShowProperties(FolderList_for_Post(0), False)
+            If keys.Count > 0 Then
+                ShowProperties(keys(0), False)
             End If
         ElseIf cd_ap_Send = (sender Is _closeMenuItem) Then
             _favoriteContextMenu.Close()
@@ -302,12 +302,12 @@ Partial Public Class frmMain
     Private Sub OnAppMenuButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' CType throws InvalidCastException for any sender that is not a ButtonSpecAppMenu.
-        Dim GalleryMenu As ButtonSpecAppMenu = CType(sender, ButtonSpecAppMenu)
+        Dim button As ButtonSpecAppMenu = CType(sender, ButtonSpecAppMenu)
 
         Select Case True
-            Case GalleryMenu Is _appMenuExitButton : ShowConfirmDialog()
-            Case GalleryMenu Is _appMenuOptionsButton : ShowOptions()
-            Case GalleryMenu Is _appMenuHideButton : SaveWindowState()
+            Case button Is _appMenuExitButton : ShowConfirmDialog()
+            Case button Is _appMenuOptionsButton : ShowOptions()
+            Case button Is _appMenuHideButton : SaveWindowState()
         End Select
     End Sub
 
@@ -318,14 +318,14 @@ Partial Public Class frmMain
     Private Sub OnCommunityButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' CType throws InvalidCastException for any sender that is not a KryptonRibbonGroupButton.
-        Dim b_KryptonHelper As KryptonRibbonGroupButton = CType(sender, KryptonRibbonGroupButton)
+        Dim button As KryptonRibbonGroupButton = CType(sender, KryptonRibbonGroupButton)
         ' This is read once, before any dialog below can save a name. A branch that logs in still
         ' sees the earlier value.
         Dim IsPeekABoo_User As Boolean = (SettingsAccessor.GetSettings().Community_UserName.Length > 0)
 
         Select Case True
 
-            Case b_KryptonHelper Is _communityJoinButton
+            Case button Is _communityJoinButton
                 ' The dialog has already disabled these buttons on success; setting them again
                 ' changes nothing.
                 If ShowCommunityUserDialog(True) Then
@@ -333,7 +333,7 @@ Partial Public Class frmMain
                     _communityUserCreateButton.Enabled = False
                 End If
 
-            Case b_KryptonHelper Is _communitySyncLibraryButton
+            Case button Is _communitySyncLibraryButton
                 Using frm_CommunityJoin As New frmCommunityJoin()
                     With frm_CommunityJoin
                         .RegistrationCode = _accountFilter
@@ -352,7 +352,7 @@ Partial Public Class frmMain
                     End With
                 End Using
 
-            Case b_KryptonHelper Is _remoteDeleteButton
+            Case button Is _remoteDeleteButton
                 Dim frmCD As New frmCommunityDelete
                 With frmCD
                     .RegistrationCode = _accountFilter
@@ -378,7 +378,7 @@ Partial Public Class frmMain
                     .ShowDialog()
                 End With
 
-            Case b_KryptonHelper Is _communityUserLoginButton Or b_KryptonHelper Is _remoteUserLoginButton
+            Case button Is _communityUserLoginButton Or button Is _remoteUserLoginButton
 
                 Using frmUser As New frmCommunityUser
                     With frmUser
@@ -422,7 +422,7 @@ Partial Public Class frmMain
                 ' This runs whether the dialog was accepted or cancelled.
                 UpdateMenuState()
 
-            Case b_KryptonHelper Is _communityUserCreateButton Or b_KryptonHelper Is _remoteUserCreateButton
+            Case button Is _communityUserCreateButton Or button Is _remoteUserCreateButton
                 Using frmCreateUser As New frmCommunityCreateUser
                     With frmCreateUser
                         .RegistrationCode = _accountFilter
@@ -445,10 +445,10 @@ Partial Public Class frmMain
                     End With
                 End Using
 
-            Case b_KryptonHelper Is _communityLearnMoreButton
+            Case button Is _communityLearnMoreButton
                 Process.Start(ResourceStrings.DecodeString(118704580))
 
-            Case b_KryptonHelper Is _communityInterestButton
+            Case button Is _communityInterestButton
 
                 ' A user who has no account yet must create one or log in first
                 If IsPeekABoo_User = False AndAlso ShowCommunityUserDialog(False) = False Then Exit Sub
@@ -469,7 +469,7 @@ Partial Public Class frmMain
                     End With
                 End Using
 
-            Case b_KryptonHelper Is _communityTopWebSitesButton
+            Case button Is _communityTopWebSitesButton
 
                 ClosingLongForm()
                 ResetCommunitySearch()
@@ -487,7 +487,7 @@ Partial Public Class frmMain
                     End With
                 End Using
 
-            Case b_KryptonHelper Is _communityAddButton
+            Case button Is _communityAddButton
                 ' RunWorkerAsync throws while a BackgroundWorker is busy. A second click during a
                 ' run is therefore ignored.
                 If Not _syncServicesWorker.IsBusy Then
@@ -500,7 +500,7 @@ Partial Public Class frmMain
                     _syncServicesWorker.RunWorkerAsync()
                 End If
 
-            Case b_KryptonHelper Is _remoteAccountSelectButton
+            Case button Is _remoteAccountSelectButton
 
                 If IsPeekABoo_User = False AndAlso ShowCommunityUserDialog(False) = False Then Exit Sub
 
@@ -521,7 +521,7 @@ Partial Public Class frmMain
                     End With
                 End Using
 
-            Case b_KryptonHelper Is _remoteSyncAccountButton
+            Case button Is _remoteSyncAccountButton
 
                 If IsPeekABoo_User = False AndAlso ShowCommunityUserDialog(False) = False Then Exit Sub
 
