@@ -161,46 +161,44 @@ Partial Public Class frmMain
         Dim keys As List(Of String) = GetSelectedKeys()
         ' This starts for every sender, including one that no branch matches.
         _toolTipFadeOutTimer.Start()
-        ' Because this flag is always True, each test below reduces to "sender Is X". The first
-        ' match wins, and a menu item and its ribbon button share one action.
-        Dim cd_ap_Send As Boolean = True
+        ' The first match wins, and a menu item and its ribbon button share one action.
 
-        If cd_ap_Send = (sender Is _favoritePageChangesMenuItem) OrElse
-            cd_ap_Send = (sender Is _favoritePageChangesButton) Then
+        If sender Is _favoritePageChangesMenuItem OrElse
+            sender Is _favoritePageChangesButton Then
             ShowBookmarks(keys, True)
-        ElseIf cd_ap_Send = (sender Is _favoriteDeleteMenuItem) OrElse
-            cd_ap_Send = (sender Is _favoriteDeleteButton) Then
+        ElseIf sender Is _favoriteDeleteMenuItem OrElse
+            sender Is _favoriteDeleteButton Then
             ' Ignore the action while the user is typing in one of the text fields
             If Not _notesTextBox.Focused AndAlso Not _tagsTextBox.Focused AndAlso Not _searchComboBox.Focused Then
                 RemoveBookmarks(keys, True)
             End If
-        ElseIf cd_ap_Send = (sender Is _favoriteUpdatePageMenuItem) OrElse
-            cd_ap_Send = (sender Is _favoriteUpdatePageButton) Then
+        ElseIf sender Is _favoriteUpdatePageMenuItem OrElse
+            sender Is _favoriteUpdatePageButton Then
             QueueBookmarkLoad(keys)
-        ElseIf cd_ap_Send = (sender Is _favoriteOpenMenuItem) OrElse
-            cd_ap_Send = (sender Is _favoriteOpenButton) Then
+        ElseIf sender Is _favoriteOpenMenuItem OrElse
+            sender Is _favoriteOpenButton Then
             OpenBookmarks(keys)
-        ElseIf cd_ap_Send = (sender Is _favoriteNewBookmarkMenuItem) OrElse
-            cd_ap_Send = (sender Is _favoriteNewBookmarkButton) Then
+        ElseIf sender Is _favoriteNewBookmarkMenuItem OrElse
+            sender Is _favoriteNewBookmarkButton Then
             CopyBookmarks(keys)
-        ElseIf cd_ap_Send = (sender Is _favoriteNewFolderMenuItem) OrElse
-            cd_ap_Send = (sender Is _favoriteNewFolderButton) Then
+        ElseIf sender Is _favoriteNewFolderMenuItem OrElse
+            sender Is _favoriteNewFolderButton Then
             AddFolder(keys)
-        ElseIf cd_ap_Send = (sender Is _favoriteRenameMenuItem) OrElse
-            cd_ap_Send = (sender Is _favoriteRenameButton) Then
+        ElseIf sender Is _favoriteRenameMenuItem OrElse
+            sender Is _favoriteRenameButton Then
             RenameBookmarks(keys)
-        ElseIf cd_ap_Send = (sender Is _favoriteScheduleMenuItem) OrElse
-            cd_ap_Send = (sender Is _favoriteScheduleButton) Then
+        ElseIf sender Is _favoriteScheduleMenuItem OrElse
+            sender Is _favoriteScheduleButton Then
             EditSchedules(keys)
-        ElseIf cd_ap_Send = (sender Is _favoriteAddNotesMenuItem) OrElse
-            cd_ap_Send = (sender Is _favoriteAddNotesButton) Then
+        ElseIf sender Is _favoriteAddNotesMenuItem OrElse
+            sender Is _favoriteAddNotesButton Then
             EditBookmarks(keys)
-        ElseIf cd_ap_Send = (sender Is _favoritePropertiesMenuItem) Then
+        ElseIf sender Is _favoritePropertiesMenuItem Then
             ' Properties open for the first selected key only. An empty selection does nothing.
             If keys.Count > 0 Then
                 ShowProperties(keys(0), False)
             End If
-        ElseIf cd_ap_Send = (sender Is _closeMenuItem) Then
+        ElseIf sender Is _closeMenuItem Then
             _favoriteContextMenu.Close()
             _menuPopup.Hide()
         End If

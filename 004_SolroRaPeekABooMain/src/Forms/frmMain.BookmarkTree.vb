@@ -600,12 +600,9 @@ Namespace Forms
                                     End If
                                 End If
                                 node_child = Node
-                                Dim sort_method As Boolean = True
-                                ' sort_method is always True, so each test is true when that
-                                ' button is checked. The first checked button wins, in the order
-                                ' Secondary, Tertiary, Primary. If none is checked, the bookmark
+                                ' The first checked button wins. If none is checked, the bookmark
                                 ' is not placed under this computer.
-                                If sort_method = _viewByAtoZButton.Checked Then
+                                If _viewByAtoZButton.Checked Then
                                     'sort into secondary menu by first letter in bookmark
                                     Dim value As Integer = 0
                                     Dim key As String = ResourceStrings.DecodeString(118743513)
@@ -629,7 +626,7 @@ Namespace Forms
                                         ' always carries the current child count.
                                         node_child.Text = String.Format(ResourceStrings.DecodeString(118734917), key, node_child.Nodes.Count)
                                     End If
-                                ElseIf sort_method = _viewByWebSiteButton.Checked Then
+                                ElseIf _viewByWebSiteButton.Checked Then
                                     'sub folders to main parent folder
                                     in_items6 = AddMenu(in_items2, String.Format(ResourceStrings.DecodeString(118717543), bookmark.computer_name, bookmark.web_site))
                                     ' AddMenu handing back the same collection it was given is
@@ -645,7 +642,7 @@ Namespace Forms
                                     End If
                                     InsertNodeSorted(node_child.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
                                     node_child.Text = String.Format(ResourceStrings.DecodeString(118734917), bookmark.web_site, node_child.Nodes.Count)
-                                ElseIf sort_method = _viewByFolderButton.Checked Then
+                                ElseIf _viewByFolderButton.Checked Then
                                     menubar = _bookmarksTreeView.GetNodeByKey(bookmark.KeyFolder)
                                     in_items6 = AddMenu(in_items2, bookmark.KeyFolder)
                                     If menubar Is Nothing Then
