@@ -451,7 +451,7 @@ Namespace Forms
         Private Sub RebuildBookmarkTree()
             Try
                 Dim bookmark_list As Bookmarks.peek_bookmarksRow()
-                Dim menubar As EntrySet.Lists.Node
+                Dim folderNode As EntrySet.Lists.Node
                 Dim folders As Bookmarks.peek_foldersRow()
                 Dim menu_name As String
                 Dim in_items2, in_items3, in_items4, in_items5 As ToolStripItemCollection
@@ -643,13 +643,13 @@ Namespace Forms
                                     InsertNodeSorted(node_child.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
                                     node_child.Text = String.Format(ResourceStrings.DecodeString(118734917), bookmark.web_site, node_child.Nodes.Count)
                                 ElseIf _viewByFolderButton.Checked Then
-                                    menubar = _bookmarksTreeView.GetNodeByKey(bookmark.KeyFolder)
+                                    folderNode = _bookmarksTreeView.GetNodeByKey(bookmark.KeyFolder)
                                     in_items6 = AddMenu(in_items2, bookmark.KeyFolder)
-                                    If menubar Is Nothing Then
-                                        menubar = _bookmarksTreeView.GetNodeByKey(bookmark.peek_foldersRow.Key)
+                                    If folderNode Is Nothing Then
+                                        folderNode = _bookmarksTreeView.GetNodeByKey(bookmark.peek_foldersRow.Key)
                                     End If
-                                    If Not menubar Is Nothing Then
-                                        InsertNodeSorted(menubar.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
+                                    If Not folderNode Is Nothing Then
+                                        InsertNodeSorted(folderNode.Nodes, BuildBookmarkNode(bookmark, Nothing), bookmark.Key)
                                     End If
                                     AddToolStripMenuItemEx(in_items6, bookmark, True, False)
                                 End If
@@ -672,9 +672,7 @@ Namespace Forms
             ' The typed loop variable casts every child of the panel, so the panel must hold only
             ' ImageViewer controls. Only the first viewer whose Tag matches Key is taken.
             For Each ctl As ImageViewer In _thumbnailFlowPanel.Controls
-                Dim key2 As String
-                key2 = MessageBoxHelper.Describe(ctl.Tag)
-                If key2 = Key Then
+                If MessageBoxHelper.Describe(ctl.Tag) = Key Then
                     preview = ctl
                     Exit For
                 End If
@@ -693,13 +691,13 @@ Namespace Forms
             End If
         End Sub
 
-        Private Sub RemoveMenuItem(ByVal in_items1 As ToolStripItemCollection, ByVal item As String)
+        Private Sub RemoveMenuItem(ByVal items As ToolStripItemCollection, ByVal key As String)
             ' Find also searches nested drop-downs, but only the first match is passed to Remove
             ' on this collection, and that match must be a ToolStripMenuItem.
-            If in_items1.Find(item, True).Length > 0 Then
+            If items.Find(key, True).Length > 0 Then
                 Dim menu As ToolStripMenuItem
-                menu = CType(in_items1.Find(item, True)(0), ToolStripMenuItem)
-                in_items1.Remove(menu)
+                menu = CType(items.Find(key, True)(0), ToolStripMenuItem)
+                items.Remove(menu)
             End If
         End Sub
 
