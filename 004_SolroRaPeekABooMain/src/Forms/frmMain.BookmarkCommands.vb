@@ -52,11 +52,10 @@ Namespace Forms
         ''' <param name="sender">The text of the selected zoom button.</param>
         Private Sub SetImageZoom(ByVal sender As String)
 
-            Dim pnl = _previewPanel
             Dim image_height, image_width As Integer
             Dim p As New Point(0, 0)
 
-            pnl.AutoScrollPosition = p
+            _previewPanel.AutoScrollPosition = p
             _previewPanel.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
 
             With _previewPictureBox
@@ -161,8 +160,8 @@ Namespace Forms
         ''' <summary>
         ''' Renames the bookmarks and folders for the given keys
         ''' </summary>
-        ''' <param name="key">The search keys of the bookmarks and folders</param>
-        Private Sub RenameBookmarks(ByVal key As List(Of String))
+        ''' <param name="keys">The search keys of the bookmarks and folders</param>
+        Private Sub RenameBookmarks(ByVal keys As List(Of String))
 
             'load the bookmark information
             Dim frmRenameDialog As frmBookmarkRename = Nothing
@@ -171,7 +170,7 @@ Namespace Forms
             Dim strnewname As String
 
             ' With more than one item, the user confirms once up front; No renames nothing.
-            If key.Count > 1 Then
+            If keys.Count > 1 Then
                 Dim response = KryptonMessageBox.Show(Me, LocalizedResources.GetText060(), LocalizedResources.GetText864(), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
                 If response = Windows.Forms.DialogResult.No Then
@@ -180,7 +179,7 @@ Namespace Forms
             End If
 
             'Cycle for each bookmark or folder selected to be renamed
-            For Each eachKey In key
+            For Each eachKey In keys
                 ' Reset on every pass so a row from the previous key is never renamed by mistake.
                 Dim IsParentFolder As Boolean = False
                 bookmark = Nothing
@@ -305,9 +304,9 @@ Namespace Forms
 
                     ' Walks every grid row, not only the selected ones, and stops at the first one
                     ' tagged with this key.
-                    Dim selectedRows = From r As DataGridViewRow In _linksDataGridView.Rows Select r
+                    Dim rows = From r As DataGridViewRow In _linksDataGridView.Rows Select r
 
-                    For Each SelRow In selectedRows
+                    For Each SelRow In rows
                         If SelRow.Tag IsNot Nothing AndAlso MessageBoxHelper.ToSafeString(SelRow.Tag) = eachKey Then
                             SelRow.Cells(_pageNameColumn.Name).Value = strnewname
                             Exit For
@@ -353,8 +352,8 @@ Namespace Forms
         ''' <summary>
         ''' Lets the user set the schedule of each selected bookmark.
         ''' </summary>
-        ''' <param name="key">The keys of the bookmarks.</param>
-        Private Sub EditSchedules(ByRef key As List(Of String))
+        ''' <param name="keys">The keys of the bookmarks.</param>
+        Private Sub EditSchedules(ByRef keys As List(Of String))
 
             Dim eachKey As String
             Dim bookmark As peek_bookmarksRow
@@ -365,7 +364,7 @@ Namespace Forms
             ' page instead.
             If _viewSettings = Defaults.CommunitySelectMode.Registered OrElse _viewSettings = Defaults.CommunitySelectMode.Premium Then
 
-                For Each eachKey In key
+                For Each eachKey In keys
                     If Not String.IsNullOrEmpty(eachKey) Then
                         frmSchedule = New frmSetSchedule()
                         bookmark = BookmarkDB.GetBookmarkByKey(eachKey)
@@ -533,9 +532,9 @@ Namespace Forms
         ''' Checks the free disk space and starts the background scan of the
         ''' given bookmarks, or of the bookmarks of the selected browsers.
         ''' </summary>
-        Private Sub LoadThumbnails(ByVal useParam As Boolean, ByVal k As List(Of peek_bookmarksRow))
+        Private Sub LoadThumbnails(ByVal useParam As Boolean, ByVal bookmarks As List(Of peek_bookmarksRow))
 
-            Dim DriveSpace As Integer
+            Dim bookmarkCount As Integer
             Dim TotalFileSize As Long
 
             Try
@@ -556,15 +555,15 @@ Namespace Forms
                 ' A shorter setting throws, and the Catch below swallows it.
                 Dim BaseDrive As New DriveInfo(My.Settings.Option_Base_File_Location.Substring(0, 2))
 
-                ' Holds a count of bookmarks, not bytes: every bookmark row when k is Nothing,
-                ' otherwise only the given ones.
-                DriveSpace = If(k Is Nothing, BookmarkDB.ds.peek_bookmarks.Rows.Count, k.Count)
+                ' Holds a count of bookmarks, not bytes: every bookmark row when bookmarks is
+                ' Nothing, otherwise only the given ones.
+                bookmarkCount = If(bookmarks Is Nothing, BookmarkDB.ds.peek_bookmarks.Rows.Count, bookmarks.Count)
 
                 ' Warns when free space is below 200,000 bytes per bookmark minus what the
                 ' program's files already take. For example, 100 bookmarks need 20,000,000 bytes;
                 ' with 5,000,000 bytes already on disk, less than 15,000,000 free raises the
                 ' warning. Cancel stops here, before any button is disabled.
-                If BaseDrive.AvailableFreeSpace < ((DriveSpace * 200000) - TotalFileSize) Then
+                If BaseDrive.AvailableFreeSpace < ((bookmarkCount * 200000) - TotalFileSize) Then
                     If KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1334(), Environment.NewLine), LocalizedResources.GetText1279(),
                                        MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Cancel Then
                         Exit Sub
@@ -587,19 +586,18 @@ Namespace Forms
             _isShuttingDown = useParam
 
             'Load only specific bookmarks.
-            If k IsNot Nothing Then
+            If bookmarks IsNot Nothing Then
                 SetProgressBarValue()
-                _updateAllBookmarksWorker.RunWorkerAsync(k)
+                _updateAllBookmarksWorker.RunWorkerAsync(bookmarks)
             Else
                 ' Each checked browser puts its number (0, 1, 2) into the filter and each
                 ' unchecked one puts -1, so only rows of checked browsers are scanned.
-                Dim bkmrksParentFolder = CType(BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118718313),
+                Dim rows = CType(BookmarkDB.ds.peek_bookmarks.Select(String.Format(ResourceStrings.DecodeString(118718313),
                         If(_viewIeMenuItem.Checked, 0, -1),
                         If(_viewFirefoxMenuItem.Checked, 1, -1),
                         If(_viewChromeMenuItem.Checked, 2, -1))), peek_bookmarksRow())
 
-                Dim SortedList As List(Of peek_bookmarksRow) = bkmrksParentFolder.ToList()
-                _updateAllBookmarksWorker.RunWorkerAsync(SortedList)
+                _updateAllBookmarksWorker.RunWorkerAsync(rows.ToList())
             End If
 
 
@@ -618,16 +616,16 @@ Namespace Forms
         ''' <summary>
         ''' Collects the bookmarks for the given keys and starts browsing them in the background.
         ''' </summary>
-        ''' <param name="k">The keys of the bookmarks and folders.</param>
-        Private Sub QueueBookmarkLoad(ByVal k As List(Of String))
+        ''' <param name="keys">The keys of the bookmarks and folders.</param>
+        Private Sub QueueBookmarkLoad(ByVal keys As List(Of String))
 
-            Dim _folder As peek_foldersRow = Nothing
-            Dim _bookmark As peek_bookmarksRow = Nothing
-            Dim _bookmarks() As peek_bookmarksRow = Nothing
+            Dim folder As peek_foldersRow = Nothing
+            Dim bookmark As peek_bookmarksRow = Nothing
+            Dim folderBookmarks() As peek_bookmarksRow = Nothing
 
             'Load all the bookmarks based on the key
             'value passed to this function
-            Dim b As New List(Of peek_bookmarksRow)
+            Dim bookmarks As New List(Of peek_bookmarksRow)
 
             ' While a browse is running, the new request is dropped, not queued.
             If _updateBookmarkWorker.IsBusy = True Then Exit Sub
@@ -643,53 +641,53 @@ Namespace Forms
                 .LoadingCircleControl.Active = True
             End With
 
-            For Each eachKey In k
-                _folder = Nothing
-                _bookmark = Nothing
+            For Each eachKey In keys
+                folder = Nothing
+                bookmark = Nothing
 
                 If eachKey.StartsWith(ResourceStrings.DecodeString(118743483)) Then
 
-                    _bookmark = BookmarkDB.GetBookmarkByKey(eachKey)
+                    bookmark = BookmarkDB.GetBookmarkByKey(eachKey)
                     ' The label shows each bookmark in turn, so it ends on the last one.
-                    Me._statusHeaderLabel.Values.Text = String.Format(LocalizedResources.GetText1207(), _bookmark.bookmark_name)
+                    Me._statusHeaderLabel.Values.Text = String.Format(LocalizedResources.GetText1207(), bookmark.bookmark_name)
 
                     _statusHeaderLabel.Invalidate()
 
                     ' The status line is only written while no scan is running.
                     If _updateAllBookmarksWorker.IsBusy = False Then
-                        _pageUpdateStatusLabel.Text = String.Format(LocalizedResources.GetText1207(), _bookmark.bookmark_name)
+                        _pageUpdateStatusLabel.Text = String.Format(LocalizedResources.GetText1207(), bookmark.bookmark_name)
                     End If
 
                 ElseIf eachKey.StartsWith(ResourceStrings.DecodeString(118735197)) Then
 
-                    _folder = BookmarkDB.GetFolderByKey(eachKey)
+                    folder = BookmarkDB.GetFolderByKey(eachKey)
 
                 End If
 
                 'Evaluate if we need to return one bookmark
                 'or evaluate the entire folder
-                If _folder IsNot Nothing Then
+                If folder IsNot Nothing Then
                     'This is a folder of bookmarks.
-                    Select Case _folder.folder_type
+                    Select Case folder.folder_type
                         ' Folder types 5 and 6 use their own child rows; every other type goes
                         ' through GetFolderBookmarks.
                         Case 5, 6
 
-                            _bookmarks = _folder.Getpeek_bookmarksRows()
+                            folderBookmarks = folder.Getpeek_bookmarksRows()
 
                         Case Else
 
-                            _bookmarks = GetAllBookmarks(eachKey)
+                            folderBookmarks = GetAllBookmarks(eachKey)
 
                     End Select
 
                     ' Nothing removes duplicates, so a bookmark selected along with its folder is
                     ' browsed twice.
-                    b.AddRange(_bookmarks)
+                    bookmarks.AddRange(folderBookmarks)
 
-                ElseIf _bookmark IsNot Nothing Then
+                ElseIf bookmark IsNot Nothing Then
                     'We are only evaluating a single bookmark
-                    b.Add(_bookmark)
+                    bookmarks.Add(bookmark)
                     ' Set for every single bookmark key, even though _currentViewer does not
                     ' change here.
                     _previousViewer = _currentViewer
@@ -701,7 +699,7 @@ Namespace Forms
             _trayNotifyIcon.Icon = Global.SolroRa.PeekABoo.Main.My.Resources.Resources.App_Update_Refresh
 
             'Start the browsing of bookmarks
-            _updateBookmarkWorker.RunWorkerAsync(b)
+            _updateBookmarkWorker.RunWorkerAsync(bookmarks)
 
         End Sub
 
