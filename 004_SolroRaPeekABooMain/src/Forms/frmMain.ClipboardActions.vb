@@ -71,9 +71,9 @@ Partial Public Class frmMain
 				Dim to_folder As Data.Bookmarks.peek_foldersRow = BookmarkDB.GetFolderByKey(target)
 
 				If from_folder.folder_type = to_folder.folder_type Then
-					' temp_int starts as the target's id. It becomes -1 once the target already
+					' parentId starts as the target's id. It becomes -1 once the target already
 					' has a subfolder with the same name, which means the two folders are merged.
-					Dim temp_int As Integer = to_folder.folder_id
+					Dim parentId As Integer = to_folder.folder_id
 					PasteFile(from_folder.FolderApplicationPath, String.Format(ResourceStrings.DecodeString(118726336), to_folder.FolderApplicationPath, from_folder.folder_name))
 
 					Dim sub_folders As Data.Bookmarks.peek_foldersRow() = BookmarkDB.GetFoldersByKey(to_folder.Key)
@@ -82,7 +82,7 @@ Partial Public Class frmMain
 						' The name match ignores case, so "News" and "news" merge. to_folder then
 						' points at the existing subfolder, not the drop target.
 						If folder.folder_name.ToLower = from_folder.folder_name.ToLower Then
-							temp_int = -1
+							parentId = -1
 							to_folder = folder
 						End If
 					Next
@@ -92,7 +92,7 @@ Partial Public Class frmMain
 							PasteFile(from_folder.PathFull, to_folder.PathFull)
 							' On a merge the dragged node's children move under the existing
 							' folder's node, and then the dragged node and row are removed.
-							If temp_int = -1 Then
+							If parentId = -1 Then
 								Dim dragged_node As Node = _bookmarksTreeView.GetNodeByKey(dragged)
 								Dim newParent As Node = _bookmarksTreeView.GetNodeByKey(to_folder.Key)
 
@@ -100,8 +100,7 @@ Partial Public Class frmMain
 								' dragged_node.Nodes, which would shift the indexes of a forward
 								' loop.
 								For i As Integer = dragged_node.Nodes.Count - 1 To 0 Step -1
-									Dim nodex As Node = CType(dragged_node.Nodes(i), Node)
-									nodex.MoveTo(newParent)
+									dragged_node.Nodes(i).MoveTo(newParent)
 								Next
 
 								_bookmarksTreeView.Nodes.Remove(dragged_node)
@@ -110,14 +109,14 @@ Partial Public Class frmMain
 
 								from_folder.Delete(True)
 							Else
-								from_folder.parent_id = temp_int
+								from_folder.parent_id = parentId
 							End If
 						Case TypeOfBookmark.Firefox
-							from_folder.parent_id = temp_int
+							from_folder.parent_id = parentId
 							BookmarkDB.FirefoxItemMove(from_folder.browser_id, to_folder.browser_id)
 						Case TypeOfBookmark.Chrome
 							BookmarkDB.ChromeFolderMove(from_folder, to_folder)
-							from_folder.parent_id = temp_int
+							from_folder.parent_id = parentId
 					End Select
 
 					' Only the first checked view button is refreshed, and it is shown at the
@@ -244,7 +243,7 @@ Partial Public Class frmMain
 					from_bookmark.folder_id = to_folder.folder_id
 					' This is the target folder's browser id, which FirefoxItemMove uses as the
 					' destination.
-					Dim temp_int As Integer = to_folder.browser_id
+					Dim targetBrowserId As Integer = to_folder.browser_id
 
 					CollapseAllFolders()
 
@@ -273,7 +272,7 @@ Partial Public Class frmMain
 									End Try
 								End If
 							Case TypeOfBookmark.Firefox
-								BookmarkDB.FirefoxItemMove(from_bookmark.browser_id, temp_int)
+								BookmarkDB.FirefoxItemMove(from_bookmark.browser_id, targetBrowserId)
 							Case TypeOfBookmark.Chrome
 								BookmarkDB.ChromeBookmarkMove(bmR, from_bookmark)
 						End Select
@@ -440,8 +439,7 @@ Partial Public Class frmMain
 
 
 				Else
-					Dim messages As New List(Of String)(New String() {bookmark_key})
-					OpenBookmarks(messages)
+					OpenBookmarks(New List(Of String)(New String() {bookmark_key}))
 
 				End If
 			End If
@@ -451,10 +449,10 @@ Partial Public Class frmMain
 	''' <summary>
 	''' Display all the bookmarks within a folder or display the contents of the dropdown for a bookmark.
 	''' </summary>
-	Private Sub OpenBookmarks(ByVal prog_ids As System.Collections.Generic.List(Of String))
-		For Each prog_id As String In prog_ids
+	Private Sub OpenBookmarks(ByVal keys As System.Collections.Generic.List(Of String))
+		For Each key As String In keys
 			' An empty id ends the whole method, so any ids after it are not opened.
-			If String.IsNullOrEmpty(prog_id) Then Exit Sub
+			If String.IsNullOrEmpty(key) Then Exit Sub
 
 			Dim max_in_tabs As Integer = SettingsAccessor.GetSettings().Option_Max_WindowsToOpen
 			Dim bookmarks As Data.Bookmarks.peek_bookmarksRow() = Nothing
@@ -469,13 +467,13 @@ Partial Public Class frmMain
 
 			' The key prefix tells a folder from a bookmark. A key with neither prefix leaves
 			' bookmarks as Nothing, and nothing is opened.
-			If prog_id.StartsWith(ResourceStrings.DecodeString(118735197)) Then
-				folder = BookmarkDB.GetFolderByKey(prog_id)
+			If key.StartsWith(ResourceStrings.DecodeString(118735197)) Then
+				folder = BookmarkDB.GetFolderByKey(key)
 				If Not folder Is Nothing Then
 					bookmarks = folder.Getpeek_bookmarksRows
 				End If
-			ElseIf prog_id.StartsWith(ResourceStrings.DecodeString(118743483)) Then
-				bookmarks = BookmarkDB.GetBookmarksByKey(prog_id)
+			ElseIf key.StartsWith(ResourceStrings.DecodeString(118743483)) Then
+				bookmarks = BookmarkDB.GetBookmarksByKey(key)
 				' A bookmark with no url stops the method after the message.
 				If bookmarks.Length > 0 AndAlso bookmarks(0).url Is Nothing Then
 					KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1022(), bookmarks(0).bookmark_name), LocalizedResources.GetText106(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
