@@ -289,11 +289,11 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub RefreshCommunityAfterChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnOptionsButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ShowOptions()
     End Sub
 
-    Private Sub ReloadCommunityData(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAboutButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ShowAbout()
     End Sub
 

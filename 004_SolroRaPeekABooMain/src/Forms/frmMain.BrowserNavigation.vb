@@ -101,7 +101,7 @@ Namespace Forms
 
             Select Case True
                 Case sender Is _bookmarksStatusLabel
-                    OnRibbonGroupButton01Click(_showManageButton, New EventArgs)
+                    OnShowPageButtonClick(_showManageButton, New EventArgs)
                 Case sender Is _deadLinksStatusLabel
                     _showDeadButton.PerformClick()
                 Case sender Is _duplicatesStatusLabel

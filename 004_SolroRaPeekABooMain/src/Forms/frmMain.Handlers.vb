@@ -37,7 +37,7 @@ Namespace Forms
                 AddHandler button.Click, AddressOf OnCommunityButtonClick
             Next
             For Each button As KryptonRibbonGroupButton In {_showManageButton, _showDuplicatesButton, _showDeadButton, _showSearchButton}
-                AddHandler button.Click, AddressOf OnRibbonGroupButton01Click
+                AddHandler button.Click, AddressOf OnShowPageButtonClick
             Next
             For Each button As KryptonRibbonGroupButton In {_ieOptionsButton, _firefoxOptionsButton, _chromeOptionsButton}
                 AddHandler button.Click, AddressOf SyncBrowserFilterMenu
@@ -49,7 +49,7 @@ Namespace Forms
                 Dim grouping As Integer = view
                 Dim sortClick As EventHandler = Sub(s, e)
                                                     SettingsAccessor.GetSettings().Option_Folder_View = grouping
-                                                    m_ribFolderDirect_DropDownItemClicked(s, e)
+                                                    OnSortButtonClick(s, e)
                                                 End Sub
                 AddHandler sortButtons(view).Click, sortClick
                 For Each item As ToolStripItem In sortItems(view)
@@ -109,8 +109,8 @@ Namespace Forms
                                            Next
                                        End Sub
             Next
-            AddHandler _showOptionDialogButton.Click, AddressOf RefreshCommunityAfterChange
-            AddHandler _helpAboutButton.Click, AddressOf ReloadCommunityData
+            AddHandler _showOptionDialogButton.Click, AddressOf OnOptionsButtonClick
+            AddHandler _helpAboutButton.Click, AddressOf OnAboutButtonClick
             AddHandler _helpCheckUpdatesButton.Click, Sub() ShowVersionCheck()
             AddHandler _helpRegistrationCodeButton.Click, Sub() ShowRegistrationDialog()
             AddHandler _helpRegisterButton.Click, Sub() RetryRegistration()

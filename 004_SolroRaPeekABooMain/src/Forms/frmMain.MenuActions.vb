@@ -232,7 +232,7 @@ Partial Public Class frmMain
         End Select
         Dim c As String = dataitem.GetName()
         If c = ResourceStrings.DecodeString(118737431) Then
-            Me.OnRibbonGroupButton01Click(Me._showSearchButton, New EventArgs)
+            Me.OnShowPageButtonClick(Me._showSearchButton, New EventArgs)
             Me.ShowFromTray()
             Me._searchComboBox.Text = CStr(dataitem.GetValue())
             Me._searchComboButton.PerformClick()
@@ -314,19 +314,19 @@ Partial Public Class frmMain
             If caption = LocalizedResources.GetText240() Then
                 Me._favoriteSortByFolderButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 0
-                Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByFolderButton, New EventArgs)
+                Me.OnSortButtonClick(Me._favoriteSortByFolderButton, New EventArgs)
             ElseIf caption = LocalizedResources.GetText1295() Then
                 Me._favoriteSortByWebSiteButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 1
-                Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByWebSiteButton, New EventArgs)
+                Me.OnSortButtonClick(Me._favoriteSortByWebSiteButton, New EventArgs)
             ElseIf caption = LocalizedResources.GetText065() Then
                 Me._favoriteSortByAtoZButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 2
-                Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByAtoZButton, New EventArgs)
+                Me.OnSortButtonClick(Me._favoriteSortByAtoZButton, New EventArgs)
             ElseIf caption = LocalizedResources.GetText110() Then
                 Me._favoriteSortByTagsButton.Checked = True
                 SettingsAccessor.GetSettings().Option_Folder_View = 3
-                Me.m_ribFolderDirect_DropDownItemClicked(Me._favoriteSortByTagsButton, New EventArgs)
+                Me.OnSortButtonClick(Me._favoriteSortByTagsButton, New EventArgs)
             End If
         ElseIf c = ResourceStrings.DecodeString(118737492) Then
             Me._helpAboutButton.PerformClick()
@@ -493,7 +493,7 @@ Partial Public Class frmMain
     ''' The Manage, Duplicates, Dead and Search buttons each bring their page of the main
     ''' navigator forward.
     ''' </summary>
-    Private Sub OnRibbonGroupButton01Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnShowPageButtonClick(ByVal sender As Object, ByVal e As EventArgs)
         Select Case True
             Case sender Is Me._showManageButton : Me._mainNavigator.SelectedPage = Me._managePage
             Case sender Is Me._showDuplicatesButton : Me._mainNavigator.SelectedPage = Me._duplicatesPage
@@ -505,7 +505,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' A sort button was chosen: the tree is rebuilt in the grouping Option_Folder_View now holds.
     ''' </summary>
-    Private Sub m_ribFolderDirect_DropDownItemClicked(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnSortButtonClick(ByVal sender As Object, ByVal e As EventArgs)
         Me.RefreshFolderView(CType(SettingsAccessor.GetSettings().Option_Folder_View, Defaults.FolderGrouping), True)
     End Sub
 
