@@ -15,24 +15,24 @@ Namespace Forms
         ''' <summary>
         ''' Called when a file or folder has been created, changed or deleted
         ''' </summary>
-        Private Sub HandleFileSystemChange(ByVal e As Object, ByVal m As FileSystemEventArgs)
+        Private Sub HandleFileSystemChange(ByVal sender As Object, ByVal e As FileSystemEventArgs)
             Try
                 If Not _ignoreEvents Then
                     ' Only the lowercased path is tested for ".url". Every other path, whatever
                     ' its extension, is handled as a folder.
-                    If m.FullPath.ToLower.EndsWith(".url") Then
+                    If e.FullPath.ToLower.EndsWith(".url") Then
                         Dim bookmarkRow As Bookmarks.peek_bookmarksRow = _
-                            BookmarkDB.GetBookmarkByFileName(m.FullPath)
-                        Select Case m.ChangeType
+                            BookmarkDB.GetBookmarkByFileName(e.FullPath)
+                        Select Case e.ChangeType
                             Case WatcherChangeTypes.Changed
                                 If bookmarkRow IsNot Nothing Then
-                                    Dim info As New IO.FileInfo(m.FullPath)
+                                    Dim info As New IO.FileInfo(e.FullPath)
                                     ' The name is updated only when the file name without ".url"
                                     ' differs from the stored name. For example, "News.url" gives
                                     ' "News".
                                     If bookmarkRow.bookmark_name <> info.Name.Replace(".url", String.Empty) Then
                                         bookmarkRow.bookmark_name = info.Name.Replace(".url", String.Empty)
-                                        bookmarkRow.Update(m.FullPath)
+                                        bookmarkRow.Update(e.FullPath)
                                         BookmarkDB.UpdateDS()
                                         ' Find searches nested menus too. The text changes only
                                         ' when exactly one item has the key.
@@ -60,7 +60,7 @@ Namespace Forms
                                     _isClosing = False
                                     _ignoreEvents = False
                                 ElseIf bookmarkRow Is Nothing Then
-                                    bookmarkRow = BookmarkDB.BookmarkAddIE(m.FullPath)
+                                    bookmarkRow = BookmarkDB.BookmarkAddIE(e.FullPath)
                                     Select Case True
                                         ' Select Case True adds the item only to the first checked
                                         ' view button, in this order.
@@ -124,13 +124,13 @@ Namespace Forms
                         RefreshAfterChange()
                     Else
                         Dim folderRow As Bookmarks.peek_foldersRow = _
-                            BookmarkDB.GetFolderByFolderName(m.FullPath)
-                        Select Case m.ChangeType
+                            BookmarkDB.GetFolderByFolderName(e.FullPath)
+                        Select Case e.ChangeType
                             Case WatcherChangeTypes.Created
                                 If folderRow Is Nothing Then
                                     ' Folders are kept under the computer's name; the new row is
                                     ' found by its id.
-                                    Dim folderId As Integer = BookmarkDB.CreateNewFolder(m.FullPath, _
+                                    Dim folderId As Integer = BookmarkDB.CreateNewFolder(e.FullPath, _
                                         AppServices.GetComputer().Name, 0, 0)
                                     folderRow = BookmarkDB.ds.peek_folders.FindByfolder_id(folderId)
                                     BookmarkDB.UpdateDS()
@@ -177,20 +177,20 @@ Namespace Forms
         ''' <summary>
         ''' Called when a bookmark or folder is renamed
         ''' </summary>
-        Private Sub HandleFileRenamed(ByVal e As Object, ByVal m As RenamedEventArgs)
+        Private Sub HandleFileRenamed(ByVal sender As Object, ByVal e As RenamedEventArgs)
             ' The kind is decided by the old path. A ".url" file renamed to another extension
             ' still takes the bookmark branch.
-            If m.OldFullPath.ToLower.EndsWith(".url") Then
-                Dim info As New IO.FileInfo(m.FullPath)
+            If e.OldFullPath.ToLower.EndsWith(".url") Then
+                Dim info As New IO.FileInfo(e.FullPath)
                 Dim bookmarkRow As Bookmarks.peek_bookmarksRow = Nothing
                 ' The parent is looked up from the old path with the watched Favorites folder
                 ' stripped, lowercased. For example, Favorites "c:\fav" and old path
                 ' "c:\fav\news\a.url" give "\news\a.url".
-                Dim parentId As Integer = BookmarkDB.FindDirectoryParentID(m.OldFullPath.ToLower. _
+                Dim parentId As Integer = BookmarkDB.FindDirectoryParentID(e.OldFullPath.ToLower. _
                     Replace(BookmarkDB.FavoritesFolder.ToLower, String.Empty))
                 ' The old file name comes from OldName, because the row still holds the name from
                 ' before the rename. Mono parts its folders with "/".
-                Dim pathParts() As String = m.OldName.Split("\"c, "/"c)
+                Dim pathParts() As String = e.OldName.Split("\"c, "/"c)
                 bookmarkRow = BookmarkDB.GetBookmark(".url", pathParts(pathParts.Length - 1), parentId, AppServices.GetComputer().Name.ToLower)
                 If bookmarkRow IsNot Nothing Then
                     If bookmarkRow.file_name <> info.Name Then
@@ -243,10 +243,10 @@ Namespace Forms
             Else
                 ' FOLDER 
                 Dim folderRow As Bookmarks.peek_foldersRow = _
-                    BookmarkDB.GetFolderByFolderName(m.OldFullPath)
+                    BookmarkDB.GetFolderByFolderName(e.OldFullPath)
                 If folderRow IsNot Nothing Then
                     ' The watcher's Name is the path below Favorites; the row takes the folder's own name.
-                    Dim newName As String = IO.Path.GetFileName(m.FullPath)
+                    Dim newName As String = IO.Path.GetFileName(e.FullPath)
                     If folderRow.folder_name <> newName Then
                         Dim entryNode As Node = _bookmarksTreeView.GetNodeByKey(folderRow.Key)
                         Dim menuItems() As ToolStripItem = _bookmarkMenu.Items.Find(folderRow.Key, True)
@@ -288,31 +288,31 @@ Namespace Forms
             _anchorPoint = e
         End Sub
 
-        Private Sub OnPopupTimerTick(ByVal e As Object, ByVal m As EventArgs)
+        Private Sub OnPopupTimerTick(ByVal sender As Object, ByVal e As EventArgs)
             ' The sender is matched against the three popups in this order. Only the matching
             ' popup's timers are touched.
-            If TryCast(e, Popup) Is _menuPopup Then
+            If TryCast(sender, Popup) Is _menuPopup Then
                 _popupMenuFadeOutTimer.Start()
-            ElseIf TryCast(e, Popup) Is _activePopup Then
+            ElseIf TryCast(sender, Popup) Is _activePopup Then
                 _notifyFadeInTimer.Stop()
                 _notifyFadeOutTimer.Start()
-            ElseIf TryCast(e, Popup) Is _contextPopup Then
+            ElseIf TryCast(sender, Popup) Is _contextPopup Then
                 _toolTipFadeOutTimer.Start()
             End If
         End Sub
 
-        Private Sub OnSubPopupClosed(ByVal e As Object, ByVal m As EventArgs)
+        Private Sub OnSubPopupClosed(ByVal sender As Object, ByVal e As EventArgs)
             ' _activePopup must be set when this runs. The docked context browser is hidden along
             ' with it.
             _activePopup.Close()
             SetDockedWindowVisible("solrora.peekaboo.contextbrowser", False)
         End Sub
 
-        Private Sub OnTrayPopupOpened(ByVal e As Object, ByVal m As EventArgs)
+        Private Sub OnTrayPopupOpened(ByVal sender As Object, ByVal e As EventArgs)
             _toolTipFadeOutTimer.Start()
         End Sub
 
-        Private Sub RestartPopupTimers(ByVal e As Object, ByVal m As EventArgs)
+        Private Sub RestartPopupTimers(ByVal sender As Object, ByVal e As EventArgs)
             ' Each timer is tested for Nothing before use.
             If _toolTipFadeInTimer IsNot Nothing Then
                 _toolTipFadeInTimer.Stop()
@@ -327,9 +327,9 @@ Namespace Forms
 
 #Region " On FormClosing "
 
-        Private Sub HandleFormClosing(ByVal e As Object, ByVal m As FormClosingEventArgs)
+        Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
             ' Only shutdown and owner closing actually tear down the app.
-            Select Case m.CloseReason
+            Select Case e.CloseReason
                 Case CloseReason.WindowsShutDown, _
                 CloseReason.FormOwnerClosing
                     _trayNotifyIcon.Visible = False
@@ -344,7 +344,7 @@ Namespace Forms
                 Case Else
                     ' Every other close is cancelled and the window state saved, so the form stays
                     ' alive.
-                    m.Cancel = True
+                    e.Cancel = True
                     SaveWindowState()
             End Select
         End Sub
@@ -354,13 +354,13 @@ Namespace Forms
         ''' <summary>
         ''' Hide the popup list
         ''' </summary>
-        Private Sub HideMenuPopup(ByVal e As Object, ByVal m As EventArgs)
+        Private Sub HideMenuPopup(ByVal sender As Object, ByVal e As EventArgs)
             If _menuPopup IsNot Nothing Then
                 _menuPopup.Hide()
             End If
         End Sub
 
-        Private Sub OnFormLoad(ByVal e As Object, ByVal m As EventArgs)
+        Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs)
             Application.EnableVisualStyles()
             ' The form is shown far off screen so its window exists without being seen. It is
             ' hidden again before InitializeMainWindow, and only then moved to the saved location.
@@ -399,7 +399,7 @@ Namespace Forms
         ''' <summary>
         ''' Make sure all popup menus and toolbars are closed
         ''' </summary>
-        Private Sub HidePopups(ByVal e As Object, ByVal m As EventArgs)
+        Private Sub HidePopups(ByVal sender As Object, ByVal e As EventArgs)
             If _contextPopup IsNot Nothing Then
                 _contextPopup.Close()
             End If
@@ -412,7 +412,7 @@ Namespace Forms
         ''' <summary>
         ''' Updates the options automatically if they have changed
         ''' </summary>
-        Private Sub ApplyCheckedButtons(ByVal e As Object, ByVal m As EventArgs)
+        Private Sub ApplyCheckedButtons(ByVal sender As Object, ByVal e As EventArgs)
             ' SetImageZoom runs once for each unchecked button, in the order shown, with that
             ' button's Text.
             If _previewDefaultButton.Checked = ButtonCheckState.Unchecked Then
@@ -450,7 +450,7 @@ Namespace Forms
         ''' <summary>
         ''' Sets the color palette based on the currently selected option
         ''' </summary>
-        Private Sub OnPaletteModeChanged(ByVal e As Object, ByVal m As EventArgs)
+        Private Sub OnPaletteModeChanged(ByVal sender As Object, ByVal e As EventArgs)
             ' The index must follow the gallery's item order. An index outside 0 to 10 leaves the
             ' mode unchanged, but ApplyTheme still runs.
             Select Case _themeRibbonGroupGallery.SelectedIndex
