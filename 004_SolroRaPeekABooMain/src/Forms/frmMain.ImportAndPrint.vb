@@ -527,14 +527,14 @@ Namespace Forms
             RefreshAfterChange()
 
         End Sub
-        Private Sub frmMain_ShowPreview(ByVal Printer As Boolean, ByVal Landscape As Boolean, ByVal bookmarkKey As String)
+        Private Sub frmMain_ShowPreview(ByVal preview As Boolean, ByVal Landscape As Boolean, ByVal bookmarkKey As String)
 
             Dim pp As New CoolPrintPreview.CoolPrintPreviewDialog
 
             ' An empty key does nothing, whether previewing or printing.
             If Not String.IsNullOrEmpty(bookmarkKey) Then
                 ' True opens a preview dialog; False sends the document straight to the printer.
-                If Printer Then
+                If preview Then
                     If _gridListPanel.Visible Then
                         If PreparePrintDocument(False) Then
                             With pp
@@ -554,29 +554,29 @@ Namespace Forms
 
                             Bookmarks = GetAllBookmarks(bookmarkKey)
                             If Bookmarks IsNot Nothing Then
-                                Dim cdb As New BookmarkListPrinter(Bookmarks, Landscape)
+                                Dim listPrinter As New BookmarkListPrinter(Bookmarks, Landscape)
                                 ' The first checked button decides the page. With none checked,
                                 ' the printer keeps its own starting page.
                                 Select Case True
                                     Case _viewByAtoZButton.Checked
-                                        cdb.SetCurrentPage(1)
+                                        listPrinter.SetCurrentPage(1)
                                     Case _viewByFolderButton.Checked
-                                        cdb.SetCurrentPage(2)
+                                        listPrinter.SetCurrentPage(2)
                                     Case _viewByWebSiteButton.Checked
-                                        cdb.SetCurrentPage(3)
+                                        listPrinter.SetCurrentPage(3)
                                     Case _viewByTagsButton.Checked
-                                        cdb.SetCurrentPage(4)
+                                        listPrinter.SetCurrentPage(4)
                                 End Select
-                                pp.Document = cdb
+                                pp.Document = listPrinter
                             End If
                         Else
                             Dim bookmark As peek_bookmarksRow
 
                             bookmark = BookmarkDB.GetBookmarkByKey(bookmarkKey)
                             If bookmark IsNot Nothing Then
-                                Dim odb As New SingleBookmarkPrinter(bookmark, Landscape)
-                                odb.SetMargins(GetPrintMargins())
-                                pp.Document = odb
+                                Dim bookmarkPrinter As New SingleBookmarkPrinter(bookmark, Landscape)
+                                bookmarkPrinter.SetMargins(GetPrintMargins())
+                                pp.Document = bookmarkPrinter
                             End If
                         End If
 
@@ -603,18 +603,18 @@ Namespace Forms
 
                     folder = BookmarkDB.GetFolderByKey(bookmarkKey)
                     If folder IsNot Nothing Then
-                        Dim cdb As New BookmarkListPrinter(folder.Getpeek_bookmarksRows, Landscape)
+                        Dim listPrinter As New BookmarkListPrinter(folder.Getpeek_bookmarksRows, Landscape)
                         Select Case True
                             Case _viewByAtoZButton.Checked
-                                cdb.SetCurrentPage(1)
+                                listPrinter.SetCurrentPage(1)
                             Case _viewByFolderButton.Checked
-                                cdb.SetCurrentPage(2)
+                                listPrinter.SetCurrentPage(2)
                             Case _viewByWebSiteButton.Checked
-                                cdb.SetCurrentPage(3)
+                                listPrinter.SetCurrentPage(3)
                             Case _viewByTagsButton.Checked
-                                cdb.SetCurrentPage(4)
+                                listPrinter.SetCurrentPage(4)
                         End Select
-                        cdb.Print()
+                        listPrinter.Print()
 
                     End If
                 Else
@@ -622,8 +622,8 @@ Namespace Forms
 
                     bookmark = BookmarkDB.GetBookmarkByKey(bookmarkKey)
                     If bookmark IsNot Nothing Then
-                        Dim odb As New SingleBookmarkPrinter(bookmark, Landscape)
-                        odb.Print()
+                        Dim bookmarkPrinter As New SingleBookmarkPrinter(bookmark, Landscape)
+                        bookmarkPrinter.Print()
                     End If
                 End If
 
