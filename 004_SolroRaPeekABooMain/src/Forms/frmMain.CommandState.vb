@@ -27,7 +27,7 @@ Partial Public Class frmMain
         Dim row_folder As peek_foldersRow
         Dim key As String
 
-        Dim parent As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
+        Dim clickedItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
 
         row = Nothing
         row_folder = Nothing
@@ -36,7 +36,7 @@ Partial Public Class frmMain
         Application.DoEvents()
 
         Try
-            key = MessageBoxHelper.ObjectToString(parent.OwnerItem.Tag)
+            key = MessageBoxHelper.ObjectToString(clickedItem.OwnerItem.Tag)
 
             Dim tagmenu As ToolStripItemCollection
             tagmenu = AddMenu(Me._bookmarkMenu.Items, key)

@@ -86,8 +86,8 @@ Partial Public Class frmMain
 
         ' Demand runs before the Try, so a denied registry permission leaves this method with an
         ' exception instead of being swallowed below.
-        Dim rgProgE As New RegistryPermission(RegistryPermissionAccess.AllAccess, STARTUP_SUBKEY)
-        rgProgE.Demand()
+        Dim permission As New RegistryPermission(RegistryPermissionAccess.AllAccess, STARTUP_SUBKEY)
+        permission.Demand()
 
         Try
             rkSubKey = My.Computer.Registry.CurrentUser.OpenSubKey(STARTUP_SUBKEY, True)
@@ -108,9 +108,9 @@ Partial Public Class frmMain
         ' When the saved list is Nothing, the combo box keeps its current items.
         If Not My.Settings.Search_String_List Is Nothing Then
             _searchComboBox.Items.Clear()
-            Dim FileItem As String
-            For Each FileItem In My.Settings.Search_String_List
-                _searchComboBox.Items.Add(FileItem)
+            Dim searchText As String
+            For Each searchText In My.Settings.Search_String_List
+                _searchComboBox.Items.Add(searchText)
             Next
         End If
     End Sub
@@ -319,9 +319,9 @@ Partial Public Class frmMain
 
         If Not My.Settings.Search_String_List Is Nothing Then
             _searchComboBox.Items.Clear()
-            Dim k As String
-            For Each k In My.Settings.Search_String_List
-                _searchComboBox.Items.Add(k)
+            Dim searchText As String
+            For Each searchText In My.Settings.Search_String_List
+                _searchComboBox.Items.Add(searchText)
             Next
         Else
             ' This leaves a non-null list, so later code can add to it directly.
@@ -528,9 +528,9 @@ Partial Public Class frmMain
             ' Clearing keeps the same collection and refills it in the combo box order.
             My.Settings.Search_String_List.Clear()
         End If
-        Dim k As String
-        For Each k In _searchComboBox.Items
-            My.Settings.Search_String_List.Add(k)
+        Dim searchText As String
+        For Each searchText In _searchComboBox.Items
+            My.Settings.Search_String_List.Add(searchText)
         Next
 
         ' The bitmask is rebuilt from the three buttons. All unchecked saves 0, which the next

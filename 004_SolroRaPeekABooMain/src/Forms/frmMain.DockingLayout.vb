@@ -62,10 +62,10 @@ Namespace Forms
         _adsenseHeaderGroup.Dock = DockStyle.Right
 
         _dockableWorkspace.Dock = DockStyle.Fill
-        Dim dwMain As KryptonDockingWorkspace = _dockingManager.ManageWorkspace(_dockableWorkspace)
+        Dim workspace As KryptonDockingWorkspace = _dockingManager.ManageWorkspace(_dockableWorkspace)
 
         ' Add the content panel so it can be either docked or floated
-        _dockingManager.ManageControl(_mainPanel, dwMain)
+        _dockingManager.ManageControl(_mainPanel, workspace)
         _dockingManager.ManageFloating(Me)
 
         ' Create a page that contains the main navigator (the list, duplicates, dead links and search)
