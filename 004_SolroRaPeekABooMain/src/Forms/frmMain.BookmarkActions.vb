@@ -50,7 +50,7 @@ Partial Public Class frmMain
             rect = _linksDataGridView.GetCellDisplayRectangle(li.ColumnIndex, li.RowIndex, False)
 
             dgv = _linksDataGridView
-            Dim LocToPoint As Point = New Point(CInt(_linksDataGridView.Left), CInt(_linksDataGridView.Top + rect.Top))
+            Dim LocToPoint As Point = New Point(_linksDataGridView.Left, _linksDataGridView.Top + rect.Top)
             Dim tt_origin As Point = dgv.PointToScreen(LocToPoint)
 
             ' The halves come from the primary screen's working area. In the left half the popup's
@@ -69,10 +69,10 @@ Partial Public Class frmMain
                 ' In the right half, the above-or-below choice follows the row's screen position,
                 ' not the cursor.
                 If (tt_origin.Y < (Screen.PrimaryScreen.WorkingArea.Height / 2)) Then
-                    tt_Left = CInt(tt_origin.X + rect.Right - _contextPopup.Width)
+                    tt_Left = tt_origin.X + rect.Right - _contextPopup.Width
                     tt_top = tt_origin.Y + rect.Height
                 Else
-                    tt_Left = CInt(tt_origin.X + rect.Right - _contextPopup.Width)
+                    tt_Left = tt_origin.X + rect.Right - _contextPopup.Width
                     tt_top = tt_origin.Y - _contextPopup.Height
                 End If
             End If

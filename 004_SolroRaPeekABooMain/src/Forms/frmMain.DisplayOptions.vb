@@ -150,19 +150,19 @@ Partial Public Class frmMain
             Case Defaults.FolderGrouping.List
                 _viewByFolderButton.Checked = True
                 _favoriteSortByFolderButton.Checked = True
-                CType(_sortByFolderRadioButton, ToolStripMenuItem).Checked = True
+                _sortByFolderRadioButton.Checked = True
             Case Defaults.FolderGrouping.Thumbnail
                 _viewByWebSiteButton.Checked = True
                 _favoriteSortByWebSiteButton.Checked = True
-                CType(_sortBySiteNameRadioButton, ToolStripMenuItem).Checked = True
+                _sortBySiteNameRadioButton.Checked = True
             Case Defaults.FolderGrouping.Icon
                 _viewByAtoZButton.Checked = True
                 _favoriteSortByAtoZButton.Checked = True
-                CType(_sortByAtoZRadioButton, ToolStripMenuItem).Checked = True
+                _sortByAtoZRadioButton.Checked = True
             Case Defaults.FolderGrouping.Detail
                 _viewByTagsButton.Checked = True
                 _favoriteSortByTagsButton.Checked = True
-                CType(_sortByTagsRadioButton, ToolStripMenuItem).Checked = True
+                _sortByTagsRadioButton.Checked = True
         End Select
 
         Select Case My.Settings.Option_Theme
@@ -213,8 +213,8 @@ Partial Public Class frmMain
 
         ' Widths are saved with a trailing comma, for example "20,20,180,120,". The empty last
         ' item, non-numeric items and zeros fail the checks below and leave the default width.
-        Dim ListColumn() As String = My.Settings.Option_Column_List_Widths.Split(CChar(","))
-        For Count As Integer = 1 To CType(_linksDataGridView.ColumnCount - 2, Integer)
+        Dim ListColumn() As String = My.Settings.Option_Column_List_Widths.Split(","c)
+        For Count As Integer = 1 To _linksDataGridView.ColumnCount - 2
             ' Bit Count of Option_Column_List_Display shows column Count. For example, 6 (2+4)
             ' shows columns 1 and 2. Columns 0 and the last one are never toggled here.
             _linksDataGridView.Columns(Count).Visible = (My.Settings.Option_Column_List_Display And Math.Pow(2, Count)) <> 0
@@ -245,11 +245,11 @@ Partial Public Class frmMain
             ' The saved number picks which button is Unchecked. Option_Closing reads back the
             ' first Unchecked button in the order Image, Multimedia, Clear.
             Case 1
-                CType(_previewDefaultButton, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
+                _previewDefaultButton.Checked = ButtonCheckState.Unchecked
             Case 2
-                CType(_previewWidthButton, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
+                _previewWidthButton.Checked = ButtonCheckState.Unchecked
             Case Else
-                CType(_previewHeightButton, ButtonSpecAny).Checked = ButtonCheckState.Unchecked
+                _previewHeightButton.Checked = ButtonCheckState.Unchecked
         End Select
 
         With _thumbnailZoomSliderBar.Tracker
@@ -457,7 +457,7 @@ Partial Public Class frmMain
         Dim ColumnWidths As New System.Text.StringBuilder
         ' This writes columns 0 to ColumnCount-2, each followed by a comma, in the index order the
         ' loader reads.
-        For count As Integer = 0 To CType(_linksDataGridView.ColumnCount - 2, Integer)
+        For count As Integer = 0 To _linksDataGridView.ColumnCount - 2
             ColumnWidths.Append(_linksDataGridView.Columns(count).Width)
             ColumnWidths.Append(",")
         Next count
@@ -465,11 +465,11 @@ Partial Public Class frmMain
 
         ' The first button whose state equals Unchecked wins.
         Select Case ButtonCheckState.Unchecked
-            Case CType(_previewDefaultButton, ButtonSpecAny).Checked
+            Case _previewDefaultButton.Checked
                 My.Settings.Option_Preview_View = 1
-            Case CType(_previewWidthButton, ButtonSpecAny).Checked
+            Case _previewWidthButton.Checked
                 My.Settings.Option_Preview_View = 2
-            Case CType(_previewHeightButton, ButtonSpecAny).Checked
+            Case _previewHeightButton.Checked
                 My.Settings.Option_Preview_View = 3
         End Select
 

@@ -232,7 +232,7 @@ Namespace Forms
                                     viewer.TitleName = bookmarkRow.MenuName
                                     viewer.LoadImage(bookmarkRow.HTMLImagePage, 512, 512)
                                 Else
-                                    CType(viewer.lblName, Label).Text = bookmarkRow.MenuName
+                                    viewer.lblName.Text = bookmarkRow.MenuName
                                     viewer.Image = bookmarkRow.GetHTMLImage(512, 512, Nothing, True)
                                 End If
                                 Exit For

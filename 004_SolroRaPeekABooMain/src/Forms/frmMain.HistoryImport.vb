@@ -128,7 +128,7 @@ Namespace Forms
             Dim MyMaxBuffer As Int32 = 0
             Dim MyBuffer As Int32 = 0
 
-            Dim MyLong As Long = CType(0, Long)
+            Dim MyLong As Long = 0
             Dim MyBufferPointer As IntPtr = IntPtr.Zero, hFindCache As IntPtr = IntPtr.Zero
             Dim CacheResult As Boolean = False
 
@@ -313,7 +313,7 @@ Namespace Forms
 Time_To_Update_Display:
                 If GetCurrentSelectedStartView() = Defaults.CommunitySelectMode.icWelcome Then
                     SetHelpDocument(Nothing)
-                    CType(_mainWebBrowser, System.Windows.Forms.WebBrowser).Refresh()
+                    _mainWebBrowser.Refresh()
                 End If
                 LoadBookmarks()
             End If

@@ -260,8 +260,8 @@ Partial Public Class frmMain
         End If
 
         '-----------------------------------------------------------------------
-        If (CType(_previousWebBrowser, ExtendedWebBrowser).Document IsNot Nothing) _
-            AndAlso (CType(_previousWebBrowser, ExtendedWebBrowser).Document.Body IsNot Nothing) Then
+        If (_previousWebBrowser.Document IsNot Nothing) _
+            AndAlso (_previousWebBrowser.Document.Body IsNot Nothing) Then
             Select Case True
                 Case sender Is _previousWebFitHeightButton
                     CType(_previousWebBrowser, System.Windows.Forms.WebBrowser).Document.Body.Style = String.Format(ResourceStrings.DecodeString(118694303), 100)
@@ -314,7 +314,7 @@ Partial Public Class frmMain
         End If
 
         _pendingItems.Add(strSearch, String.Format(ResourceStrings.DecodeString(118694186), browser.Name), Nothing, Nothing)
-        searchString = strSearch.Replace(ResourceStrings.DecodeString(118717699), ResourceStrings.DecodeString(118739889)).Split(CChar("|"))
+        searchString = strSearch.Replace(ResourceStrings.DecodeString(118717699), ResourceStrings.DecodeString(118739889)).Split("|"c)
 
         ' This always uses case matching plus whole words (4 + 2 = 6), whatever the check boxes
         ' say.
