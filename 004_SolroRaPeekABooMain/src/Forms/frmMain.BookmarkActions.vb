@@ -579,12 +579,12 @@ Partial Public Class frmMain
                         ' A folder_type of 0, 1 or 2 disables the IE, Firefox or Chrome link
                         ' respectively.
                         Select Case folderRow.folder_type
-                            Case 0
+                            Case TypeOfBookmark.IE
                                 syncPanel.lnkSyncWithIE.Enabled = False
-                            Case 1
+                            Case TypeOfBookmark.FireFox
                                 syncPanel.lnkSyncWithFirefox.Enabled = False
                                 syncPanel.lnkSyncWithFirefox.Visible = BookmarkDB.FirefoxInstalled
-                            Case 2
+                            Case TypeOfBookmark.Chrome
                                 syncPanel.lnkSyncWithChrome.Enabled = False
                                 syncPanel.lnkSyncWithChrome.Visible = BookmarkDB.ChromeInstalled
                         End Select

@@ -671,7 +671,7 @@ Namespace Forms
                     Select Case folder.folder_type
                         ' Folder types 5 and 6 use their own child rows; every other type goes
                         ' through GetFolderBookmarks.
-                        Case 5, 6
+                        Case TypeOfBookmark.TopWebSite, TypeOfBookmark.Library
 
                             folderBookmarks = folder.Getpeek_bookmarksRows()
 

@@ -274,7 +274,7 @@ Namespace Forms
         ''' True when the browser filter shows bookmarks of this type; types past Chrome always show.
         ''' </summary>
         Private Function IsTypeShown(ByVal bookmarkType As Long) As Boolean
-            Return bookmarkType > 2 OrElse (SettingsAccessor.GetSettings().Option_Browser_Filter And (1 << CInt(bookmarkType))) <> 0
+            Return bookmarkType > BookMarkTypes.Chrome OrElse (SettingsAccessor.GetSettings().Option_Browser_Filter And (1 << CInt(bookmarkType))) <> 0
         End Function
 
         ''' <summary>

@@ -327,11 +327,11 @@ Partial Public Class frmMain
             ' Folder types 0, 1 and 2 each disable one of the three items. Any other type leaves
             ' all three enabled.
             Select Case row_folder.folder_type
-                Case 0
+                Case Data.BLL.TypeOfBookmark.IE
                     Me._syncWithIeMenuItem.Enabled = False
-                Case 1
+                Case Data.BLL.TypeOfBookmark.FireFox
                     Me._syncWithFirefoxMenuItem.Enabled = False
-                Case 2
+                Case Data.BLL.TypeOfBookmark.Chrome
                     Me._syncWithChromeMenuItem.Enabled = False
             End Select
         End If
@@ -361,7 +361,7 @@ Partial Public Class frmMain
                 End If
 
                 ' figure out default for moving bookmark
-                If row Is Nothing OrElse row.bookmark_type <= 2 Then
+                If row Is Nothing OrElse row.bookmark_type <= Data.BLL.TypeOfBookmark.Chrome Then
                     SetNavigationEnabled(canDelete)
                     SetMoveEnabled(canDelete)
                 Else
@@ -426,7 +426,7 @@ Partial Public Class frmMain
             ' In the alphabetic, website and tag views there is no delete, sync or properties.
             ' Move follows force_update alone.
             Case Me._viewByAtoZButton.Checked, Me._viewByWebSiteButton.Checked, Me._viewByTagsButton.Checked
-                If row Is Nothing OrElse row.bookmark_type <= 2 Then
+                If row Is Nothing OrElse row.bookmark_type <= Data.BLL.TypeOfBookmark.Chrome Then
                     SetNavigationEnabled(force_update)
                 Else
                     SetNavigationEnabled(True)

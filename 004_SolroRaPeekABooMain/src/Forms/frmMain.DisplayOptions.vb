@@ -442,13 +442,13 @@ Partial Public Class frmMain
 
         Select Case True
             Case _favoriteSortByFolderButton.Checked
-                My.Settings.Option_Folder_View = 0
+                My.Settings.Option_Folder_View = Defaults.FolderGrouping.DirectoryView
             Case _favoriteSortByWebSiteButton.Checked
-                My.Settings.Option_Folder_View = 1
+                My.Settings.Option_Folder_View = Defaults.FolderGrouping.WebsiteView
             Case _favoriteSortByAtoZButton.Checked
-                My.Settings.Option_Folder_View = 2
+                My.Settings.Option_Folder_View = Defaults.FolderGrouping.AlphabeticView
             Case _favoriteSortByTagsButton.Checked
-                My.Settings.Option_Folder_View = 3
+                My.Settings.Option_Folder_View = Defaults.FolderGrouping.TaggedItemsView
         End Select
 
         ' OptionsUpdate reads this index through its theme case list.

@@ -364,7 +364,7 @@ Namespace Forms
                     ' Watcher events are off only while Add runs. If Add throws, they are not
                     ' turned back on.
                     _shortCutsWatcher.EnableRaisingEvents = False
-                    If fold.folder_type = 0 Then
+                    If fold.folder_type = TypeOfBookmark.IE Then
                         ' ProperCase capitalises each word, so "my news" becomes "My News".
                         bookmark.Add(String.Format("javascript:Startup('+~1{0}|~2{1}')", _
                                                    fold.PathFull, _

@@ -313,19 +313,19 @@ Partial Public Class frmMain
             Dim caption As String = CStr(dataitem.GetValue()).Trim
             If caption = LocalizedResources.GetText240() Then
                 Me._favoriteSortByFolderButton.Checked = True
-                SettingsAccessor.GetSettings().Option_Folder_View = 0
+                SettingsAccessor.GetSettings().Option_Folder_View = Defaults.FolderGrouping.DirectoryView
                 Me.OnSortButtonClick(Me._favoriteSortByFolderButton, New EventArgs)
             ElseIf caption = LocalizedResources.GetText1295() Then
                 Me._favoriteSortByWebSiteButton.Checked = True
-                SettingsAccessor.GetSettings().Option_Folder_View = 1
+                SettingsAccessor.GetSettings().Option_Folder_View = Defaults.FolderGrouping.WebsiteView
                 Me.OnSortButtonClick(Me._favoriteSortByWebSiteButton, New EventArgs)
             ElseIf caption = LocalizedResources.GetText065() Then
                 Me._favoriteSortByAtoZButton.Checked = True
-                SettingsAccessor.GetSettings().Option_Folder_View = 2
+                SettingsAccessor.GetSettings().Option_Folder_View = Defaults.FolderGrouping.AlphabeticView
                 Me.OnSortButtonClick(Me._favoriteSortByAtoZButton, New EventArgs)
             ElseIf caption = LocalizedResources.GetText110() Then
                 Me._favoriteSortByTagsButton.Checked = True
-                SettingsAccessor.GetSettings().Option_Folder_View = 3
+                SettingsAccessor.GetSettings().Option_Folder_View = Defaults.FolderGrouping.TaggedItemsView
                 Me.OnSortButtonClick(Me._favoriteSortByTagsButton, New EventArgs)
             End If
         ElseIf c = ResourceStrings.DecodeString(118737492) Then
