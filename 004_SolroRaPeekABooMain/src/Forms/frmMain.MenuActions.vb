@@ -236,18 +236,14 @@ Partial Public Class frmMain
             Me.ShowFromTray()
             Me._searchComboBox.Text = CStr(dataitem.GetValue())
             Me._searchComboButton.PerformClick()
-            Dim a As Point
-            a = Me.Location
             ' A window with a negative X lies off the left edge, so it is moved back to a fixed
             ' on-screen position after being restored from the tray.
-            If a.X < 0 Then
+            If Me.Location.X < 0 Then
                 Me.Location = New Point(120, 120)
             End If
         ElseIf c = ResourceStrings.DecodeString(118737434) Then
             Me.ShowFromTray()
-            Dim l As Point
-            l = Me.Location
-            If l.X < 0 Then
+            If Me.Location.X < 0 Then
                 Me.Location = New Point(120, 120)
             End If
         ElseIf c = ResourceStrings.DecodeString(118737419) Then

@@ -49,9 +49,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub UncheckDockedWindowItem(sender As Object, e As CancelUniqueNameEventArgs)
 
-        Dim strKey As String = e.UniqueName
-
-        Select Case strKey
+        Select Case e.UniqueName
             Case ResourceStrings.DecodeString(118714755)
                 _viewDetailsPanelButton.Checked = False
             Case ResourceStrings.DecodeString(118718093)
@@ -61,9 +59,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub CheckDockedWindowItem(sender As Object, e As CancelUniqueNameEventArgs)
 
-        Dim strKey As String = e.UniqueName
-
-        Select Case strKey
+        Select Case e.UniqueName
             Case ResourceStrings.DecodeString(118714755)
                 _viewDetailsPanelButton.Checked = True
             Case ResourceStrings.DecodeString(118718093)

@@ -327,9 +327,7 @@ Namespace Forms
 
             ' The fixed 13 and 120 are added to the picked size. For example, 512 x 384 gives 525
             ' x 504, 341 x 256 gives 354 x 376, and 256 x 192 gives 269 x 312.
-            Dim finalsize As New Size(width:=finalwidth + 13, height:=finalheight + 120)
-
-            Return finalsize
+            Return New Size(width:=finalwidth + 13, height:=finalheight + 120)
         End Function
 
         ''' <summary>

@@ -77,8 +77,7 @@ Namespace Forms
             Dim stream As MemoryStream = New MemoryStream(bytes)
             ' The object graph comes back as stored, and the caller casts it to the type it
             ' expects.
-            Dim record As Object = binSerializer.Deserialize(stream)
-            Return record
+            Return binSerializer.Deserialize(stream)
          End If
          Return Nothing
       End Function
