@@ -255,7 +255,7 @@ Namespace Forms
                 item.Font = New Font(SystemFonts.MenuFont, FontStyle.Bold)
             End If
             AddHandler item.MouseUp, AddressOf OnItemMouseUp
-            AddHandler item.MouseEnter, AddressOf OnAddressSubmitted
+            AddHandler item.MouseEnter, AddressOf OnMenuItemMouseEnter
             items.Add(item)
             Return item
         End Function
@@ -733,7 +733,7 @@ Namespace Forms
                     p_menu.Tag = last_bookmark.KeyFolder
                     in_items.Add(p_menu)
                     AddHandler p_menu.Click, AddressOf OnRecentItemClick
-                    AddHandler p_menu.MouseEnter, AddressOf OnAddressSubmitted
+                    AddHandler p_menu.MouseEnter, AddressOf OnMenuItemMouseEnter
                 End If
             End If
         End Sub

@@ -97,7 +97,7 @@ Namespace Forms
 
         End Sub
 
-        Private Sub HandleMenuClick(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub OnStatusLabelClick(ByVal sender As Object, ByVal e As EventArgs)
 
             Select Case True
                 Case sender Is _bookmarksStatusLabel
@@ -126,7 +126,7 @@ Namespace Forms
 
         End Sub
 
-        Private Sub HandleButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub OnUpgradeRequested(ByVal sender As Object, ByVal e As EventArgs)
             _helpUpgradeButton.PerformClick()
         End Sub
 

@@ -288,7 +288,7 @@ Namespace Forms
             _anchorPoint = e
         End Sub
 
-        Private Sub OnPopupTimerTick(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub OnPopupClosed(ByVal sender As Object, ByVal e As EventArgs)
             ' The sender is matched against the three popups in this order. Only the matching
             ' popup's timers are touched.
             If TryCast(sender, Popup) Is _menuPopup Then

@@ -171,27 +171,27 @@ Namespace Forms
             Next
             AddHandler _browserFilterButton.ButtonClick, AddressOf ToggleDropDown
             For Each label As ToolStripStatusLabel In {_bookmarksStatusLabel, _deadLinksStatusLabel, _duplicatesStatusLabel}
-                AddHandler label.Click, AddressOf HandleMenuClick
+                AddHandler label.Click, AddressOf OnStatusLabelClick
             Next
-            AddHandler _removeAdSponsorsButton.Click, AddressOf HandleButtonClick
+            AddHandler _removeAdSponsorsButton.Click, AddressOf OnUpgradeRequested
 
             ' Tree, lists, preview, search and the page changes view.
             AddHandler _bookmarksTreeView.MouseUp, AddressOf OnTreeSelection
             AddHandler _bookmarksTreeView.KeyUp, AddressOf OnTreeSelection
             AddHandler _linksDataGridView.SelectionChanged, Sub() If _linksDataGridView.CurrentRow IsNot Nothing Then UpdateCommandState(False, MessageBoxHelper.ToSafeString(_linksDataGridView.CurrentRow.Tag))
             AddHandler _linksDataGridView.CellDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then OpenBookmarks(GetSelectedKeys())
-            AddHandler _linksDataGridView.MouseLeave, AddressOf StopSearchTimer
+            AddHandler _linksDataGridView.MouseLeave, AddressOf StopTooltipTimer
             AddHandler _searchDataGridView.CellDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then OpenBookmarks(New List(Of String) From {MessageBoxHelper.ToSafeString(_searchDataGridView.Rows(e.RowIndex).Tag)})
             AddHandler _searchComboButton.Click, Sub() ResetAndSearch(_searchComboBox.Text)
             AddHandler _columnsButton.Click, AddressOf OnOptionsClicked
             For Each button As ButtonSpecHeaderGroup In {_previewDefaultButton, _previewHeightButton, _previewWidthButton}
-                AddHandler button.Click, AddressOf SyncBrowserChecks
+                AddHandler button.Click, AddressOf OnPreviewSizeButtonClick
             Next
             AddHandler _previewPanel.Resize, AddressOf ApplyCheckedButtons
             AddHandler _selectAllButton.Click, Sub() ShownBookmarkList().SelectAll()
             AddHandler _selectDuplicatesButton.Click, AddressOf SelectDuplicates
             For Each button As ToolStripButton In {_filterDeleteButton, _filterAddToButton, _filterReplacedButton, _filterNoChangeButton}
-                AddHandler button.Click, AddressOf OpenTaggedUrl
+                AddHandler button.Click, AddressOf OnChangesFilterClick
             Next
 
             ' The page browsers and their tool bars.
@@ -285,8 +285,8 @@ Namespace Forms
                                                                           _menuPopup.MenuControl.SetThumbnailSizeIndex(SettingsAccessor.GetSettings().Option_Thumbnail_View)
                                                                           _menuPopup.MenuControl.SetSortByIndex(SettingsAccessor.GetSettings().Option_Folder_View)
                                                                       End Sub
-            AddHandler _contextPopup.Closed, AddressOf OnPopupTimerTick
-            AddHandler _activePopup.Closed, AddressOf OnPopupTimerTick
+            AddHandler _contextPopup.Closed, AddressOf OnPopupClosed
+            AddHandler _activePopup.Closed, AddressOf OnPopupClosed
             AddHandler _activePopup.Closed, Sub() _notificationClosed.Set()
             AddHandler _notificationPanel.NoThanks, AddressOf ShowBookmarks
             AddHandler _notificationPanel.ShowChanges, AddressOf AddListItem
@@ -295,7 +295,7 @@ Namespace Forms
                                                      SettingsAccessor.GetSettings().Option_NotifyWindow_Size = size
                                                  End Sub
             AddHandler _notificationPanel.Relocate, AddressOf SetAnchorPoint
-            AddHandler _notificationPanel.OnChange, AddressOf HandleButtonClick
+            AddHandler _notificationPanel.OnChange, AddressOf OnUpgradeRequested
             AddHandler _notificationPanel.NotificationShowEnds, AddressOf OnSubPopupClosed
             AddHandler _bookmarkMenu.Opened, AddressOf OnTrayPopupOpened
             AddHandler _bookmarkMenu.Closed, AddressOf RestartPopupTimers

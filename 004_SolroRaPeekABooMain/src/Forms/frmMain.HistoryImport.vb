@@ -524,7 +524,7 @@ Time_To_Update_Display:
             End With
         End Sub
 
-        Private Sub SyncBrowserChecks(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub OnPreviewSizeButtonClick(ByVal sender As Object, ByVal e As EventArgs)
             Dim itm As ButtonSpecHeaderGroup = DirectCast(sender, ButtonSpecHeaderGroup)
             SetImageZoom(itm.Text)
             ' Matches by button text, so if two buttons shared a text, the first matching case
@@ -542,7 +542,7 @@ Time_To_Update_Display:
             End Select
         End Sub
 
-        Private Sub OpenTaggedUrl(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub OnChangesFilterClick(ByVal sender As Object, ByVal e As EventArgs)
             If _currentWebBrowser.Tag IsNot Nothing Then
                 ShowBookmarkDiff(MessageBoxHelper.ToSafeString(_currentWebBrowser.Tag))
             End If
@@ -579,11 +579,11 @@ Time_To_Update_Display:
             End If
         End Sub
 
-        Private Sub StopSearchTimer(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub StopTooltipTimer(ByVal sender As Object, ByVal e As EventArgs)
             _toolTipTimer.Stop()
         End Sub
 
-        Private Sub OnAddressSubmitted(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub OnMenuItemMouseEnter(ByVal sender As Object, ByVal e As EventArgs)
             Dim key As String = MessageBoxHelper.ToSafeString(sender.Tag)
             If Not String.IsNullOrEmpty(key) Then
                 _pendingPaths.Clear()
