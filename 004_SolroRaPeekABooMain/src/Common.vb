@@ -56,10 +56,6 @@ Public NotInheritable Class InternetOptionsHelper
     Friend Function GetNotes(ByVal bookmark As peek_bookmarksRow, Optional ByVal fetch As Boolean = True) As String
         Return If(fetch, GetDescription(bookmark.url, bookmark.bookmark_name), bookmark.notes)
     End Function
-
-    Friend Function ea(ByVal bookmark As peek_bookmarksRow) As String
-        Return GetNotes(bookmark)
-    End Function
 End Class
 
 Public NotInheritable Class NamedValue

@@ -113,7 +113,7 @@ Public Class frmNewBookmark
         NotesTextBox.Text = "Extracting Information..."
         ' This paints the placeholder before the blocking extraction call.
         NotesTextBox.Refresh()
-        NotesTextBox.Text = optionsHelper.ea(CurrentBookmark)
+        NotesTextBox.Text = optionsHelper.GetNotes(CurrentBookmark)
     End Sub
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
         FadeResult = DialogResult.OK

@@ -25,7 +25,7 @@ Namespace Forms
             Next
             AddHandler _notesSaveButton.Click, Sub() SaveNotes()
             AddHandler _notesUndoButton.Click, Sub() ShowKeptDetails(SelectedBookmark(), True, False)
-            AddHandler _notesGetButton.Click, Sub() If SelectedBookmark() IsNot Nothing Then _notesTextBox.Text = New InternetOptionsHelper().ea(SelectedBookmark())
+            AddHandler _notesGetButton.Click, Sub() If SelectedBookmark() IsNot Nothing Then _notesTextBox.Text = New InternetOptionsHelper().GetNotes(SelectedBookmark())
             AddHandler _tagsSaveButton.Click, Sub() SaveTags()
             AddHandler _tagsUndoButton.Click, Sub() ShowKeptDetails(SelectedBookmark(), False, True)
             Dim stars() As PictureBox = {_starPictureBox1, _starPictureBox2, _starPictureBox3, _starPictureBox4, _starPictureBox5}
