@@ -523,7 +523,7 @@ Partial Public Class frmMain
 
                 If IsPeekABoo_User = False AndAlso ShowCommunityUserDialog(False) = False Then Exit Sub
 
-                SetSearchEnabled(False)
+                SetAccountSyncEnabled(False)
                 ResetCommunitySearch()
                 If Not _remoteSyncWorker.IsBusy Then
                     ' The worker receives the menu's own Items collection, not a snapshot.

@@ -129,7 +129,7 @@ Namespace Forms
 
                     ' Each dialog instance gets its own handler, so schedule changes made in it
                     ' update this form.
-                    AddHandler .ScheduleUpdated, AddressOf SetPropertyEnabled
+                    AddHandler .ScheduleUpdated, AddressOf SetNewItemEnabled
 
                     ' Only the bookmark dialog can open on the details tab.
                     If selectDetails = True Then .tabProperties.SelectedPage = (.tabDetails)
@@ -149,7 +149,7 @@ Namespace Forms
                         .StartPosition = FormStartPosition.CenterScreen
                     End If
 
-                    AddHandler .ScheduleUpdated, AddressOf SetPropertyEnabled
+                    AddHandler .ScheduleUpdated, AddressOf SetNewItemEnabled
 
                     .ShowDialog(Me)
                 End With

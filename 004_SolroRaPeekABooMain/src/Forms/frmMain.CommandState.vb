@@ -133,16 +133,16 @@ Partial Public Class frmMain
             ' grouping is still drawn below but is not stored.
             SetCurrentView(viewchange)
         End If
-        ' Start with every edit, sync, delete and toolbar command disabled, so nothing stays
+        ' Start with every copy, cut, paste and toolbar command disabled, so nothing stays
         ' enabled for a node that was just removed.
         SetDeadVisibility()
         Me._bookmarksTreeView.Visible = True
         Me._cloudTags.Visible = False
         Me._thumbnailFlowPanel.Tag = Nothing
         Me._linksDataGridView.Tag = Nothing
-        SetFolderEditEnabled(False)
-        SetSyncEnabled(False)
-        SetDeleteEnabled(False)
+        SetCopyEnabled(False)
+        SetCutEnabled(False)
+        SetPasteEnabled(False)
         SetToolbarEnabled(False)
         SetAllEditEnabled(False)
         ' Only the chosen view's buttons show checked.
@@ -360,17 +360,17 @@ Partial Public Class frmMain
                     canDelete = False
                 End If
 
-                ' figure out default for moving bookmark
+                ' figure out default for deleting and renaming bookmark
                 If row Is Nothing OrElse row.bookmark_type <= Data.BLL.TypeOfBookmark.Chrome Then
-                    SetNavigationEnabled(canDelete)
-                    SetMoveEnabled(canDelete)
+                    SetDeleteEnabled(canDelete)
+                    SetRenameEnabled(canDelete)
                 Else
                     If row_folder IsNot Nothing Then
                         Me._favoriteNewBookmarkMenuItem.Text = LocalizedResources.GetText031()
                         Me._favoriteNewBookmarkButton.TextLine1 = ResourceStrings.DecodeString(118704253)
                     End If
-                    SetNavigationEnabled(True)
-                    SetMoveEnabled(False)
+                    SetDeleteEnabled(True)
+                    SetRenameEnabled(False)
                 End If
 
                 ' Editing is blocked only for a folder that cannot be deleted.
@@ -383,39 +383,39 @@ Partial Public Class frmMain
                 End If
 
                 ' set copy/paste operations
-                SetDeleteEnabled(My.Computer.Clipboard.ContainsData(ResourceStrings.DecodeString(118704224)) OrElse My.Computer.Clipboard.ContainsData(ResourceStrings.DecodeString(118704541)) OrElse My.Computer.Clipboard.ContainsData(ResourceStrings.DecodeString(118704527)) OrElse My.Computer.Clipboard.ContainsData(ResourceStrings.DecodeString(118704574)))
+                SetPasteEnabled(My.Computer.Clipboard.ContainsData(ResourceStrings.DecodeString(118704224)) OrElse My.Computer.Clipboard.ContainsData(ResourceStrings.DecodeString(118704541)) OrElse My.Computer.Clipboard.ContainsData(ResourceStrings.DecodeString(118704527)) OrElse My.Computer.Clipboard.ContainsData(ResourceStrings.DecodeString(118704574)))
 
-                ' Bookmark types 5 and above always allow editing and sync and never allow paste,
+                ' Bookmark types 5 and above always allow copy and cut and never allow paste,
                 ' whatever canDelete says.
                 If row IsNot Nothing AndAlso row.bookmark_type >= 5 Then
                     bRefresh = True
-                    SetDeleteEnabled(False)
+                    SetPasteEnabled(False)
                 End If
 
-                SetFolderEditEnabled(bRefresh)
+                SetCopyEnabled(bRefresh)
 
                 Select Case True
-                    ' Either of these two radio choices turns sync off regardless of the
+                    ' Either of these two radio choices turns cut off regardless of the
                     ' selection.
                     Case Me._pasteMenuUrlRadioButton.Checked, Me._pasteMenuImageRadioButton.Checked
-                        SetSyncEnabled(False)
+                        SetCutEnabled(False)
 
                     Case Else
-                        SetSyncEnabled(bRefresh)
+                        SetCutEnabled(bRefresh)
                 End Select
 
                 If row_folder IsNot Nothing Then
                     Select Case row_folder.folder_type
                         Case 0, 5, 6, 7
-                            SetPropertyEnabled(row_folder IsNot Nothing)
+                            SetNewItemEnabled(row_folder IsNot Nothing)
                         Case 1, 2
-                            ' Types 1 and 2 show properties only for a selected node below the
-                            ' root. Types 3 and 4 leave the properties state as it was.
-                            SetPropertyEnabled((row_folder IsNot Nothing) And (Me._bookmarksTreeView.SelectedNode IsNot Nothing AndAlso Me._bookmarksTreeView.SelectedNode.IndentLevel > 0))
+                            ' Types 1 and 2 allow a new bookmark or folder only for a selected node below the
+                            ' root. Types 3 and 4 leave that state as it was.
+                            SetNewItemEnabled((row_folder IsNot Nothing) And (Me._bookmarksTreeView.SelectedNode IsNot Nothing AndAlso Me._bookmarksTreeView.SelectedNode.IndentLevel > 0))
                         Case 3, 4
                     End Select
                 Else
-                    SetPropertyEnabled(row_folder IsNot Nothing)
+                    SetNewItemEnabled(row_folder IsNot Nothing)
                 End If
 
                 If MessageBoxHelper.ObjectToString(Me._favoriteSyncWithButton.Tag) = ResourceStrings.DecodeString(118704207) Then
@@ -423,19 +423,19 @@ Partial Public Class frmMain
                     Me._syncWithMenuItem.Enabled = True
                 End If
 
-            ' In the alphabetic, website and tag views there is no delete, sync or properties.
-            ' Move follows force_update alone.
+            ' In the alphabetic, website and tag views there is no paste, cut or new bookmark or folder.
+            ' Rename follows force_update alone.
             Case Me._viewByAtoZButton.Checked, Me._viewByWebSiteButton.Checked, Me._viewByTagsButton.Checked
                 If row Is Nothing OrElse row.bookmark_type <= Data.BLL.TypeOfBookmark.Chrome Then
-                    SetNavigationEnabled(force_update)
+                    SetDeleteEnabled(force_update)
                 Else
-                    SetNavigationEnabled(True)
+                    SetDeleteEnabled(True)
                 End If
-                SetMoveEnabled(force_update)
-                SetDeleteEnabled(False)
-                SetSyncEnabled(False)
-                SetFolderEditEnabled(row IsNot Nothing)
-                SetPropertyEnabled(False)
+                SetRenameEnabled(force_update)
+                SetPasteEnabled(False)
+                SetCutEnabled(False)
+                SetCopyEnabled(row IsNot Nothing)
+                SetNewItemEnabled(False)
                 Me._favoriteSyncWithButton.Enabled = False
                 Me._syncWithMenuItem.Enabled = False
         End Select
@@ -513,39 +513,39 @@ Partial Public Class frmMain
     ''' Each Set helper keeps the ribbon button, the menu item and any QAT button for one command in
     ''' step.
     ''' </summary>
-    Private Sub SetNavigationEnabled(ByVal Enable As Boolean)
+    Private Sub SetDeleteEnabled(ByVal Enable As Boolean)
         Me._favoriteDeleteButton.Enabled = Enable
         Me._favoriteDeleteMenuItem.Enabled = Enable
         Me._quickAccessFavoriteDeleteButton.Enabled = Enable
     End Sub
 
-    Private Sub SetFolderEditEnabled(ByVal Enable As Boolean)
+    Private Sub SetCopyEnabled(ByVal Enable As Boolean)
         Me._favoriteEditCopyButton.Enabled = Enable
         Me._favoriteEditCopyMenuItem.Enabled = Enable
     End Sub
 
-    Private Sub SetSyncEnabled(ByVal Enable As Boolean)
+    Private Sub SetCutEnabled(ByVal Enable As Boolean)
         Me._favoriteEditCutButton.Enabled = Enable
         Me._favoriteEditCutMenuItem.Enabled = Enable
     End Sub
 
     Private Sub SetAllEditEnabled(ByVal Enable As Boolean)
-        SetFolderEditEnabled(Enable)
-        SetSyncEnabled(Enable)
-        SetDeleteEnabled(Enable)
+        SetCopyEnabled(Enable)
+        SetCutEnabled(Enable)
+        SetPasteEnabled(Enable)
     End Sub
 
     ''' <summary>
-    ''' Besides delete, this also carries the paste state computed from the clipboard in
+    ''' Carries the paste state computed from the clipboard in
     ''' UpdateCommandState.
     ''' </summary>
-    Private Sub SetDeleteEnabled(ByVal Enable As Boolean)
+    Private Sub SetPasteEnabled(ByVal Enable As Boolean)
         Me._favoriteEditPasteButton.Enabled = Enable
         Me._favoriteEditPasteMenuItem.Enabled = Enable
         Me._editPasteMenuItem.Enabled = Enable
     End Sub
 
-    Private Sub SetPropertyEnabled(ByVal Enable As Boolean)
+    Private Sub SetNewItemEnabled(ByVal Enable As Boolean)
         Me._favoriteNewBookmarkButton.Enabled = Enable
         Me._favoriteNewBookmarkMenuItem.Enabled = Enable
         Me._quickAccessFavoriteNewBookmarkButton.Enabled = Enable
@@ -574,14 +574,14 @@ Partial Public Class frmMain
         Me._favoriteEmailButton.ToolTipBody = AdjustTooltipText(Me._favoriteEmailButton.ToolTipBody)
     End Sub
 
-    Private Sub SetSearchEnabled(ByVal Enable As Boolean)
+    Private Sub SetAccountSyncEnabled(ByVal Enable As Boolean)
         Me._remoteSyncAccountButton.Enabled = Enable
         Me._utilitySyncAccountItem.Enabled = Enable
         Me._syncWithAccountItem.Enabled = Enable
         Me._syncWithAccountItem.Enabled = Enable
     End Sub
 
-    Private Sub SetMoveEnabled(ByVal Enable As Boolean)
+    Private Sub SetRenameEnabled(ByVal Enable As Boolean)
         Me._favoriteRenameButton.Enabled = Enable
         Me._favoriteRenameMenuItem.Enabled = Enable
         Me._quickAccessFavoriteRenameButton.Enabled = Enable

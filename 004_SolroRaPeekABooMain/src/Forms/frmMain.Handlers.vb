@@ -664,7 +664,7 @@ Namespace Forms
         End Sub
 
         Private Sub OnRemoteSyncCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs)
-            SetSearchEnabled(True)
+            SetAccountSyncEnabled(True)
             If e.Error IsNot Nothing Then
                 MessageBoxHelper.ShowMessage(e.Error.Message, LocalizedResources.GetText356(), True)
             Else

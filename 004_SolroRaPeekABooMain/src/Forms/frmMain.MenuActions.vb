@@ -172,7 +172,7 @@ Partial Public Class frmMain
         If online = False Then
             Me._communityAddButton.Enabled = online
             Me._utilitySyncLibraryItem.Enabled = Me._communityAddButton.Enabled
-            Me.SetSearchEnabled(online And fUpdateAccount)
+            Me.SetAccountSyncEnabled(online And fUpdateAccount)
         Else
             Me.UpdateMenuState()
             Try

@@ -428,7 +428,7 @@ Partial Public Class frmMain
         _favoriteScheduleButton.ToolTipBody = AdjustTooltipText(_favoriteScheduleButton.ToolTipBody)
         _helpUpgradeButton.Enabled = Not (_viewSettings = Defaults.CommunitySelectMode.Registered)
         _helpPurchaseButton.Enabled = Not (_viewSettings = Defaults.CommunitySelectMode.Registered)
-        SetSearchEnabled(bLicensed)
+        SetAccountSyncEnabled(bLicensed)
         _favoriteTotalLabel.Enabled = _remoteSyncAccountButton.Enabled
         _favoriteDateLabel.Enabled = _remoteSyncAccountButton.Enabled
         _menuPopup.MenuControl().GetAccountButton().Enabled = bHasUser And bEnable
