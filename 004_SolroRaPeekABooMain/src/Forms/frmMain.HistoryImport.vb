@@ -555,7 +555,7 @@ Time_To_Update_Display:
 
             ' sender.Tag is late-bound, so this file depends on Option Strict being off.
             Dim key As String = MessageBoxHelper.ToSafeString(sender.Tag)
-            Dim keys As New List(Of String)(New String() {MessageBoxHelper.ToSafeString(key)})
+            Dim keys As New List(Of String)(New String() {key})
 
             If Not String.IsNullOrEmpty(key) Then
 
