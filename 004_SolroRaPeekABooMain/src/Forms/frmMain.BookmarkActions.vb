@@ -161,8 +161,8 @@ Partial Public Class frmMain
         Dim keys As List(Of String) = GetSelectedKeys()
         ' This starts for every sender, including one that no branch matches.
         _toolTipFadeOutTimer.Start()
-        ' The first match wins, and a menu item and its ribbon button share one action.
 
+        ' The first match wins, and a menu item and its ribbon button share one action.
         If sender Is _favoritePageChangesMenuItem OrElse
             sender Is _favoritePageChangesButton Then
             ShowBookmarks(keys, True)

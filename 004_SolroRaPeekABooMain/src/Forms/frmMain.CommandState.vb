@@ -409,8 +409,8 @@ Partial Public Class frmMain
                         Case 0, 5, 6, 7
                             SetNewItemEnabled(row_folder IsNot Nothing)
                         Case 1, 2
-                            ' Types 1 and 2 allow a new bookmark or folder only for a selected node below the
-                            ' root. Types 3 and 4 leave that state as it was.
+                            ' Types 1 and 2 allow a new bookmark or folder only for a selected node below
+                            ' the root. Types 3 and 4 leave that state as it was.
                             SetNewItemEnabled((row_folder IsNot Nothing) And (Me._bookmarksTreeView.SelectedNode IsNot Nothing AndAlso Me._bookmarksTreeView.SelectedNode.IndentLevel > 0))
                         Case 3, 4
                     End Select
