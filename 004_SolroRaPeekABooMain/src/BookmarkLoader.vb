@@ -71,9 +71,9 @@ Public NotInheritable Class BookmarkLoader
             Return
         End If
 
-        ' Folder loads are raised through AfterRefreshBookmark with only the folder row set.
-        ' Handlers must check GetFolderRow as well.
-        RaiseEvent AfterRefreshBookmark(Me, New BookmarkEventArgs(folder))
+        ' Folder loads are raised through AfterRefreshFolder with only the folder row set.
+        ' Handlers read the row through GetFolderRow.
+        RaiseEvent AfterRefreshFolder(Me, New BookmarkEventArgs(folder))
     End Sub
 
     ''' <summary>
