@@ -25,12 +25,13 @@ Partial Class BookmarkPopup
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Me.PicIcon = New System.Windows.Forms.PictureBox()
         Me.BtnClose = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.LblName = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.BtnSetSchedule = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.BtnView = New ComponentFactory.Krypton.Toolkit.KryptonButton()
-        Me.TmrNoButton = New System.Windows.Forms.Timer()
+        Me.TmrNoButton = New System.Windows.Forms.Timer(Me.components)
         Me.GrpMain = New ComponentFactory.Krypton.Toolkit.KryptonGroup()
         Me.BtnBuy = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.KsdSize = New SolroRa.ControlsV.KryptonSlider()
@@ -39,6 +40,7 @@ Partial Class BookmarkPopup
         Me.PrgChanged = New SolroRa.Controls.XpProgressBar()
         Me.BtnViewChanges = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.SttMain = New SolroRa.ControlsV.SuperToolTip()
+        Me.components.Add(Me.SttMain)
         CType(Me.PicIcon, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GrpMain, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GrpMain.Panel.SuspendLayout()
