@@ -206,6 +206,7 @@ Partial Public NotInheritable Class BookmarkPopup
 
     Private Sub BtnBuy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnBuy.Click
         ' Unlike the other buttons, this restarts the display time instead of stopping it.
+        _showTimer.Stop()
         _showTimer.Start()
         RaiseEvent OnChange(Me.Parent, New EventArgs())
     End Sub
@@ -231,8 +232,7 @@ Partial Public NotInheritable Class BookmarkPopup
         ' The control must sit directly inside a PopupControl.Popup, or this cast throws.
         tmpPopup = DirectCast(Parent, SolroRa.Controls.PopupControl.Popup)
 
-        ' Looked up again by PageID, so LoadBookmark must already have set a key that finds a row.
-        ' The row is used below without a check.
+        ' Looked up again by PageID. With no matching row, the thumbnail is left as it is.
         page = SolroRa.PeekABoo.Data.BLL.BookmarkDB.GetBookmarkByKey(PageID)
 
         If side = 0 Then
@@ -256,7 +256,7 @@ Partial Public NotInheritable Class BookmarkPopup
 
         Me.LblName.MaximumSize = New Size(newWidth - 45, 0)
 
-        If File.Exists(page.HTMLImagePage(False)) Then
+        If page IsNot Nothing AndAlso File.Exists(page.HTMLImagePage(False)) Then
             Me.PicIcon.Image = page.GetHTMLImage(PicIcon.Width, PicIcon.Height, Nothing, True)
         End If
 
@@ -267,7 +267,7 @@ Partial Public NotInheritable Class BookmarkPopup
     Private Sub LblName_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LblName.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             _isDragging = True
-            _startLocation = e.Location
+            _startLocation = New Point(Cursor.Position.X - Parent.Location.X, Cursor.Position.Y - Parent.Location.Y)
         End If
 
     End Sub
