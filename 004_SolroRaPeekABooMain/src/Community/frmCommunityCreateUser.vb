@@ -55,9 +55,9 @@ Namespace Community
 
             If CheckEmailAddress = True Then
                 ' The name and password must each be at least 6 characters. The length counts the
-                ' untrimmed text, while trimmed values are sent.
-                If Not String.IsNullOrEmpty(Me.txtNewUserName.Text) AndAlso txtNewUserName.Text.Length >= 6 Then
-                    If Not String.IsNullOrEmpty(Me.txtUserPassword.Text) AndAlso txtUserPassword.Text.Length >= 6 Then
+                ' trimmed text, which is what is sent.
+                If Not String.IsNullOrEmpty(Me.txtNewUserName.Text) AndAlso txtNewUserName.Text.Trim().Length >= 6 Then
+                    If Not String.IsNullOrEmpty(Me.txtUserPassword.Text) AndAlso txtUserPassword.Text.Trim().Length >= 6 Then
                         Me.lblPleaseWait.Visible = True
                         Me.ctlLoadingCircle.Visible = True
                         ' The service call below blocks the UI thread, so the wait label and
@@ -158,6 +158,7 @@ Namespace Community
                 ' land on exactly 0 and this test is met.
                 If Me.Opacity = 0 Then
                     tmrMain.Stop()
+                    Me.m_tmrTimeOut.Stop()
                     Me.DialogResult = m_resResult
                     Me.Close()
                 End If
