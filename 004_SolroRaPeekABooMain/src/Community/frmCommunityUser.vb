@@ -70,7 +70,7 @@ Public Class frmCommunityUser
     Private Function IsValidEmailFormat(ByVal s As String) As Boolean
         Dim result As Boolean
         Try
-            result = System.Text.RegularExpressions.Regex.IsMatch(s, "^[a-z][a-z|0-9|]*([_][a-z|0-9]+)*([.][a-z|0-9]+([_][a-z|0-9]+)*)?@[a-z][a-z|0-9|]*\.([a-z][a-z|0-9]*(\.[a-z][a-z|0-9]*)?)$")
+            result = System.Text.RegularExpressions.Regex.IsMatch(s, "^[a-z][a-z|0-9|]*([_][a-z|0-9]+)*([.][a-z|0-9]+([_][a-z|0-9]+)*)?@[a-z][a-z|0-9|-]*\.([a-z][a-z|0-9-]*(\.[a-z][a-z|0-9-]*)?)$", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
         Catch ex As Exception
             Throw
         End Try
@@ -99,7 +99,7 @@ Public Class frmCommunityUser
     End Sub
     ''' <summary>
     ''' All four buttons stay disabled until RequestPasswordCompleted fires, and that handler
-    ''' enables them again.
+    ''' enables them again; a request that fails to start enables them at once.
     ''' </summary>
     Private Sub btnForgotPassword_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ForgotPasswordButton.Click
         'Check if email adress is valid
@@ -120,6 +120,14 @@ Public Class frmCommunityUser
             Catch ex As Exception
                 KryptonMessageBox.Show(Me, LocalizedResources.GetText1034(), _
                 LocalizedResources.GetText339(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                'Hide controls
+                Me.PleaseWaitLabel.Visible = False
+                Me.LoadingIndicator.Visible = False
+                'Enable controls
+                Me.CancelButton.Enabled = True
+                Me.LogoutButton.Enabled = True
+                Me.ForgotPasswordButton.Enabled = True
+                Me.LogonButton.Enabled = True
             End Try
         Else
             KryptonMessageBox.Show(Me, LocalizedResources.GetText1023(), _
@@ -230,6 +238,17 @@ Public Class frmCommunityUser
         Me.m_CheckServerTimer.Start()
         ' Handle web service asynchronous call events
         AddHandler Me.m_CommunityWebSvc.RequestPasswordCompleted, AddressOf Me.m_CommunityWebSvc_RequestPasswordCompleted
+    End Sub
+    Private Sub frmCommunityUser_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        'Stop and release the timers
+        If Me.m_CheckServerTimer IsNot Nothing Then
+            Me.m_CheckServerTimer.Stop()
+            Me.m_CheckServerTimer.Dispose()
+        End If
+        If Me.m_AnimationTimer IsNot Nothing Then
+            Me.m_AnimationTimer.Stop()
+            Me.m_AnimationTimer.Dispose()
+        End If
     End Sub
 #End Region
 
