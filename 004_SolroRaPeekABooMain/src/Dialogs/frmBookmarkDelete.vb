@@ -186,6 +186,7 @@ Public Class frmBookmarkDelete
       If (Me.Opacity = 0.0) Then
         ' Opacity is now 0% so stop the timer
         tmrFade.Stop()
+        tmrAutoClose.Stop()
         ' Auto-close never sets drpDialogResult, so in that case it keeps its default,
         ' DialogResult.None.
         Me.DialogResult = drpDialogResult
