@@ -156,6 +156,7 @@ Public Class frmBookmarkRename
             ' Form.Opacity clamps values below 0 to 0, so this exact comparison is always reached.
             If Me.Opacity = 0.0 Then
                 Me._FaderCheck.Stop()
+                Me._AutoCloseTimer.Stop()
 
                 Me.DialogResult = Me._CloseDialogResult
                 Me.Close()
