@@ -119,6 +119,7 @@ Partial Public Class frmOptions
             End If
 
         End If
+        dlgeditSchedule.Dispose()
     End Sub
 
     Private Sub OnUpdateScheduleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
@@ -151,6 +152,7 @@ Partial Public Class frmOptions
             End If
 
         End If
+        dlgeditSchedule.Dispose()
         ' With a pending change, the form is moved off-screen and ended through Button2 once
         ' the schedule editor closes.
         If GetPendingChange() Then
