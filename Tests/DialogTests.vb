@@ -1,8 +1,12 @@
+Imports System.Reflection
+Imports ComponentFactory.Krypton.Toolkit
 Imports SolroRa.PeekABoo.Data
 Imports SolroRa.PeekABoo.Main.Dialogs
 Imports Xunit
 
 Public Class DialogTests
+    Inherits DataTestBase
+
     ' The schedule dialog fills itself from the weekly schedule it is given and gives it back unchanged on OK.
     <Fact>
     Public Sub ScheduleDialogShowsWeeklyScheduleAndKeepsItOnOk()
@@ -18,5 +22,24 @@ Public Class DialogTests
             Assert.Equal(DialogResult.OK, form.DialogResult)
         End Using
         Assert.Equal(before, schedule.GetData())
+    End Sub
+
+    ' Help > Check for updates > Install: a download that fails (the offered file is not on the server) is
+    ' reported in a message, and the dialog stays open.
+    <Fact>
+    Public Sub UpdateDialogReportsAFailedDownload()
+        Dim listener = WebServicesHost.Start(2887)
+        Try
+            Using form As New frmVersionCheck
+                Const flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+                GetType(frmVersionCheck).GetProperty("IsUpdateAvailable", flags).SetValue(form, True)
+                GetType(frmVersionCheck).GetProperty("DownloadUrl", flags).SetValue(form, "http://localhost:2887/Download/Missing.exe")
+                form.Show()
+                AcceptingDialogs(Sub() CType(Member(form, "InstallButton"), KryptonButton).PerformClick())
+                Assert.True(form.Visible)
+            End Using
+        Finally
+            listener.Stop()
+        End Try
     End Sub
 End Class

@@ -135,7 +135,7 @@ Partial Public Class frmVersionCheck
             prgDownload.Value = 20
 
             If strNewVersion.IndexOf("<Error>") = -1 AndAlso strNewVersion.Length > 0 Then
-                If strNewVersion > My.Application.Info.Version.ToString Then
+                If New Version(strNewVersion) > My.Application.Info.Version Then
                     UpdateAvailableLabel.Visible = True
                     UpdateVersionLabel.Visible = True
                     UpdateVersionLabel.Values.ExtraText = String.Format("Your current version: {0}", My.Application.Info.Version.ToString)
@@ -168,16 +168,18 @@ Partial Public Class frmVersionCheck
     End Sub
 
     Private Sub DownloadUpdateFile()
-        Dim Stream As System.IO.Stream
+        Dim Stream As System.IO.Stream = Nothing
         Dim Buff(1023) As Byte
         Dim BytesRead As Integer
         Dim FileSource As System.Net.WebRequest
-        Dim FileResponse As System.Net.WebResponse
+        Dim FileResponse As System.Net.WebResponse = Nothing
         Dim saveFileName As String
+        Dim Saver As System.IO.Stream = Nothing
 
         saveFileName = String.Format("{0}\PeekAboo_", System.Environment.GetEnvironmentVariable("TEMP"))
 
         If DownloadUrl.Length > 0 Then
+            Try
             ' Create the Request
             FileSource = System.Net.WebRequest.Create(DownloadUrl)
             FileSource.Proxy = System.Net.WebRequest.DefaultWebProxy
@@ -185,11 +187,11 @@ Partial Public Class frmVersionCheck
 
             ' Get the Response
             FileResponse = FileSource.GetResponse()
+            saveFileName &= Path.GetExtension(FileResponse.ResponseUri.AbsolutePath)
 
             ' Create a stream to read from the response
             Stream = FileResponse.GetResponseStream
 
-            Dim Saver As Stream
             Dim BytesWritten As Integer
             ' Get the response size
             Dim ByteCount As Integer = CInt(FileResponse.ContentLength)
@@ -208,7 +210,7 @@ Partial Public Class frmVersionCheck
                   Saver.Write(Buff, 0, BytesRead)
 
                   ' Count the bytes written
-                  BytesWritten += 1024
+                  BytesWritten += BytesRead
 
                   If ByteCount > 0 AndAlso CInt((BytesWritten / ByteCount) * 100) <= prgDownload.Maximum Then
                         prgDownload.Value = CInt((BytesWritten / ByteCount) * 100)
@@ -220,6 +222,8 @@ Partial Public Class frmVersionCheck
                   System.Windows.Forms.Application.DoEvents()
 
                   If _bCancel = True Then
+                        Saver.Close()
+                        File.Delete(saveFileName)
                         Exit Sub
                   End If
             Loop
@@ -229,6 +233,13 @@ Partial Public Class frmVersionCheck
 
             ShellOpen(saveFileName)
             System.Windows.Forms.Application.Exit()
+            Catch ex As System.Exception
+                VDialog.Show(ex.Message, LocalizedResources.GetText344(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Finally
+                If Stream IsNot Nothing Then Stream.Close()
+                If FileResponse IsNot Nothing Then FileResponse.Close()
+                If Saver IsNot Nothing Then Saver.Close()
+            End Try
         Else
             VDialog.Show(String.Format(LocalizedResources.GetText1038(), System.Environment.NewLine), LocalizedResources.GetText344(), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
