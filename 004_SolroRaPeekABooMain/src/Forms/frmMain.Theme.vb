@@ -39,6 +39,7 @@ Namespace Forms
             ' Orange is the default selection border. Only the three Sparkle themes replace it.
             _borderColor = Drawing.Color.Orange
             Dim defaultTextColor As Drawing.Color
+            TextColor = pal.GetContentShortTextColor1(PaletteContentStyle.ButtonStandalone, PaletteState.Normal)
 
             With _bookmarksTreeView.Style
                 .NodeStyle.ForeColor = pal.GetContentShortTextColor1(CType(33, PaletteContentStyle), PaletteState.Normal)
@@ -287,7 +288,7 @@ Namespace Forms
             ' TextColor values above reach only the tree. Once the method returns, TextColor
             ' always holds the palette's button text colour. Themes that never assign TextColor in
             ' the first Select Case (Office2007Blue, Office2010Blue, Office2010Silver) therefore
-            ' give the tree the value left here by the previous call.
+            ' give the tree the current palette's button text colour, set before that Select Case.
             TextColor = pal.GetContentShortTextColor1(PaletteContentStyle.ButtonStandalone, PaletteState.Normal)
         End Sub
 
