@@ -368,8 +368,8 @@ Partial Public Class frmMain
             If Not strText.EndsWith(LocalizedResources.GetText640()) Then
                 strText = strText & Environment.NewLine & Environment.NewLine & LocalizedResources.GetText640()
             End If
-        ElseIf strText.EndsWith(LocalizedResources.GetText640()) AndAlso strText.Length > 31 Then
-            Return strText.Substring(0, strText.Length - 31)
+        ElseIf strText.EndsWith(Environment.NewLine & Environment.NewLine & LocalizedResources.GetText640()) Then
+            Return strText.Substring(0, strText.Length - (Environment.NewLine & Environment.NewLine & LocalizedResources.GetText640()).Length)
         End If
         Return strText
     End Function
@@ -468,6 +468,7 @@ Partial Public Class frmMain
         Try
             My.Settings.Save()
         Catch ex As Exception
+            KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1302(), Environment.NewLine, ex.Message), LocalizedResources.GetText728())
         End Try
     End Sub
 
