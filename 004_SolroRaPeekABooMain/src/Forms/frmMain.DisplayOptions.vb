@@ -82,7 +82,7 @@ Partial Public Class frmMain
             RefreshFolderView(CType(My.Settings.Option_Folder_View, Defaults.FolderGrouping), False)
         End If
 
-        Dim rkSubKey As RegistryKey
+        Dim rkSubKey As RegistryKey = Nothing
 
         ' Demand runs before the Try, so a denied registry permission leaves this method with an
         ' exception instead of being swallowed below.
@@ -99,10 +99,12 @@ Partial Public Class frmMain
                 ' False means a missing value raises no error.
                 rkSubKey.DeleteValue(My.Application.Info.AssemblyName, False)
             End If
-            rkSubKey = Nothing
         Catch ex As Exception
 
             ' Any permission problems are a user issue and shouldn't cause Peek-A-Boo to error
+        Finally
+            If rkSubKey IsNot Nothing Then rkSubKey.Close()
+            rkSubKey = Nothing
         End Try
 
         ' When the saved list is Nothing, the combo box keeps its current items.
@@ -594,14 +596,14 @@ Partial Public Class frmMain
                         _lastSearchText = Text
                         Flags = 0
                         If MatchCase Then
-                            Flags += 2
-                        End If
-                        If WholeWord Then
                             Flags += 4
                         End If
+                        If WholeWord Then
+                            Flags += 2
+                        End If
                         ' The count is a signed character limit: a positive value searches forward
-                        ' and a negative one backward from the range. Flags adds 2 for MatchCase
-                        ' and 4 for WholeWord, so both give 6 and neither gives 0.
+                        ' and a negative one backward from the range. Flags adds 4 for MatchCase
+                        ' and 2 for WholeWord, so both give 6 and neither gives 0.
                         Found = TextRange.findText(Text, If(Down, 999999, -999999), Flags)
                         If Found Then
                             TextRange.select()
