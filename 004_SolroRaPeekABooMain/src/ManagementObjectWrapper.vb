@@ -1399,7 +1399,9 @@ Partial Friend NotInheritable Class ManagementObjectWrapper
     
     <System.ComponentModel.BrowsableAttribute(true)>  _
     Friend Sub Delete()
-        Me._managementObject.Delete
+        If (Not (_isFromBaseObject)) Then
+            Me._managementObject.Delete
+        End If
     End Sub
     
     ''' <summary>
