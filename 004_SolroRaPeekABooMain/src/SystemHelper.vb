@@ -33,10 +33,10 @@ Friend Module SystemHelper
             Else
                 sVersion = "0"
             End If
+            Integer.TryParse(sVersion.Substring(0, 1), ver)
         Catch ex As Exception
             sVersion = "0"
         End Try
-        Integer.TryParse(sVersion.Substring(0, 1), ver)
         Return ver
     End Function
 
