@@ -95,4 +95,21 @@ Public Class BookmarkDBTests
         Assert.Equal("http://added.example.com/", Sql(places, "SELECT p.url FROM moz_bookmarks b JOIN moz_places p ON p.id = b.fk WHERE b.parent = 2 AND b.title = 'Added'"))
         Assert.Matches("""name"": ""Added"",\s+""type"": ""url"",\s+""url"": ""http://added.example.com/""", File.ReadAllText(chrome))
     End Sub
+
+    ' A save that fails (its deleted bookmark was already gone from the database) is rolled back, so
+    ' that after a reload the next save reaches the database.
+    <Fact>
+    Public Sub SaveAfterAFailedSaveReachesDatabase()
+        WriteUrl(Path.Combine(Favorites, "Site A.url"), "http://a.example.com/")
+        WriteUrl(Path.Combine(Favorites, "Site B.url"), "http://b.example.com/")
+        BookmarkDB.LoadBookmarks(True)
+        Sql(DAL.BookMarkDB.DBFileName, "DELETE FROM peek_bookmarks WHERE url = 'http://a.example.com/'")
+        BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.url = "http://a.example.com/").Delete(False)
+        Assert.Throws(Of DBConcurrencyException)(Sub() BookmarkDB.UpdateDS())
+
+        BookmarkDB.LoadBookmarks(False)
+        BookmarkDB.ds.peek_bookmarks.Single.Rename("Renamed")
+        BookmarkDB.UpdateDS()
+        Assert.Equal("Renamed", Sql(DAL.BookMarkDB.DBFileName, "SELECT bookmark_name FROM peek_bookmarks"))
+    End Sub
 End Class

@@ -19,11 +19,13 @@ Namespace DAL
         Private Shared ReadOnly m_firefoxProfile As String = String.Format("{0}\Mozilla\Firefox\profiles.ini", Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData))
 
         ''' <summary>
-        ''' Each instance opens a new connection and stores it in the shared field that every member
-        ''' uses.
+        ''' Each instance opens a connection, unless one is already open, and stores it in the shared
+        ''' field that every member uses.
         ''' </summary>
         Protected Sub New()
-            m_SQLConnPeekABoo = PeekABooDBOpen()
+            If m_SQLConnPeekABoo Is Nothing OrElse m_SQLConnPeekABoo.State = ConnectionState.Closed Then
+                m_SQLConnPeekABoo = PeekABooDBOpen()
+            End If
         End Sub
 
         Friend Shared Function BookmarksLoad(Optional ByVal InitLoad As Boolean = False) As Bookmarks
@@ -112,7 +114,11 @@ Namespace DAL
             Dim cmd As SQLiteCommand = m_SQLConnPeekABoo.CreateCommand
             ds = New Bookmarks
             cmd.CommandText = "SELECT * FROM sqlite_master"
-            Dim reader As SQLiteDataReader = cmd.ExecuteReader
+            Dim master As New DataTable
+            Using sqlReader As SQLiteDataReader = cmd.ExecuteReader
+                master.Load(sqlReader)
+            End Using
+            Dim reader As DataTableReader = master.CreateDataReader
             Dim sql As StringBuilder
             Dim createCmd As SQLiteCommand
             Dim tableCount As Integer
@@ -217,9 +223,9 @@ Namespace DAL
                 Try
                     reader = File.OpenText(m_ChromeDB)
                 Catch ex As Exception
-                    ' A lock is recognised only by the start of the exception text. Any other
-                    ' failure to open returns Nothing.
-                    If ex.Message.StartsWith("The file is locked") Then
+                    ' A lock is recognised by the start of the exception text or by a sharing
+                    ' violation. Any other failure to open returns Nothing.
+                    If ex.Message.StartsWith("The file is locked") OrElse (TypeOf ex Is IOException AndAlso (System.Runtime.InteropServices.Marshal.GetHRForException(ex) And &HFFFF) = 32) Then
                         ' An existing pending copy is reused as it stands. It is not refreshed
                         ' from the live file.
                         If Not File.Exists(pendingFile) Then
@@ -365,6 +371,7 @@ Namespace DAL
             While reader.Read
                 count += 1
             End While
+            reader.Close()
             cmd.Dispose()
             Return count > 0
         End Function
@@ -410,6 +417,7 @@ Namespace DAL
                 End Select
                 Exit While
             End While
+            reader.Close()
             cmd.Dispose()
 
             Return pos
@@ -426,11 +434,13 @@ Namespace DAL
         End Function
 
         ''' <summary>
-        ''' Only the reference is dropped and the pools cleared. Methods that test for Nothing open
-        ''' a fresh connection on their next call. The others need one opened first.
+        ''' The connection is closed, the reference dropped and the pools cleared. Methods that test
+        ''' for Nothing open a fresh connection on their next call. The others need one opened first.
         ''' </summary>
         Protected Shared Sub PeekABooDBClose()
             If m_SQLConnPeekABoo IsNot Nothing Then
+                m_SQLConnPeekABoo.Close()
+                m_SQLConnPeekABoo.Dispose()
                 m_SQLConnPeekABoo = Nothing
                 SQLiteConnection.ClearAllPools()
             End If
@@ -474,11 +484,16 @@ Namespace DAL
             ' Folders are written before bookmarks, and bookmarks before tags and history, so a
             ' new child row's foreign key finds its parent already stored.
             m_SQLConnPeekABoo.BeginTransaction()
-            daFolders.Update(ds.peek_folders)
-            daBookmarks.Update(ds.peek_bookmarks)
-            daTags.Update(ds.peek_tags)
-            daHistory.Update(ds.peek_update_history)
-            m_SQLConnPeekABoo.Commit()
+            Try
+                daFolders.Update(ds.peek_folders)
+                daBookmarks.Update(ds.peek_bookmarks)
+                daTags.Update(ds.peek_tags)
+                daHistory.Update(ds.peek_update_history)
+                m_SQLConnPeekABoo.Commit()
+            Catch
+                m_SQLConnPeekABoo.Rollback()
+                Throw
+            End Try
         End Sub
 
         ''' <summary>
@@ -561,7 +576,7 @@ Namespace DAL
                 hash = md5.Hash
                 checksum = New StringBuilder
                 For Each b As Byte In hash
-                    checksum.Append(String.Format("{0:X1}", b))
+                    checksum.Append(String.Format("{0:X2}", b))
                 Next
                 _bookmarks.checksum = checksum.ToString.ToLower
                 File.WriteAllText(m_ChromeDB, JsonConvert.SerializeObject(_bookmarks, Formatting.Indented))
