@@ -31,4 +31,24 @@ Public Class ScheduleTests
                        End Sub)
         Assert.Contains("OnScheduleTick", String.Concat(Directory.GetFiles(ConfigHome, "*.log", SearchOption.AllDirectories).Select(AddressOf File.ReadAllText)))
     End Sub
+
+    ' A repeating schedule is checked against its last run, which lies at or after its start time; each
+    ' runs again on its next day, weekday, week or month. A weekly check last run in December runs in
+    ' January, and one never run runs.
+    <Fact>
+    Public Sub RepeatingSchedulesRunAgainAfterTheirLastRun()
+        Dim clock As Date = Now
+        Dim start As TimeSpan = TimeSpan.FromMinutes(Math.Floor(clock.TimeOfDay.TotalMinutes))
+        Dim runs = Function(kind As String, processing As Date, lastRun As Date, lastUpdate As Date) As Boolean
+                       Dim schedule As New SolroRa.PeekABoo.Data.ScheduleItem(String.Format(kind, clock.Date.Add(start))) With {.StartedProcessingDate = processing.Add(clock.TimeOfDay), .LastUpdateDate = lastUpdate}
+                       Return schedule.RunUpdateNow(lastRun)
+                   End Function
+        Dim wednesday As New Date(2024, 3, 6)
+        Assert.True(runs("Daily;Start:{0};On:Days:2", wednesday, wednesday.AddDays(-2).Add(start), Nothing))
+        Assert.True(runs("Daily;Start:{0};On:WeekDay", wednesday, wednesday.AddDays(-1).Add(start), Nothing))
+        Assert.True(runs("Weekly;Start:{0};On:WEDNESDAY:;EveryWeek:1", wednesday, wednesday.AddDays(-7).Add(start), Nothing))
+        Assert.True(runs("Monthly;Start:{0};Option:0;Days:6;The:0:monday;Months:FEB:MAR:", wednesday, wednesday.AddMonths(-1).Add(start), Nothing))
+        Assert.True(runs("Weekly;Start:{0};On:MONDAY:;EveryWeek:1", New Date(2025, 1, 6), Nothing, New Date(2024, 12, 30).Add(start)))
+        Assert.True(runs("Weekly;Start:{0};On:WEDNESDAY:;EveryWeek:1", wednesday, Nothing, Nothing))
+    End Sub
 End Class

@@ -115,17 +115,19 @@ Imports System.Text
 
 	''' <summary>
 	''' Every timed branch returns True only when the clock is between the start time and 30 minutes
-	''' after it, and the last check's time of day was earlier than the start time. For a 23:45
+	''' after it, and the last check was on an earlier day (for the repeating kinds) or its time of
+	''' day was earlier than the start time. For a 23:45
 	''' start the window would end at 24:15, which Now.TimeOfDay never reaches, so only 15 minutes
 	''' remain.
 	''' </summary>
 	Public Function RunUpdateNow(Optional ByVal LastUpdate As Date = Nothing) As Boolean
 		Dim dtCheck As Date
 		If LastUpdate.Equals(Date.MinValue) Then
-			' Without a LastUpdate, the check date takes the year from StartedProcessingDate and
-			' the month and day from LastUpdateDate, at midnight, so any start time on that day
-			' counts as later.
-			dtCheck = New Date(m_StartedProcessingDate.Year, m_LastUpdateDate.Month, m_LastUpdateDate.Day, 0, 0, 0)
+			' Without a LastUpdate, the check date is LastUpdateDate at midnight, so any start
+			' time on that day counts as later. Never updated, it is the first of January of the
+			' StartedProcessingDate's year.
+			dtCheck = m_LastUpdateDate.Date
+			If dtCheck = Date.MinValue Then dtCheck = New Date(m_StartedProcessingDate.Year, 1, 1)
 		Else
 			dtCheck = LastUpdate
 		End If
@@ -167,7 +169,7 @@ Imports System.Text
 						End If
 					Case SCHEDULE_DAILY.EVERYDAYS
 						If DateDiff(DateInterval.Day, dtCheck.Date, m_StartedProcessingDate.Date) >= m_ScheduleDailyDays Then
-							If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay Then
+							If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay OrElse dtCheck.Date < m_StartedProcessingDate.Date Then
 								Dim TimeNow As TimeSpan = Now.TimeOfDay
 								If TimeNow >= m_ScheduleDateStart.TimeOfDay Then
 									If TimeNow <= m_ScheduleDateStart.TimeOfDay.Add(New TimeSpan(0, 30, 0)) Then
@@ -180,7 +182,7 @@ Imports System.Text
 						If DateDiff(DateInterval.Day, dtCheck.Date, m_StartedProcessingDate.Date) >= 1 Then
 							' DayOfWeek values 1 to 5 are Monday to Friday.
 							If m_StartedProcessingDate.DayOfWeek > 0 AndAlso m_StartedProcessingDate.DayOfWeek < 6 Then
-								If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay Then
+								If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay OrElse dtCheck.Date < m_StartedProcessingDate.Date Then
 									Dim TimeNow As TimeSpan = Now.TimeOfDay
 									If TimeNow >= m_ScheduleDateStart.TimeOfDay Then
 										If TimeNow <= m_ScheduleDateStart.TimeOfDay.Add(New TimeSpan(0, 30, 0)) Then
@@ -215,7 +217,7 @@ Imports System.Text
 							Today = "SUNDAY"
 					End Select
 					If m_ScheduleWeeklyDays.Contains(Today) Then
-						If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay Then
+						If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay OrElse dtCheck.Date < m_StartedProcessingDate.Date Then
 							Dim TimeNow As TimeSpan = Now.TimeOfDay
 							If TimeNow >= m_ScheduleDateStart.TimeOfDay Then
 								If TimeNow <= m_ScheduleDateStart.TimeOfDay.Add(New TimeSpan(0, 30, 0)) Then
@@ -236,7 +238,7 @@ Imports System.Text
 					If m_ScheduleMonthlyMonths.Contains(Choose(m_StartedProcessingDate.Month, "JAN", "FEB", "MAR", "APR", "MAY", "JUN", "JUL", "AUG", "SEP", "OCT", "NOV", "DEC").ToString) Then
 						If m_ScheduleMonthlyOption = 0 Then
 							If m_StartedProcessingDate.Day = m_ScheduleMonthlyDayNo Then
-								If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay Then
+								If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay OrElse dtCheck.Date < m_StartedProcessingDate.Date Then
 									Dim TimeNow As TimeSpan = Now.TimeOfDay
 									If TimeNow >= m_ScheduleDateStart.TimeOfDay Then
 										If TimeNow <= m_ScheduleDateStart.TimeOfDay.Add(New TimeSpan(0, 30, 0)) Then
@@ -247,10 +249,9 @@ Imports System.Text
 							End If
 						Else
 							' Gives the position of this weekday within the month. For example,
-							' day 10 on a Wednesday gives (10 - 3) / 7 = 1. Day 5 on a Friday
-							' gives 0. A negative result, such as day 3 on a Thursday, is set to
-							' 1.
-							Dim intWeek As Int32 = m_StartedProcessingDate.Day - m_StartedProcessingDate.DayOfWeek
+							' day 10 on a Wednesday gives (10 - 1) / 7 = 1. Day 5 on a Friday
+							' gives 0. Days 1 to 7 always give 0.
+							Dim intWeek As Int32 = m_StartedProcessingDate.Day - 1
 							If intWeek < 0 Then
 								intWeek = 1
 							Else
@@ -276,7 +277,7 @@ Imports System.Text
 							' ScheduleMonthlyPosition is a String, so this compares it with the
 							' Int32 through late-bound conversion.
 							If intWeek = m_ScheduleMonthlyPosition AndAlso m_StartedProcessingDate.DayOfWeek = Day Then
-								If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay Then
+								If dtCheck.TimeOfDay < m_ScheduleDateStart.TimeOfDay OrElse dtCheck.Date < m_StartedProcessingDate.Date Then
 									Dim TimeNow As TimeSpan = Now.TimeOfDay
 									If TimeNow >= m_ScheduleDateStart.TimeOfDay Then
 										If TimeNow <= m_ScheduleDateStart.TimeOfDay.Add(New TimeSpan(0, 30, 0)) Then
@@ -401,6 +402,7 @@ Imports System.Text
 							m_ScheduleMonthlyDay = strDetails(2)
 						End If
 
+						m_ScheduleMonthlyMonths = New Collection
 						strDetails = strParts(5).Split(":")
 						For Each strMonth In strDetails
 							Select Case strMonth.ToLower
