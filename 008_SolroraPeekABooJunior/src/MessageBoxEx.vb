@@ -37,6 +37,7 @@ Public NotInheritable Class MessageBoxEx
     Private _footerLinks As LinkLabel
     Private _helpKeyword As String
     Private _helpUrl As String
+    Private _backdropBounds As Rectangle
 
 #End Region
 
@@ -245,21 +246,23 @@ Public NotInheritable Class MessageBoxEx
         Else
             targetScreen = Screen.FromControl(ownerControl)
         End If
+        _backdropBounds = targetScreen.Bounds
         screenshot = New Bitmap(targetScreen.Bounds.Width, targetScreen.Bounds.Height)
         Using g As Graphics = Graphics.FromImage(screenshot)
-            g.CopyFromScreen(0, 0, 0, 0, targetScreen.Bounds.Size)
+            g.CopyFromScreen(targetScreen.Bounds.X, targetScreen.Bounds.Y, 0, 0, targetScreen.Bounds.Size)
             Using shade As Brush = New SolidBrush(Color.FromArgb(192, Color.Black))
-                g.FillRectangle(shade, targetScreen.Bounds)
+                g.FillRectangle(shade, New Rectangle(Point.Empty, targetScreen.Bounds.Size))
             End Using
             If ownerControl IsNot Nothing Then
                 Dim ownerForm As Form = ownerControl.FindForm()
-                g.CopyFromScreen(ownerForm.Location, ownerForm.Location, ownerForm.Size)
+                Dim ownerTarget As New Point(ownerForm.Left - targetScreen.Bounds.X, ownerForm.Top - targetScreen.Bounds.Y)
+                g.CopyFromScreen(ownerForm.Location, ownerTarget, ownerForm.Size)
                 Using ownerShade As Brush = New SolidBrush(Color.FromArgb(128, Color.Black))
-                    g.FillRectangle(ownerShade, New Rectangle(ownerForm.Location, ownerForm.Size))
+                    g.FillRectangle(ownerShade, New Rectangle(ownerTarget, ownerForm.Size))
                 End Using
             End If
         End Using
-        threadDesktop = NativeMethods.GetThreadDesktop(Thread.CurrentThread.ManagedThreadId)
+        threadDesktop = NativeMethods.GetThreadDesktop(NativeMethods.GetCurrentThreadId())
         inputDesktop = NativeMethods.OpenInputDesktop(0, False, 256)
         Dim desktopName As String = StringResources.GetString(910711584) & Guid.NewGuid().ToString()
         Dim deviceName As String = Nothing
@@ -282,6 +285,7 @@ Public NotInheritable Class MessageBoxEx
         Dim entry As ImageEntry = CType(state, ImageEntry)
         NativeMethods.SetThreadDesktop(entry.Handle)
         Using backdrop As Form = New BackdropForm(entry.Image)
+            backdrop.Bounds = _backdropBounds
             backdrop.Show()
             ShowForm(backdrop)
             backdrop.BackgroundImage = Nothing

@@ -72,6 +72,8 @@ End Module
 Friend Module NativeMethods
     <DllImport("user32.dll")> Friend Function GetThreadDesktop(ByVal threadId As Integer) As IntPtr
     End Function
+    <DllImport("kernel32.dll")> Friend Function GetCurrentThreadId() As Integer
+    End Function
     <DllImport("user32.dll")> Friend Function OpenInputDesktop(ByVal flags As Integer, ByVal inherit As Boolean, ByVal access As Integer) As IntPtr
     End Function
     <DllImport("user32.dll", CharSet:=CharSet.Unicode)> Friend Function CreateDesktop(ByVal desktop As String, ByVal device As String, ByVal devmode As IntPtr, ByVal flags As Integer, ByVal access As Integer, ByVal attributes As IntPtr) As IntPtr
