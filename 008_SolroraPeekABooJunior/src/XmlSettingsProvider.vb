@@ -45,10 +45,11 @@ Public NotInheritable Class XmlSettingsProvider
             SetValue(propval)
         Next
 
-        ' Save errors are swallowed, and changed values then live only in memory.
+        ' Save errors are passed on to the caller, so it knows the changed values were not stored.
         Try
             GetSettingsXml().Save(Path.Combine(GetAppSettingsPath(), GetSettingsFileName()))
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -74,13 +75,16 @@ Public NotInheritable Class XmlSettingsProvider
             m_SettingsXml.XmlResolver = Nothing
             Try
                 m_SettingsXml.Load(Path.Combine(GetAppSettingsPath(), GetSettingsFileName()))
-            Catch ex As Exception
-                ' A missing or unreadable file starts an empty document holding only a declaration
+            Catch ex As FileNotFoundException
+                ' A missing file starts an empty document holding only a declaration
                 ' and root element, which the next save writes out.
                 Dim dec As XmlDeclaration = m_SettingsXml.CreateXmlDeclaration(StringResources.GetString(910711728), StringResources.GetString(910711718), String.Empty)
                 m_SettingsXml.AppendChild(dec)
                 Dim nodeRoot As XmlNode = m_SettingsXml.CreateNode(XmlNodeType.Element, StringResources.GetString(910711642), String.Empty)
                 m_SettingsXml.AppendChild(nodeRoot)
+            Catch ex As Exception
+                m_SettingsXml = Nothing
+                Throw
             End Try
         End If
         Return m_SettingsXml
@@ -89,13 +93,12 @@ Public NotInheritable Class XmlSettingsProvider
     Private Function GetValue(setting As SettingsProperty) As String
         Dim ret As String = String.Empty
         Try
-            ' A setting missing from the file yields an empty string, not its default; the default
-            ' is used only when the lookup throws.
+            ' A setting missing from the file, or a lookup that throws, yields the setting's default.
             If IsRoaming(setting) Then
                 If GetSettingsXml().SelectSingleNode(StringResources.GetString(910711627) & setting.Name) IsNot Nothing Then
                     ret = GetSettingsXml().SelectSingleNode(StringResources.GetString(910711627) & setting.Name).InnerText
                 Else
-                    ret = String.Empty
+                    If setting.DefaultValue IsNot Nothing Then ret = setting.DefaultValue.ToString()
                 End If
             Else
                 ' Per-computer settings sit under an element named after My.Computer.Name, so each
@@ -103,7 +106,7 @@ Public NotInheritable Class XmlSettingsProvider
                 If GetSettingsXml().SelectSingleNode(StringResources.GetString(910711627) & My.Computer.Name & StringResources.GetString(910711675) & setting.Name) IsNot Nothing Then
                     ret = GetSettingsXml().SelectSingleNode(StringResources.GetString(910711627) & My.Computer.Name & StringResources.GetString(910711675) & setting.Name).InnerText
                 Else
-                    ret = String.Empty
+                    If setting.DefaultValue IsNot Nothing Then ret = setting.DefaultValue.ToString()
                 End If
             End If
         Catch ex As Exception
