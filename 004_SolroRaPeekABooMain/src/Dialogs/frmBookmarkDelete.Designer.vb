@@ -31,6 +31,7 @@ Partial Class frmBookmarkDelete
 	''' </summary>
 	<System.Diagnostics.DebuggerStepThrough()> _
 	Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmBookmarkDelete))
         Me.IconPicture = New System.Windows.Forms.PictureBox()
         Me.MessageLabel = New System.Windows.Forms.Label()
@@ -43,6 +44,7 @@ Partial Class frmBookmarkDelete
         Me.LastUpdatedLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.NameLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.MainToolTip = New SolroRa.ControlsV.SuperToolTip()
+        Me.components.Add(Me.MainToolTip)
         CType(Me.IconPicture, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PreviewPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PreviewPanel.SuspendLayout()

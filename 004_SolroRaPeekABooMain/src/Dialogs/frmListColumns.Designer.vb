@@ -23,6 +23,7 @@ Partial Class frmListColumns
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim ListViewItem1 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(LocalizedResources.GetText488())
         Dim ListViewItem2 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(LocalizedResources.GetText615())
         Dim ListViewItem3 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(LocalizedResources.GetText1295())
@@ -47,6 +48,7 @@ Partial Class frmListColumns
         Me.btnOK = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.lblMessage = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.SuperToolTip = New SolroRa.ControlsV.SuperToolTip()
+        Me.components.Add(Me.SuperToolTip)
         CType(Me.pnlMain, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlMain.SuspendLayout()
         Me.SuspendLayout()

@@ -20,6 +20,7 @@ Partial Class frmRegisterCode
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmRegisterCode))
         Me.MainPanel = New ComponentFactory.Krypton.Toolkit.KryptonPanel()
         Me.EmailTextBox = New ComponentFactory.Krypton.Toolkit.KryptonTextBox()
@@ -31,6 +32,7 @@ Partial Class frmRegisterCode
         Me.HeaderPanel = New ComponentFactory.Krypton.Toolkit.KryptonPanel()
         Me.InfoLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.ToolTip = New SolroRa.ControlsV.SuperToolTip()
+        Me.components.Add(Me.ToolTip)
         CType(Me.MainPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MainPanel.SuspendLayout()
         CType(Me.HeaderPanel, System.ComponentModel.ISupportInitialize).BeginInit()
