@@ -176,6 +176,8 @@ Partial Public Class frmAddNewBookmark
             ' Form.Opacity clamps values below 0 to 0, so this exact comparison is still reached
             ' even though 0.04 steps do not sum to zero exactly.
             If Me.Opacity = 0 Then
+                m_FadeTimer.Stop()
+                m_IdleTimer.Stop()
                 Me.DialogResult = m_FadeDialogResult
                 Me.Close()
             End If
