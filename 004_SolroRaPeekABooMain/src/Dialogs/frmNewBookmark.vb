@@ -154,6 +154,7 @@ Public Class frmNewBookmark
             ' 0.
             If Me.Opacity = 0 Then
                 FadeTimer.Stop()
+                IdleTimer.Stop()
                 ' After an idle timeout with no button clicked, FadeResult still holds its
                 ' default, DialogResult.None.
                 Me.DialogResult = FadeResult
