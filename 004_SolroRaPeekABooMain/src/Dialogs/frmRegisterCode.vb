@@ -92,6 +92,7 @@ Public Class frmRegisterCode
             Me.Opacity -= 0.04
             If Me.Opacity = 0 Then
                 Me.FadeTimer.Stop()
+                Me.HoldTimer.Stop()
                 ' The result is set only once the form is fully transparent, because setting it
                 ' closes a modal form. After the 90-second timeout replyCode was never set, so it
                 ' keeps its default, None.
