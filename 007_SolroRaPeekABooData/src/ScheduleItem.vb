@@ -251,12 +251,7 @@ Imports System.Text
 							' Gives the position of this weekday within the month. For example,
 							' day 10 on a Wednesday gives (10 - 1) / 7 = 1. Day 5 on a Friday
 							' gives 0. Days 1 to 7 always give 0.
-							Dim intWeek As Int32 = m_StartedProcessingDate.Day - 1
-							If intWeek < 0 Then
-								intWeek = 1
-							Else
-								intWeek = Math.Floor(intWeek / 7)
-							End If
+							Dim intWeek As Int32 = Math.Floor((m_StartedProcessingDate.Day - 1) / 7)
 							Dim Day As Int32
 							Select Case m_ScheduleMonthlyDay.ToLower
 								Case "monday"
