@@ -364,12 +364,13 @@ Partial Public Class frmMain
     End Sub
 
     Private Function AdjustTooltipText(ByVal strText As String) As String
+        Dim suffix As String = Environment.NewLine & Environment.NewLine & LocalizedResources.GetText640()
         If _viewSettings = Defaults.CommunitySelectMode.Unknown Then
             If Not strText.EndsWith(LocalizedResources.GetText640()) Then
-                strText = strText & Environment.NewLine & Environment.NewLine & LocalizedResources.GetText640()
+                strText = strText & suffix
             End If
-        ElseIf strText.EndsWith(Environment.NewLine & Environment.NewLine & LocalizedResources.GetText640()) Then
-            Return strText.Substring(0, strText.Length - (Environment.NewLine & Environment.NewLine & LocalizedResources.GetText640()).Length)
+        ElseIf strText.EndsWith(suffix) Then
+            Return strText.Substring(0, strText.Length - suffix.Length)
         End If
         Return strText
     End Function
