@@ -30,7 +30,6 @@ Public Class frmListColumns
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         m_DialogResult = System.Windows.Forms.DialogResult.Cancel
-        m_Timer.Stop()
         m_FadingFlag = False
         m_FadeTimer.Start()
     End Sub
@@ -52,7 +51,6 @@ Public Class frmListColumns
             Count += 1
         Loop While Count <= 16
         m_DialogResult = DialogResult.OK
-        m_Timer.Stop()
         m_FadingFlag = False
         m_FadeTimer.Start()
 
@@ -115,7 +113,6 @@ Public Class frmListColumns
 
             If (Me.Opacity = 0) Then
                 m_FadeTimer.Stop()
-                m_Timer.Stop()
                 m_Timer.Dispose()
                 m_FadeTimer.Dispose()
                 Me.DialogResult = m_DialogResult
