@@ -118,16 +118,8 @@ Public Class frmCommunityUser
             Try
                 Me.m_CommunityWebSvc.RequestPasswordAsync(Me.UserEmailBox.Text)
             Catch ex As Exception
-                KryptonMessageBox.Show(Me, LocalizedResources.GetText1034(), _
-                LocalizedResources.GetText339(), MessageBoxButtons.OK, MessageBoxIcon.Error)
-                'Hide controls
-                Me.PleaseWaitLabel.Visible = False
-                Me.LoadingIndicator.Visible = False
-                'Enable controls
-                Me.CancelButton.Enabled = True
-                Me.LogoutButton.Enabled = True
-                Me.ForgotPasswordButton.Enabled = True
-                Me.LogonButton.Enabled = True
+                ' Ends as a failed request does: the error shown, the controls back.
+                m_CommunityWebSvc_RequestPasswordCompleted(Me, New WSCommunity.RequestPasswordCompletedEventArgs(Nothing, ex, False, Nothing))
             End Try
         Else
             KryptonMessageBox.Show(Me, LocalizedResources.GetText1023(), _
