@@ -9,10 +9,12 @@ Public Class OptionsTests
 
     ' Options > General's data location button: the folder dialog opens on the new folder and its OK is
     ' clicked as it shows; the copy's success box is answered OK. The page folder is named by the
-    ' running program's product name, 004's (under the test runner each part reads its own).
+    ' running program's product name, 004's (under the test runner each part reads its own). A page
+    ' whose full path is 260 characters or longer is copied too.
     <Fact>
     Public Sub DataLocationButtonCopiesThePageFilesIntoTheChosenFolder()
         Dim page As String = Path.Combine(GetType(frmOptions).Assembly.GetCustomAttribute(Of AssemblyProductAttribute)().Product, "pc", "IE", "Page.mht")
+        Dim longPage As String = Path.Combine(Path.GetDirectoryName(page), New String("p"c, 200), New String("q"c, 60) & ".mht")
         Dim chosen As String = Directory.CreateDirectory(Path.Combine(Home, "new")).FullName
         WithMainWindow(Sub(main)
                            Using form As New frmOptions
@@ -20,6 +22,8 @@ Public Class OptionsTests
                                Dim location As KryptonTextBox = CType(Member(form, "TextBox1"), KryptonTextBox)
                                Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(location.Text, page)))
                                File.WriteAllText(Path.Combine(location.Text, page), "archive")
+                               Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(location.Text, longPage)))
+                               File.WriteAllText(Path.Combine(location.Text, longPage), "long archive")
                                File.WriteAllText(Path.Combine(location.Text, "Other.txt"), "")
                                CType(Member(form, "FolderBrowserDialog2"), FolderBrowserDialog).SelectedPath = chosen
                                AcceptingDialogs(Sub() CType(Member(form, "Button4"), KryptonButton).PerformClick())
@@ -31,6 +35,7 @@ Public Class OptionsTests
                            End Using
                        End Sub)
         Assert.Equal("archive", File.ReadAllText(Path.Combine(chosen, page)))
+        Assert.Equal("long archive", File.ReadAllText(Path.Combine(chosen, longPage)))
         Assert.False(File.Exists(Path.Combine(chosen, "Other.txt")))
     End Sub
 End Class

@@ -31,9 +31,9 @@ Friend NotInheritable Class FolderCopier
                 If System.IO.Directory.Exists(tmp) Then
                     System.IO.Directory.CreateDirectory(DestFolder & System.IO.Path.GetFileName(tmp))
                     DoCopy(tmp, DestFolder & System.IO.Path.GetFileName(tmp))
-                ElseIf tmp.Length < 260 Then
-                    ' Files whose full path is 260 characters or longer are skipped without
-                    ' notice. Existing target files are overwritten.
+                Else
+                    ' A file that cannot be copied (a path too long, for one) throws, so the copy stops
+                    ' before its folder is deleted. Existing target files are overwritten.
                     System.IO.File.Copy(tmp, DestFolder & System.IO.Path.GetFileName(tmp), True)
                 End If
             Next
