@@ -20,7 +20,7 @@ Public Partial Class PageListControl
         ' Every child must be a KryptonCheckButton whose name ends in "_count", or this loop
         ' fails.
         For Each pageButton As KryptonCheckButton In Me.flpMain.Controls
-            If pageButton.Name.Substring(0, pageButton.Name.LastIndexOf("_")) = pageKey Then
+            If pageButton.Name.Substring(0, pageButton.Name.LastIndexOf("_")) = String.Format("btnHtmlDoc_{0}", pageKey) Then
                 btn = pageButton
                 ' Each repeat adds one point from the starting 10, so 18 repeats reach 28. After
                 ' that the size stays and the text turns red.
