@@ -56,6 +56,7 @@ Partial Friend Class Favorite
         ' "C:\Fav\News\Site.url" becomes "news\site.url". A file outside Favorites keeps its full
         ' lowercased path.
         m_FileName = URLFileName.ToLower.Replace(BLL.BookmarkDB.FavoritesFolder.ToLower + "\", "")
+        m_FileNameCached = Nothing
         ' Passes the file name without its extension. For "Site.url", Remove(8 - 4, 4) leaves
         ' "Site".
         URLReadFile(URLFileName, fiBookmarkFileInfo.Name.Remove(fiBookmarkFileInfo.Name.Length - fiBookmarkFileInfo.Extension.Length, fiBookmarkFileInfo.Extension.Length), fiBookmarkFileInfo.DirectoryName)
@@ -80,6 +81,7 @@ Partial Friend Class Favorite
             FileName = Me.FileName
         Else
             m_FileName = FileName
+            m_FileNameCached = Nothing
         End If
 
         Dim BookmarkFolder As String
@@ -310,8 +312,7 @@ Partial Friend Class Favorite
 
     Public Property FileName() As String
         Get
-            ' The cache is filled on the first read and is cleared only by the setter's Case Else
-            ' branch.
+            ' The cache is filled on the first read and is cleared wherever m_FileName changes.
             If String.IsNullOrEmpty(m_FileNameCached) Then
                 m_FileNameCached = m_FileName
             End If
