@@ -96,6 +96,22 @@ Public Class BookmarkDBTests
         Assert.Matches("""name"": ""Added"",\s+""type"": ""url"",\s+""url"": ""http://added.example.com/""", File.ReadAllText(chrome))
     End Sub
 
+    ' Renaming a folder and then a bookmark in it before the two are saved (as the rename command
+    ' does for a folder and a bookmark selected together) moves the bookmark's file in the renamed
+    ' folder.
+    <Fact>
+    Public Sub BookmarkRenamedInAFolderRenamedBeforeTheSaveMovesItsFile()
+        WriteUrl(Path.Combine(Favorites, "News", "Site.url"), "http://site.example.com/")
+        BookmarkDB.LoadBookmarks(True)
+        Dim news = Named(BookmarkDB.GetFoldersByKey(BookmarkDB.RootID_IE), "News")
+        Dim bookmark = BookmarkDB.GetBookmarksByKey(news.Key).Single
+        news.Rename("Daily News")
+        bookmark.Rename("Renamed")
+        BookmarkDB.UpdateDS()
+        Assert.True(File.Exists(Path.Combine(Favorites, "Daily News", "Renamed.url")))
+        Assert.False(File.Exists(Path.Combine(Favorites, "Daily News", "Site.url")))
+    End Sub
+
     ' A save that fails (its deleted bookmark was already gone from the database) is rolled back, so
     ' that after a reload the next save reaches the database.
     <Fact>

@@ -355,7 +355,7 @@ Partial Public Class Bookmarks
                     Dim myFolder As peek_foldersRow = Me.peek_foldersRow
                     Dim iFolderId As Int32 = -1
                     Dim myBookmarkFolder As String = ""
-                    Do While (myFolder.folder_name <> "")
+                    Do While (myFolder IsNot Nothing AndAlso myFolder.folder_name <> "")
                         myBookmarkFolder = "\" & myFolder.folder_name & myBookmarkFolder
                         'Found another level of folder
                         iFolderId = DAL.BookMarkDB.GetRecordId("peek_folders",
@@ -364,7 +364,8 @@ Partial Public Class Bookmarks
                             New String() {myFolder.folder_name, myFolder.computer_name, myFolder.parent_id},
                             "parent_id")
                         ' The key is built in the same layout as KeyFolder for a local folder. The
-                        ' loop ends when the looked-up folder has an empty folder_name.
+                        ' loop ends when the looked-up folder has an empty folder_name or is not
+                        ' found, which is taken as the root.
                         myFolder = BookmarkDB.GetFolderByKey(String.Format("folderid:{0}:local:{1}",
                             Me.computer_name, iFolderId))
                     Loop
