@@ -286,7 +286,9 @@ Partial Public Class Bookmarks
                             Dim strNewPath As String = Me.PathFull
                             ' When the target already exists, the contents are merged into it and
                             ' the old tree is removed. Otherwise the directory is simply moved.
-                            If Directory.Exists(strNewPath) Then
+                            ' A target that differs only in letter case is the folder itself where
+                            ' case is ignored; it goes to the move, since the merge would remove it.
+                            If Directory.Exists(strNewPath) AndAlso Not String.Equals(oldPath, strNewPath, StringComparison.OrdinalIgnoreCase) Then
                                 CopyDirectory(oldPath, Me.PathFull)
                                 Directory.Delete(oldPath, True)
                             Else
