@@ -41,6 +41,7 @@ namespace SolroRa.EntrySet.Lists
 			ER
 		}
 
+		private const int WM_PAINT = 0x000F;
 		private const int WM_LBUTTONDOWN = 0x0201;
 		private const int WM_NCLBUTTONDOWN = 0x00A1;
 		private const int WM_NCLBUTTONUP = 0x00A2;
@@ -65,6 +66,7 @@ namespace SolroRa.EntrySet.Lists
 
 		private bool m_bExitLoop;
 		private bool m_bLayered;
+		private bool m_bWrap;
 
 		private Color m_oBackColor;
 		private Color m_oBorderColor = Color.FromArgb(170, 142, 125);
@@ -106,6 +108,7 @@ namespace SolroRa.EntrySet.Lists
 			m_interval = interval;
 			m_Style = style;
 			m_Tooltip = tooltip;
+			m_bWrap = wrap;
 			// Layering follows OS support, checked once in the constructor. Without it the window
 			// gets no fade and a solid shadow.
 			m_bLayered = m_bSupportsLayered;
@@ -173,6 +176,12 @@ namespace SolroRa.EntrySet.Lists
 
 					Thread.Sleep(100);
 				}
+			}
+			else
+			{
+				// Painted on WM_PAINT, with no fade.
+				User32.ShowWindow(Handle, (int)ShowWindowCommands.SW_SHOWNA);
+				StartClosingTimer();
 			}
 
 			m_bExitLoop = false;
@@ -576,6 +585,14 @@ namespace SolroRa.EntrySet.Lists
 			{
 				case WM_LBUTTONDOWN:
 					base.WndProc(ref m);
+					return;
+				case WM_PAINT:
+					// A layered window gets no WM_PAINT; the plain one is drawn over the validated area.
+					base.WndProc(ref m);
+					using (Graphics g = Graphics.FromHwnd(Handle))
+					{
+						Draw(g, new Rectangle(Point.Empty, m_oCurrentSize), m_bWrap);
+					}
 					return;
 			}
 			base.WndProc(ref m);
