@@ -146,7 +146,7 @@ namespace SolroRa.EntrySet.Lists
 				createParams.ExStyle = createParams.ExStyle | (int)WindowExStyles.WS_EX_LAYERED;
 			}
 
-			// An existing handle is reused, so createParams only take effect on first creation.
+			// Hide destroys the window, so each Show creates it anew with these createParams.
 			if (Handle == IntPtr.Zero)
 			{
 				CreateHandle(createParams);
@@ -444,7 +444,7 @@ namespace SolroRa.EntrySet.Lists
 		public void Hide()
 		{
 			User32.ShowWindow(Handle, (int)ShowWindowCommands.SW_HIDE);
-			ReleaseHandle();
+			DestroyHandle();
 			m_bExitLoop = true;
 		}
 
