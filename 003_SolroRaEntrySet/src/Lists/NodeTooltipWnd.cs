@@ -154,6 +154,7 @@ namespace SolroRa.EntrySet.Lists
 
 			m_oCurrentSize = size;
 			m_oCurrentPoint = screenPoint;
+			m_bExitLoop = false;
 
 			if (m_bLayered)
 			{
@@ -183,8 +184,6 @@ namespace SolroRa.EntrySet.Lists
 				User32.ShowWindow(Handle, (int)ShowWindowCommands.SW_SHOWNA);
 				StartClosingTimer();
 			}
-
-			m_bExitLoop = false;
 
 			// Pumps messages until Hide sets m_bExitLoop, which makes Show modal for its caller.
 			while (!m_bExitLoop)
