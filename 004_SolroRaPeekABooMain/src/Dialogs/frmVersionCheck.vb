@@ -176,7 +176,8 @@ Partial Public Class frmVersionCheck
         Dim saveFileName As String
         Dim Saver As System.IO.Stream = Nothing
 
-        saveFileName = String.Format("{0}\PeekAboo_", System.Environment.GetEnvironmentVariable("TEMP"))
+        ' A random part in the name, so that no one can know or place the file ahead of the download.
+        saveFileName = String.Format("{0}\PeekAboo_{1}", System.Environment.GetEnvironmentVariable("TEMP"), Path.GetFileNameWithoutExtension(Path.GetRandomFileName()))
 
         If DownloadUrl.Length > 0 Then
             Try
