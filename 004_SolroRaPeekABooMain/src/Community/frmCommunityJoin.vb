@@ -171,8 +171,9 @@ Public Class frmCommunityJoin
                         strGroup = " "
                         ' Skips leading characters until an uppercase A to Z is found, so "3D
                         ' Print" groups under "D". Lowercase letters count because each one is
-                        ' upper-cased first.
-                        While Not (Asc(strGroup) >= 65 And Asc(strGroup) <= 90)
+                        ' upper-cased first. A name with no such letter groups under its last
+                        ' character, an empty one under the blank.
+                        While Not (Asc(strGroup) >= 65 And Asc(strGroup) <= 90) AndAlso intPos < drNext.bookmark_name.Length
                             strGroup = drNext.bookmark_name.Substring(intPos, 1).ToUpper
                             intPos += 1
                         End While
