@@ -24,6 +24,27 @@ Public Class DialogTests
         Assert.Equal(before, schedule.GetData())
     End Sub
 
+    ' The new-bookmark note built for a folder opens showing the folder's name; one built with a heading and a
+    ' message only opens too. OK closes each.
+    <Fact>
+    Public Sub NewBookmarkNoteOpensForAFolderAndWithoutABookmark()
+        Dim folder = New Bookmarks().peek_folders.Newpeek_foldersRow()
+        folder.folder_name = "News"
+        Dim shown As String = Nothing
+        Using form As New frmNewBookmark(folder, "New Folder", "A folder was added.")
+            WhenShown(Of frmNewBookmark)(Sub(dialog)
+                                             shown = CType(Member(dialog, "NameLabel"), KryptonLabel).Values.Text
+                                             CType(Member(dialog, "OkButton"), KryptonButton).PerformClick()
+                                         End Sub)
+            Assert.Equal(DialogResult.OK, form.ShowDialog())
+        End Using
+        Assert.Equal("News", shown)
+        Using form As New frmNewBookmark("New Bookmark", "A bookmark was added.")
+            WhenShown(Of frmNewBookmark)(Sub(dialog) CType(Member(dialog, "OkButton"), KryptonButton).PerformClick())
+            Assert.Equal(DialogResult.OK, form.ShowDialog())
+        End Using
+    End Sub
+
     ' Help > Check for updates > Install: a download that fails (the offered file is not on the server) is
     ' reported in a message, and the dialog stays open.
     <Fact>

@@ -80,7 +80,12 @@ Public Class frmNewBookmark
         ' The designer gives this button DialogResult.Cancel, which would close the form at once;
         ' clearing it lets the click handler fade out first and set the result afterwards.
         Me.CancelButton.DialogResult = DialogResult.None
-        NameLabel.Values.Text = Me.CurrentBookmark.bookmark_name
+        ' A folder shows its own name; without a bookmark or folder the label keeps its text.
+        If Me.CurrentBookmark IsNot Nothing Then
+            NameLabel.Values.Text = Me.CurrentBookmark.bookmark_name
+        ElseIf Me.CurrentFolder IsNot Nothing Then
+            NameLabel.Values.Text = Me.CurrentFolder.folder_name
+        End If
         System.Media.SystemSounds.Question.Play()
 
         FadingIn = True
