@@ -172,6 +172,8 @@ Public NotInheritable Class BookmarkListPrinter
     Private m_LastPage As Integer
 
     Private Sub BookmarkListPrinter_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeginPrint
+        ' Each print, the preview's and a later one of the same document, starts at the first row.
+        m_LastItem = 0
         m_FontHeader = New Font(ResourceStrings.DecodeString(118743077), 12.0F, FontStyle.Bold, GraphicsUnit.Point)
         If m_FontHeader Is Nothing Then
             m_FontHeader = New Font(FontFamily.GenericSansSerif, 12.0F, FontStyle.Bold, GraphicsUnit.Point)
