@@ -45,6 +45,23 @@ Public Class DialogTests
         End Using
     End Sub
 
+    ' The log viewer, opened on a folder as the main window opens it, counts a day's log's two errors as errors,
+    ' and the log chosen again from File > Open lists its four lines once.
+    <Fact>
+    Public Sub LogViewerCountsErrorsAndListsAChosenLogOnce()
+        Dim folder As String = IO.Path.Combine(Home, "Logs") & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(folder)
+        IO.File.WriteAllLines(folder & "Events20240304.log", {"2024-03-04|09:00:00|ERROR|Import: no file", "2024-03-04|09:01:00|UPDATED|Daily",
+                                                              "2024-03-04|09:02:00|SENT|Favorite Weekly", "2024-03-04|09:03:00|ERROR|Export: no folder"})
+        Using viewer As New SolroRa.PeekABoo.Main.Forms.frmLogViewer
+            GetType(SolroRa.PeekABoo.Main.Forms.frmLogViewer).GetMethod("SetLogFolder", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(viewer, {folder})
+            viewer.Show()
+            CType(Member(viewer, "FileOpenMenuItem"), ToolStripMenuItem).DropDownItems("Events20240304.log").PerformClick()
+            Assert.Equal(4, CType(Member(viewer, "LogGrid"), DataGridView).Rows.Count)
+            Assert.Equal("No errors: 2", CType(Member(viewer, "NoErrorLabel"), ToolStripStatusLabel).Text)
+        End Using
+    End Sub
+
     ' Help > Check for updates > Install: a download that fails (the offered file is not on the server) is
     ' reported in a message, and the dialog stays open.
     <Fact>

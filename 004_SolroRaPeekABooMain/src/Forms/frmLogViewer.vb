@@ -147,7 +147,7 @@ Public Class frmLogViewer
         ' This only appends rows. Every caller clears LogGrid first, or the file's lines would
         ' appear twice.
         Dim arrFields As String()
-        Dim intAllLines, intNoFavorites, intNoUpdated As Integer
+        Dim intAllLines, intNoFavorites, intNoUpdated, intNoErrors As Integer
         Dim strBarSeparator As String = "|"
 
         ' Enable buttons 
@@ -196,6 +196,7 @@ Public Class frmLogViewer
                     ElseIf (arrFields.Length >= 3 AndAlso arrFields(2).ToUpper = "ERROR") Then
                         Me.LogGrid.Rows(0).DefaultCellStyle.BackColor = Color.PaleTurquoise
                         Me.LogGrid.Rows(0).DefaultCellStyle.ForeColor = Color.DarkBlue
+                        intNoErrors = intNoErrors + 1
                     End If
                 End While
             End Using
@@ -205,7 +206,7 @@ Public Class frmLogViewer
             FileStatusLabel.Text = String.Format("The following log is open: {0}", LogFilesComboBox.Text)
             NoLinesLabel.Text = String.Format("No favorites sent: {0}", intAllLines)
             NoUpdatedLabel.Text = String.Format("No updated: {0}", intNoUpdated)
-            NoErrorLabel.Text = String.Format("No errors: {0}", intNoFavorites)
+            NoErrorLabel.Text = String.Format("No errors: {0}", intNoErrors)
 
         End If
     End Sub
@@ -306,6 +307,7 @@ Public Class frmLogViewer
                 ' Log file menu items land here. A file whose name equals one of the command names
                 ' above would run that command instead.
                 LogFilesComboBox.Text = objMenu.Name
+                LogGrid.Rows.Clear()
                 'Load logfile
                 LoadLogFile(String.Format("{0}{1}", GetLogFolder(), objMenu.Name))
 
