@@ -457,9 +457,9 @@ Partial Public Class frmMain
 			Dim max_in_tabs As Integer = SettingsAccessor.GetSettings().Option_Max_WindowsToOpen
 			Dim bookmarks As Data.Bookmarks.peek_bookmarksRow() = Nothing
 
-			' counter is declared inside the loop, so the tab limit applies to each folder or
+			' counter starts at 0 for each id, so the tab limit applies to each folder or
 			' bookmark id on its own.
-			Dim counter As Integer
+			Dim counter As Integer = 0
 			_scheduleUpdateTimer.Start()
 			_scheduleUpdateTimer.Start()
 
