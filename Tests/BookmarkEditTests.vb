@@ -120,6 +120,24 @@ Public Class BookmarkEditTests
         Assert.Equal(id, Folder("Disk Renamed").folder_id)
     End Sub
 
+    ' Daily cut from the list of News and pasted on Calculator's row, as the Edit tab's Cut and Paste run: the
+    ' page image and archive watchers, which the move switches off, are on again after it.
+    <Fact>
+    Public Sub PastedBookmarkLeavesTheFileWatchersOn()
+        WithMainWindow(
+            Sub(form)
+                CType(Member(form, "_favoriteViewDetailsButton"), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
+                Dim list = CType(Member(form, "_linksDataGridView"), DataGridView)
+                For Each item In {({"News", "Daily", "_favoriteEditCutButton"}), ({"Tools", "Calculator", "_favoriteEditPasteButton"})}
+                    ListFolder(form, item(0))
+                    list.ClearSelection()
+                    list.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(2).Value.ToString() = item(1)).Selected = True
+                    CType(Member(form, item(2)), ComponentFactory.Krypton.Ribbon.KryptonRibbonGroupButton).PerformClick()
+                Next
+                Assert.Equal({True, True}, {CType(Member(form, "_imageFilesWatcher"), FileSystemWatcher).EnableRaisingEvents, CType(Member(form, "_mhtmlFilesWatcher"), FileSystemWatcher).EnableRaisingEvents})
+            End Sub)
+    End Sub
+
     ' Deleting the folder News (answered Yes) takes its two bookmarks' rows out too, in the data set and
     ' in the database.
     <Fact>

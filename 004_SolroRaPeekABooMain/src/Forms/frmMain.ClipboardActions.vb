@@ -215,13 +215,14 @@ Partial Public Class frmMain
 					Dim old_filename As String = from_bookmark.UrlPathFileName
 
 					' The target can be a folder or a bookmark. Dropping on a bookmark puts the
-					' item into that bookmark's folder.
+					' item into that bookmark's folder. A target no longer found moves nothing, and
+					' the watchers are switched back on below.
 					If target.StartsWith(ResourceStrings.DecodeString(118735197)) Then
 						to_folder = BookmarkDB.GetFolderByKey(target)
 						If Not to_folder Is Nothing Then
 							path = to_folder.PathFull
 						Else
-							Exit Sub
+							Exit Try
 						End If
 
 					Else
@@ -230,7 +231,7 @@ Partial Public Class frmMain
 							path = to_bookmark.BookmarkApplicationPath(False)
 							to_folder = to_bookmark.peek_foldersRow
 						Else
-							Exit Sub
+							Exit Try
 						End If
 
 					End If
