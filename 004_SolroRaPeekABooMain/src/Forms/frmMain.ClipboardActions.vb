@@ -61,7 +61,7 @@ Partial Public Class frmMain
 	Private Sub MoveItem(ByRef dragged As String, ByVal target As String, ByVal dragging As Boolean)
 		' Both watchers are switched off so the file copies, moves and deletes below do not raise
 		' watcher events while the move runs. They are switched back on at the bottom of the
-		' method.
+		' method, or before a folder error is rethrown.
 		_imageFilesWatcher.EnableRaisingEvents = False
 		_mhtmlFilesWatcher.EnableRaisingEvents = False
 
@@ -193,7 +193,9 @@ Partial Public Class frmMain
 				BookmarkDB.UpdateDS(True)
 			Catch ex As Exception
 				' Folder errors are rethrown to the caller, while bookmark errors below are
-				' swallowed.
+				' swallowed. The watchers are switched back on first.
+				_imageFilesWatcher.EnableRaisingEvents = True
+				_mhtmlFilesWatcher.EnableRaisingEvents = True
 				Throw
 			End Try
 		Else 'if a bookmark
