@@ -621,11 +621,15 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.WaitCursor
 
             SolroRa.PeekABoo.Data.DAL.BookMarkDB.TransactionStart()
+            Try
             If bookmarkRow IsNot Nothing Then
                 MoveToBrowser(bookmarkRow, bookmarkType, False)
             ElseIf folderRow IsNot Nothing Then
                 MoveToBrowser(folderRow, bookmarkType, True)
             End If
+            Finally
+            ' A move that fails (a folder's file paste or store call) still ends the transaction
+            ' and brings back the cursor, the watchers and the window.
             SolroRa.PeekABoo.Data.DAL.BookMarkDB.TransactionCommit()
 
             Me.Cursor = Cursors.Default
@@ -650,6 +654,7 @@ Partial Public Class frmMain
 
             UpdateStatusBar()
             UpdateBookmarkCounts()
+            End Try
         End If
 
     End Sub
