@@ -281,11 +281,12 @@ Namespace Forms
                             Dim result = folder.RenameCheck(strnewname)
 
                             ' Unlike bookmarks, a refused folder name only shows a message and the
-                            ' loop goes on.
+                            ' loop goes on with the next item; the tree, list and menu keep the old name.
                             If result = True Then
 
                                 KryptonMessageBox.Show(Me, String.Format(LocalizedResources.GetText1128(), Environment.NewLine), LocalizedResources.GetText365(),
                                                 MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                                Continue For
 
                             Else
                                 folder.Rename(strnewname, True)
