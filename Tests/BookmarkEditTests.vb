@@ -138,6 +138,20 @@ Public Class BookmarkEditTests
             End Sub)
     End Sub
 
+    ' News/Daily.url renamed on disk to "Daily Digest.URL", as the Favorites watcher hands it, gives the
+    ' bookmark the name without its extension, in the data set and the tree.
+    <Fact>
+    Public Sub BookmarkRenamedOnDiskToAnUpperCaseExtensionTakesTheNewName()
+        WithMainWindow(
+            Sub(form)
+                CType(Member(form, "_shortCutsWatcher"), FileSystemWatcher).EnableRaisingEvents = False
+                File.Move(Path.Combine(Home, "Favorites", "News", "Daily.url"), Path.Combine(Home, "Favorites", "News", "Daily Digest.URL"))
+                GetType(frmMain).GetMethod("HandleFileRenamed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, New RenamedEventArgs(WatcherChangeTypes.Renamed, Path.Combine(Home, "Favorites"), Path.Combine("News", "Daily Digest.URL"), Path.Combine("News", "Daily.url"))})
+                Dim digest = BookmarkDB.ds.peek_bookmarks.Single(Function(b) b.bookmark_name = "Daily Digest")
+                Assert.Equal("Daily Digest", CType(Member(form, "_bookmarksTreeView"), SolroRa.EntrySet.Lists.TreeView).GetNodeByKey(digest.Key).Text)
+            End Sub)
+    End Sub
+
     ' Deleting the folder News (answered Yes) takes its two bookmarks' rows out too, in the data set and
     ' in the database.
     <Fact>

@@ -198,9 +198,9 @@ Namespace Forms
                         ' Key is then reset from the row afterwards.
                         Dim entryNode As Node = _bookmarksTreeView.GetNodeByKey(bookmarkRow.Key)
                         Dim menuItems() As ToolStripItem = _bookmarkMenu.Items.Find(bookmarkRow.Key, True)
-                        ' The new name is cut at its last ".url". For example, "News.url" becomes
-                        ' "News".
-                        bookmarkRow.Rename(info.Name.Substring(0, info.Name.LastIndexOf(".url")))
+                        ' The new name is taken without its extension, whatever its case. For
+                        ' example, "News.url" and "News.URL" become "News".
+                        bookmarkRow.Rename(IO.Path.GetFileNameWithoutExtension(info.Name))
 
                         If entryNode IsNot Nothing Then
                             entryNode.Text = bookmarkRow.bookmark_name
