@@ -610,9 +610,10 @@ Namespace Forms
                                     ' upper-cased bookmark name one character at a time. For "3D
                                     ' Printing" it skips "3" and stops on "D". Accented or
                                     ' non-Latin letters fall outside 65 to 90 and are skipped. A
-                                    ' name with no such letter makes Substring throw, and the
-                                    ' outer Catch then ends the whole rebuild.
-                                    While Not ((Asc(key) >= 65) And (Asc(key) <= 90))
+                                    ' name with no such letter ends the scan at its end; its key
+                                    ' matches no letter folder, so the bookmark gets no node and
+                                    ' its menu item stays on the computer's menu.
+                                    While Not ((Asc(key) >= 65) And (Asc(key) <= 90)) AndAlso value < bookmark.bookmark_name.Length
                                         ' skip characters until we are at an alphabetical letter
                                         key = bookmark.bookmark_name.Substring(value, 1).ToUpper()
                                         value += 1
