@@ -168,7 +168,8 @@ Namespace Forms
               _usbSyncWorker.ReportProgress(CInt(((i) / (_ieCount + _firefoxCount + _chromeCount)) * 100))
             End If
             If _usbSyncWorker.CancellationPending Then
-              _usbSyncWorker.CancelAsync()
+              ' The drive is being removed: nothing more is written to it.
+              Exit Sub
             End If
           End If
         Next
@@ -383,7 +384,7 @@ Namespace Forms
         End If
 
         For Each item As KryptonContextMenuItem In CType(e.Argument, IEnumerable)
-          If item.Checked Then
+          If item.Checked AndAlso Not _usbSyncWorker.CancellationPending Then
             ' Backup all chosen computers.
             Call ExportBookmarksToUsb(CStr(item.Tag))
           End If
