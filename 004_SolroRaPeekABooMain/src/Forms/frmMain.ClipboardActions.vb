@@ -89,7 +89,9 @@ Partial Public Class frmMain
 
 					Select Case from_folder.folder_type
 						Case TypeOfBookmark.IE
-							PasteFile(from_folder.PathFull, to_folder.PathFull)
+							' A moved folder's files go into a folder of its name in the target; a
+							' merge's into the folder already there.
+							PasteFile(from_folder.PathFull, If(parentId = -1, to_folder.PathFull, String.Format(ResourceStrings.DecodeString(118726336), to_folder.PathFull, from_folder.folder_name)))
 							' On a merge the dragged node's children move under the existing
 							' folder's node, and then the dragged node and row are removed.
 							If parentId = -1 Then
