@@ -32,7 +32,8 @@ Public Class JuniorTests
         End Using
     End Sub
 
-    ' Sort By > A to Z for a collection of another computer: the bookmark goes under its letter's menu.
+    ' Sort By > A to Z for a collection of another computer: the bookmark goes under its letter's menu, and one
+    ' whose name has no letter ("2024") is listed too.
     <Fact>
     Public Sub AtoZPutsAnotherComputersBookmarkUnderItsLetter()
         Dim temp = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
@@ -42,12 +43,13 @@ Public Class JuniorTests
             Dim collection = Path.Combine(form.GetDataDirectory(), "junior-pc")
             Dim panel As SearchPanel = Nothing
             Try
-                MakeCollection(Path.Combine(temp, "made.db"), collection)
+                MakeCollection(Path.Combine(temp, "made.db"), collection, "INSERT INTO peek_bookmarks (bookmark_name, bookmark_type, computer_name, file_name, folder_id, url) VALUES ('2024', 0, 'junior-pc', 'y.url', 2, 'http://news.example/2024')")
                 form.Show()
                 panel = DirectCast(Member(form, "mForm_ViewMenu"), SearchPanel)
                 panel.mrbSortByAtoZListing.PerformClick()
                 Dim letter = panel.mnuBookmarks.Items.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text.Trim = "W")
                 Assert.Contains("Weekly Review", letter.DropDownItems.OfType(Of BookmarkMenuItem).Select(Function(b) b.Text.Trim))
+                Assert.Contains("2024", panel.mnuBookmarks.Items.OfType(Of BookmarkMenuItem).Select(Function(b) b.Text.Trim))
             Finally
                 If panel IsNot Nothing Then panel.mrbSortByFolder.PerformClick()
                 form.ExitApplication()
@@ -76,13 +78,13 @@ Public Class JuniorTests
         End Using
     End Sub
 
-    Private Shared Sub MakeCollection(ByVal db As String, ByVal collection As String)
+    Private Shared Sub MakeCollection(ByVal db As String, ByVal collection As String, ByVal ParamArray moreSql() As String)
         DAL.BookMarkDB.DBFileName = db
         DAL.BookMarkDB.DatabaseVerify()
         Using conn As New SQLiteConnection("Data Source=" & db)
             conn.Open()
             For Each strSql In {"INSERT INTO peek_folders (folder_id, computer_name, folder_name, folder_type, parent_id) VALUES (1, 'junior-pc', '', 0, 0), (2, 'junior-pc', 'News', 0, 1), (3, 'junior-pc', 'Tools', 0, 1)",
-                             "INSERT INTO peek_bookmarks (bookmark_name, bookmark_type, computer_name, file_name, folder_id, url) VALUES ('Weekly Review', 0, 'junior-pc', 'w.url', 2, 'http://news.example/weekly'), ('Daily Paper', 0, 'junior-pc', 'd.url', 2, 'http://news.example/daily'), ('Calculator', 0, 'junior-pc', 'c.url', 3, 'http://tools.example/calc')"}
+                             "INSERT INTO peek_bookmarks (bookmark_name, bookmark_type, computer_name, file_name, folder_id, url) VALUES ('Weekly Review', 0, 'junior-pc', 'w.url', 2, 'http://news.example/weekly'), ('Daily Paper', 0, 'junior-pc', 'd.url', 2, 'http://news.example/daily'), ('Calculator', 0, 'junior-pc', 'c.url', 3, 'http://tools.example/calc')"}.Concat(moreSql)
                 Using cmd As New SQLiteCommand(strSql, conn)
                     cmd.ExecuteNonQuery()
                 End Using

@@ -494,8 +494,8 @@ Partial Public Class frmMain
                         ' strLetter starts as a backslash, which lies outside A to Z, so at least
                         ' one character is read. The loop takes the first character whose
                         ' uppercase form is A to Z: "3d models" gives "D". A name with no such
-                        ' letter runs Substring past the end and throws.
-                        While Not (Asc(strLetter) >= 65 And Asc(strLetter) <= 90)
+                        ' letter ends the scan at its last character, whose menu is missing.
+                        While Not (Asc(strLetter) >= 65 And Asc(strLetter) <= 90) AndAlso i < drow.bookmark_name.Length
                             strLetter = drow.bookmark_name.Substring(i, 1).ToUpper
                             i += 1
                         End While
@@ -567,9 +567,9 @@ Partial Public Class frmMain
             For Each drow As peek_bookmarksRow In rows
                 i = 0
                 strLetter = "\"
-                ' Same first-letter scan as in RebuildBookmarkMenu: "123abc" gives "A". The
-                ' bookmark name must contain a letter from A to Z, or Substring throws.
-                While Not (Asc(strLetter) >= 65 And Asc(strLetter) <= 90)
+                ' Same first-letter scan as in RebuildBookmarkMenu: "123abc" gives "A". A name
+                ' with no letter from A to Z ends the scan at its last character.
+                While Not (Asc(strLetter) >= 65 And Asc(strLetter) <= 90) AndAlso i < drow.bookmark_name.Length
                     strLetter = drow.bookmark_name.Substring(i, 1).ToUpper
                     i += 1
                 End While
