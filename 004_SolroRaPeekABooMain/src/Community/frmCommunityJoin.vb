@@ -373,7 +373,17 @@ Public Class frmCommunityJoin
                 ' Repaints the progress panel before JoinBookmarks blocks the UI thread.
                 Me.Refresh()
 
-                intSelected = JoinBookmarks()
+                ' A service that cannot be reached is reported, and the wizard goes back to the
+                ' selection, whose Join button tries again.
+                Try
+                    intSelected = JoinBookmarks()
+                Catch ex As Exception
+                    Me.Cursor = Cursors.Default
+                    KryptonMessageBox.Show(Me, ex.Message, "Join", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    intPage -= 1
+                    ChangeGroup()
+                    Exit Sub
+                End Try
 
                 KryptonMessageBox.Show(Me, String.Format("Thank you for joining the community!{1}New favorites selected to add: {0}", intSelected, System.Environment.NewLine), "Joined", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
@@ -588,8 +598,12 @@ Public Class frmCommunityJoin
         wsCommunity = New WSCommunityProxy(Me.RegistrationCode)
 
         ' All three values are trimmed before they are sent. The length checks above run on the
-        ' untrimmed text.
-        strError = wsCommunity.CommunityCreateUser(Me.UserNameBox.Text.Trim, Me.UserEmailBox.Text.Trim, Me.UserPasswordBox.Text.Trim)
+        ' untrimmed text. A service that cannot be reached is shown as the service's errors are.
+        Try
+            strError = wsCommunity.CommunityCreateUser(Me.UserNameBox.Text.Trim, Me.UserEmailBox.Text.Trim, Me.UserPasswordBox.Text.Trim)
+        Catch ex As Exception
+            strError = "ERR: " & ex.Message
+        End Try
 
         ' A reply starting with "ERR", in any case, is an error message and is shown as-is.
         If strError.StartsWith("ERR", StringComparison.OrdinalIgnoreCase) Then
