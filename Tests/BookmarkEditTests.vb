@@ -28,9 +28,9 @@ Public Class BookmarkEditTests
         WhenShown(Of T)(Sub(dialog) CType(Member(dialog, button), KryptonButton).PerformClick())
     End Sub
 
-    ' New Bookmark opens the dialog; a name, an address, notes, tags and the folder Tools chosen in its
-    ' tree, then OK, write the bookmark's .url file in that folder, count it in the status bar at once, list
-    ' that folder's bookmarks and keep its notes and tags.
+    ' New Bookmark opens the dialog; a name, an address (with a port, a hyphen and a query), notes, tags and
+    ' the folder Tools chosen in its tree, then OK, write the bookmark's .url file in that folder, count it in
+    ' the status bar at once, list that folder's bookmarks and keep its notes and tags.
     <Fact>
     Public Sub NewBookmarkOkWritesItsFileUnderTheChosenFolderWithItsNotesAndTags()
         WithMainWindow(
@@ -44,7 +44,7 @@ Public Class BookmarkEditTests
                              If tools Is Nothing Then Exit Sub
                              RemoveHandler Application.Idle, answer
                              CType(Member(dialog, "txtNewName"), Control).Text = "Weather"
-                             CType(Member(dialog, "cmbNewURL"), Control).Text = "http://weather.example.com/"
+                             CType(Member(dialog, "cmbNewURL"), Control).Text = "http://weather.example.com:8080/fore-cast?city=oslo"
                              CType(Member(dialog, "txtNotes"), Control).Text = "news notes"
                              CType(Member(dialog, "txtTags"), Control).Text = "newstag"
                              tree.SelectedNode = tools

@@ -74,7 +74,7 @@ Partial Public Class frmAddNewBookmark
             .Append("([a-zA-Z0-9_-]+\.)")
             .Append("*")
             .Append("[a-zA-Z]{2,6}")
-            .Append("[a-zA-Z0-9\./]*$")
+            .Append("[\w\-\./:?#@!$&'()*+,;=%~]*$")
         End With
 
         Return Regex.IsMatch(strText, pattern.ToString)
