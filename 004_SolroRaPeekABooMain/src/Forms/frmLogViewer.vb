@@ -288,7 +288,7 @@ Public Class frmLogViewer
                 Next objDataRow
 
                 My.Computer.Clipboard.Clear()
-                My.Computer.Clipboard.SetText(objClipboardText.ToString, TextDataFormat.Text)
+                If objClipboardText.Length > 0 Then My.Computer.Clipboard.SetText(objClipboardText.ToString, TextDataFormat.Text)
 
             Case SelectAllMenuItem.Name
                 LogGrid.SelectAll()
@@ -407,7 +407,7 @@ Public Class frmLogViewer
                     Call LoadLogFile(String.Format("{0}{1}", GetLogFolder(), LogFilesComboBox.Text))
 
                     'Return to last position
-                    LogGrid.FirstDisplayedScrollingRowIndex = nRowIndex
+                    If nRowIndex >= 0 AndAlso nRowIndex < LogGrid.Rows.Count Then LogGrid.FirstDisplayedScrollingRowIndex = nRowIndex
                     'Select row again!
                     For Each dgvRowSel As DataGridViewRow In dgRowSelected
                         For Each dgvRow As DataGridViewRow In LogGrid.Rows
