@@ -264,7 +264,9 @@ Namespace Forms
             .Tag = driveName
             .Text = LocalizedResources.GetText1076()
           End With
-          _usbSyncWorker.RunWorkerAsync(driveName)
+          If Not _usbSyncWorker.IsBusy Then
+            _usbSyncWorker.RunWorkerAsync(driveName)
+          End If
         Else
           Dim DialogR As New VDialog
           With DialogR
