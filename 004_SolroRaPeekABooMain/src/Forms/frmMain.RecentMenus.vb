@@ -283,7 +283,7 @@ Partial Public Class frmMain
                                             ' Find the day's menu displaying recent entries
                                             iniDayMenuItem =
                                                 CType(_menuPopup.MenuControl.GetRecentByDayMenu().
-                                                      Items(String.Format(LocalizedResources.GetText209(), WinInetNative.ConvertFileTimeToTime(lpEntry._lastModifiedTime).DayOfWeek)),
+                                                      Items(String.Format(LocalizedResources.GetText209(), WinInetNative.ConvertFileTimeToTime(lpEntry._lastAccessTime).DayOfWeek)),
                                                       ToolStripMenuItemEx)
 
                                             iniToolStripMenuItem = Me.AddToolStripMenuItemEx(iniDayMenuItem.DropDownItems, drBookmarkProduct, False, False)
