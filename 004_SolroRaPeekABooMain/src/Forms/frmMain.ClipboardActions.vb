@@ -162,7 +162,7 @@ Partial Public Class frmMain
 						Case TypeOfBookmark.Firefox
 							If from_folder.folder_type = TypeOfBookmark.IE Then
 								If IO.Directory.Exists(from_folder.PathFull) Then
-									IO.Directory.Delete(from_folder.PathFull)
+									IO.Directory.Delete(from_folder.PathFull, True)
 								End If
 							ElseIf from_folder.folder_type = TypeOfBookmark.Chrome Then
 								BookmarkDB.ChromeFolderDelete(from_folder)
@@ -177,7 +177,7 @@ Partial Public Class frmMain
 						Case TypeOfBookmark.Chrome
 							If from_folder.folder_type = TypeOfBookmark.IE Then
 								If IO.Directory.Exists(from_folder.PathFull) Then
-									IO.Directory.Delete(from_folder.PathFull)
+									IO.Directory.Delete(from_folder.PathFull, True)
 								End If
 							ElseIf from_folder.folder_type = TypeOfBookmark.Firefox Then
 								BookmarkDB.FirefoxFolderDelete(from_folder)
