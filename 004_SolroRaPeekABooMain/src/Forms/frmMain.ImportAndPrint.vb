@@ -53,7 +53,7 @@ Namespace Forms
                 For Each bookmark In bms
                     ' " ".PadLeft(Padding) is Padding spaces, but never fewer than one. For
                     ' example, 0 gives 1 space and 4 gives 4.
-                    .AppendFormat("ADD_URL=""{0}"" LAST_MODIFIED=""{2}"" LAST_VISIT=""{3}"" ADD_DATE=""{1}""  LAST_UPDATE=""{4}""{5}", _
+                    .AppendFormat("ADD_URL=""{0}"" LAST_MODIFIED=""{2}"" LAST_VISIT=""{3}"" ADD_DATE=""{2}""  LAST_UPDATE=""{4}""{5}", _
                                   bookmark.url, _
                                   bookmark.bookmark_name, _
                                   ConvertToDateTime(bookmark.date_created), _
@@ -147,13 +147,13 @@ Namespace Forms
                                     ' browser is installed. Otherwise CurrentFolder and
                                     ' FolderString keep their previous values.
                                     If ChromeBookmarks AndAlso BookmarkDB.ChromeInstalled Then
-                                        CurrentFolder = AddNewFolderIfNotExist(url, FolderString, CStr(If(WorkingFolder Is Nothing, BookmarkDB.GetFolderByKey(BookmarkDB.RootID_Chrome), WorkingFolder.folder_id)), TypeOfBookmark.Chrome)
+                                        CurrentFolder = AddNewFolderIfNotExist(url, FolderString, CStr(If(WorkingFolder Is Nothing, BookmarkDB.GetFolderByKey(BookmarkDB.RootID_Chrome).folder_id, WorkingFolder.folder_id)), TypeOfBookmark.Chrome)
 
                                     ElseIf InFirefox AndAlso BookmarkDB.FirefoxInstalled Then
-                                        CurrentFolder = AddNewFolderIfNotExist(url, FolderString, CStr(If(WorkingFolder Is Nothing, BookmarkDB.GetFolderByKey(BookmarkDB.RootID_Firefox), WorkingFolder.folder_id)), TypeOfBookmark.Firefox)
+                                        CurrentFolder = AddNewFolderIfNotExist(url, FolderString, CStr(If(WorkingFolder Is Nothing, BookmarkDB.GetFolderByKey(BookmarkDB.RootID_Firefox).folder_id, WorkingFolder.folder_id)), TypeOfBookmark.Firefox)
 
                                     ElseIf InIE Then
-                                        CurrentFolder = AddNewFolderIfNotExist(url, FolderString, CStr(If(WorkingFolder Is Nothing, BookmarkDB.RootID_IE, WorkingFolder.folder_id)), TypeOfBookmark.IE)
+                                        CurrentFolder = AddNewFolderIfNotExist(url, FolderString, CStr(If(WorkingFolder Is Nothing, BookmarkDB.GetFolderByKey(BookmarkDB.RootID_IE).folder_id, WorkingFolder.folder_id)), TypeOfBookmark.IE)
 
                                     End If
 
@@ -306,7 +306,7 @@ Namespace Forms
                 ' machine's lower-cased name, so the same link under another folder or computer is
                 ' still added.
                 bookmarks = CType(BookmarkDB.ds.peek_bookmarks.Select(String.Format("folder_id = {0} AND computer_name = '{1}' AND url = '{2}' AND bookmark_name = '{3}'", _
-                                                                            fold.folder_id, My.Computer.Name.ToLower, BookmarkName.Replace("'", "''"), strFolder.Replace("'", "''"))), peek_bookmarksRow())
+                                                                            fold.folder_id, My.Computer.Name.ToLower, strFolder.Replace("'", "''"), BookmarkName.Replace("'", "''"))), peek_bookmarksRow())
                 If bookmarks.Length = 0 Then
 
                     bookmark = BookmarkDB.ds.peek_bookmarks.Newpeek_bookmarksRow
