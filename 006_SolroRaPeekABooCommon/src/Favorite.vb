@@ -131,10 +131,10 @@ Public Function Clone(Optional ByRef favExist As Favorite = Nothing) As Favorite
         .Notes = Notes
         .NotifyChangedPercent = NotifyChangedPercent
         .NotifyUserTextChanged = NotifyUserTextChanged
-        .PageIsDead = PageIsDead
         ' The PageError setter overwrites all three page flags. Any single flag that must keep
         ' its own value has to be assigned after this line.
         .PageError = PageError
+        .PageIsDead = PageIsDead
         .PageReqSecurity = PageReqSecurity
         .PageSoftError = PageSoftError
         .PageTitle = PageTitle
@@ -195,9 +195,9 @@ Public Function MenuName(Optional ByVal TextWidth As Integer = 0) As String
 End Function
 
 ''' <summary>
-''' Returns False only when a non-folder's target shortcut already exists. Every file and
-''' directory error below is swallowed, so True does not mean anything moved. Name itself is not
-''' changed here.
+''' Returns False only when the target shortcut, or for a folder the target folder, already
+''' exists; the folder then keeps its path. Every file and directory error below is swallowed,
+''' so True does not mean anything moved. Name itself is not changed here.
 ''' </summary>
 Public Function RenameCheck(ByVal NewName As String) As Boolean
     Dim NewFileName As String
@@ -209,6 +209,7 @@ Public Function RenameCheck(ByVal NewName As String) As Boolean
 
     If Me.IsFolder Then
         Dim OldName As String = Me.FavoritePath
+        Dim OldShortPath As String = Me.FavoriteShortPath
 
         ' The new folder path is the lowercased short path with the formatted old folder name
         ' replaced by the formatted new one. FavoritePath is reassigned here, so every later
@@ -218,9 +219,11 @@ Public Function RenameCheck(ByVal NewName As String) As Boolean
                 String.Format(EnglishData.FormatFolderName, NewName).ToLower)
         '' move favorite path
         Try
-            ' An existing destination is deleted recursively first, because Directory.Move
-            ' throws when the target already exists.
-            If Directory.Exists(Me.FavoritePath) Then Directory.Delete(Me.FavoritePath, True)
+            ' An existing destination, another folder of that name, is left as it is.
+            If Directory.Exists(Me.FavoritePath) Then
+                Me.FavoritePath = OldShortPath
+                Return False
+            End If
             Directory.Move(OldName, Me.FavoritePath)
         Catch exc As Exception
         End Try
@@ -701,12 +704,14 @@ Public ReadOnly Property FavoriteShortPath() As String
 End Property
 
 ''' <summary>
-''' The getter never returns Nothing. For file-based browser types, the setter re-reads the file
+''' The getter never returns Nothing; a name stored relative to the Favorites folder comes back
+''' with that folder in front. For file-based browser types, the setter re-reads the file
 ''' and resets the name, site and file times from it.
 ''' </summary>
 Public Property FileName() As String
     Get
-        If String.IsNullOrEmpty(m_fileNameCached) Then m_fileNameCached = m_fileName
+        If String.IsNullOrEmpty(m_fileNameCached) AndAlso Not String.IsNullOrEmpty(m_fileName) Then m_fileNameCached = _
+                Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Favorites), m_fileName)
         Return If(m_fileNameCached Is Nothing, String.Empty, m_fileNameCached)
     End Get
     Set(ByVal Value As String)
@@ -734,7 +739,7 @@ End Property
 
 ''' <summary>
 ''' The image name is Name with ~|%*:?\/&gt;&lt;" removed. It is cut to 60 characters when
-''' longer, and only then are underscores removed. The result is cached until this setter or
+''' longer, and only then are underscores removed. The result is cached until this setter, Name or
 ''' BaseFileDirectory is assigned.
 ''' </summary>
 Public Property HTMLImagePage() As String
@@ -940,6 +945,7 @@ Public Shadows Property Name() As String
         MyBase.Name = Value
         m_NameOriginal = Value
         m_hTMLImagePage = Nothing
+        m_hTMLImagePageCached = Nothing
     End Set
 End Property
 
