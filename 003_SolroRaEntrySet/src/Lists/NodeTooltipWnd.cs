@@ -223,7 +223,7 @@ namespace SolroRa.EntrySet.Lists
 		/// </summary>
 		protected void UpdateLayeredWindow(Point point, Size size, byte alpha, bool wrap)
 		{
-			var b = new Bitmap(size.Width, size.Height, PixelFormat.Format32bppArgb);
+			using (var b = new Bitmap(size.Width, size.Height, PixelFormat.Format32bppArgb))
 			using (Graphics gr = Graphics.FromImage(b))
 			{
 				var rectWin = new Rectangle(0, 0, size.Width, size.Height);
