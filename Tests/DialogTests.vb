@@ -45,9 +45,9 @@ Public Class DialogTests
         End Using
     End Sub
 
-    ' The log viewer, opened on a folder as the main window opens it, counts a day's log's two errors as errors,
-    ' and the log chosen again from File > Open lists its four lines once; Copy with no row selected copies
-    ' nothing.
+    ' The log viewer, opened on a folder as the main window opens it, counts a day's log's two errors as errors
+    ' and its one favorite sent as sent, and the log chosen again from File > Open lists its four lines once;
+    ' Copy with no row selected copies nothing.
     <Fact>
     Public Sub LogViewerCountsErrorsAndListsAChosenLogOnce()
         Dim folder As String = IO.Path.Combine(Home, "Logs") & IO.Path.DirectorySeparatorChar
@@ -60,6 +60,7 @@ Public Class DialogTests
             CType(Member(viewer, "FileOpenMenuItem"), ToolStripMenuItem).DropDownItems("Events20240304.log").PerformClick()
             Assert.Equal(4, CType(Member(viewer, "LogGrid"), DataGridView).Rows.Count)
             Assert.Equal("No errors: 2", CType(Member(viewer, "NoErrorLabel"), ToolStripStatusLabel).Text)
+            Assert.Equal("No favorites sent: 1", CType(Member(viewer, "NoLinesLabel"), ToolStripStatusLabel).Text)
             CType(Member(viewer, "LogGrid"), DataGridView).ClearSelection()
             CType(Member(viewer, "CopyMenuItem"), ToolStripMenuItem).PerformClick()
         End Using

@@ -204,7 +204,7 @@ Public Class frmLogViewer
 
             'set status
             FileStatusLabel.Text = String.Format("The following log is open: {0}", LogFilesComboBox.Text)
-            NoLinesLabel.Text = String.Format("No favorites sent: {0}", intAllLines)
+            NoLinesLabel.Text = String.Format("No favorites sent: {0}", intNoFavorites)
             NoUpdatedLabel.Text = String.Format("No updated: {0}", intNoUpdated)
             NoErrorLabel.Text = String.Format("No errors: {0}", intNoErrors)
 
